@@ -1,0 +1,363 @@
+Partial Public Class DataLocal
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class DataInDB_SEMI_NEWWDataTable
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property C_PageColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnC_Page
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property C_timeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnC_time
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property server_timeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnserver_time
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As DataInDB_SEMI_NEWWRow
+            Get
+                Return CType(Me.Rows(index),DataInDB_SEMI_NEWWRow)
+            End Get
+        End Property
+        
+        Public Event DataInDB_SEMI_NEWWRowChanging As DataInDB_SEMI_NEWWRowChangeEventHandler
+        
+        Public Event DataInDB_SEMI_NEWWRowChanged As DataInDB_SEMI_NEWWRowChangeEventHandler
+        
+        Public Event DataInDB_SEMI_NEWWRowDeleting As DataInDB_SEMI_NEWWRowChangeEventHandler
+        
+        Public Event DataInDB_SEMI_NEWWRowDeleted As DataInDB_SEMI_NEWWRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Sub AddDataInDB_SEMI_NEWWRow(ByVal row As DataInDB_SEMI_NEWWRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Function AddDataInDB_SEMI_NEWWRow(ByVal N1 As String, ByVal Price1 As String, ByVal Mode As String, ByVal Price2 As String, ByVal Chanel As String, ByVal C_Com As String, ByVal C_Cust As String, ByVal C_Page As String, ByVal C_time As String, ByVal server_time As String) As DataInDB_SEMI_NEWWRow
+            Dim rowDataInDB_SEMI_NEWWRow As DataInDB_SEMI_NEWWRow = CType(Me.NewRow,DataInDB_SEMI_NEWWRow)
+            Dim columnValuesArray() As Object = New Object() {N1, Price1, Mode, Price2, Chanel, C_Com, C_Cust, C_Page, C_time, server_time}
+            rowDataInDB_SEMI_NEWWRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowDataInDB_SEMI_NEWWRow)
+            Return rowDataInDB_SEMI_NEWWRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As DataInDB_SEMI_NEWWDataTable = CType(MyBase.Clone,DataInDB_SEMI_NEWWDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New DataInDB_SEMI_NEWWDataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub InitVars()
+            Me.columnN1 = MyBase.Columns("N1")
+            Me.columnPrice1 = MyBase.Columns("Price1")
+            Me.columnMode = MyBase.Columns("Mode")
+            Me.columnPrice2 = MyBase.Columns("Price2")
+            Me.columnChanel = MyBase.Columns("Chanel")
+            Me.columnC_Com = MyBase.Columns("C_Com")
+            Me.columnC_Cust = MyBase.Columns("C_Cust")
+            Me.columnC_Page = MyBase.Columns("C_Page")
+            Me.columnC_time = MyBase.Columns("C_time")
+            Me.columnserver_time = MyBase.Columns("server_time")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitClass()
+            Me.columnN1 = New Global.System.Data.DataColumn("N1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnN1)
+            Me.columnPrice1 = New Global.System.Data.DataColumn("Price1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrice1)
+            Me.columnMode = New Global.System.Data.DataColumn("Mode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMode)
+            Me.columnPrice2 = New Global.System.Data.DataColumn("Price2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrice2)
+            Me.columnChanel = New Global.System.Data.DataColumn("Chanel", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChanel)
+            Me.columnC_Com = New Global.System.Data.DataColumn("C_Com", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC_Com)
+            Me.columnC_Cust = New Global.System.Data.DataColumn("C_Cust", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC_Cust)
+            Me.columnC_Page = New Global.System.Data.DataColumn("C_Page", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC_Page)
+            Me.columnC_time = New Global.System.Data.DataColumn("C_time", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC_time)
+            Me.columnserver_time = New Global.System.Data.DataColumn("server_time", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnserver_time)
+            Me.columnN1.Caption = "เลข1"
+            Me.columnPrice1.Caption = "เลข1"
+            Me.columnMode.Caption = "เลข1"
+            Me.columnPrice2.Caption = "เลข1"
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function NewDataInDB_SEMI_NEWWRow() As DataInDB_SEMI_NEWWRow
+            Return CType(Me.NewRow,DataInDB_SEMI_NEWWRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New DataInDB_SEMI_NEWWRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(DataInDB_SEMI_NEWWRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent DataInDB_SEMI_NEWWRowChanged(Me, New DataInDB_SEMI_NEWWRowChangeEvent(CType(e.Row,DataInDB_SEMI_NEWWRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent DataInDB_SEMI_NEWWRowChanging(Me, New DataInDB_SEMI_NEWWRowChangeEvent(CType(e.Row,DataInDB_SEMI_NEWWRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent DataInDB_SEMI_NEWWRowDeleted(Me, New DataInDB_SEMI_NEWWRowChangeEvent(CType(e.Row,DataInDB_SEMI_NEWWRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent DataInDB_SEMI_NEWWRowDeleting(Me, New DataInDB_SEMI_NEWWRowChangeEvent(CType(e.Row,DataInDB_SEMI_NEWWRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveDataInDB_SEMI_NEWWRow(ByVal row As DataInDB_SEMI_NEWWRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence
+            Dim ds As DataLocal = New DataLocal
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "DataInDB_SEMI_NEWWDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class ReportSlipLaosDataTable
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
+        
+        Private columnกรุ๊ป As Global.System.Data.DataColumn
+        
+        Private columnเลข1 As Global.System.Data.DataColumn
+        
+        Private columnราคา1 As Global.System.Data.DataColumn
+        
+        Private columnโหมด As Global.System.Data.DataColumn
+        
+        Private columnราคา2 As Global.System.Data.DataColumn
+        
+        Private columnยอดรวม As Global.System.Data.DataColumn
+        
+        Private columnชื่อ As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "ReportSlipLaos"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property กรุ๊ปColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnกรุ๊ป
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property เลข1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnเลข1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ราคา1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnราคา1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property โหมดColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnโหมด
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ราคา2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnราคา2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ยอดรวมColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnยอดรวม
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ชื่อColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnชื่อ
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ReportSlipLaosRow
+            Get
+                Return CType(Me.Rows(index),ReportSlipLaosRow)
+            End Get
+        End Property
+        
+        Public Event ReportSlipLaosRowChanging As ReportSlipLaosRowChangeEventHandler
+        
+        Public Event ReportSlipLaosRowChanged As ReportSlipLaosRowChangeEventHandler
+        
+        Public Event ReportSlipLaosRowDeleting As ReportSlipLaosRowChangeEventHandler
+        
+    End Class
+    
+End Class

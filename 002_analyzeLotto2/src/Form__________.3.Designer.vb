@@ -1,0 +1,4 @@
+Partial Class Formความเสี่ยง
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+End Class

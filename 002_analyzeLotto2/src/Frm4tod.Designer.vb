@@ -1,0 +1,310 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm4tod
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx
+        Me.ListViewEx2 = New PrintableListView.PrintableListView
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader
+        Me.Button4 = New System.Windows.Forms.Button
+        Me.Button3 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.TextBoxX4 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Tnet = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.ListViewEx1 = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Button5 = New System.Windows.Forms.Button
+        Me.PanelEx2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PanelEx2
+        '
+        Me.PanelEx2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx2.Controls.Add(Me.Button5)
+        Me.PanelEx2.Controls.Add(Me.LabelX1)
+        Me.PanelEx2.Controls.Add(Me.PanelEx1)
+        Me.PanelEx2.Controls.Add(Me.ListViewEx2)
+        Me.PanelEx2.Controls.Add(Me.Button4)
+        Me.PanelEx2.Controls.Add(Me.Button3)
+        Me.PanelEx2.Controls.Add(Me.Button2)
+        Me.PanelEx2.Controls.Add(Me.Button1)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX4)
+        Me.PanelEx2.Controls.Add(Me.Tnet)
+        Me.PanelEx2.Controls.Add(Me.Label1)
+        Me.PanelEx2.Controls.Add(Me.ListViewEx1)
+        Me.PanelEx2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelEx2.Location = New System.Drawing.Point(0, 0)
+        Me.PanelEx2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.PanelEx2.Name = "PanelEx2"
+        Me.PanelEx2.Size = New System.Drawing.Size(985, 684)
+        Me.PanelEx2.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx2.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx2.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx2.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx2.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx2.Style.GradientAngle = 90
+        Me.PanelEx2.TabIndex = 1
+        '
+        'LabelX1
+        '
+        Me.LabelX1.BackgroundStyle.Class = ""
+        Me.LabelX1.Location = New System.Drawing.Point(779, 12)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(200, 23)
+        Me.LabelX1.TabIndex = 13
+        Me.LabelX1.Text = "วว ดด ปปปป"
+        Me.LabelX1.TextAlignment = System.Drawing.StringAlignment.Center
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx1.Location = New System.Drawing.Point(18, 273)
+        Me.PanelEx1.Name = "PanelEx1"
+        Me.PanelEx1.Size = New System.Drawing.Size(741, 45)
+        Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx1.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx1.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx1.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx1.Style.GradientAngle = 90
+        Me.PanelEx1.TabIndex = 11
+        Me.PanelEx1.Text = "PanelEx1"
+        Me.PanelEx1.Visible = False
+        '
+        'ListViewEx2
+        '
+        Me.ListViewEx2.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.ListViewEx2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListViewEx2.Atto_กระดาษแนวนอน = True
+        Me.ListViewEx2.BackColor = System.Drawing.Color.White
+        Me.ListViewEx2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader5, Me.ColumnHeader6})
+        Me.ListViewEx2.FitToPage = True
+        Me.ListViewEx2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListViewEx2.ForeColor = System.Drawing.Color.Navy
+        Me.ListViewEx2.FullRowSelect = True
+        Me.ListViewEx2.GridLines = True
+        Me.ListViewEx2.Location = New System.Drawing.Point(779, 46)
+        Me.ListViewEx2.MultiSelect = False
+        Me.ListViewEx2.Name = "ListViewEx2"
+        Me.ListViewEx2.Size = New System.Drawing.Size(200, 531)
+        Me.ListViewEx2.TabIndex = 12
+        Me.ListViewEx2.TileSize = New System.Drawing.Size(190, 26)
+        Me.ListViewEx2.Title = ""
+        Me.ListViewEx2.Title2 = ""
+        Me.ListViewEx2.Title2Tab = ""
+        Me.ListViewEx2.Title3 = ""
+        Me.ListViewEx2.Title3Tab = ""
+        Me.ListViewEx2.UseCompatibleStateImageBehavior = False
+        Me.ListViewEx2.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "เลข"
+        Me.ColumnHeader5.Width = 80
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "เป้าส่ง"
+        Me.ColumnHeader6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader6.Width = 80
+        '
+        'Button4
+        '
+        Me.Button4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Button4.Location = New System.Drawing.Point(638, 616)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(118, 61)
+        Me.Button4.TabIndex = 9
+        Me.Button4.Text = "&4 ปิด"
+        Me.Button4.UseVisualStyleBackColor = True
+        '
+        'Button3
+        '
+        Me.Button3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Button3.Location = New System.Drawing.Point(292, 616)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(134, 61)
+        Me.Button3.TabIndex = 9
+        Me.Button3.Text = "&3 ตัดเลขส่ง"
+        Me.Button3.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Button2.Location = New System.Drawing.Point(152, 616)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(134, 61)
+        Me.Button2.TabIndex = 9
+        Me.Button2.Text = "F&2 เรียงตัว"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Button1.Location = New System.Drawing.Point(12, 616)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(134, 61)
+        Me.Button1.TabIndex = 9
+        Me.Button1.Text = "F&1 เรียงเลข"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'TextBoxX4
+        '
+        Me.TextBoxX4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX4.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBoxX4.Border.Class = "TextBoxBorder"
+        Me.TextBoxX4.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.TextBoxX4.Location = New System.Drawing.Point(515, 579)
+        Me.TextBoxX4.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX4.Name = "TextBoxX4"
+        Me.TextBoxX4.ReadOnly = True
+        Me.TextBoxX4.Size = New System.Drawing.Size(94, 33)
+        Me.TextBoxX4.TabIndex = 7
+        Me.TextBoxX4.Text = "0"
+        Me.TextBoxX4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Tnet
+        '
+        Me.Tnet.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Tnet.BackColor = System.Drawing.Color.Black
+        Me.Tnet.Border.Class = "TextBoxBorder"
+        Me.Tnet.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tnet.ForeColor = System.Drawing.Color.Yellow
+        Me.Tnet.Location = New System.Drawing.Point(611, 580)
+        Me.Tnet.Margin = New System.Windows.Forms.Padding(4)
+        Me.Tnet.Name = "Tnet"
+        Me.Tnet.ReadOnly = True
+        Me.Tnet.Size = New System.Drawing.Size(162, 32)
+        Me.Tnet.TabIndex = 8
+        Me.Tnet.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(12, 4)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(695, 40)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "วว ดด ปปปป"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'ListViewEx1
+        '
+        Me.ListViewEx1.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.ListViewEx1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListViewEx1.BackColor = System.Drawing.Color.Black
+        Me.ListViewEx1.Border.Class = "ListViewBorder"
+        Me.ListViewEx1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader3, Me.ColumnHeader2, Me.ColumnHeader4})
+        Me.ListViewEx1.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListViewEx1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.ListViewEx1.Location = New System.Drawing.Point(12, 46)
+        Me.ListViewEx1.MultiSelect = False
+        Me.ListViewEx1.Name = "ListViewEx1"
+        Me.ListViewEx1.Size = New System.Drawing.Size(761, 531)
+        Me.ListViewEx1.TabIndex = 0
+        Me.ListViewEx1.TileSize = New System.Drawing.Size(190, 26)
+        Me.ListViewEx1.UseCompatibleStateImageBehavior = False
+        Me.ListViewEx1.View = System.Windows.Forms.View.Tile
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "เลข"
+        Me.ColumnHeader1.Width = 40
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Width = 20
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "ยอดรวม"
+        Me.ColumnHeader2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader2.Width = 80
+        '
+        'Button5
+        '
+        Me.Button5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button5.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Button5.Location = New System.Drawing.Point(432, 616)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(200, 61)
+        Me.Button5.TabIndex = 18
+        Me.Button5.Text = "R&10000 งวด 10000"
+        Me.Button5.UseVisualStyleBackColor = True
+        '
+        'Frm4tod
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 19.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(985, 684)
+        Me.Controls.Add(Me.PanelEx2)
+        Me.DoubleBuffered = True
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.MinimizeBox = False
+        Me.Name = "Frm4tod"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "R4 ดูจำนวนเงินที่ส่ง"
+        Me.PanelEx2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ListViewEx1 As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents TextBoxX4 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Tnet As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ListViewEx2 As PrintableListView.PrintableListView
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+End Class

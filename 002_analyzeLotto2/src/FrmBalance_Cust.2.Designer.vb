@@ -1,0 +1,55 @@
+Partial Class FrmBalance_Cust
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents รวมยอดขาย As System.Windows.Forms.Label
+    Friend WithEvents ราคา As System.Windows.Forms.Label
+    Friend WithEvents รวมยอด As System.Windows.Forms.Label
+    Friend WithEvents เหลือยอดขาย As System.Windows.Forms.Label
+    Friend WithEvents ส่วนลด As System.Windows.Forms.Label
+    Friend WithEvents WIN_3โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents WIN_3หลัง As System.Windows.Forms.Label
+    Friend WithEvents WIN_3หน้า As System.Windows.Forms.Label
+    Friend WithEvents WIN_4โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents WIN_4ตรง As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_2หลัง As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_3โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_2หน้า As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_3หลัง As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_3หน้า As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_4โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_4ตรง As System.Windows.Forms.Label
+    Friend WithEvents PRICE_2หลัง As System.Windows.Forms.Label
+    Friend WithEvents PRICE_3โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents PRICE_2หน้า As System.Windows.Forms.Label
+    Friend WithEvents PRICE_3หลัง As System.Windows.Forms.Label
+    Friend WithEvents PRICE_3หน้า As System.Windows.Forms.Label
+    Friend WithEvents PRICE_4โต๊ด As System.Windows.Forms.Label
+    Friend WithEvents PRICE_4ตรง As System.Windows.Forms.Label
+    Friend WithEvents WIN_2หลัง As System.Windows.Forms.Label
+    Friend WithEvents WIN_2หน้า As System.Windows.Forms.Label
+    Friend WithEvents TOTAL_WIN As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents balance As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Labelสรุป As System.Windows.Forms.Label
+    Friend WithEvents ListView1 As PrintableListView.PrintableListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LabelWin As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents WIN_TOTAL As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmLottoMainF5
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Highlighter1 As DevComponents.DotNetBar.Validator.Highlighter
+    Friend WithEvents DataGridView1 As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents TextBoxX1 As System.Windows.Forms.TextBox
+    Friend WithEvents t9 As System.Windows.Forms.TextBox
+    Friend WithEvents p9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX9 As System.Windows.Forms.TextBox
+    Friend WithEvents t8 As System.Windows.Forms.TextBox
+    Friend WithEvents p8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX8 As System.Windows.Forms.TextBox
+    Friend WithEvents t4 As System.Windows.Forms.TextBox
+    Friend WithEvents p4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX4 As System.Windows.Forms.TextBox
+    Friend WithEvents t6 As System.Windows.Forms.TextBox
+    Friend WithEvents p6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX6 As System.Windows.Forms.TextBox
+    Friend WithEvents t2 As System.Windows.Forms.TextBox
+    Friend WithEvents p2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX2 As System.Windows.Forms.TextBox
+    Friend WithEvents t7 As System.Windows.Forms.TextBox
+    Friend WithEvents p7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX7 As System.Windows.Forms.TextBox
+    Friend WithEvents t3 As System.Windows.Forms.TextBox
+    Friend WithEvents p3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX3 As System.Windows.Forms.TextBox
+    Friend WithEvents t5 As System.Windows.Forms.TextBox
+    Friend WithEvents p5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX5 As System.Windows.Forms.TextBox
+    Friend WithEvents t1 As System.Windows.Forms.TextBox
+    Friend WithEvents p1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX40 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX30 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX28 As System.Windows.Forms.TextBox
+    Friend WithEvents tt2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX36 As System.Windows.Forms.TextBox
+    Friend WithEvents tt3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX33 As System.Windows.Forms.TextBox
+    Friend WithEvents tt1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX45 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX44 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX43 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX42 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX41 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX39 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX38 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX35 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmLottoMainF5_NEW
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Highlighter1 As DevComponents.DotNetBar.Validator.Highlighter
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ProgressBarX1 As DevComponents.DotNetBar.Controls.ProgressBarX
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents W3 As System.Windows.Forms.TextBox
+    Friend WithEvents W7 As System.Windows.Forms.TextBox
+    Friend WithEvents W2 As System.Windows.Forms.TextBox
+    Friend WithEvents W6 As System.Windows.Forms.TextBox
+    Friend WithEvents P8_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB8 As System.Windows.Forms.TextBox
+    Friend WithEvents P7_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB7 As System.Windows.Forms.TextBox
+    Friend WithEvents P6_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB6 As System.Windows.Forms.TextBox
+    Friend WithEvents P5_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB5 As System.Windows.Forms.TextBox
+    Friend WithEvents P4_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB4 As System.Windows.Forms.TextBox
+    Friend WithEvents P3_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextB3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Radioทั้งหมด As System.Windows.Forms.RadioButton
+    Friend WithEvents Radioไม่ถูก As System.Windows.Forms.RadioButton
+    Friend WithEvents Radioถูก As System.Windows.Forms.RadioButton
+    Friend WithEvents Button8 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Button7 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX5 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents W5_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents W1 As System.Windows.Forms.TextBox
+    Friend WithEvents W5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextW5 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonX4 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TextBoxX40 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX30 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX28 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmLottoMainF5_NEW
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents TextBoxX45 As System.Windows.Forms.TextBox
+    Friend WithEvents คงเหลือ As System.Windows.Forms.TextBox
+    Friend WithEvents W4 As System.Windows.Forms.TextBox
+    Friend WithEvents W8_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents W8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextW8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX44 As System.Windows.Forms.TextBox
+    Friend WithEvents สูญเสีย As System.Windows.Forms.TextBox
+    Friend WithEvents W7_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents ยอดถูก As System.Windows.Forms.TextBox
+    Friend WithEvents TextW7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX43 As System.Windows.Forms.TextBox
+    Friend WithEvents ค้างเก่า As System.Windows.Forms.TextBox
+    Friend WithEvents W2_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents เก็บหรือจ่ายข้อความ As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX36 As System.Windows.Forms.TextBox
+    Friend WithEvents TextW2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX42 As System.Windows.Forms.TextBox
+    Friend WithEvents ชำระ As System.Windows.Forms.TextBox
+    Friend WithEvents W4_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents TextW4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX41 As System.Windows.Forms.TextBox
+    Friend WithEvents จ่ายพิเศษ As System.Windows.Forms.TextBox
+    Friend WithEvents P2_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p2 As System.Windows.Forms.TextBox
+    Friend WithEvents เก็บจ่ายบาท As System.Windows.Forms.TextBox
+    Friend WithEvents TextB2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX39 As System.Windows.Forms.TextBox
+    Friend WithEvents ผู้รับเงิน As System.Windows.Forms.TextBox
+    Friend WithEvents W6_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX33 As System.Windows.Forms.TextBox
+    Friend WithEvents TextW6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX38 As System.Windows.Forms.TextBox
+    Friend WithEvents ยอดตก As System.Windows.Forms.TextBox
+    Friend WithEvents W1_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents TextW1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX35 As System.Windows.Forms.TextBox
+    Friend WithEvents รวมยอด As System.Windows.Forms.TextBox
+    Friend WithEvents W3_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents ยอดซื้อ As System.Windows.Forms.TextBox
+    Friend WithEvents TextW3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxX32 As System.Windows.Forms.TextBox
+    Friend WithEvents จ่ายก่อน As System.Windows.Forms.TextBox
+    Friend WithEvents P1_AMT As System.Windows.Forms.TextBox
+    Friend WithEvents p1 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+
+Partial Class FrmLottoSP4_1080
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TextBoxX2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents L2up_p As System.Windows.Forms.Label
+    Friend WithEvents L3up_p As System.Windows.Forms.Label
+    Friend WithEvents L2down_p As System.Windows.Forms.Label
+    Friend WithEvents L3down_p As System.Windows.Forms.Label
+    Friend WithEvents L2tod_p As System.Windows.Forms.Label
+    Friend WithEvents LrunUp_p As System.Windows.Forms.Label
+    Friend WithEvents L3tod_p As System.Windows.Forms.Label
+    Friend WithEvents LrunDown_p As System.Windows.Forms.Label
+    Friend WithEvents LTrun_p As System.Windows.Forms.Label
+    Friend WithEvents LT2_p As System.Windows.Forms.Label
+    Friend WithEvents LT3_p As System.Windows.Forms.Label
+    Friend WithEvents LTOTAL_p As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents L2up_c As System.Windows.Forms.Label
+    Friend WithEvents L3up_c As System.Windows.Forms.Label
+    Friend WithEvents L2down_c As System.Windows.Forms.Label
+    Friend WithEvents L3down_c As System.Windows.Forms.Label
+    Friend WithEvents L2tod_c As System.Windows.Forms.Label
+    Friend WithEvents LrunUp_c As System.Windows.Forms.Label
+    Friend WithEvents L3tod_c As System.Windows.Forms.Label
+    Friend WithEvents LrunDown_c As System.Windows.Forms.Label
+    Friend WithEvents LTrun_c As System.Windows.Forms.Label
+    Friend WithEvents LT2_c As System.Windows.Forms.Label
+    Friend WithEvents LT3_c As System.Windows.Forms.Label
+    Friend WithEvents LTOTAL_c As System.Windows.Forms.Label
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents ชวยเหลอToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents เทคนคการกรอกจวเลขToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents กรอกจะไดตวเลขดงน00112233445566778899ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents กรอก9จะไดตวเลขดงน09192939495969798999ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents กรอกToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents กรอก5จะไดตวเลขดงน50515253545556575859958575654535251505ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ตวอยางการกรอกบนแถบสเหลองToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents พมพ25กดEnterใสเงน100จะได25บน100บาทToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents พมพ25กดEnterใสเงน100กดEnterจะได25บน100บาทToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmLottoSP4_server
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents ButtonItem36 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Timerกระจาย As System.Windows.Forms.Timer
+    Friend WithEvents Panel6 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LTOTAL_c As System.Windows.Forms.Label
+    Friend WithEvents LrunUp_c As System.Windows.Forms.Label
+    Friend WithEvents L3tod_c As System.Windows.Forms.Label
+    Friend WithEvents LrunDown_c As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents LTOTAL As System.Windows.Forms.Label
+    Friend WithEvents LTOTAL_p As System.Windows.Forms.Label
+    Friend WithEvents LrunDown_p As System.Windows.Forms.Label
+    Friend WithEvents LrunDown As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents L2up_c As System.Windows.Forms.Label
+    Friend WithEvents L3tod_p As System.Windows.Forms.Label
+    Friend WithEvents L3up_c As System.Windows.Forms.Label
+    Friend WithEvents L3tod As System.Windows.Forms.Label
+    Friend WithEvents L2down_c As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents L3down_c As System.Windows.Forms.Label
+    Friend WithEvents LrunUp_p As System.Windows.Forms.Label
+    Friend WithEvents L2tod_c As System.Windows.Forms.Label
+    Friend WithEvents LrunUp As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents L2tod_p As System.Windows.Forms.Label
+    Friend WithEvents L2tod As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents L3down_p As System.Windows.Forms.Label
+    Friend WithEvents L3down As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents L2down_p As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents L2down As System.Windows.Forms.Label
+    Friend WithEvents L2up As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents L2up_p As System.Windows.Forms.Label
+    Friend WithEvents L3up_p As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents L3up As System.Windows.Forms.Label
+    Friend WithEvents LT3_c As System.Windows.Forms.Label
+    Friend WithEvents LTrun_c As System.Windows.Forms.Label
+    Friend WithEvents LT2_c As System.Windows.Forms.Label
+    Friend WithEvents LT3_p As System.Windows.Forms.Label
+    Friend WithEvents LT3 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents LT2_p As System.Windows.Forms.Label
+    Friend WithEvents LT2 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents LTrun_p As System.Windows.Forms.Label
+End Class

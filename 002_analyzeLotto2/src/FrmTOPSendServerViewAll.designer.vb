@@ -1,0 +1,849 @@
+Partial Class FrmTOPSendServerViewAll
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
+        Me.TextBoxX3 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX2 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX1 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX18 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TrunUp = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T2Up = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TrunDown = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T3tod = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T2tod = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T3Down = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T2Down = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T3Up = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX28 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX22 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TRUN = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX21 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.T1 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX19 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.KeepRunDown = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep3tod = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep2tod = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep3Down = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep2Down = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep3Up = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.KeepRunUp = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.Keep2Up = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.TextBoxX9 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LrunDown = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader16 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader17 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.LrunUp = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader14 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader15 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx()
+        Me.L3tod = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader10 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader11 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.L2tod = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader12 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader13 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.L3down = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader7 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.L2down = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader8 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader9 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.L3up = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.L2up = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Lno = New DevComponents.DotNetBar.Controls.ListViewEx()
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.PanelEx2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PanelEx2
+        '
+        Me.PanelEx2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.PanelEx2.Controls.Add(Me.TextBoxX3)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX2)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX1)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX18)
+        Me.PanelEx2.Controls.Add(Me.TrunUp)
+        Me.PanelEx2.Controls.Add(Me.T2Up)
+        Me.PanelEx2.Controls.Add(Me.TrunDown)
+        Me.PanelEx2.Controls.Add(Me.T3tod)
+        Me.PanelEx2.Controls.Add(Me.T2tod)
+        Me.PanelEx2.Controls.Add(Me.T3Down)
+        Me.PanelEx2.Controls.Add(Me.T2Down)
+        Me.PanelEx2.Controls.Add(Me.T3Up)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX28)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX22)
+        Me.PanelEx2.Controls.Add(Me.TRUN)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX21)
+        Me.PanelEx2.Controls.Add(Me.T1)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX19)
+        Me.PanelEx2.Controls.Add(Me.KeepRunDown)
+        Me.PanelEx2.Controls.Add(Me.Keep3tod)
+        Me.PanelEx2.Controls.Add(Me.Keep2tod)
+        Me.PanelEx2.Controls.Add(Me.Keep3Down)
+        Me.PanelEx2.Controls.Add(Me.Keep2Down)
+        Me.PanelEx2.Controls.Add(Me.Keep3Up)
+        Me.PanelEx2.Controls.Add(Me.KeepRunUp)
+        Me.PanelEx2.Controls.Add(Me.Keep2Up)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX9)
+        Me.PanelEx2.Controls.Add(Me.LrunDown)
+        Me.PanelEx2.Controls.Add(Me.LrunUp)
+        Me.PanelEx2.Controls.Add(Me.PanelEx1)
+        Me.PanelEx2.Controls.Add(Me.L3tod)
+        Me.PanelEx2.Controls.Add(Me.L2tod)
+        Me.PanelEx2.Controls.Add(Me.L3down)
+        Me.PanelEx2.Controls.Add(Me.L2down)
+        Me.PanelEx2.Controls.Add(Me.L3up)
+        Me.PanelEx2.Controls.Add(Me.L2up)
+        Me.PanelEx2.Controls.Add(Me.Lno)
+        Me.PanelEx2.Controls.Add(Me.Label1)
+        Me.PanelEx2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelEx2.Location = New System.Drawing.Point(0, 0)
+        Me.PanelEx2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.PanelEx2.Name = "PanelEx2"
+        Me.PanelEx2.Size = New System.Drawing.Size(985, 684)
+        Me.PanelEx2.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx2.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx2.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx2.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx2.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx2.Style.GradientAngle = 90
+        Me.PanelEx2.TabIndex = 1
+        '
+        'TextBoxX3
+        '
+        Me.TextBoxX3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX3.BackColor = System.Drawing.Color.Yellow
+        Me.TextBoxX3.Border.Class = "TextBoxBorder"
+        Me.TextBoxX3.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX3.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX3.Location = New System.Drawing.Point(350, 656)
+        Me.TextBoxX3.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX3.Name = "TextBoxX3"
+        Me.TextBoxX3.ReadOnly = True
+        Me.TextBoxX3.Size = New System.Drawing.Size(98, 27)
+        Me.TextBoxX3.TabIndex = 49
+        Me.TextBoxX3.Text = "โต๊ด"
+        Me.TextBoxX3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX2
+        '
+        Me.TextBoxX2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX2.BackColor = System.Drawing.Color.Yellow
+        Me.TextBoxX2.Border.Class = "TextBoxBorder"
+        Me.TextBoxX2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX2.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX2.Location = New System.Drawing.Point(254, 656)
+        Me.TextBoxX2.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX2.Name = "TextBoxX2"
+        Me.TextBoxX2.ReadOnly = True
+        Me.TextBoxX2.Size = New System.Drawing.Size(98, 27)
+        Me.TextBoxX2.TabIndex = 48
+        Me.TextBoxX2.Text = "หวยล่าง"
+        Me.TextBoxX2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX1
+        '
+        Me.TextBoxX1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX1.BackColor = System.Drawing.Color.Yellow
+        Me.TextBoxX1.Border.Class = "TextBoxBorder"
+        Me.TextBoxX1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX1.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX1.Location = New System.Drawing.Point(130, 656)
+        Me.TextBoxX1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX1.Name = "TextBoxX1"
+        Me.TextBoxX1.ReadOnly = True
+        Me.TextBoxX1.Size = New System.Drawing.Size(125, 27)
+        Me.TextBoxX1.TabIndex = 47
+        Me.TextBoxX1.Text = "ตัวเลข"
+        Me.TextBoxX1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX18
+        '
+        Me.TextBoxX18.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX18.BackColor = System.Drawing.Color.Yellow
+        Me.TextBoxX18.Border.Class = "TextBoxBorder"
+        Me.TextBoxX18.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX18.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX18.Location = New System.Drawing.Point(48, 656)
+        Me.TextBoxX18.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX18.Name = "TextBoxX18"
+        Me.TextBoxX18.ReadOnly = True
+        Me.TextBoxX18.Size = New System.Drawing.Size(84, 27)
+        Me.TextBoxX18.TabIndex = 46
+        Me.TextBoxX18.Text = "หวยบน"
+        Me.TextBoxX18.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TrunUp
+        '
+        Me.TrunUp.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TrunUp.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.TrunUp.Border.Class = "TextBoxBorder"
+        Me.TrunUp.ForeColor = System.Drawing.Color.Black
+        Me.TrunUp.Location = New System.Drawing.Point(847, 315)
+        Me.TrunUp.Margin = New System.Windows.Forms.Padding(4)
+        Me.TrunUp.Name = "TrunUp"
+        Me.TrunUp.ReadOnly = True
+        Me.TrunUp.Size = New System.Drawing.Size(135, 27)
+        Me.TrunUp.TabIndex = 23
+        Me.TrunUp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T2Up
+        '
+        Me.T2Up.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T2Up.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T2Up.Border.Class = "TextBoxBorder"
+        Me.T2Up.ForeColor = System.Drawing.Color.Black
+        Me.T2Up.Location = New System.Drawing.Point(48, 629)
+        Me.T2Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2Up.Name = "T2Up"
+        Me.T2Up.ReadOnly = True
+        Me.T2Up.Size = New System.Drawing.Size(134, 27)
+        Me.T2Up.TabIndex = 38
+        Me.T2Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TrunDown
+        '
+        Me.TrunDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TrunDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.TrunDown.Border.Class = "TextBoxBorder"
+        Me.TrunDown.ForeColor = System.Drawing.Color.Black
+        Me.TrunDown.Location = New System.Drawing.Point(847, 629)
+        Me.TrunDown.Margin = New System.Windows.Forms.Padding(4)
+        Me.TrunDown.Name = "TrunDown"
+        Me.TrunDown.ReadOnly = True
+        Me.TrunDown.Size = New System.Drawing.Size(135, 27)
+        Me.TrunDown.TabIndex = 30
+        Me.TrunDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3tod
+        '
+        Me.T3tod.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T3tod.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T3tod.Border.Class = "TextBoxBorder"
+        Me.T3tod.ForeColor = System.Drawing.Color.Black
+        Me.T3tod.Location = New System.Drawing.Point(713, 629)
+        Me.T3tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3tod.Name = "T3tod"
+        Me.T3tod.ReadOnly = True
+        Me.T3tod.Size = New System.Drawing.Size(136, 27)
+        Me.T3tod.TabIndex = 29
+        Me.T3tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T2tod
+        '
+        Me.T2tod.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T2tod.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T2tod.Border.Class = "TextBoxBorder"
+        Me.T2tod.ForeColor = System.Drawing.Color.Black
+        Me.T2tod.Location = New System.Drawing.Point(580, 629)
+        Me.T2tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2tod.Name = "T2tod"
+        Me.T2tod.ReadOnly = True
+        Me.T2tod.Size = New System.Drawing.Size(134, 27)
+        Me.T2tod.TabIndex = 28
+        Me.T2tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3Down
+        '
+        Me.T3Down.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T3Down.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T3Down.Border.Class = "TextBoxBorder"
+        Me.T3Down.ForeColor = System.Drawing.Color.Black
+        Me.T3Down.Location = New System.Drawing.Point(447, 629)
+        Me.T3Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3Down.Name = "T3Down"
+        Me.T3Down.ReadOnly = True
+        Me.T3Down.Size = New System.Drawing.Size(134, 27)
+        Me.T3Down.TabIndex = 27
+        Me.T3Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T2Down
+        '
+        Me.T2Down.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T2Down.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T2Down.Border.Class = "TextBoxBorder"
+        Me.T2Down.ForeColor = System.Drawing.Color.Black
+        Me.T2Down.Location = New System.Drawing.Point(314, 629)
+        Me.T2Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2Down.Name = "T2Down"
+        Me.T2Down.ReadOnly = True
+        Me.T2Down.Size = New System.Drawing.Size(134, 27)
+        Me.T2Down.TabIndex = 26
+        Me.T2Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3Up
+        '
+        Me.T3Up.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T3Up.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.T3Up.Border.Class = "TextBoxBorder"
+        Me.T3Up.ForeColor = System.Drawing.Color.Black
+        Me.T3Up.Location = New System.Drawing.Point(181, 629)
+        Me.T3Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3Up.Name = "T3Up"
+        Me.T3Up.ReadOnly = True
+        Me.T3Up.Size = New System.Drawing.Size(134, 27)
+        Me.T3Up.TabIndex = 25
+        Me.T3Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX28
+        '
+        Me.TextBoxX28.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX28.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBoxX28.Border.Class = "TextBoxBorder"
+        Me.TextBoxX28.Location = New System.Drawing.Point(5, 629)
+        Me.TextBoxX28.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX28.Name = "TextBoxX28"
+        Me.TextBoxX28.ReadOnly = True
+        Me.TextBoxX28.Size = New System.Drawing.Size(45, 27)
+        Me.TextBoxX28.TabIndex = 21
+        Me.TextBoxX28.Text = "บน"
+        Me.TextBoxX28.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX22
+        '
+        Me.TextBoxX22.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX22.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBoxX22.Border.Class = "TextBoxBorder"
+        Me.TextBoxX22.Location = New System.Drawing.Point(778, 656)
+        Me.TextBoxX22.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX22.Name = "TextBoxX22"
+        Me.TextBoxX22.ReadOnly = True
+        Me.TextBoxX22.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX22.TabIndex = 37
+        Me.TextBoxX22.Text = "ล่าง"
+        Me.TextBoxX22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TRUN
+        '
+        Me.TRUN.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TRUN.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.TRUN.Border.Class = "TextBoxBorder"
+        Me.TRUN.ForeColor = System.Drawing.Color.Black
+        Me.TRUN.Location = New System.Drawing.Point(847, 656)
+        Me.TRUN.Margin = New System.Windows.Forms.Padding(4)
+        Me.TRUN.Name = "TRUN"
+        Me.TRUN.ReadOnly = True
+        Me.TRUN.Size = New System.Drawing.Size(135, 27)
+        Me.TRUN.TabIndex = 36
+        Me.TRUN.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX21
+        '
+        Me.TextBoxX21.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX21.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBoxX21.Border.Class = "TextBoxBorder"
+        Me.TextBoxX21.Location = New System.Drawing.Point(580, 656)
+        Me.TextBoxX21.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX21.Name = "TextBoxX21"
+        Me.TextBoxX21.ReadOnly = True
+        Me.TextBoxX21.Size = New System.Drawing.Size(76, 27)
+        Me.TextBoxX21.TabIndex = 35
+        Me.TextBoxX21.Text = "โต๊ด"
+        Me.TextBoxX21.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T1
+        '
+        Me.T1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.T1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.T1.Border.Class = "TextBoxBorder"
+        Me.T1.ForeColor = System.Drawing.Color.Black
+        Me.T1.Location = New System.Drawing.Point(655, 656)
+        Me.T1.Margin = New System.Windows.Forms.Padding(4)
+        Me.T1.Name = "T1"
+        Me.T1.ReadOnly = True
+        Me.T1.Size = New System.Drawing.Size(125, 27)
+        Me.T1.TabIndex = 34
+        Me.T1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX19
+        '
+        Me.TextBoxX19.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX19.BackColor = System.Drawing.Color.Yellow
+        Me.TextBoxX19.Border.Class = "TextBoxBorder"
+        Me.TextBoxX19.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX19.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX19.Location = New System.Drawing.Point(447, 656)
+        Me.TextBoxX19.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX19.Name = "TextBoxX19"
+        Me.TextBoxX19.ReadOnly = True
+        Me.TextBoxX19.Size = New System.Drawing.Size(134, 27)
+        Me.TextBoxX19.TabIndex = 33
+        Me.TextBoxX19.Text = "หวยล่าง"
+        Me.TextBoxX19.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'KeepRunDown
+        '
+        Me.KeepRunDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.KeepRunDown.BackColor = System.Drawing.Color.LavenderBlush
+        Me.KeepRunDown.Border.Class = "TextBoxBorder"
+        Me.KeepRunDown.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.KeepRunDown.ForeColor = System.Drawing.Color.Black
+        Me.KeepRunDown.Location = New System.Drawing.Point(847, 630)
+        Me.KeepRunDown.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeepRunDown.Name = "KeepRunDown"
+        Me.KeepRunDown.ReadOnly = True
+        Me.KeepRunDown.Size = New System.Drawing.Size(135, 27)
+        Me.KeepRunDown.TabIndex = 30
+        Me.KeepRunDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.KeepRunDown.Visible = False
+        '
+        'Keep3tod
+        '
+        Me.Keep3tod.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep3tod.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep3tod.Border.Class = "TextBoxBorder"
+        Me.Keep3tod.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3tod.ForeColor = System.Drawing.Color.Black
+        Me.Keep3tod.Location = New System.Drawing.Point(713, 630)
+        Me.Keep3tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3tod.Name = "Keep3tod"
+        Me.Keep3tod.ReadOnly = True
+        Me.Keep3tod.Size = New System.Drawing.Size(136, 27)
+        Me.Keep3tod.TabIndex = 29
+        Me.Keep3tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep3tod.Visible = False
+        '
+        'Keep2tod
+        '
+        Me.Keep2tod.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep2tod.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep2tod.Border.Class = "TextBoxBorder"
+        Me.Keep2tod.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2tod.ForeColor = System.Drawing.Color.Black
+        Me.Keep2tod.Location = New System.Drawing.Point(580, 630)
+        Me.Keep2tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2tod.Name = "Keep2tod"
+        Me.Keep2tod.ReadOnly = True
+        Me.Keep2tod.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2tod.TabIndex = 28
+        Me.Keep2tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep2tod.Visible = False
+        '
+        'Keep3Down
+        '
+        Me.Keep3Down.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep3Down.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep3Down.Border.Class = "TextBoxBorder"
+        Me.Keep3Down.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3Down.ForeColor = System.Drawing.Color.Black
+        Me.Keep3Down.Location = New System.Drawing.Point(447, 630)
+        Me.Keep3Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3Down.Name = "Keep3Down"
+        Me.Keep3Down.ReadOnly = True
+        Me.Keep3Down.Size = New System.Drawing.Size(134, 27)
+        Me.Keep3Down.TabIndex = 27
+        Me.Keep3Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep3Down.Visible = False
+        '
+        'Keep2Down
+        '
+        Me.Keep2Down.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep2Down.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep2Down.Border.Class = "TextBoxBorder"
+        Me.Keep2Down.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2Down.ForeColor = System.Drawing.Color.Black
+        Me.Keep2Down.Location = New System.Drawing.Point(314, 630)
+        Me.Keep2Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2Down.Name = "Keep2Down"
+        Me.Keep2Down.ReadOnly = True
+        Me.Keep2Down.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2Down.TabIndex = 26
+        Me.Keep2Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep2Down.Visible = False
+        '
+        'Keep3Up
+        '
+        Me.Keep3Up.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep3Up.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep3Up.Border.Class = "TextBoxBorder"
+        Me.Keep3Up.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3Up.ForeColor = System.Drawing.Color.Black
+        Me.Keep3Up.Location = New System.Drawing.Point(181, 630)
+        Me.Keep3Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3Up.Name = "Keep3Up"
+        Me.Keep3Up.ReadOnly = True
+        Me.Keep3Up.Size = New System.Drawing.Size(134, 27)
+        Me.Keep3Up.TabIndex = 25
+        Me.Keep3Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep3Up.Visible = False
+        '
+        'KeepRunUp
+        '
+        Me.KeepRunUp.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.KeepRunUp.BackColor = System.Drawing.Color.LavenderBlush
+        Me.KeepRunUp.Border.Class = "TextBoxBorder"
+        Me.KeepRunUp.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.KeepRunUp.ForeColor = System.Drawing.Color.Black
+        Me.KeepRunUp.Location = New System.Drawing.Point(847, 315)
+        Me.KeepRunUp.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeepRunUp.Name = "KeepRunUp"
+        Me.KeepRunUp.ReadOnly = True
+        Me.KeepRunUp.Size = New System.Drawing.Size(135, 27)
+        Me.KeepRunUp.TabIndex = 24
+        Me.KeepRunUp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep2Up
+        '
+        Me.Keep2Up.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Keep2Up.BackColor = System.Drawing.Color.LavenderBlush
+        Me.Keep2Up.Border.Class = "TextBoxBorder"
+        Me.Keep2Up.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2Up.ForeColor = System.Drawing.Color.Black
+        Me.Keep2Up.Location = New System.Drawing.Point(48, 630)
+        Me.Keep2Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2Up.Name = "Keep2Up"
+        Me.Keep2Up.ReadOnly = True
+        Me.Keep2Up.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2Up.TabIndex = 22
+        Me.Keep2Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Keep2Up.Visible = False
+        '
+        'TextBoxX9
+        '
+        Me.TextBoxX9.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX9.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBoxX9.Border.Class = "TextBoxBorder"
+        Me.TextBoxX9.Location = New System.Drawing.Point(5, 630)
+        Me.TextBoxX9.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX9.Name = "TextBoxX9"
+        Me.TextBoxX9.ReadOnly = True
+        Me.TextBoxX9.Size = New System.Drawing.Size(45, 27)
+        Me.TextBoxX9.TabIndex = 21
+        Me.TextBoxX9.Text = "บน"
+        Me.TextBoxX9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TextBoxX9.Visible = False
+        '
+        'LrunDown
+        '
+        Me.LrunDown.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.LrunDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LrunDown.BackColor = System.Drawing.Color.Black
+        Me.LrunDown.Border.Class = "ListViewBorder"
+        Me.LrunDown.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader16, Me.ColumnHeader17})
+        Me.LrunDown.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LrunDown.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.LrunDown.FullRowSelect = True
+        Me.LrunDown.Location = New System.Drawing.Point(847, 341)
+        Me.LrunDown.MultiSelect = False
+        Me.LrunDown.Name = "LrunDown"
+        Me.LrunDown.Scrollable = False
+        Me.LrunDown.Size = New System.Drawing.Size(135, 292)
+        Me.LrunDown.TabIndex = 20
+        Me.LrunDown.TileSize = New System.Drawing.Size(190, 26)
+        Me.LrunDown.UseCompatibleStateImageBehavior = False
+        Me.LrunDown.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader16
+        '
+        Me.ColumnHeader16.Text = "ล่าง"
+        '
+        'ColumnHeader17
+        '
+        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader17.Width = 70
+        '
+        'LrunUp
+        '
+        Me.LrunUp.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.LrunUp.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LrunUp.BackColor = System.Drawing.Color.Black
+        Me.LrunUp.Border.Class = "ListViewBorder"
+        Me.LrunUp.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader14, Me.ColumnHeader15})
+        Me.LrunUp.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LrunUp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.LrunUp.FullRowSelect = True
+        Me.LrunUp.Location = New System.Drawing.Point(847, 28)
+        Me.LrunUp.MultiSelect = False
+        Me.LrunUp.Name = "LrunUp"
+        Me.LrunUp.Scrollable = False
+        Me.LrunUp.Size = New System.Drawing.Size(135, 290)
+        Me.LrunUp.TabIndex = 19
+        Me.LrunUp.TileSize = New System.Drawing.Size(190, 26)
+        Me.LrunUp.UseCompatibleStateImageBehavior = False
+        Me.LrunUp.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = "บน"
+        '
+        'ColumnHeader15
+        '
+        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader15.Width = 70
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.PanelEx1.Location = New System.Drawing.Point(212, 254)
+        Me.PanelEx1.Name = "PanelEx1"
+        Me.PanelEx1.Size = New System.Drawing.Size(552, 45)
+        Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx1.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx1.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx1.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx1.Style.GradientAngle = 90
+        Me.PanelEx1.TabIndex = 11
+        Me.PanelEx1.Visible = False
+        '
+        'L3tod
+        '
+        Me.L3tod.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3tod.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L3tod.BackColor = System.Drawing.Color.Black
+        Me.L3tod.Border.Class = "ListViewBorder"
+        Me.L3tod.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader10, Me.ColumnHeader11})
+        Me.L3tod.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3tod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L3tod.FullRowSelect = True
+        Me.L3tod.Location = New System.Drawing.Point(713, 28)
+        Me.L3tod.MultiSelect = False
+        Me.L3tod.Name = "L3tod"
+        Me.L3tod.Size = New System.Drawing.Size(172, 605)
+        Me.L3tod.TabIndex = 18
+        Me.L3tod.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3tod.UseCompatibleStateImageBehavior = False
+        Me.L3tod.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Text = "โต๊ด"
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader11.Width = 70
+        '
+        'L2tod
+        '
+        Me.L2tod.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2tod.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L2tod.BackColor = System.Drawing.Color.Black
+        Me.L2tod.Border.Class = "ListViewBorder"
+        Me.L2tod.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader12, Me.ColumnHeader13})
+        Me.L2tod.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2tod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L2tod.FullRowSelect = True
+        Me.L2tod.Location = New System.Drawing.Point(580, 28)
+        Me.L2tod.MultiSelect = False
+        Me.L2tod.Name = "L2tod"
+        Me.L2tod.Size = New System.Drawing.Size(172, 605)
+        Me.L2tod.TabIndex = 17
+        Me.L2tod.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2tod.UseCompatibleStateImageBehavior = False
+        Me.L2tod.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader12
+        '
+        Me.ColumnHeader12.Text = "โต๊ด"
+        '
+        'ColumnHeader13
+        '
+        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader13.Width = 70
+        '
+        'L3down
+        '
+        Me.L3down.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3down.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L3down.BackColor = System.Drawing.Color.Black
+        Me.L3down.Border.Class = "ListViewBorder"
+        Me.L3down.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader6, Me.ColumnHeader7})
+        Me.L3down.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3down.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L3down.FullRowSelect = True
+        Me.L3down.Location = New System.Drawing.Point(447, 28)
+        Me.L3down.MultiSelect = False
+        Me.L3down.Name = "L3down"
+        Me.L3down.Size = New System.Drawing.Size(168, 605)
+        Me.L3down.TabIndex = 16
+        Me.L3down.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3down.UseCompatibleStateImageBehavior = False
+        Me.L3down.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "ตัวเลข"
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader7.Width = 70
+        '
+        'L2down
+        '
+        Me.L2down.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2down.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L2down.BackColor = System.Drawing.Color.Black
+        Me.L2down.Border.Class = "ListViewBorder"
+        Me.L2down.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader9})
+        Me.L2down.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2down.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L2down.FullRowSelect = True
+        Me.L2down.Location = New System.Drawing.Point(314, 28)
+        Me.L2down.MultiSelect = False
+        Me.L2down.Name = "L2down"
+        Me.L2down.Size = New System.Drawing.Size(169, 605)
+        Me.L2down.TabIndex = 15
+        Me.L2down.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2down.UseCompatibleStateImageBehavior = False
+        Me.L2down.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "ตัวเลข"
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader9.Width = 70
+        '
+        'L3up
+        '
+        Me.L3up.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3up.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L3up.BackColor = System.Drawing.Color.Black
+        Me.L3up.Border.Class = "ListViewBorder"
+        Me.L3up.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader4, Me.ColumnHeader5})
+        Me.L3up.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3up.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L3up.FullRowSelect = True
+        Me.L3up.Location = New System.Drawing.Point(181, 28)
+        Me.L3up.MultiSelect = False
+        Me.L3up.Name = "L3up"
+        Me.L3up.Size = New System.Drawing.Size(159, 605)
+        Me.L3up.TabIndex = 14
+        Me.L3up.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3up.UseCompatibleStateImageBehavior = False
+        Me.L3up.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "ตัวเลข"
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader5.Width = 70
+        '
+        'L2up
+        '
+        Me.L2up.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2up.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.L2up.BackColor = System.Drawing.Color.Black
+        Me.L2up.Border.Class = "ListViewBorder"
+        Me.L2up.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.L2up.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2up.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.L2up.FullRowSelect = True
+        Me.L2up.Location = New System.Drawing.Point(48, 28)
+        Me.L2up.MultiSelect = False
+        Me.L2up.Name = "L2up"
+        Me.L2up.Size = New System.Drawing.Size(166, 605)
+        Me.L2up.TabIndex = 12
+        Me.L2up.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2up.UseCompatibleStateImageBehavior = False
+        Me.L2up.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "ตัวเลข"
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader3.Width = 70
+        '
+        'Lno
+        '
+        Me.Lno.Activation = System.Windows.Forms.ItemActivation.OneClick
+        Me.Lno.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.Lno.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Lno.BackColor = System.Drawing.Color.Black
+        Me.Lno.Border.Class = "ListViewBorder"
+        Me.Lno.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1})
+        Me.Lno.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lno.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.Lno.FullRowSelect = True
+        Me.Lno.Location = New System.Drawing.Point(5, 28)
+        Me.Lno.MultiSelect = False
+        Me.Lno.Name = "Lno"
+        Me.Lno.Size = New System.Drawing.Size(71, 605)
+        Me.Lno.TabIndex = 13
+        Me.Lno.TileSize = New System.Drawing.Size(190, 26)
+        Me.Lno.UseCompatibleStateImageBehavior = False
+        Me.Lno.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "เลขที่"
+        Me.ColumnHeader1.Width = 40
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Angsana New", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(12, 1)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(961, 26)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "คำเตือน กรุณาระบุเงื่อนไขในการเพิ่มก่อน  แล้วค่อยแทงจำนวน"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'SaveFileDialog1
+        '
+        Me.SaveFileDialog1.DefaultExt = "txt"
+        Me.SaveFileDialog1.FileName = "*.txt"
+        Me.SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+        '
+        'FrmTOPSendServerViewAll
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 19.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(985, 684)
+        Me.Controls.Add(Me.PanelEx2)
+        Me.DoubleBuffered = True
+        Me.Font = New System.Drawing.Font("Angsana New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.MinimizeBox = False
+        Me.Name = "FrmTOPSendServerViewAll"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "คำเตือน กรุณาระบุเงื่อนไขในการเพิ่มก่อน  แล้วค่อยแทงจำนวน"
+        Me.PanelEx2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

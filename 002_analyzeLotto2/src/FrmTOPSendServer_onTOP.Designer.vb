@@ -1,0 +1,1175 @@
+Partial Class FrmTOPSendServer_onTOP
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx
+        Me.TextBoxX13 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.ListViewAfter = New System.Windows.Forms.ListView
+        Me.ColumnHeader21 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader22 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader23 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ListViewBefore = New System.Windows.Forms.ListView
+        Me.ColumnHeader18 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader19 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader20 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.TextBoxX12 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX10 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX11 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX6 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX7 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX8 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX4 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX5 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX3 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX2 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX1 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T2Up = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX22 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TRUN = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX21 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T1 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX18 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.KeepRunDown = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TrunDown = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep3tod = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T3tod = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep2tod = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T2tod = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep3Down = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T3Down = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep2Down = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T2Down = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep3Up = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.T3Up = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.KeepRunUp = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TrunUp = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.Keep2Up = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX9 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.TextBoxX28 = New DevComponents.DotNetBar.Controls.TextBoxX
+        Me.LrunDown = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader16 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader17 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.LrunUp = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader14 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader15 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx
+        Me.ProgressBarX1 = New DevComponents.DotNetBar.Controls.ProgressBarX
+        Me.L3tod = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader10 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader11 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.L2tod = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader12 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader13 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.L3down = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader7 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.L2down = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader8 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader9 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.L3up = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.L2up = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.Lno = New DevComponents.DotNetBar.Controls.ListViewEx
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
+        Me.PanelEx2.SuspendLayout()
+        Me.PanelEx1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PanelEx2
+        '
+        Me.PanelEx2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx2.Controls.Add(Me.TextBoxX13)
+        Me.PanelEx2.Controls.Add(Me.ListViewAfter)
+        Me.PanelEx2.Controls.Add(Me.ListViewBefore)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX12)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX10)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX11)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX6)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX7)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX8)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX4)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX5)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX3)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX2)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX1)
+        Me.PanelEx2.Controls.Add(Me.T2Up)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX22)
+        Me.PanelEx2.Controls.Add(Me.TRUN)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX21)
+        Me.PanelEx2.Controls.Add(Me.T1)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX18)
+        Me.PanelEx2.Controls.Add(Me.KeepRunDown)
+        Me.PanelEx2.Controls.Add(Me.TrunDown)
+        Me.PanelEx2.Controls.Add(Me.Keep3tod)
+        Me.PanelEx2.Controls.Add(Me.T3tod)
+        Me.PanelEx2.Controls.Add(Me.Keep2tod)
+        Me.PanelEx2.Controls.Add(Me.T2tod)
+        Me.PanelEx2.Controls.Add(Me.Keep3Down)
+        Me.PanelEx2.Controls.Add(Me.T3Down)
+        Me.PanelEx2.Controls.Add(Me.Keep2Down)
+        Me.PanelEx2.Controls.Add(Me.T2Down)
+        Me.PanelEx2.Controls.Add(Me.Keep3Up)
+        Me.PanelEx2.Controls.Add(Me.T3Up)
+        Me.PanelEx2.Controls.Add(Me.KeepRunUp)
+        Me.PanelEx2.Controls.Add(Me.TrunUp)
+        Me.PanelEx2.Controls.Add(Me.Keep2Up)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX9)
+        Me.PanelEx2.Controls.Add(Me.TextBoxX28)
+        Me.PanelEx2.Controls.Add(Me.LrunDown)
+        Me.PanelEx2.Controls.Add(Me.LrunUp)
+        Me.PanelEx2.Controls.Add(Me.PanelEx1)
+        Me.PanelEx2.Controls.Add(Me.L3tod)
+        Me.PanelEx2.Controls.Add(Me.L2tod)
+        Me.PanelEx2.Controls.Add(Me.L3down)
+        Me.PanelEx2.Controls.Add(Me.L2down)
+        Me.PanelEx2.Controls.Add(Me.L3up)
+        Me.PanelEx2.Controls.Add(Me.L2up)
+        Me.PanelEx2.Controls.Add(Me.Lno)
+        Me.PanelEx2.Controls.Add(Me.Label1)
+        Me.PanelEx2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelEx2.Location = New System.Drawing.Point(0, 0)
+        Me.PanelEx2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.PanelEx2.Name = ChrW(106064) & ChrW(105984) & ChrW(106060)
+        Me.PanelEx2.Size = New System.Drawing.Size(985, 711)
+        Me.PanelEx2.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx2.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx2.Style.BackColor2.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.PanelEx2.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx2.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx2.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx2.Style.GradientAngle = 90
+        Me.PanelEx2.TabIndex = 1
+        '
+        'TextBoxX13
+        '
+        Me.TextBoxX13.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX13.BackColor = System.Drawing.Color.Yellow
+        '
+        '
+        '
+        Me.TextBoxX13.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX13.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX13.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX13.Location = New System.Drawing.Point(449, 657)
+        Me.TextBoxX13.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX13.Name = ChrW(106716) & ChrW(106620) & ChrW(106632)
+        Me.TextBoxX13.ReadOnly = True
+        Me.TextBoxX13.Size = New System.Drawing.Size(132, 27)
+        Me.TextBoxX13.TabIndex = 52
+        Me.TextBoxX13.Text = ChrW(104384) & ChrW(106800) & ChrW(106968) & ChrW(106888)
+        Me.TextBoxX13.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TextBoxX13.Visible = False
+        '
+        'ListViewAfter
+        '
+        Me.ListViewAfter.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader21, Me.ColumnHeader22, Me.ColumnHeader23})
+        Me.ListViewAfter.Font = New System.Drawing.Font(ChrW(104092) & ChrW(104813), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.ListViewAfter.FullRowSelect = True
+        Me.ListViewAfter.Location = New System.Drawing.Point(427, 436)
+        Me.ListViewAfter.Name = ChrW(104981) & ChrW(104863) & ChrW(104863)
+        Me.ListViewAfter.Size = New System.Drawing.Size(421, 169)
+        Me.ListViewAfter.TabIndex = 51
+        Me.ListViewAfter.UseCompatibleStateImageBehavior = False
+        Me.ListViewAfter.View = System.Windows.Forms.View.Details
+        Me.ListViewAfter.Visible = False
+        '
+        'ColumnHeader21
+        '
+        Me.ColumnHeader21.Text = ChrW(11405)
+        Me.ColumnHeader21.Width = 80
+        '
+        'ColumnHeader22
+        '
+        Me.ColumnHeader22.Text = ChrW(104606) & ChrW(104990) & ChrW(104830)
+        Me.ColumnHeader22.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader22.Width = 120
+        '
+        'ColumnHeader23
+        '
+        Me.ColumnHeader23.Text = ChrW(10792)
+        Me.ColumnHeader23.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader23.Width = 100
+        '
+        'ListViewBefore
+        '
+        Me.ListViewBefore.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20})
+        Me.ListViewBefore.Font = New System.Drawing.Font(ChrW(104092) & ChrW(104813), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.ListViewBefore.FullRowSelect = True
+        Me.ListViewBefore.Location = New System.Drawing.Point(5, 436)
+        Me.ListViewBefore.Name = ChrW(104982) & ChrW(105058)
+        Me.ListViewBefore.Size = New System.Drawing.Size(421, 169)
+        Me.ListViewBefore.TabIndex = 50
+        Me.ListViewBefore.UseCompatibleStateImageBehavior = False
+        Me.ListViewBefore.View = System.Windows.Forms.View.Details
+        Me.ListViewBefore.Visible = False
+        '
+        'ColumnHeader18
+        '
+        Me.ColumnHeader18.Text = ChrW(11405)
+        Me.ColumnHeader18.Width = 80
+        '
+        'ColumnHeader19
+        '
+        Me.ColumnHeader19.Text = ChrW(104618) & ChrW(105002) & ChrW(105050)
+        Me.ColumnHeader19.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader19.Width = 120
+        '
+        'ColumnHeader20
+        '
+        Me.ColumnHeader20.Text = ChrW(10792)
+        Me.ColumnHeader20.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader20.Width = 100
+        '
+        'TextBoxX12
+        '
+        Me.TextBoxX12.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX12.BackColor = System.Drawing.Color.Yellow
+        '
+        '
+        '
+        Me.TextBoxX12.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX12.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX12.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX12.Location = New System.Drawing.Point(655, 683)
+        Me.TextBoxX12.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX12.Name = ChrW(106698) & ChrW(106590) & ChrW(106596)
+        Me.TextBoxX12.ReadOnly = True
+        Me.TextBoxX12.Size = New System.Drawing.Size(192, 27)
+        Me.TextBoxX12.TabIndex = 49
+        Me.TextBoxX12.Text = ChrW(104414) & ChrW(105542) & ChrW(105094) & ChrW(1252) & ChrW(105160)
+        Me.TextBoxX12.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX10
+        '
+        Me.TextBoxX10.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX10.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX10.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX10.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX10.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX10.Location = New System.Drawing.Point(587, 683)
+        Me.TextBoxX10.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX10.Name = ChrW(106715) & ChrW(106611) & ChrW(106621)
+        Me.TextBoxX10.ReadOnly = True
+        Me.TextBoxX10.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX10.TabIndex = 48
+        Me.TextBoxX10.Text = ChrW(104414) & ChrW(105452) & ChrW(105160)
+        Me.TextBoxX10.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX11
+        '
+        Me.TextBoxX11.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX11.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX11.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX11.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX11.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX11.Location = New System.Drawing.Point(518, 683)
+        Me.TextBoxX11.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX11.Name = ChrW(106716) & ChrW(106620) & ChrW(106624)
+        Me.TextBoxX11.ReadOnly = True
+        Me.TextBoxX11.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX11.TabIndex = 47
+        Me.TextBoxX11.Text = ChrW(104414) & ChrW(105622) & ChrW(105160)
+        Me.TextBoxX11.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX6
+        '
+        Me.TextBoxX6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX6.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX6.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX6.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX6.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX6.Location = New System.Drawing.Point(449, 683)
+        Me.TextBoxX6.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX6.Name = ChrW(106572) & ChrW(106500) & ChrW(106524)
+        Me.TextBoxX6.ReadOnly = True
+        Me.TextBoxX6.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX6.TabIndex = 46
+        Me.TextBoxX6.Text = ChrW(104414) & ChrW(105510) & ChrW(105160)
+        Me.TextBoxX6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX7
+        '
+        Me.TextBoxX7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX7.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX7.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX7.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX7.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX7.Location = New System.Drawing.Point(380, 683)
+        Me.TextBoxX7.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX7.Name = ChrW(106556) & ChrW(106412) & ChrW(106684)
+        Me.TextBoxX7.ReadOnly = True
+        Me.TextBoxX7.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX7.TabIndex = 45
+        Me.TextBoxX7.Text = ChrW(104414) & ChrW(105530) & ChrW(105160)
+        Me.TextBoxX7.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX8
+        '
+        Me.TextBoxX8.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX8.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX8.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX8.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX8.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX8.Location = New System.Drawing.Point(311, 683)
+        Me.TextBoxX8.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX8.Name = ChrW(106636) & ChrW(106506) & ChrW(106762)
+        Me.TextBoxX8.ReadOnly = True
+        Me.TextBoxX8.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX8.TabIndex = 44
+        Me.TextBoxX8.Text = ChrW(104414) & ChrW(105556) & ChrW(105160)
+        Me.TextBoxX8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX4
+        '
+        Me.TextBoxX4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX4.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX4.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX4.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX4.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX4.Location = New System.Drawing.Point(242, 683)
+        Me.TextBoxX4.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX4.Name = ChrW(106698) & ChrW(106506) & ChrW(106594)
+        Me.TextBoxX4.ReadOnly = True
+        Me.TextBoxX4.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX4.TabIndex = 43
+        Me.TextBoxX4.Text = ChrW(104414) & ChrW(105618) & ChrW(105160)
+        Me.TextBoxX4.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX5
+        '
+        Me.TextBoxX5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX5.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX5.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX5.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX5.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX5.Location = New System.Drawing.Point(173, 683)
+        Me.TextBoxX5.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX5.Name = ChrW(106554) & ChrW(106610) & ChrW(106810)
+        Me.TextBoxX5.ReadOnly = True
+        Me.TextBoxX5.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX5.TabIndex = 42
+        Me.TextBoxX5.Text = ChrW(104414) & ChrW(105550) & ChrW(105160)
+        Me.TextBoxX5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX3
+        '
+        Me.TextBoxX3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX3.BackColor = System.Drawing.Color.Gold
+        '
+        '
+        '
+        Me.TextBoxX3.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX3.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX3.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX3.Location = New System.Drawing.Point(104, 683)
+        Me.TextBoxX3.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX3.Name = ChrW(106534) & ChrW(106614) & ChrW(106870)
+        Me.TextBoxX3.ReadOnly = True
+        Me.TextBoxX3.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX3.TabIndex = 41
+        Me.TextBoxX3.Text = ChrW(104414) & ChrW(1362) & ChrW(105160)
+        Me.TextBoxX3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX2
+        '
+        Me.TextBoxX2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX2.BackColor = System.Drawing.Color.Gainsboro
+        '
+        '
+        '
+        Me.TextBoxX2.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX2.Location = New System.Drawing.Point(5, 657)
+        Me.TextBoxX2.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX2.Name = ChrW(106310) & ChrW(106514) & ChrW(106622)
+        Me.TextBoxX2.ReadOnly = True
+        Me.TextBoxX2.Size = New System.Drawing.Size(576, 27)
+        Me.TextBoxX2.TabIndex = 40
+        Me.TextBoxX2.Text = ChrW(104414) & ChrW(105318) & ChrW(105160)
+        Me.TextBoxX2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBoxX1
+        '
+        Me.TextBoxX1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX1.BackColor = System.Drawing.Color.Yellow
+        '
+        '
+        '
+        Me.TextBoxX1.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX1.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX1.Location = New System.Drawing.Point(847, 683)
+        Me.TextBoxX1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX1.Name = ChrW(106796) & ChrW(106668) & ChrW(106670)
+        Me.TextBoxX1.ReadOnly = True
+        Me.TextBoxX1.Size = New System.Drawing.Size(135, 27)
+        Me.TextBoxX1.TabIndex = 39
+        Me.TextBoxX1.Text = ChrW(118944) & ChrW(105632) & ChrW(119456)
+        Me.TextBoxX1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'T2Up
+        '
+        Me.T2Up.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T2Up.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T2Up.ForeColor = System.Drawing.Color.Black
+        Me.T2Up.Location = New System.Drawing.Point(48, 605)
+        Me.T2Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2Up.Name = ChrW(107426) & ChrW(107550) & ChrW(107400)
+        Me.T2Up.ReadOnly = True
+        Me.T2Up.Size = New System.Drawing.Size(134, 27)
+        Me.T2Up.TabIndex = 38
+        Me.T2Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX22
+        '
+        Me.TextBoxX22.BackColor = System.Drawing.SystemColors.Control
+        '
+        '
+        '
+        Me.TextBoxX22.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX22.Location = New System.Drawing.Point(778, 657)
+        Me.TextBoxX22.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX22.Name = ChrW(107284) & ChrW(107318) & ChrW(107096)
+        Me.TextBoxX22.ReadOnly = True
+        Me.TextBoxX22.Size = New System.Drawing.Size(70, 27)
+        Me.TextBoxX22.TabIndex = 37
+        Me.TextBoxX22.Text = ChrW(4726)
+        Me.TextBoxX22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TRUN
+        '
+        Me.TRUN.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        '
+        '
+        '
+        Me.TRUN.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TRUN.ForeColor = System.Drawing.Color.Black
+        Me.TRUN.Location = New System.Drawing.Point(847, 657)
+        Me.TRUN.Margin = New System.Windows.Forms.Padding(4)
+        Me.TRUN.Name = ChrW(119920) & ChrW(120788) & ChrW(119952)
+        Me.TRUN.ReadOnly = True
+        Me.TRUN.Size = New System.Drawing.Size(135, 27)
+        Me.TRUN.TabIndex = 36
+        Me.TRUN.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX21
+        '
+        Me.TextBoxX21.BackColor = System.Drawing.SystemColors.Control
+        '
+        '
+        '
+        Me.TextBoxX21.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX21.Location = New System.Drawing.Point(580, 657)
+        Me.TextBoxX21.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX21.Name = ChrW(106356) & ChrW(106406) & ChrW(106328)
+        Me.TextBoxX21.ReadOnly = True
+        Me.TextBoxX21.Size = New System.Drawing.Size(76, 27)
+        Me.TextBoxX21.TabIndex = 35
+        Me.TextBoxX21.Text = ChrW(4710)
+        Me.TextBoxX21.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T1
+        '
+        Me.T1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        '
+        '
+        '
+        Me.T1.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T1.ForeColor = System.Drawing.Color.Black
+        Me.T1.Location = New System.Drawing.Point(655, 657)
+        Me.T1.Margin = New System.Windows.Forms.Padding(4)
+        Me.T1.Name = ChrW(106356) & ChrW(106430) & ChrW(106332)
+        Me.T1.ReadOnly = True
+        Me.T1.Size = New System.Drawing.Size(125, 27)
+        Me.T1.TabIndex = 34
+        Me.T1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX18
+        '
+        Me.TextBoxX18.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxX18.BackColor = System.Drawing.Color.Yellow
+        '
+        '
+        '
+        Me.TextBoxX18.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX18.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.TextBoxX18.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxX18.Location = New System.Drawing.Point(5, 683)
+        Me.TextBoxX18.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX18.Name = ChrW(106702) & ChrW(106440) & ChrW(106498)
+        Me.TextBoxX18.ReadOnly = True
+        Me.TextBoxX18.Size = New System.Drawing.Size(100, 27)
+        Me.TextBoxX18.TabIndex = 32
+        Me.TextBoxX18.Text = ChrW(104414) & ChrW(105710) & ChrW(105160)
+        Me.TextBoxX18.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'KeepRunDown
+        '
+        Me.KeepRunDown.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.KeepRunDown.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.KeepRunDown.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.KeepRunDown.ForeColor = System.Drawing.Color.Black
+        Me.KeepRunDown.Location = New System.Drawing.Point(847, 631)
+        Me.KeepRunDown.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeepRunDown.Name = ChrW(103862) & ChrW(107390) & ChrW(119346)
+        Me.KeepRunDown.ReadOnly = True
+        Me.KeepRunDown.Size = New System.Drawing.Size(135, 27)
+        Me.KeepRunDown.TabIndex = 30
+        Me.KeepRunDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TrunDown
+        '
+        Me.TrunDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.TrunDown.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TrunDown.ForeColor = System.Drawing.Color.Black
+        Me.TrunDown.Location = New System.Drawing.Point(847, 605)
+        Me.TrunDown.Margin = New System.Windows.Forms.Padding(4)
+        Me.TrunDown.Name = ChrW(106356) & ChrW(107272) & ChrW(119516)
+        Me.TrunDown.ReadOnly = True
+        Me.TrunDown.Size = New System.Drawing.Size(135, 27)
+        Me.TrunDown.TabIndex = 30
+        Me.TrunDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep3tod
+        '
+        Me.Keep3tod.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep3tod.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep3tod.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3tod.ForeColor = System.Drawing.Color.Black
+        Me.Keep3tod.Location = New System.Drawing.Point(713, 631)
+        Me.Keep3tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3tod.Name = ChrW(103862) & ChrW(107390) & ChrW(120604)
+        Me.Keep3tod.ReadOnly = True
+        Me.Keep3tod.Size = New System.Drawing.Size(136, 27)
+        Me.Keep3tod.TabIndex = 29
+        Me.Keep3tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3tod
+        '
+        Me.T3tod.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T3tod.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T3tod.ForeColor = System.Drawing.Color.Black
+        Me.T3tod.Location = New System.Drawing.Point(713, 605)
+        Me.T3tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3tod.Name = ChrW(106356) & ChrW(107272) & ChrW(120640)
+        Me.T3tod.ReadOnly = True
+        Me.T3tod.Size = New System.Drawing.Size(136, 27)
+        Me.T3tod.TabIndex = 29
+        Me.T3tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep2tod
+        '
+        Me.Keep2tod.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep2tod.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep2tod.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2tod.ForeColor = System.Drawing.Color.Black
+        Me.Keep2tod.Location = New System.Drawing.Point(580, 631)
+        Me.Keep2tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2tod.Name = ChrW(103862) & ChrW(107390) & ChrW(120654)
+        Me.Keep2tod.ReadOnly = True
+        Me.Keep2tod.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2tod.TabIndex = 28
+        Me.Keep2tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T2tod
+        '
+        Me.T2tod.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T2tod.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T2tod.ForeColor = System.Drawing.Color.Black
+        Me.T2tod.Location = New System.Drawing.Point(580, 605)
+        Me.T2tod.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2tod.Name = ChrW(106356) & ChrW(107426) & ChrW(120674)
+        Me.T2tod.ReadOnly = True
+        Me.T2tod.Size = New System.Drawing.Size(134, 27)
+        Me.T2tod.TabIndex = 28
+        Me.T2tod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep3Down
+        '
+        Me.Keep3Down.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep3Down.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep3Down.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3Down.ForeColor = System.Drawing.Color.Black
+        Me.Keep3Down.Location = New System.Drawing.Point(447, 631)
+        Me.Keep3Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3Down.Name = ChrW(103862) & ChrW(107390) & ChrW(120664)
+        Me.Keep3Down.ReadOnly = True
+        Me.Keep3Down.Size = New System.Drawing.Size(134, 27)
+        Me.Keep3Down.TabIndex = 27
+        Me.Keep3Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3Down
+        '
+        Me.T3Down.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T3Down.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T3Down.ForeColor = System.Drawing.Color.Black
+        Me.T3Down.Location = New System.Drawing.Point(447, 605)
+        Me.T3Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3Down.Name = ChrW(106356) & ChrW(107272) & ChrW(119962)
+        Me.T3Down.ReadOnly = True
+        Me.T3Down.Size = New System.Drawing.Size(134, 27)
+        Me.T3Down.TabIndex = 27
+        Me.T3Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep2Down
+        '
+        Me.Keep2Down.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep2Down.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep2Down.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2Down.ForeColor = System.Drawing.Color.Black
+        Me.Keep2Down.Location = New System.Drawing.Point(314, 631)
+        Me.Keep2Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2Down.Name = ChrW(103862) & ChrW(107390) & ChrW(120678)
+        Me.Keep2Down.ReadOnly = True
+        Me.Keep2Down.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2Down.TabIndex = 26
+        Me.Keep2Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T2Down
+        '
+        Me.T2Down.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T2Down.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T2Down.ForeColor = System.Drawing.Color.Black
+        Me.T2Down.Location = New System.Drawing.Point(314, 605)
+        Me.T2Down.Margin = New System.Windows.Forms.Padding(4)
+        Me.T2Down.Name = ChrW(106356) & ChrW(107426) & ChrW(119996)
+        Me.T2Down.ReadOnly = True
+        Me.T2Down.Size = New System.Drawing.Size(134, 27)
+        Me.T2Down.TabIndex = 26
+        Me.T2Down.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep3Up
+        '
+        Me.Keep3Up.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep3Up.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep3Up.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep3Up.ForeColor = System.Drawing.Color.Black
+        Me.Keep3Up.Location = New System.Drawing.Point(181, 631)
+        Me.Keep3Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep3Up.Name = ChrW(103862) & ChrW(107390) & ChrW(120692)
+        Me.Keep3Up.ReadOnly = True
+        Me.Keep3Up.Size = New System.Drawing.Size(134, 27)
+        Me.Keep3Up.TabIndex = 25
+        Me.Keep3Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'T3Up
+        '
+        Me.T3Up.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.T3Up.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.T3Up.ForeColor = System.Drawing.Color.Black
+        Me.T3Up.Location = New System.Drawing.Point(181, 605)
+        Me.T3Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.T3Up.Name = ChrW(106356) & ChrW(107272) & ChrW(119934)
+        Me.T3Up.ReadOnly = True
+        Me.T3Up.Size = New System.Drawing.Size(134, 27)
+        Me.T3Up.TabIndex = 25
+        Me.T3Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'KeepRunUp
+        '
+        Me.KeepRunUp.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.KeepRunUp.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.KeepRunUp.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.KeepRunUp.ForeColor = System.Drawing.Color.Black
+        Me.KeepRunUp.Location = New System.Drawing.Point(847, 315)
+        Me.KeepRunUp.Margin = New System.Windows.Forms.Padding(4)
+        Me.KeepRunUp.Name = ChrW(103862) & ChrW(107390) & ChrW(120706)
+        Me.KeepRunUp.ReadOnly = True
+        Me.KeepRunUp.Size = New System.Drawing.Size(135, 27)
+        Me.KeepRunUp.TabIndex = 24
+        Me.KeepRunUp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TrunUp
+        '
+        Me.TrunUp.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        '
+        '
+        '
+        Me.TrunUp.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TrunUp.ForeColor = System.Drawing.Color.Black
+        Me.TrunUp.Location = New System.Drawing.Point(847, 289)
+        Me.TrunUp.Margin = New System.Windows.Forms.Padding(4)
+        Me.TrunUp.Name = ChrW(106356) & ChrW(107272) & ChrW(120736)
+        Me.TrunUp.ReadOnly = True
+        Me.TrunUp.Size = New System.Drawing.Size(135, 27)
+        Me.TrunUp.TabIndex = 23
+        Me.TrunUp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Keep2Up
+        '
+        Me.Keep2Up.BackColor = System.Drawing.Color.LavenderBlush
+        '
+        '
+        '
+        Me.Keep2Up.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.Keep2Up.FocusHighlightColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Keep2Up.ForeColor = System.Drawing.Color.Black
+        Me.Keep2Up.Location = New System.Drawing.Point(48, 631)
+        Me.Keep2Up.Margin = New System.Windows.Forms.Padding(4)
+        Me.Keep2Up.Name = ChrW(103862) & ChrW(107390) & ChrW(120720)
+        Me.Keep2Up.ReadOnly = True
+        Me.Keep2Up.Size = New System.Drawing.Size(134, 27)
+        Me.Keep2Up.TabIndex = 22
+        Me.Keep2Up.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX9
+        '
+        Me.TextBoxX9.BackColor = System.Drawing.SystemColors.Control
+        '
+        '
+        '
+        Me.TextBoxX9.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX9.Location = New System.Drawing.Point(5, 631)
+        Me.TextBoxX9.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX9.Name = ChrW(106528) & ChrW(106560) & ChrW(106336)
+        Me.TextBoxX9.ReadOnly = True
+        Me.TextBoxX9.Size = New System.Drawing.Size(45, 27)
+        Me.TextBoxX9.TabIndex = 21
+        Me.TextBoxX9.Text = ChrW(3820)
+        Me.TextBoxX9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'TextBoxX28
+        '
+        Me.TextBoxX28.BackColor = System.Drawing.SystemColors.Control
+        '
+        '
+        '
+        Me.TextBoxX28.Border.Class = ChrW(106812) & ChrW(106464) & ChrW(106272)
+        Me.TextBoxX28.Location = New System.Drawing.Point(5, 605)
+        Me.TextBoxX28.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBoxX28.Name = ChrW(106438) & ChrW(106428) & ChrW(106606)
+        Me.TextBoxX28.ReadOnly = True
+        Me.TextBoxX28.Size = New System.Drawing.Size(45, 27)
+        Me.TextBoxX28.TabIndex = 21
+        Me.TextBoxX28.Text = ChrW(5332)
+        Me.TextBoxX28.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'LrunDown
+        '
+        Me.LrunDown.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.LrunDown.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.LrunDown.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.LrunDown.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader16, Me.ColumnHeader17})
+        Me.LrunDown.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LrunDown.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.LrunDown.FullRowSelect = True
+        Me.LrunDown.Location = New System.Drawing.Point(847, 341)
+        Me.LrunDown.MultiSelect = False
+        Me.LrunDown.Name = ChrW(37550) & ChrW(39630) & ChrW(120722)
+        Me.LrunDown.Scrollable = False
+        Me.LrunDown.Size = New System.Drawing.Size(135, 265)
+        Me.LrunDown.TabIndex = 20
+        Me.LrunDown.TileSize = New System.Drawing.Size(190, 26)
+        Me.LrunDown.UseCompatibleStateImageBehavior = False
+        Me.LrunDown.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader16
+        '
+        Me.ColumnHeader16.Text = ChrW(11788)
+        '
+        'ColumnHeader17
+        '
+        Me.ColumnHeader17.Text = ChrW(8690)
+        Me.ColumnHeader17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader17.Width = 70
+        '
+        'LrunUp
+        '
+        Me.LrunUp.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.LrunUp.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.LrunUp.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.LrunUp.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader14, Me.ColumnHeader15})
+        Me.LrunUp.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LrunUp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.LrunUp.FullRowSelect = True
+        Me.LrunUp.Location = New System.Drawing.Point(847, 28)
+        Me.LrunUp.MultiSelect = False
+        Me.LrunUp.Name = ChrW(37550) & ChrW(39645) & ChrW(120734)
+        Me.LrunUp.Scrollable = False
+        Me.LrunUp.Size = New System.Drawing.Size(135, 261)
+        Me.LrunUp.TabIndex = 19
+        Me.LrunUp.TileSize = New System.Drawing.Size(190, 26)
+        Me.LrunUp.UseCompatibleStateImageBehavior = False
+        Me.LrunUp.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = ChrW(11786)
+        '
+        'ColumnHeader15
+        '
+        Me.ColumnHeader15.Text = ChrW(8690)
+        Me.ColumnHeader15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader15.Width = 70
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx1.Controls.Add(Me.ProgressBarX1)
+        Me.PanelEx1.Location = New System.Drawing.Point(212, 254)
+        Me.PanelEx1.Name = ChrW(107064) & ChrW(105840) & ChrW(106040)
+        Me.PanelEx1.Size = New System.Drawing.Size(552, 62)
+        Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx1.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx1.Style.BackColor2.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
+        Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx1.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx1.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx1.Style.GradientAngle = 90
+        Me.PanelEx1.Style.LineAlignment = System.Drawing.StringAlignment.Near
+        Me.PanelEx1.Style.MarginTop = 7
+        Me.PanelEx1.TabIndex = 11
+        Me.PanelEx1.Text = ChrW(104382)
+        Me.PanelEx1.Visible = False
+        '
+        'ProgressBarX1
+        '
+        '
+        '
+        '
+        Me.ProgressBarX1.BackgroundStyle.Class = ""
+        Me.ProgressBarX1.Location = New System.Drawing.Point(10, 35)
+        Me.ProgressBarX1.Name = ChrW(1930)
+        Me.ProgressBarX1.Size = New System.Drawing.Size(532, 19)
+        Me.ProgressBarX1.TabIndex = 0
+        Me.ProgressBarX1.Text = ChrW(1930)
+        '
+        'L3tod
+        '
+        Me.L3tod.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3tod.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L3tod.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L3tod.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader10, Me.ColumnHeader11})
+        Me.L3tod.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3tod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L3tod.FullRowSelect = True
+        Me.L3tod.Location = New System.Drawing.Point(713, 28)
+        Me.L3tod.MultiSelect = False
+        Me.L3tod.Name = ChrW(37572) & ChrW(39630) & ChrW(120734)
+        Me.L3tod.Size = New System.Drawing.Size(172, 578)
+        Me.L3tod.TabIndex = 18
+        Me.L3tod.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3tod.UseCompatibleStateImageBehavior = False
+        Me.L3tod.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Text = ChrW(153124)
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Text = ChrW(8690)
+        Me.ColumnHeader11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader11.Width = 70
+        '
+        'L2tod
+        '
+        Me.L2tod.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2tod.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L2tod.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L2tod.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader12, Me.ColumnHeader13})
+        Me.L2tod.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2tod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L2tod.FullRowSelect = True
+        Me.L2tod.Location = New System.Drawing.Point(580, 28)
+        Me.L2tod.MultiSelect = False
+        Me.L2tod.Name = ChrW(37588) & ChrW(39630) & ChrW(120734)
+        Me.L2tod.Size = New System.Drawing.Size(172, 578)
+        Me.L2tod.TabIndex = 17
+        Me.L2tod.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2tod.UseCompatibleStateImageBehavior = False
+        Me.L2tod.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader12
+        '
+        Me.ColumnHeader12.Text = ChrW(153096)
+        '
+        'ColumnHeader13
+        '
+        Me.ColumnHeader13.Text = ChrW(8690)
+        Me.ColumnHeader13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader13.Width = 70
+        '
+        'L3down
+        '
+        Me.L3down.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3down.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L3down.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L3down.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader6, Me.ColumnHeader7})
+        Me.L3down.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3down.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L3down.FullRowSelect = True
+        Me.L3down.Location = New System.Drawing.Point(447, 28)
+        Me.L3down.MultiSelect = False
+        Me.L3down.Name = ChrW(37602) & ChrW(39630) & ChrW(120734)
+        Me.L3down.Size = New System.Drawing.Size(168, 578)
+        Me.L3down.TabIndex = 16
+        Me.L3down.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3down.UseCompatibleStateImageBehavior = False
+        Me.L3down.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = ChrW(159464)
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = ChrW(8690)
+        Me.ColumnHeader7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader7.Width = 70
+        '
+        'L2down
+        '
+        Me.L2down.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2down.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L2down.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L2down.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader9})
+        Me.L2down.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2down.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L2down.FullRowSelect = True
+        Me.L2down.Location = New System.Drawing.Point(314, 28)
+        Me.L2down.MultiSelect = False
+        Me.L2down.Name = ChrW(37618) & ChrW(39630) & ChrW(120734)
+        Me.L2down.Size = New System.Drawing.Size(169, 578)
+        Me.L2down.TabIndex = 15
+        Me.L2down.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2down.UseCompatibleStateImageBehavior = False
+        Me.L2down.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = ChrW(159430)
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = ChrW(8690)
+        Me.ColumnHeader9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader9.Width = 70
+        '
+        'L3up
+        '
+        Me.L3up.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L3up.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L3up.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L3up.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader4, Me.ColumnHeader5})
+        Me.L3up.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L3up.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L3up.FullRowSelect = True
+        Me.L3up.Location = New System.Drawing.Point(181, 28)
+        Me.L3up.MultiSelect = False
+        Me.L3up.Name = ChrW(37634) & ChrW(39630) & ChrW(119838)
+        Me.L3up.Size = New System.Drawing.Size(159, 578)
+        Me.L3up.TabIndex = 14
+        Me.L3up.TileSize = New System.Drawing.Size(190, 26)
+        Me.L3up.UseCompatibleStateImageBehavior = False
+        Me.L3up.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = ChrW(159418)
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = ChrW(8690)
+        Me.ColumnHeader5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader5.Width = 70
+        '
+        'L2up
+        '
+        Me.L2up.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.L2up.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.L2up.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.L2up.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.L2up.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L2up.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.L2up.FullRowSelect = True
+        Me.L2up.Location = New System.Drawing.Point(48, 28)
+        Me.L2up.MultiSelect = False
+        Me.L2up.Name = ChrW(37646) & ChrW(39630) & ChrW(119806)
+        Me.L2up.Size = New System.Drawing.Size(166, 578)
+        Me.L2up.TabIndex = 12
+        Me.L2up.TileSize = New System.Drawing.Size(190, 26)
+        Me.L2up.UseCompatibleStateImageBehavior = False
+        Me.L2up.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = ChrW(159378)
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = ChrW(8690)
+        Me.ColumnHeader3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader3.Width = 70
+        '
+        'Lno
+        '
+        Me.Lno.Activation = System.Windows.Forms.ItemActivation.OneClick
+        Me.Lno.Alignment = System.Windows.Forms.ListViewAlignment.Left
+        Me.Lno.BackColor = System.Drawing.Color.Black
+        '
+        '
+        '
+        Me.Lno.Border.Class = ChrW(37518) & ChrW(39630) & ChrW(120606)
+        Me.Lno.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1})
+        Me.Lno.Font = New System.Drawing.Font(ChrW(37398) & ChrW(39630) & ChrW(120856), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lno.ForeColor = System.Drawing.Color.FromArgb(CType(CType(LottoModule.Color1_R, Byte), Integer), CType(CType(LottoModule.Color1_G, Byte), Integer), CType(CType(LottoModule.Color1_B, Byte), Integer))
+        Me.Lno.FullRowSelect = True
+        Me.Lno.Location = New System.Drawing.Point(5, 28)
+        Me.Lno.MultiSelect = False
+        Me.Lno.Name = ChrW(37658) & ChrW(39630) & ChrW(120734)
+        Me.Lno.Size = New System.Drawing.Size(71, 578)
+        Me.Lno.TabIndex = 13
+        Me.Lno.TileSize = New System.Drawing.Size(190, 26)
+        Me.Lno.UseCompatibleStateImageBehavior = False
+        Me.Lno.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = ChrW(106406)
+        Me.ColumnHeader1.Width = 40
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font(ChrW(104092) & ChrW(104813), 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(12, 1)
+        Me.Label1.Name = ChrW(1744)
+        Me.Label1.Size = New System.Drawing.Size(961, 26)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = ChrW(104384)
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Timer1
+        '
+        '
+        'Timer2
+        '
+        '
+        'SaveFileDialog1
+        '
+        Me.SaveFileDialog1.DefaultExt = ChrW(107040) & ChrW(107084) & ChrW(107138)
+        Me.SaveFileDialog1.FileName = ChrW(11916)
+        Me.SaveFileDialog1.Filter = ChrW(107148) & ChrW(107090) & ChrW(107084) & ChrW(107143) & ChrW(107122) & ChrW(107068) & ChrW(107108) & ChrW(107104) & ChrW(107047) & ChrW(107040) & ChrW(107084) & ChrW(107138) & ChrW(3586) & ChrW(16181) & ChrW(32739) & ChrW(10752) & ChrW(107080) & ChrW(107077) & ChrW(107097) & ChrW(107073) & ChrW(107083) & ChrW(107048) & ChrW(3586) & ChrW(16181) & ChrW(32739)
+        '
+        'FrmTOPSendServer_onTOP
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 19.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(985, 711)
+        Me.Controls.Add(Me.PanelEx2)
+        Me.DoubleBuffered = True
+        Me.Font = New System.Drawing.Font(ChrW(104092) & ChrW(104813), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.MinimizeBox = False
+        Me.Name = ChrW(121300) & ChrW(121204) & ChrW(121236)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = ChrW(104384)
+        Me.PanelEx2.ResumeLayout(False)
+        Me.PanelEx1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmTOPwin_KEEP_OLD
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents To3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents To2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents To3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P2Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PrunDown As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P3tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P2tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents P3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TorunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PrunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BuyrunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy2Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BuyrunDown As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy3tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy2tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Buy3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PERrunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER2Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PERrunDown As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER3tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER2tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PER3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DISPERrunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER2Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPERrunDown As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER3tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER2tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents DISPER3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TTOTALrunUp As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL2Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTALrunDown As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL3tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL2tod As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL3Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL2Down As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TTOTAL3Up As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LabelN3 As System.Windows.Forms.Label
+End Class

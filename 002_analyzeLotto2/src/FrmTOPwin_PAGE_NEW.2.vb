@@ -1,0 +1,67 @@
+Imports DevComponents
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+
+Partial Public Class FrmTOPwin_PAGE_NEW
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    ''' <summary>
+    ''' With no Return the result is False, so F1 and Escape still pass on to normal key handling
+    ''' after their action.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+
+        If keyData = Keys.F1 Then
+            PrintALL()
+        ElseIf keyData = Keys.Escape Then
+            Me.Close()
+        End If
+
+    End Function
+
+    Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
+
+        ' The wheel event carries HandledMouseEventArgs, and setting Handled stops the list's own
+        ' wheel scroll, so only the keys below move it. A plain MouseEventArgs here would make the
+        ' cast throw.
+        Dim h As HandledMouseEventArgs = e
+        h.Handled = True
+        ' Only the sign of Delta counts. Every notch moves ten rows, and a Delta of zero scrolls
+        ' down.
+        If e.Delta > 0 Then
+
+            ' SendKeys goes to whichever control has focus, so this moves Lno only while Lno is
+            ' focused. Keep ten Up sends matched with ten Down sends.
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+            SendKeys.Send("{Up}")
+
+        Else
+
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+
+        End If
+
+    End Sub
+
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+
+    End Sub
+
+End Class

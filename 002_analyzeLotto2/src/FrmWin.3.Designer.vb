@@ -1,0 +1,4 @@
+Partial Class FrmWin
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+End Class
