@@ -1,8 +1,7 @@
 ' Stand-in for the ADODB COM library (Microsoft ActiveX Data Objects), which no registry serves.
-' Only the members that the program calls: a Connection that hands its connection string on to
-' System.Data.OleDb, and the cursor location enum.
-Imports System.Data
-Imports System.Data.OleDb
+' Only the members that the program calls. No OLE DB provider (Jet, ACE, SQLOLEDB) can be had
+' here, so Open fails as ADO does when the connection string names a provider that is not
+' installed.
 
 Namespace ADODB
 
@@ -18,28 +17,24 @@ Namespace ADODB
     End Enum
 
     Public Class Connection
-        Private _conn As OleDbConnection
+        Private _state As ObjectStateEnum = ObjectStateEnum.adStateClosed
 
         Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
 
         ''' <summary>1 (adStateOpen) while open, else 0 (adStateClosed).</summary>
         Public ReadOnly Property State As Integer
             Get
-                If _conn IsNot Nothing AndAlso _conn.State = ConnectionState.Open Then Return ObjectStateEnum.adStateOpen
-                Return ObjectStateEnum.adStateClosed
+                Return _state
             End Get
         End Property
 
         Public Sub Open(ByVal ConnectionString As String)
-            Dim c As New OleDbConnection(ConnectionString)
-            c.Open()
-            _conn = c
+            Throw New System.Runtime.InteropServices.COMException("Provider cannot be found. It may not be properly installed.", &H800A0E7A)
         End Sub
 
         Public Sub Close()
-            If _conn Is Nothing OrElse _conn.State <> ConnectionState.Open Then Throw New InvalidOperationException("The connection is closed.")
-            _conn.Close()
-            _conn = Nothing
+            If _state <> ObjectStateEnum.adStateOpen Then Throw New InvalidOperationException("Operation is not allowed when the object is closed.")
+            _state = ObjectStateEnum.adStateClosed
         End Sub
     End Class
 

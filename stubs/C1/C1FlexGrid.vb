@@ -560,7 +560,7 @@ Namespace C1.Win.C1FlexGrid
         ''' <summary>The first scrollable row shown.</summary>
         Public Property TopRow As Integer
             Get
-                Return Math.Max(_topRow, Rows.Fixed)
+                Return Math.Max(Rows.Fixed, Math.Min(_topRow, Rows.Count - 1))
             End Get
             Set(ByVal value As Integer)
                 _topRow = Math.Max(Rows.Fixed, Math.Min(value, Rows.Count - 1))
@@ -702,7 +702,12 @@ Namespace C1.Win.C1FlexGrid
             Changed()
         End Sub
 
+        ''' <summary>Keeps the current cell inside the grid, and repaints.</summary>
         Friend Sub Changed()
+            If _row >= Rows.Count OrElse _col >= Cols.Count OrElse _row < 0 OrElse _col < 0 Then
+                _row = If(Rows.Count > Rows.Fixed AndAlso Cols.Count > Cols.Fixed, Math.Max(Rows.Fixed, Math.Min(_row, Rows.Count - 1)), -1)
+                _col = If(_row < 0, -1, Math.Max(Cols.Fixed, Math.Min(_col, Cols.Count - 1)))
+            End If
             If _updating = 0 Then Invalidate()
         End Sub
 
