@@ -573,11 +573,15 @@ Namespace C1.Win.C1FlexGrid
             If row < Rows.Fixed Then Return
             If row < TopRow Then
                 TopRow = row
-            Else
-                While row > TopRow AndAlso RowTop(row) + RowHeight(row) > ClientSize.Height
-                    _topRow = TopRow + 1
+            ElseIf RowTop(row) + RowHeight(row) > ClientSize.Height Then
+                ' The lowest top row that still shows the whole row.
+                Dim room As Integer = ClientSize.Height - RowTop(TopRow) - RowHeight(row)
+                Dim top As Integer = row
+                While top - 1 >= Rows.Fixed AndAlso room - RowHeight(top - 1) >= 0
+                    room -= RowHeight(top - 1)
+                    top -= 1
                 End While
-                Changed()
+                TopRow = top
             End If
         End Sub
 
@@ -799,26 +803,33 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             e.Graphics.Clear(If(Styles.EmptyArea.BackColor.IsEmpty, SystemColors.AppWorkspace, Styles.EmptyArea.BackColor))
+            DrawCells(e.Graphics, ShownRows(), Point.Empty, True)
+            MyBase.OnPaint(e)
+        End Sub
+
+        ''' <summary>The rows on screen, top to bottom: the fixed ones, then from TopRow.</summary>
+        Private Function ShownRows() As List(Of Integer)
             Dim shown As New List(Of Integer)
+            Dim y As Integer = 0
             For r As Integer = 0 To Math.Min(Rows.Fixed, Rows.Count) - 1
                 shown.Add(r)
+                y += RowHeight(r)
             Next
-            Dim y As Integer = RowTop(Math.Min(TopRow, Rows.Count))
             Dim r2 As Integer = TopRow
             While r2 < Rows.Count AndAlso y < ClientSize.Height
                 shown.Add(r2)
                 y += RowHeight(r2)
                 r2 += 1
             End While
-            DrawCells(e.Graphics, shown, Point.Empty, True)
-            MyBase.OnPaint(e)
-        End Sub
+            Return shown
+        End Function
 
         Private Function HitTest(ByVal p As Point, ByRef row As Integer, ByRef col As Integer) As Boolean
             row = -1 : col = -1
-            For r As Integer = 0 To Rows.Count - 1
-                Dim top As Integer = RowTop(r)
-                If top >= 0 AndAlso p.Y >= top AndAlso p.Y < top + RowHeight(r) Then row = r : Exit For
+            Dim y As Integer = 0
+            For Each r As Integer In ShownRows()
+                If p.Y >= y AndAlso p.Y < y + RowHeight(r) Then row = r : Exit For
+                y += RowHeight(r)
             Next
             For c As Integer = 0 To Cols.Count - 1
                 Dim left As Integer = ColLeft(c)
