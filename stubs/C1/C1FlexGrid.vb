@@ -86,15 +86,9 @@ Namespace C1.Win.C1FlexGrid
     End Enum
 
     Public Class CellStyle
-        Public ReadOnly Property Name As String
         Public Property BackColor As Color = Color.Empty
         Public Property ForeColor As Color = Color.Empty
-        Public Property Font As Font
         Public Property TextAlign As TextAlignEnum = TextAlignEnum.LeftCenter
-
-        Friend Sub New(ByVal name As String)
-            Me.Name = name
-        End Sub
     End Class
 
     Public Class CellStyleCollection
@@ -117,7 +111,7 @@ Namespace C1.Win.C1FlexGrid
         Public Function Add(ByVal name As String) As CellStyle
             Dim s As CellStyle = Nothing
             If Not _styles.TryGetValue(name, s) Then
-                s = New CellStyle(name)
+                s = New CellStyle()
                 _styles(name) = s
             End If
             Return s
@@ -132,19 +126,19 @@ Namespace C1.Win.C1FlexGrid
             End Get
         End Property
 
-        Public ReadOnly Property Normal As CellStyle
+        Friend ReadOnly Property Normal As CellStyle
             Get
                 Return Item("Normal")
             End Get
         End Property
 
-        Public ReadOnly Property Fixed As CellStyle
+        Friend ReadOnly Property Fixed As CellStyle
             Get
                 Return Item("Fixed")
             End Get
         End Property
 
-        Public ReadOnly Property Highlight As CellStyle
+        Friend ReadOnly Property Highlight As CellStyle
             Get
                 Return Item("Highlight")
             End Get
@@ -175,7 +169,6 @@ Namespace C1.Win.C1FlexGrid
         Public Property Style As CellStyle
         Public Property AllowEditing As Boolean = True
         Public Property AllowMerging As Boolean
-        Public Property Visible As Boolean = True
         ''' <summary>-1 for the collection's DefaultSize.</summary>
         Public Property Height As Integer = -1
     End Class
@@ -183,9 +176,6 @@ Namespace C1.Win.C1FlexGrid
     Public Class Column
         Private ReadOnly _grid As C1FlexGrid
         Public Property Width As Integer = -1
-        Public Property Style As CellStyle
-        Public Property AllowEditing As Boolean = True
-        Public Property Visible As Boolean = True
 
         Friend Sub New(ByVal grid As C1FlexGrid)
             _grid = grid
@@ -264,7 +254,7 @@ Namespace C1.Win.C1FlexGrid
             Return r
         End Function
 
-        Public Sub Remove(ByVal index As Integer)
+        Friend Sub Remove(ByVal index As Integer)
             List.RemoveAt(index)
             _grid.Changed()
         End Sub
@@ -279,7 +269,7 @@ Namespace C1.Win.C1FlexGrid
         Private ReadOnly _grid As C1FlexGrid
         Private ReadOnly _list As New List(Of Column)
         Private _fixed As Integer = 1
-        Public Property DefaultSize As Integer = 75
+        Friend Property DefaultSize As Integer = 75
         ''' <summary>The widest a column may be made; 0 for no limit.</summary>
         Public Property MaxSize As Integer
 
@@ -335,7 +325,6 @@ Namespace C1.Win.C1FlexGrid
         Inherits EventArgs
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Col As Integer
-        Public Property Cancel As Boolean
 
         Public Sub New(ByVal row As Integer, ByVal col As Integer)
             Me.Row = row
@@ -347,7 +336,6 @@ Namespace C1.Win.C1FlexGrid
         Inherits EventArgs
         Public ReadOnly Property OldRange As CellRange
         Public ReadOnly Property NewRange As CellRange
-        Public Property Cancel As Boolean
 
         Public Sub New(ByVal oldRange As CellRange, ByVal newRange As CellRange)
             Me.OldRange = oldRange
@@ -361,15 +349,11 @@ Namespace C1.Win.C1FlexGrid
         Public ReadOnly Property Col As Integer
         ''' <summary>The style that the cell is painted with; a handler may change it.</summary>
         Public Property Style As CellStyle
-        Public ReadOnly Property Graphics As Graphics
-        Public ReadOnly Property Bounds As Rectangle
 
-        Public Sub New(ByVal g As Graphics, ByVal row As Integer, ByVal col As Integer, ByVal style As CellStyle, ByVal bounds As Rectangle)
-            Me.Graphics = g
+        Public Sub New(ByVal row As Integer, ByVal col As Integer, ByVal style As CellStyle)
             Me.Row = row
             Me.Col = col
             Me.Style = style
-            Me.Bounds = bounds
         End Sub
     End Class
 
@@ -458,11 +442,6 @@ Namespace C1.Win.C1FlexGrid
             Return Item(row, col)
         End Function
 
-        Public Function SetData(ByVal row As Integer, ByVal col As Integer, ByVal value As Object) As Boolean
-            Item(row, col) = value
-            Return True
-        End Function
-
         Private Function CheckCell(ByVal row As Integer, ByVal col As Integer) As Row
             If col < 0 OrElse col >= Cols.Count Then Throw New IndexOutOfRangeException("Column index " & col & " is out of range.")
             If row < 0 OrElse row >= Rows.Count Then Throw New IndexOutOfRangeException("Row index " & row & " is out of range.")
@@ -478,10 +457,6 @@ Namespace C1.Win.C1FlexGrid
         Public Sub SetCellStyle(ByVal row As Integer, ByVal col As Integer, ByVal styleName As String)
             SetCellStyle(row, col, Styles(styleName))
         End Sub
-
-        Public Function GetCellRange(ByVal row As Integer, ByVal col As Integer) As CellRange
-            Return New CellRange(row, col, row, col)
-        End Function
 
         ''' <summary>Adds a row at the end, or at index, filled from the tab-separated text.</summary>
         Public Sub AddItem(ByVal item As String, Optional ByVal index As Integer = -1)
@@ -532,21 +507,20 @@ Namespace C1.Win.C1FlexGrid
             End Get
         End Property
 
-        Public ReadOnly Property Selection As CellRange
+        Private ReadOnly Property Selection As CellRange
             Get
                 Return New CellRange(_row, _col, _row, _col)
             End Get
         End Property
 
-        ''' <summary>Makes (row, col) the current cell. Raises BeforeSelChange, which may cancel,
-        ''' RowValidated when the row changes, EnterCell and AfterSelChange.</summary>
+        ''' <summary>Makes (row, col) the current cell. Raises BeforeSelChange, RowValidated when
+        ''' the row changes, EnterCell and AfterSelChange.</summary>
         Public Overloads Sub [Select](ByVal row As Integer, ByVal col As Integer)
             If row = _row AndAlso col = _col Then Return
             If row >= Rows.Count OrElse col >= Cols.Count Then Throw New IndexOutOfRangeException("Cell (" & row & ", " & col & ") is out of range.")
             FinishEditing()
             Dim e As New RangeEventArgs(Selection, New CellRange(row, col, row, col))
             RaiseEvent BeforeSelChange(Me, e)
-            If e.Cancel Then Return
             Dim oldRow As Integer = _row, oldCol As Integer = _col
             _row = row
             _col = col
@@ -608,19 +582,17 @@ Namespace C1.Win.C1FlexGrid
 
         Private Function CanEdit(ByVal row As Integer, ByVal col As Integer) As Boolean
             Return AllowEditing AndAlso row >= Rows.Fixed AndAlso col >= Cols.Fixed AndAlso row < Rows.Count AndAlso col < Cols.Count _
-                AndAlso Rows(row).AllowEditing AndAlso Cols(col).AllowEditing
+                AndAlso Rows(row).AllowEditing
         End Function
 
-        ''' <summary>Opens the editor on the current cell. BeforeEdit and StartEdit may cancel it, and
-        ''' a StartEdit handler that calls FinishEditing closes it again.</summary>
+        ''' <summary>Opens the editor on the current cell, after BeforeEdit and StartEdit; a StartEdit
+        ''' handler that calls FinishEditing keeps it closed.</summary>
         Private Sub StartEditing(ByVal text As String)
             If Not CanEdit(_row, _col) Then Return
             Dim e As New RowColEventArgs(_row, _col)
             RaiseEvent BeforeEdit(Me, e)
-            If e.Cancel Then Return
             _editing = True
             RaiseEvent StartEdit(Me, e)
-            If e.Cancel Then _editing = False
             If Not _editing Then Return
             If _editor Is Nothing Then
                 _editor = New TextBox With {.BorderStyle = System.Windows.Forms.BorderStyle.None, .Visible = False}
@@ -716,7 +688,6 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Private Function RowHeight(ByVal row As Integer) As Integer
-            If Not Rows(row).Visible Then Return 0
             Dim h As Integer = Rows(row).Height
             If h < 0 Then h = Rows.DefaultSize
             If Rows.MaxSize > 0 Then h = Math.Min(h, Rows.MaxSize)
@@ -724,7 +695,6 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         Private Function ColWidth(ByVal col As Integer) As Integer
-            If Not Cols(col).Visible Then Return 0
             Dim w As Integer = Cols(col).Width
             If w < 0 Then w = Cols.DefaultSize
             If Cols.MaxSize > 0 Then w = Math.Min(w, Cols.MaxSize)
@@ -757,13 +727,12 @@ Namespace C1.Win.C1FlexGrid
             Return New Rectangle(ColLeft(col), RowTop(row), ColWidth(col), RowHeight(row))
         End Function
 
-        ''' <summary>The style a cell is painted with: its own, its row's, its column's, then Fixed,
+        ''' <summary>The style a cell is painted with: its own, its row's, then Fixed,
         ''' Highlight for the current cell, or Normal.</summary>
         Private Function CellStyleOf(ByVal row As Integer, ByVal col As Integer) As CellStyle
             Dim s As CellStyle = Nothing
             If Rows(row).Styles.TryGetValue(col, s) AndAlso s IsNot Nothing Then Return s
             If Rows(row).Style IsNot Nothing Then Return Rows(row).Style
-            If Cols(col).Style IsNot Nothing Then Return Cols(col).Style
             If row < Rows.Fixed OrElse col < Cols.Fixed Then Return Styles.Fixed
             If row = _row AndAlso (col = _col OrElse SelectionMode = SelectionModeEnum.Row) Then Return Styles.Highlight
             Return Styles.Normal
@@ -780,7 +749,7 @@ Namespace C1.Win.C1FlexGrid
                         Dim bounds As New Rectangle(x, y, w, h)
                         Dim style As CellStyle = CellStyleOf(r, c)
                         If owner AndAlso DrawMode = DrawModeEnum.OwnerDraw Then
-                            Dim e As New OwnerDrawCellEventArgs(g, r, c, style, bounds)
+                            Dim e As New OwnerDrawCellEventArgs(r, c, style)
                             RaiseEvent OwnerDrawCell(Me, e)
                             If e.Style IsNot Nothing Then style = e.Style
                         End If
@@ -793,7 +762,7 @@ Namespace C1.Win.C1FlexGrid
                         Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis
                         If style.TextAlign = TextAlignEnum.CenterCenter Then flags = flags Or TextFormatFlags.HorizontalCenter
                         If style.TextAlign = TextAlignEnum.RightCenter Then flags = flags Or TextFormatFlags.Right
-                        TextRenderer.DrawText(g, CStr(Item(r, c)), If(style.Font, Font), bounds, fore, flags)
+                        TextRenderer.DrawText(g, CStr(Item(r, c)), Font, bounds, fore, flags)
                     End If
                     x += w
                 Next
