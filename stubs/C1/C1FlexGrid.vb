@@ -363,6 +363,7 @@ Namespace C1.Win.C1FlexGrid
 
     Public Class C1FlexGrid
         Inherits Control
+        Implements ISupportInitialize
 
         Private _row As Integer = -1
         Private _col As Integer = -1
@@ -392,8 +393,24 @@ Namespace C1.Win.C1FlexGrid
         Public Property BorderStyle As Util.BaseControls.BorderStyleEnum = Util.BaseControls.BorderStyleEnum.Fixed3D
         Public Property CellButtonImage As Image
         Public Property ClipboardCopyMode As ClipboardCopyModeEnum
-        ''' <summary>The designer's serialized column layout; kept as it is given.</summary>
-        Public Property ColumnInfo As String = ""
+        Private _columnInfo As String = ""
+
+        ''' <summary>The designer's column layout. Text that starts with "count,fixed," (two whole
+        ''' numbers) sets Cols.Count and Cols.Fixed; the rest is kept as it is given.</summary>
+        Public Property ColumnInfo As String
+            Get
+                Return _columnInfo
+            End Get
+            Set(ByVal value As String)
+                _columnInfo = value
+                Dim parts() As String = If(value, "").Split(","c)
+                Dim count, fixed As Integer
+                If parts.Length >= 2 AndAlso Integer.TryParse(parts(0), count) AndAlso Integer.TryParse(parts(1), fixed) Then
+                    Cols.Count = count
+                    Cols.Fixed = fixed
+                End If
+            End Set
+        End Property
         ''' <summary>The designer's serialized styles; kept as they are given.</summary>
         Public Property StyleInfo As String = ""
         Public Property DrawMode As DrawModeEnum = DrawModeEnum.Normal
@@ -676,6 +693,14 @@ Namespace C1.Win.C1FlexGrid
         Public Sub EndUpdate()
             If _updating > 0 Then _updating -= 1
             Changed()
+        End Sub
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+            BeginUpdate()
+        End Sub
+
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
+            EndUpdate()
         End Sub
 
         ''' <summary>Keeps the current cell inside the grid, and repaints.</summary>
