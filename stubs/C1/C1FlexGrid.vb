@@ -377,6 +377,7 @@ Namespace C1.Win.C1FlexGrid
         Private _printHeader As String = ""
         Private _printFooter As String = ""
         Private _printFit As Boolean
+        Private _columnInfo As String = ""
 
         Public ReadOnly Property Rows As RowCollection
         Public ReadOnly Property Cols As ColumnCollection
@@ -393,7 +394,6 @@ Namespace C1.Win.C1FlexGrid
         Public Property BorderStyle As Util.BaseControls.BorderStyleEnum = Util.BaseControls.BorderStyleEnum.Fixed3D
         Public Property CellButtonImage As Image
         Public Property ClipboardCopyMode As ClipboardCopyModeEnum
-        Private _columnInfo As String = ""
 
         ''' <summary>The designer's column layout. Text that starts with "count,fixed," (two whole
         ''' numbers) sets Cols.Count and Cols.Fixed; the rest is kept as it is given.</summary>
@@ -411,6 +411,7 @@ Namespace C1.Win.C1FlexGrid
                 End If
             End Set
         End Property
+
         ''' <summary>The designer's serialized styles; kept as they are given.</summary>
         Public Property StyleInfo As String = ""
         Public Property DrawMode As DrawModeEnum = DrawModeEnum.Normal
@@ -465,14 +466,10 @@ Namespace C1.Win.C1FlexGrid
             Return Rows(row)
         End Function
 
-        Public Sub SetCellStyle(ByVal row As Integer, ByVal col As Integer, ByVal style As CellStyle)
-            CheckCell(row, col).Styles(col) = style
-            Changed()
-        End Sub
-
         ''' <summary>Sets the cell's style by name; an unknown name clears it.</summary>
         Public Sub SetCellStyle(ByVal row As Integer, ByVal col As Integer, ByVal styleName As String)
-            SetCellStyle(row, col, Styles(styleName))
+            CheckCell(row, col).Styles(col) = Styles(styleName)
+            Changed()
         End Sub
 
         ''' <summary>Adds a row at the end, or at index, filled from the tab-separated text.</summary>
