@@ -16,20 +16,7 @@ Partial Public Class FrmBalanceAll
 
 #Region "Method"
 
-    Dim a_numAll As DataSet
-    Dim a_numCUT As DataSet
-    Dim WIN_Max As Decimal
-    Dim WIN_Min As Decimal
-    Dim LOSE_NUM As Decimal
-    Dim LOSE_Max As Decimal
-    Dim LOSE_Min As Decimal
 
-    Dim WIN_Max2 As Decimal
-    Dim WIN_Min2 As Decimal
-    Dim LOSE_NUM2 As Decimal
-    Dim LOSE_Max2 As Decimal
-    Dim LOSE_Min2 As Decimal
-    Dim SEND_DIS_PRICE As Decimal
 
     ''' <summary>
     ''' Works out and colours the house result for each number 0000 to 2499, adding to the first set

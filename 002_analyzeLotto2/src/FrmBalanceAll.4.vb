@@ -2,18 +2,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim WIN_NUM_T3 As String
-    Dim WIN_NUM_T4 As String
-    Dim WIN_Max3 As Decimal
-    Dim WIN_Min3 As Decimal
-    Dim LOSE_NUM3 As Decimal
-    Dim LOSE_Max3 As Decimal
-    Dim LOSE_Min3 As Decimal
-    Dim WIN_Max4 As Decimal
-    Dim WIN_Min4 As Decimal
-    Dim LOSE_NUM4 As Decimal
-    Dim LOSE_Max4 As Decimal
-    Dim LOSE_Min4 As Decimal
 
 
     ''' <summary>

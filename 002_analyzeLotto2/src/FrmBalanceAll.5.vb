@@ -8,12 +8,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim ตัวถูก1 As ArrayList
 
-    Dim SEND_ชุด As Decimal
-    Dim SEND_PRICE_TOTAL As Decimal
-    Dim SEND_PRICE As Decimal
-    Dim SEND_PER As Decimal
 
     Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ButtonX1.Text = "ทดสอบ"

@@ -8,7 +8,6 @@ Imports System.Net.Mail
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim SEND_ชุด As Decimal
 
     ''' <summary>
     ''' Checks the bet number num against draw result T1 for each prize kind in WIN_ALL2. Returns

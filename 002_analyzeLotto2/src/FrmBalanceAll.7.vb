@@ -6,11 +6,7 @@ Imports DevComponents.AdvTree
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim ยอดขายTotal2 As Decimal
-    Dim ยอดขายTotal3 As Decimal
-    Dim ยอดขายTotal4 As Decimal
 
-    Dim SEND_ชุด As Decimal
 
     ''' <summary>
     ''' Returns the first bet type in KEEP_ALL2 order that num wins against WIN_NUM_T4, or "" when

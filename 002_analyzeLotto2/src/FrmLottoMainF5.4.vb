@@ -9,7 +9,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoMainF5
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private เก็บจ่ายedit As Decimal
 
     Sub LOAD_DATA()
         Dim nu As Integer = 0

@@ -17,7 +17,6 @@ Imports System.ServiceProcess
 Partial Public Class FrmLottoMainF5_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim เก็บจ่ายedit As Decimal
 
     Private Sub FrmLottoMainF5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ProgressBarX1.Maximum = 1

@@ -23,34 +23,6 @@ Partial Public Class FrmLottoMainF5_NEW
     ''' Identifiers written in Thai script are valid Visual Basic names, so they must be kept
     ''' byte-for-byte identical wherever they are referenced, including in Handles clauses.
     ''' </summary>
-    Friend WithEvents Radioทั้งหมด As RadioButton
-    Friend WithEvents Radioไม่ถูก As RadioButton
-    Friend WithEvents Radioถูก As RadioButton
-    Friend WithEvents คงเหลือ As TextBox
-    Friend WithEvents สูญเสีย As TextBox
-    Friend WithEvents ยอดถูก As TextBox
-    Friend WithEvents ค้างเก่า As TextBox
-    Friend WithEvents เก็บหรือจ่ายข้อความ As TextBox
-    Friend WithEvents จ่ายพิเศษ As TextBox
-    Friend WithEvents เก็บจ่ายบาท As TextBox
-    Friend WithEvents ผู้รับเงิน As TextBox
-    Friend WithEvents ยอดซื้อ As TextBox
-    Friend WithEvents จ่ายก่อน As TextBox
-    Friend WithEvents ยอดรวมแผ่น As TextBox
-    Friend WithEvents ลำดับ As DataGridViewTextBoxColumn
-    Friend WithEvents ซื้อสองตัวบน As DataGridViewTextBoxColumn
-    Friend WithEvents วิ่ง As DataGridViewTextBoxColumn
-    Friend WithEvents ซื้อ4โต๊ด As DataGridViewTextBoxColumn
-    Friend WithEvents ซื้อ5โต๊ด As DataGridViewTextBoxColumn
-    Friend WithEvents สองตัวบน As DataGridViewTextBoxColumn
-    Friend WithEvents สามตัวบน As DataGridViewTextBoxColumn
-    Friend WithEvents สองตัวล่าง As DataGridViewTextBoxColumn
-    Friend WithEvents สามตัวล่าง As DataGridViewTextBoxColumn
-    Friend WithEvents โต๊ด As DataGridViewTextBoxColumn
-    Friend WithEvents วิ่งบน As DataGridViewTextBoxColumn
-    Friend WithEvents วิ่งล่าง As DataGridViewTextBoxColumn
-    Friend WithEvents ถูก4โต๊ด As DataGridViewTextBoxColumn
-    Friend WithEvents ถูก5โต๊ด As DataGridViewTextBoxColumn
     Friend WithEvents Column9 As DataGridViewTextBoxColumn
     Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
 

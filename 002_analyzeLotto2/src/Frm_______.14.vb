@@ -140,7 +140,7 @@ Partial Public Class Frm_สู้รวม
 
     End Sub
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click, B_F2.Click
+    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         SORT_NUM_3UP(0)
         SORT_NUM_3tod(0)
         SORT_NUM_2UP(0)
@@ -197,13 +197,13 @@ Partial Public Class Frm_สู้รวม
 
     End Sub
 
-    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click, B_F1.Click
+    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         SORT_NUM_3UP(1)
         SORT_NUM_3tod(1)
         SORT_NUM_2UP(1)
     End Sub
 
-    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX4.Click, B_ESC.Click
+    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX4.Click
         SORT_NUM_3UP(2)
         SORT_NUM_3tod(2)
         SORT_NUM_2UP(2)

@@ -100,12 +100,12 @@ Partial Public Class Frm_สู้รวม4
     End Sub
 
 
-    Private Sub TextBoxX18_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxXF1.TextChanged
+    Private Sub TextBoxX18_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_F2.Click, ButtonX2.Click
+    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_F2.Click
         SORT_NUM_3UP(0)
         SORT_NUM_3tod(0)
         SORT_NUM_2UP(0)
@@ -139,7 +139,7 @@ Partial Public Class Frm_สู้รวม4
         L2UP_KEEP.Sort()
     End Sub
 
-    Private Sub TextBoxESC_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxESC.TextChanged
+    Private Sub TextBoxESC_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class Frm_สู้รวม4
     End Sub
 
 
-    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_F1.Click, ButtonX3.Click
+    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_F1.Click
         ' While the panel shows any other text, the form refuses to close. That text is the only
         ' visible state that lets OK through.
         If Me.PanelEx1.Visible = True And Me.PanelEx1.Text <> "มันน้อยดี..อย่าโลภ" Then
@@ -199,7 +199,7 @@ Partial Public Class Frm_สู้รวม4
         Me.Close()
     End Sub
 
-    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_ESC.Click, ButtonX4.Click
+    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_ESC.Click
 
         ' Cancel and Escape leave IS_OK False.
         IS_OK = False

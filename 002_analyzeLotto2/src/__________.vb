@@ -3,38 +3,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class Formความเสี่ยง
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Friend WithEvents L2UP_เก็บ As Label
-    Friend WithEvents L2UP_ส่งออก As Label
-    Friend WithEvents L2UP_คงหลือ As Label
-    Friend WithEvents L2UP_เสี่ยงเสีย As Label
-    Friend WithEvents L2DOWN_เสีย As Label
-    Friend WithEvents L2DOWN_คงเหลือ As Label
-    Friend WithEvents L2DOWN_ส่งออก As Label
-    Friend WithEvents L2DOWN_เก็บ As Label
-    Friend WithEvents L3UP_เก็บ As Label
-    Friend WithEvents L3UP_ส่งออก As Label
-    Friend WithEvents L3UP_เหลือ As Label
-    Friend WithEvents L3UP_เสีย As Label
-    Friend WithEvents L3DOWN_เก็บ As Label
-    Friend WithEvents L3DOWN_ส่งออก As Label
-    Friend WithEvents L3DOWN_เหลือ As Label
-    Friend WithEvents L3DOWN_เสีย As Label
-    Friend WithEvents L2TOD_เสีย As Label
-    Friend WithEvents L2TOD_เหลือ As Label
-    Friend WithEvents L2TOD_ส่ง As Label
-    Friend WithEvents L2TOD_เก็บ As Label
-    Friend WithEvents L3TOD_เก็บ As Label
-    Friend WithEvents L3TOD_ส่ง As Label
-    Friend WithEvents L3TOD_เหลือ As Label
-    Friend WithEvents L3TOD_เสีย As Label
-    Friend WithEvents LrunUP_เสีย As Label
-    Friend WithEvents LrunUP_เหลือ As Label
-    Friend WithEvents LrunUP_ส่ง As Label
-    Friend WithEvents LrunUP_เก็บ As Label
-    Friend WithEvents LrunDown_เสีย As Label
-    Friend WithEvents LrunDown_เหลือ As Label
-    Friend WithEvents LrunDown_ส่ง As Label
-    Friend WithEvents LrunDown_เก็บ As Label
 
     Private ง, งออก, บ, ย, อ As Decimal
 
