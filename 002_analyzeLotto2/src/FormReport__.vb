@@ -36,9 +36,9 @@ Public Class FormReportใบ
 
             Else
                 Dim FrmTOPwin_CUSTpct As New FrmTOPwin_CUST
-                FrmTOPwin_CUSTpct.winMode = FormSelectCust.SELECT_CUST_ID
+                FrmTOPwin_CUSTpct.winMode = FrmSelectCust.CUST_ID
 
-                FrmTOPwin_CUSTpct.winCid = FormSelectCust.SELECT_CUST_ID
+                FrmTOPwin_CUSTpct.winCid = FrmSelectCust.CUST_ID
                 FrmTOPwin_CUSTpct.winPage = 1
                 FrmTOPwin_CUSTpct.WindowState = FormWindowState.Minimized
                 ' The totals below are read only after this minimized modal dialog returns.

@@ -56,8 +56,8 @@ Public Class FormReportแผ่น
             End If
 
             Dim frm2 As New FrmTOPwin_CUST
-            frm2.winMode = FormSelectCust.SELECT_CUST_ID
-            frm2.winCid = FormSelectCust.SELECT_CUST_ID
+            frm2.winMode = FrmSelectCust.CUST_ID
+            frm2.winCid = FrmSelectCust.CUST_ID
             frm2.winPage = 1
             frm2.WindowState = FormWindowState.Minimized
             ' The totals are read only after this modal dialog returns. The window is minimized so

@@ -23,8 +23,8 @@ Public Class FormWinALl
             If data_local.DataInReport.Rows.Count = 0 Then
             Else
                 Dim ff As New FrmTOPwin_CUST
-                ff.winMode = FormSelectCust.SELECT_CUST_ID
-                ff.winCid = FormSelectCust.SELECT_CUST_ID
+                ff.winMode = FrmSelectCust.CUST_ID
+                ff.winCid = FrmSelectCust.CUST_ID
                 ff.winPage = 1
 
                 ff.WindowState = FormWindowState.Minimized

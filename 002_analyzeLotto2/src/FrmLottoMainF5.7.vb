@@ -14,9 +14,9 @@ Partial Public Class FrmLottoMainF5
         MAX_ROW = connect(mysql.max_row)
         ' When the max_row query returns no rows, FrmWin is shown modally before the load goes on.
         If MAX_ROW.Tables(0).Rows.Count = 0 Then FrmWin.ShowDialog()
-        FormSelectCust.ShowDialog()
+        FrmSelectCust.ShowDialog()
         ' An empty id means no customer was chosen, and nothing is loaded.
-        If FormSelectCust.SELECT_CUST_ID <> "" Then
+        If FrmSelectCust.CUST_ID <> "" Then
             Dim ds As DataSet
             Dim ru_true As Boolean
             Dim tp As String = ""
@@ -25,23 +25,23 @@ Partial Public Class FrmLottoMainF5
             data_local.DataInDB.Rows.Clear()
             ' Single quotes in the customer id are doubled, so the id stays inside the quoted
             ' literal that the trailing quote closes.
-            ds = connect("" + mysql.select_รายชื่อแม่ให้หวย + Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") + "'")
+            ds = connect("" + mysql.select_รายชื่อแม่ให้หวย + Replace(FrmSelectCust.CUST_ID, "'", "''") + "'")
             ru_true = False
             ' The MS mode and any unrecognised mode run the same query. Only RD_SQL uses a
             ' different one.
             If Database_Mode = "MS" Then
-                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูว่าแม่เสือยิงเจาะกี่ตัว + Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
+                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูว่าแม่เสือยิงเจาะกี่ตัว + Replace(FrmSelectCust.CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
                 ' Only the first row's SUM_O is read. Any value above zero sets ru_true.
                 If rs_check_9XX1.Tables(0).Rows(0).Item("SUM_O") > 0 Then
                     ru_true = True
                 End If
             ElseIf Database_Mode = "RD_SQL" Then
-                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูแม่เสือที่เฟืองยิงเจาะกี่ตัว + Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
+                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูแม่เสือที่เฟืองยิงเจาะกี่ตัว + Replace(FrmSelectCust.CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
                 If rs_check_9XX1.Tables(0).Rows(0).Item("SUM_O") > 0 Then
                     ru_true = True
                 End If
             Else
-                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูว่าแม่เสือยิงเจาะกี่ตัว + Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
+                Dim rs_check_9XX1 As DataSet = connect("" + mysql.ดูว่าแม่เสือยิงเจาะกี่ตัว + Replace(FrmSelectCust.CUST_ID, "'", "''") + mysql.โครงเจาะวิ่ง)
                 If rs_check_9XX1.Tables(0).Rows(0).Item("SUM_O") > 0 Then
                     ru_true = True
                 End If
@@ -73,8 +73,8 @@ Partial Public Class FrmLottoMainF5
                 If data_local.DataInReport.Rows.Count = 0 Then
                     DataGridView1.Rows.Add()
                 Else
-                    FrmTOPwin_PAGE_NEW.winMode = FormSelectCust.SELECT_CUST_ID
-                    FrmTOPwin_PAGE_NEW.winCid = FormSelectCust.SELECT_CUST_ID
+                    FrmTOPwin_PAGE_NEW.winMode = FrmSelectCust.CUST_ID
+                    FrmTOPwin_PAGE_NEW.winCid = FrmSelectCust.CUST_ID
                     FrmTOPwin_PAGE_NEW.winPage = 1
                     FrmTOPwin_PAGE_NEW.start()
                     Me.DataGridView1.Rows.Add()
@@ -201,8 +201,8 @@ Partial Public Class FrmLottoMainF5
                 BeforeReport("", "", i)
                 If data_local.DataInReport.Rows.Count = 0 Then
                 Else
-                    FrmTOPwin_PAGE_NEW.winMode = FormSelectCust.SELECT_CUST_ID
-                    FrmTOPwin_PAGE_NEW.winCid = FormSelectCust.SELECT_CUST_ID
+                    FrmTOPwin_PAGE_NEW.winMode = FrmSelectCust.CUST_ID
+                    FrmTOPwin_PAGE_NEW.winCid = FrmSelectCust.CUST_ID
                     FrmTOPwin_PAGE_NEW.winPage = 1
                     FrmTOPwin_PAGE_NEW.start()
                     Me.DataGridView1.Rows(i - 1).Cells(0).Value = i

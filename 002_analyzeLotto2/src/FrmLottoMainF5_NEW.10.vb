@@ -18,30 +18,30 @@ Partial Public Class FrmLottoMainF5_NEW
             FrmWin.ShowDialog()
         End If
 
-        FormSelectCust.ShowDialog()
+        FrmSelectCust.ShowDialog()
 
         ' An empty SELECT_CUST_ID means no customer was chosen. Nothing is loaded and the grid is
         ' left as it was.
-        If FormSelectCust.SELECT_CUST_ID <> "" Then
+        If FrmSelectCust.CUST_ID <> "" Then
             ' Cleared first so that only this customer's bets are split into pages.
             data_local.DataInDB.Rows.Clear()
             ' Single quotes in the id are doubled so it can sit inside the quoted SQL literal.
-            Dim stLotto As DataSet = connect(txt_ReadingLotoInDB & Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") & txt_ReadingLotoInDB2)
+            Dim stLotto As DataSet = connect(txt_ReadingLotoInDB & Replace(FrmSelectCust.CUST_ID, "'", "''") & txt_ReadingLotoInDB2)
             Dim isเพิ่ม45 As Boolean = False
 
             If Database_Mode = "postgresql" Then
                 ' The same bml2 sum query runs in every database mode.
-                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") & "'")
+                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
                 If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
                     isเพิ่ม45 = True
                 End If
             ElseIf Database_Mode = "mysql" Then
-                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") & "'")
+                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
                 If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
                     isเพิ่ม45 = True
                 End If
             Else
-                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FormSelectCust.SELECT_CUST_ID, "'", "''") & "'")
+                Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
                 If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
                     isเพิ่ม45 = True
                 End If
@@ -80,8 +80,8 @@ Partial Public Class FrmLottoMainF5_NEW
                 Else
                     ' These settings are made on each page before start() is called. winPage is
                     ' always 1, whatever p is.
-                    FrmTOPwin_PAGE_NEW.winMode = FormSelectCust.SELECT_CUST_ID
-                    FrmTOPwin_PAGE_NEW.winCid = FormSelectCust.SELECT_CUST_ID
+                    FrmTOPwin_PAGE_NEW.winMode = FrmSelectCust.CUST_ID
+                    FrmTOPwin_PAGE_NEW.winCid = FrmSelectCust.CUST_ID
                     FrmTOPwin_PAGE_NEW.winPage = 1
 
                     FrmTOPwin_PAGE_NEW.WindowState = FormWindowState.Minimized

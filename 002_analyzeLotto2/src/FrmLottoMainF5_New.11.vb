@@ -94,8 +94,8 @@ Partial Public Class FrmLottoMainF5_NEW
                 BeforeReport("", "", intLoop1)
 
                 If data_local.DataInReport.Rows.Count = 0 Then Continue For
-                FrmTOPwin_PAGE_NEW.winMode = FormSelectCust.SELECT_CUST_ID
-                FrmTOPwin_PAGE_NEW.winCid = FormSelectCust.SELECT_CUST_ID
+                FrmTOPwin_PAGE_NEW.winMode = FrmSelectCust.CUST_ID
+                FrmTOPwin_PAGE_NEW.winCid = FrmSelectCust.CUST_ID
                 FrmTOPwin_PAGE_NEW.winPage = intLoop1
                 FrmTOPwin_PAGE_NEW.start()
                 Dim CompareToOpen As Boolean = False
