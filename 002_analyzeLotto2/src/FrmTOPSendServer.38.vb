@@ -258,7 +258,6 @@ ifFinded:
         Call F10กระจายเลขauto()
 
     End Sub
-    Dim หน้าต่าง_W As Integer
 
     Private Sub FrmREEE_SizeChanged(sender As Object, e As EventArgs)
 

@@ -71,7 +71,6 @@ Partial Public Class FrmTOPwinSend
         Timer1.Enabled = True
 
     End Sub
-    Public จำนวนครั้งที่ส่งออก As String
     Public Sub LoadPer()
 
     End Sub

@@ -8,7 +8,6 @@ Partial Public Class FrmTOPwinSend
     ''' <summary>
     ''' The sending round to load. Empty loads every round.
     ''' </summary>
-    Public จำนวนครั้งที่ส่งออก As String
 
     ''' <summary>
     ''' Sets the number and total columns of all eight lists back to LimeGreen.
