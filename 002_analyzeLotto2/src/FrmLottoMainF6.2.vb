@@ -66,13 +66,13 @@ Partial Public Class FrmLottoMainF6
     End If
   End Function
 
-  Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+  Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     ' Saving on close covers every way the screen is left, including Escape.
     SAVE()
   End Sub
 
-  Private Sub FrmLottoMainF5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub FrmLottoMainF5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     PanelEx3.Visible = False
 
     RunGrid()

@@ -8,6 +8,15 @@ Partial Public Class FrmLottoMainF6
 
     'ส่วนของการพิมพ์ใบเสร็จแบบใหม่
 
+    ''' <summary>
+    ''' Opens the total-win window of the round over this one.
+    ''' </summary>
+    Private Sub ButtonItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem2.Click
+        Dim f As New FrmLottoMainF6_TOTAL
+        f.ShowDialog()
+        f.Dispose()
+    End Sub
+
     Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
         SaveFileDialog1.FileName = "ใบเสร็จ"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
