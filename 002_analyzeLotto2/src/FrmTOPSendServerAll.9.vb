@@ -2,7 +2,6 @@ Imports C1.Win.FlexGrid
 Imports analyze_Lotto2.ExportGA
 Imports Microsoft.Office.Interop
 Imports C1.C1Excel
-Imports Interop
 Imports ADODB
 Imports DevComponents.DotNetBar
 Imports CrystalDecisions.CrystalReports.Engine

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports Microsoft.Office.Interop
-Imports Interop.JRO
+Imports JRO
 Imports System.IO
 Imports PrintableListView
 Imports System.Management
