@@ -23,6 +23,9 @@ Namespace DevComponents.DotNetBar
         Public Property ContainerControlProcessDialogKey As Boolean
         Public ReadOnly Property BackgroundStyle As New ElementStyle
 
+        ''' <summary>Kept only: the control keeps the size that it is given, as a panel's docked children don't size it.</summary>
+        Public Overrides Property AutoSize As Boolean
+
         ''' <summary>Shows the items anew on the ToolStrip.</summary>
         Friend Sub RebuildItems()
             If _initializing Then Return
