@@ -6,6 +6,7 @@ Namespace DevComponents.DotNetBar
 
         Private _imagePosition As eImagePosition
         Private _checked As Boolean
+        Private _menu As ContextMenuStrip
 
         Public Sub New()
             SubItems = New SubItemsCollection(Sub() Return)
@@ -52,9 +53,17 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
             If SubItems.Count = 0 Then Return
-            Dim menu As New ContextMenuStrip()
-            BaseItem.AddViews(menu.Items, SubItems, Nothing, True)
-            menu.Show(Me, New Point(0, Height))
+            If _menu Is Nothing Then _menu = New ContextMenuStrip()
+            Dim previous = _menu.Items.Cast(Of ToolStripItem)().ToList()
+            _menu.Items.Clear()
+            previous.ForEach(Sub(view) view.Dispose())
+            BaseItem.AddViews(_menu.Items, SubItems, Nothing, True)
+            _menu.Show(Me, New Point(0, Height))
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso _menu IsNot Nothing Then _menu.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 

@@ -30,8 +30,13 @@ Namespace DevComponents.DotNetBar
         Friend Sub RebuildItems()
             If _initializing Then Return
             Strip.SuspendLayout()
+            Dim previous = Strip.Items.Cast(Of ToolStripItem)().ToList()
             Strip.Items.Clear()
             BaseItem.AddViews(Strip.Items, Items, Me, False)
+            ' Views that are not shown again are let go here; a control's host stays with its control.
+            For Each view In previous
+                If Not Strip.Items.Contains(view) AndAlso Not TypeOf view Is ToolStripControlHost Then view.Dispose()
+            Next
             Strip.ResumeLayout()
         End Sub
 

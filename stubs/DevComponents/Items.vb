@@ -169,10 +169,10 @@ Namespace DevComponents.DotNetBar
                     Continue For
                 End If
                 Dim view = item.CreateView(inMenu)
+                If view IsNot Nothing AndAlso view IsNot item.View Then AddHandler view.Click, Sub() item.RaiseClick()
                 item.View = view
                 If view Is Nothing Then Continue For
                 If item.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator())
-                AddHandler view.Click, Sub() item.RaiseClick()
                 Dim dropDown = TryCast(view, ToolStripDropDownItem)
                 If dropDown IsNot Nothing Then AddViews(dropDown.DropDownItems, item.SubItems, host, True)
                 target.Add(view)
@@ -286,8 +286,11 @@ Namespace DevComponents.DotNetBar
         Public Property AllowItemResize As Boolean
         Public Property MenuVisibility As eMenuVisibility
 
+        ''' <summary>One host for the control, kept from one showing of the items to the next.</summary>
         Protected Friend Overrides Function CreateView(inMenu As Boolean) As ToolStripItem
             If Control Is Nothing Then Return Nothing
+            Dim host = TryCast(View, ToolStripControlHost)
+            If host IsNot Nothing AndAlso host.Control Is Control Then Return host
             Return New ToolStripControlHost(Control)
         End Function
 
@@ -354,9 +357,19 @@ Namespace DevComponents.DotNetBar
     Public Class RibbonTabItem
         Inherits BaseItem
         Private _checked As Boolean
+        Private _panel As RibbonPanel
+
+        Public Property Group As RibbonTabItemGroup
 
         Public Property Panel As RibbonPanel
-        Public Property Group As RibbonTabItemGroup
+            Get
+                Return _panel
+            End Get
+            Set(value As RibbonPanel)
+                _panel = value
+                If _checked AndAlso value IsNot Nothing Then value.Visible = True
+            End Set
+        End Property
         Public Property ColorTable As eRibbonTabColor
 
         Public Property Checked As Boolean
