@@ -239,7 +239,7 @@ Namespace DevComponents.DotNetBar
                 _tip.SetToolTip(control, Nothing)
                 Return
             End If
-            Dim lines = New String() {info.HeaderText, info.BodyText, info.FooterText}.Where(Function(line) Not String.IsNullOrEmpty(line))
+            Dim lines = info.Texts.Where(Function(line) Not String.IsNullOrEmpty(line))
             _tip.SetToolTip(control, String.Join(vbCrLf, lines))
         End Sub
 

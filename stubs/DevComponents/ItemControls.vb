@@ -127,8 +127,6 @@ Namespace DevComponents.DotNetBar
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
-
-        Public Property AttachedControl As Control
     End Class
 
     ''' <summary>A strip of tabs; given an MdiForm, it shows a tab for each of the form's child windows.</summary>
@@ -183,7 +181,7 @@ Namespace DevComponents.DotNetBar
                     AddHandler child.Disposed, Sub() _watched.Remove(child)
                 End If
                 If child.IsDisposed OrElse Not child.Visible Then Continue For
-                Dim tab As New TabItem With {.Text = child.Text, .AttachedControl = child, .Checked = child Is _mdiForm.ActiveMdiChild}
+                Dim tab As New TabItem With {.Text = child.Text, .Checked = child Is _mdiForm.ActiveMdiChild}
                 AddHandler tab.Click, Sub() child.Activate()
                 If tab.Checked Then SelectedTab = tab
                 Items.Add(tab)

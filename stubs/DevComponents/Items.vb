@@ -140,7 +140,7 @@ Namespace DevComponents.DotNetBar
             If View IsNot Nothing Then View.Select()
         End Sub
 
-        Public Sub RaiseClick()
+        Friend Sub RaiseClick()
             OnClick(EventArgs.Empty)
         End Sub
 

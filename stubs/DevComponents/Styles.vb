@@ -5,7 +5,6 @@ Namespace DevComponents.DotNetBar
     Public Class ColorEx
         Public Property Color As Color = Color.Empty
         Public Property ColorSchemePart As eColorSchemePart
-        Public Property Alpha As Integer = 255
     End Class
 
     ''' <summary>Style of a panel or item (PanelEx.Style and its mouse-over and pressed forms).</summary>
@@ -60,10 +59,7 @@ Namespace DevComponents.DotNetBar
 
     ''' <summary>Rounded-corner shape of a ButtonX: the size of each corner.</summary>
     Public Class RoundRectangleShapeDescriptor
-        Public Property TopLeft As Integer
-        Public Property TopRight As Integer
-        Public Property BottomLeft As Integer
-        Public Property BottomRight As Integer
+        Private ReadOnly _corners As Integer()
 
         Public Sub New()
             Me.New(2)
@@ -74,29 +70,20 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Public Sub New(topLeft As Integer, topRight As Integer, bottomLeft As Integer, bottomRight As Integer)
-            Me.TopLeft = topLeft
-            Me.TopRight = topRight
-            Me.BottomLeft = bottomLeft
-            Me.BottomRight = bottomRight
+            _corners = {topLeft, topRight, bottomLeft, bottomRight}
         End Sub
     End Class
 
     ''' <summary>Contents of a tooltip that SuperTooltip shows.</summary>
     Public Class SuperTooltipInfo
-        Public Property HeaderText As String
-        Public Property FooterText As String
-        Public Property BodyText As String
-        Public Property BodyImage As Image
-        Public Property FooterImage As Image
-        Public Property Color As eTooltipColor
+        Friend ReadOnly Texts As String()
+        Private ReadOnly _images As Image()
+        Private ReadOnly _color As eTooltipColor
 
         Public Sub New(headerText As String, footerText As String, bodyText As String, bodyImage As Image, footerImage As Image, color As eTooltipColor)
-            Me.HeaderText = headerText
-            Me.FooterText = footerText
-            Me.BodyText = bodyText
-            Me.BodyImage = bodyImage
-            Me.FooterImage = footerImage
-            Me.Color = color
+            Texts = {headerText, bodyText, footerText}
+            _images = {bodyImage, footerImage}
+            _color = color
         End Sub
     End Class
 End Namespace
