@@ -171,7 +171,9 @@ Namespace DevComponents.DotNetBar
 
         ''' <summary>One tab for each visible child form, the active one checked; a click on a tab activates its form.</summary>
         Private Sub ShowTabs()
+            Dim previous = Items.Cast(Of ToolStripItem)().ToList()
             Items.Clear()
+            previous.ForEach(Sub(tab) tab.Dispose())
             SelectedTab = Nothing
             If _mdiForm Is Nothing OrElse Not _mdiForm.IsMdiContainer Then Return
             For Each child In _mdiForm.MdiChildren
