@@ -1,0 +1,30 @@
+''' <summary>
+''' Wrapper over the report ReportAll_laos.rpt (the .rpt itself is not in the source), on the report stand-in.
+''' </summary>
+Public Class ReportAll_laos
+    Inherits Global.CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "ReportAll_laos.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "analyze_Lotto2.ReportAll_laos.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+End Class

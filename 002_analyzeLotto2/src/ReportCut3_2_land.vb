@@ -1,0 +1,30 @@
+''' <summary>
+''' Wrapper over the report ReportCut3_2_land.rpt (the .rpt itself is not in the source), on the report stand-in.
+''' </summary>
+Public Class ReportCut3_2_land
+    Inherits Global.CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "ReportCut3_2_land.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "analyze_Lotto2.ReportCut3_2_land.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+End Class

@@ -1,0 +1,30 @@
+''' <summary>
+''' Wrapper over the report Report_SEND_TT_noG.rpt (the .rpt itself is not in the source), on the report stand-in.
+''' </summary>
+Public Class Report_SEND_TT_noG
+    Inherits Global.CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "Report_SEND_TT_noG.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "analyze_Lotto2.Report_SEND_TT_noG.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+End Class
