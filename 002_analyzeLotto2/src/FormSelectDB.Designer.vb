@@ -22,6 +22,7 @@ Partial Class FormSelectDB
         Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.TextBoxDB = New System.Windows.Forms.TextBox()
         Me.ButtonAdd = New System.Windows.Forms.Button()
+        Me.ButtonFind = New System.Windows.Forms.Button()
         Me.ButtonDelete = New System.Windows.Forms.Button()
         Me.ButtonOK = New System.Windows.Forms.Button()
         Me.ButtonCancel = New System.Windows.Forms.Button()
@@ -48,6 +49,14 @@ Partial Class FormSelectDB
         Me.ButtonAdd.Size = New System.Drawing.Size(75, 23)
         Me.ButtonAdd.TabIndex = 2
         Me.ButtonAdd.Text = "เพิ่ม"
+        '
+        'ButtonFind
+        '
+        Me.ButtonFind.Location = New System.Drawing.Point(12, 214)
+        Me.ButtonFind.Name = "ButtonFind"
+        Me.ButtonFind.Size = New System.Drawing.Size(120, 23)
+        Me.ButtonFind.TabIndex = 6
+        Me.ButtonFind.Text = "ค้นหา SQL Server"
         '
         'ButtonDelete
         '
@@ -83,6 +92,7 @@ Partial Class FormSelectDB
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.TextBoxDB)
         Me.Controls.Add(Me.ButtonAdd)
+        Me.Controls.Add(Me.ButtonFind)
         Me.Controls.Add(Me.ButtonDelete)
         Me.Controls.Add(Me.ButtonOK)
         Me.Controls.Add(Me.ButtonCancel)
@@ -98,6 +108,7 @@ Partial Class FormSelectDB
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents TextBoxDB As System.Windows.Forms.TextBox
     Friend WithEvents ButtonAdd As System.Windows.Forms.Button
+    Friend WithEvents ButtonFind As System.Windows.Forms.Button
     Friend WithEvents ButtonDelete As System.Windows.Forms.Button
     Friend WithEvents ButtonOK As System.Windows.Forms.Button
     Friend WithEvents ButtonCancel As System.Windows.Forms.Button

@@ -40,6 +40,14 @@ Public Class FormSelectDB
         SaveList()
     End Sub
 
+    Private Sub ButtonFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFind.Click
+        ' Lists the SQL Servers of the network; the one chosen starts the new line.
+        Dim frm As New FormFindSQLServer
+        frm.SQL_MODE = "MS SQL Server"
+        frm.ShowDialog()
+        If frm.SQL_SERVER <> "" Then TextBoxDB.Text = frm.SQL_SERVER & "|"
+    End Sub
+
     Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click
         If ListBox1.SelectedIndex = -1 Then Exit Sub
         ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
