@@ -1131,5 +1131,932 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+        
+        Friend ReadOnly Property Ages_Yes() As String
+            Get
+                Return ResourceManager.GetString("Ages_Yes", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property BackUP2Down3() As String
+            Get
+                Return ResourceManager.GetString("BackUP2Down3", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property BackUP2Up3() As String
+            Get
+                Return ResourceManager.GetString("BackUP2Up3", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1086L() As String
+            Get
+                Return ResourceManager.GetString("C1086L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1093L() As String
+            Get
+                Return ResourceManager.GetString("C1093L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1094L() As String
+            Get
+                Return ResourceManager.GetString("C1094L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1096L() As String
+            Get
+                Return ResourceManager.GetString("C1096L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1100L() As String
+            Get
+                Return ResourceManager.GetString("C1100L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1101L() As String
+            Get
+                Return ResourceManager.GetString("C1101L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1103L() As String
+            Get
+                Return ResourceManager.GetString("C1103L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1105L() As String
+            Get
+                Return ResourceManager.GetString("C1105L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1106L() As String
+            Get
+                Return ResourceManager.GetString("C1106L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1107L() As String
+            Get
+                Return ResourceManager.GetString("C1107L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1108L() As String
+            Get
+                Return ResourceManager.GetString("C1108L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1109L() As String
+            Get
+                Return ResourceManager.GetString("C1109L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1110L() As String
+            Get
+                Return ResourceManager.GetString("C1110L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1111L() As String
+            Get
+                Return ResourceManager.GetString("C1111L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1112L() As String
+            Get
+                Return ResourceManager.GetString("C1112L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1113L() As String
+            Get
+                Return ResourceManager.GetString("C1113L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1114L() As String
+            Get
+                Return ResourceManager.GetString("C1114L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1115L() As String
+            Get
+                Return ResourceManager.GetString("C1115L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1116L() As String
+            Get
+                Return ResourceManager.GetString("C1116L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1117L() As String
+            Get
+                Return ResourceManager.GetString("C1117L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1118L() As String
+            Get
+                Return ResourceManager.GetString("C1118L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1119L() As String
+            Get
+                Return ResourceManager.GetString("C1119L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1120L() As String
+            Get
+                Return ResourceManager.GetString("C1120L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1121L() As String
+            Get
+                Return ResourceManager.GetString("C1121L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1122L() As String
+            Get
+                Return ResourceManager.GetString("C1122L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1123L() As String
+            Get
+                Return ResourceManager.GetString("C1123L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1124L() As String
+            Get
+                Return ResourceManager.GetString("C1124L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1125L() As String
+            Get
+                Return ResourceManager.GetString("C1125L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1126L() As String
+            Get
+                Return ResourceManager.GetString("C1126L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1127L() As String
+            Get
+                Return ResourceManager.GetString("C1127L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1128L() As String
+            Get
+                Return ResourceManager.GetString("C1128L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1129L() As String
+            Get
+                Return ResourceManager.GetString("C1129L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1130L() As String
+            Get
+                Return ResourceManager.GetString("C1130L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1131L() As String
+            Get
+                Return ResourceManager.GetString("C1131L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1132L() As String
+            Get
+                Return ResourceManager.GetString("C1132L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1133L() As String
+            Get
+                Return ResourceManager.GetString("C1133L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1134L() As String
+            Get
+                Return ResourceManager.GetString("C1134L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1135L() As String
+            Get
+                Return ResourceManager.GetString("C1135L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1136L() As String
+            Get
+                Return ResourceManager.GetString("C1136L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1138L() As String
+            Get
+                Return ResourceManager.GetString("C1138L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property C1141L() As String
+            Get
+                Return ResourceManager.GetString("C1141L", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Comma() As String
+            Get
+                Return ResourceManager.GetString("Comma", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property DataLocal_ExpressionEvaluatio() As String
+            Get
+                Return ResourceManager.GetString("DataLocal_ExpressionEvaluatio", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorยอดซอคงเหลอReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorยอดซอคงเหลอReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorยอดถูกทงหมดReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorยอดถูกทงหมดReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorรวมถูกชดReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorรวมถูกชดReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorราคาตอแผนReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorราคาตอแผนReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorสรปชอReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorสรปชอReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errorส่วนลดReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("Errorส่วนลดReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ErrorเกบจายราคาReport_1_laos() As String
+            Get
+                Return ResourceManager.GetString("ErrorเกบจายราคาReport_1_laos", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errorเป็นเงิน10_Report_1_laos_DataSet1() As String
+            Get
+                Return ResourceManager.GetString("Errorเป็นเงิน10_Report_1_laos_DataSet1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errorเป็นเงิน8_Report_1_laos_DataSet1() As String
+            Get
+                Return ResourceManager.GetString("Errorเป็นเงิน8_Report_1_laos_DataSet1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errorเป็นเงิน9_Report_1_laos_DataSet1() As String
+            Get
+                Return ResourceManager.GetString("Errorเป็นเงิน9_Report_1_laos_DataSet1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมน_N1_เปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมน_N1_เปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนงวดเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนงวดเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนชอ2เปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนชอ2เปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนชอเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนชอเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดจายเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดจายเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดถก2เปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดถก2เปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดถกเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดถกเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดรวม2เปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดรวม2เปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดรวมเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดรวมเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนยอดเกบเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนยอดเกบเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนรวมจายเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนรวมจายเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนรวมเกบเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนรวมเกบเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนราคาเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนราคาเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนลำดบ2เปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนลำดบ2เปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนลำดบเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนลำดบเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนสรปเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนสรปเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Errถคาในคอลมนเลขออกเปนคาวาง() As String
+            Get
+                Return ResourceManager.GetString("Errถคาในคอลมนเลขออกเปนคาวาง", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property M_pririto_2dbarcodes_BW() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("M_pririto_2dbarcodes_BW", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property NumberFormat() As String
+            Get
+                Return ResourceManager.GetString("NumberFormat", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SelectSetting() As String
+            Get
+                Return ResourceManager.GetString("SelectSetting", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property SelectSettingLotto() As String
+            Get
+                Return ResourceManager.GetString("SelectSettingLotto", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep2Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep2Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep2Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep2Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep2tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep2tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep3Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep3Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep3Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep3Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Keep3tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_Keep3tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_KeepRunDown() As String
+            Get
+                Return ResourceManager.GetString("Sett_KeepRunDown", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_KeepRunUp() As String
+            Get
+                Return ResourceManager.GetString("Sett_KeepRunUp", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit2Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit2Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit2Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit2Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit2tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit2tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit3Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit3Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit3Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit3Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_Limit3tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_Limit3tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_LimitRunDown() As String
+            Get
+                Return ResourceManager.GetString("Sett_LimitRunDown", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_LimitRunUp() As String
+            Get
+                Return ResourceManager.GetString("Sett_LimitRunUp", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P2Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_P2Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P2Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_P2Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P2tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_P2tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P3Down() As String
+            Get
+                Return ResourceManager.GetString("Sett_P3Down", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P3Up() As String
+            Get
+                Return ResourceManager.GetString("Sett_P3Up", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_P3tod() As String
+            Get
+                Return ResourceManager.GetString("Sett_P3tod", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_PrunDown() As String
+            Get
+                Return ResourceManager.GetString("Sett_PrunDown", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Sett_PrunUp() As String
+            Get
+                Return ResourceManager.GetString("Sett_PrunUp", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ThaiFont() As String
+            Get
+                Return ResourceManager.GetString("ThaiFont", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Zero() As String
+            Get
+                Return ResourceManager.GetString("Zero", resourceCulture)
+            End Get
+        End Property
+    End Module
+    
+    '''<summary>
+    '''  The strings of frmImportExcelDataManualAuto, looked up in the same resources.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module analyze_Lotto2
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_1() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_1", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_2() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_2", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_3() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_3", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_4() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_4", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_5() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_5", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_6() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_6", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_7() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_7", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_8() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_8", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_9() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_9", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_10() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_10", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_11() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_11", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_12() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_12", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_13() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_13", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_14() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_14", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_15() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_15", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_16() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_16", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_18() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_18", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_19() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_19", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_20() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_20", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_21() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_21", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_22() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_22", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_23() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_23", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_25() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_25", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_26() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_26", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_27() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_27", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_28() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_28", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_29() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_29", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_30() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_30", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_31() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_31", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_32() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_32", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_33() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_33", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_34() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_34", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_35() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_35", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_36() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_36", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_38() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_38", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_39() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_39", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_40() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_40", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_41() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_41", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_42() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_42", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_43() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_43", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_44() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_44", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_45() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_45", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_46() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_46", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_47() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_47", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_48() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_48", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_49() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_49", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_50() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_50", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_51() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_51", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_52() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_52", Resources.Culture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property frmImportExcelDataManualAuto_53() As String
+            Get
+                Return Resources.ResourceManager.GetString("frmImportExcelDataManualAuto_53", Resources.Culture)
+            End Get
+        End Property
     End Module
 End Namespace
