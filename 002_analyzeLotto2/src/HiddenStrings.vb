@@ -12,9 +12,6 @@ End Class
 ' Names that the callers reach unqualified, with no Imports.
 <HideModuleName()> _
 Friend Module HiddenStringCalls
-    Friend Function C(ByVal key As Integer) As String
-        Return HiddenString.Text(key)
-    End Function
     Friend Function GETString(ByVal key As Integer) As String
         Return HiddenString.Text(key)
     End Function
@@ -28,6 +25,15 @@ Friend Module HiddenStringCalls
         Return HiddenString.Text(key)
     End Function
 End Module
+
+' C is called unqualified in FrmTOPกระจาย. It is the form's own member, not a module's: a name
+' that the whole namespace sees would also catch the loop variables that other classes declare
+' by inference (For c = ...).
+Partial Class FrmTOPกระจาย
+    Private Shared Function C(ByVal key As Integer) As String
+        Return HiddenString.Text(key)
+    End Function
+End Class
 
 Friend Class StringTable
     Friend Shared Function GetString(ByVal key As Integer) As String
