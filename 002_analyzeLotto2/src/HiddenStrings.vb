@@ -359,11 +359,6 @@ Friend Class LocalizedCompany
     Friend Shared ReadOnly DefaultFontName As String = NameOf(DefaultFontName)
 End Class
 
-Friend Class systemLang
-    Friend Shared ReadOnly TOP_text_labelPC_message As String = NameOf(TOP_text_labelPC_message)
-    Friend Shared ReadOnly TOP_text_labelTitle_message As String = NameOf(TOP_text_labelTitle_message)
-End Class
-
 Namespace Global
     Friend Class MyResources
         Friend Shared ReadOnly ADD_DLUCK_DETAIL As String = NameOf(ADD_DLUCK_DETAIL)
