@@ -26,10 +26,16 @@ Friend Module HiddenStringCalls
     End Function
 End Module
 
-' C is called unqualified in FrmTOPกระจาย. It is the form's own member, not a module's: a name
-' that the whole namespace sees would also catch the loop variables that other classes declare
-' by inference (For c = ...).
+' C is called unqualified in FrmTOPกระจาย and FrmTOPkeep. It is each form's own member, not a
+' module's: a name that the whole namespace sees would also catch the loop variables that other
+' classes declare by inference (For c = ...).
 Partial Class FrmTOPกระจาย
+    Private Shared Function C(ByVal key As Integer) As String
+        Return HiddenString.Text(key)
+    End Function
+End Class
+
+Partial Class FrmTOPkeep
     Private Shared Function C(ByVal key As Integer) As String
         Return HiddenString.Text(key)
     End Function
