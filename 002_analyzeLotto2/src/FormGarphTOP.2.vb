@@ -3,8 +3,6 @@ Imports System.Threading.Thread
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Public return_ได้ As String
-    Public return_เสีย As String
 
     ''' <summary>
     ''' Each Up or Down press moves the keep bar one pixel, with Y held between 0 and 500, and
@@ -122,7 +120,7 @@ Partial Public Class FormGarphTOP
 
     End Sub
 
-    Private Sub FormGarphTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormGarphTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         mode = ""
         KEEP_LOCK = ""
         ISSUMonly = False

@@ -1,7 +1,6 @@
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Public return_ได้, return_เสีย As String
     Public Sub LoadKEEP_AFTER()
         Dim LTYPE As String = ""
 
@@ -79,7 +78,7 @@ Partial Public Class FormGarphTOP
 
         Next
     End Sub
-    Private Sub FormGarphTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormGarphTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' isp_busy stays True until every label is filled, and Timer1 starts only after that.
         isp_busy = True
         If ISSUMonly = True Then

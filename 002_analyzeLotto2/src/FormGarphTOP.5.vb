@@ -1,8 +1,6 @@
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim เสียตำสุด As Integer
-    Dim ได้ตำสุด As Integer
     Public Sub SUM_ONLY()
         ' 99999999 marks that no value has been seen yet. If no number lands in a branch, its
         ' minimum keeps this mark and is shown as 0 further down.

@@ -8,7 +8,6 @@ Imports System.Net
 Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim ใช่คำนวนแบบใหม่ As Boolean
     ''' <summary>
     ''' Adds a stake to the entry whose first element equals NN exactly. Only the first match is
     ''' updated, and if no entry matches, the stake is dropped.
@@ -28,7 +27,7 @@ Partial Public Class FrmTOP
             End If
         Next
     End Sub
-    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The refresh timer is stopped before the setting is saved, so no refresh tick runs while
         ' the form closes.
         TimerRefresh.Enabled = False
@@ -36,7 +35,7 @@ Partial Public Class FrmTOP
         LottoModule.saveหัดยอดส่งออก(CheckBox1.Checked)
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Clearing the arrays and flags here keeps totals from an earlier open of the form out of
         ' this session.
         arr2Up.Clear()

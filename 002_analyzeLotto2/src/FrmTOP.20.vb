@@ -15,7 +15,6 @@ Imports System.Runtime.InteropServices
 Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private ใช่คำนวนแบบใหม่ As Boolean
 
     Public Sub ResetColor()
         ' Only the first two columns of each row are reset; Lno is left unchanged.

@@ -7,7 +7,6 @@ Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Dim หน้าต่าง_W As Integer
 
 
     ''' <summary>
@@ -54,7 +53,7 @@ Partial Public Class FrmTOP
     ''' Does nothing until IS_LOADed is set at the end of the first full load. The panel keeps its
     ''' Y. If the form is no wider than หน้าต่าง_W, X goes back to 1.
     ''' </summary>
-    Private Sub FrmTOP_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         Dim y As Integer
         Dim x As New Point
         Dim wx As Integer

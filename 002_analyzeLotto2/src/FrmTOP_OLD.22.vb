@@ -1,7 +1,6 @@
 Partial Class FrmTOP_OLD
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private หน้าต่าง_W As Integer
     ''' <summary>
     ''' Loads the semi run up list.
     ''' </summary>
@@ -163,7 +162,7 @@ Partial Class FrmTOP_OLD
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
 
-    Private Sub FrmREEE_SizeChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmREEE_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
         ' Resize events that arrive before the form has finished loading are ignored.
         If IS_LOADed Then
             ' When the form is no wider than หน้าต่าง_W, the panel is moved to X = 1 instead of

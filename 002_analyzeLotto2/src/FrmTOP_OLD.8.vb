@@ -30,12 +30,12 @@ Partial Public Class FrmTOP_OLD
 
     End Sub
 
-    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Stops refresh ticks from reaching a form that is closing.
         TimerRefresh.Enabled = False
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         IS_LOADed = False
         ' Index 1 makes lists sort by amount, descending, until the user picks index 0.
         ComboBox1.SelectedIndex = 1

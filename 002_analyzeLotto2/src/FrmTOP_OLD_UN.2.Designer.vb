@@ -42,4 +42,11 @@ Partial Class FrmTOP_OLD_UN
     Friend WithEvents TextBoxX22 As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents TRUN As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents TextBoxX21 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TextBoxX19 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents TextBoxX18 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents TextBoxX1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents RadioOld As System.Windows.Forms.RadioButton
+    Private components As System.ComponentModel.IContainer
 End Class

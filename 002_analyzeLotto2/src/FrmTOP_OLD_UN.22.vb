@@ -105,7 +105,7 @@ Partial Public Class FrmTOP_OLD_UN
 
     End Sub
     Dim หน้าต่าง_W As Integer
-    Private Sub FrmREEE_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmREEE_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If IS_LOADed = False Then Exit Sub
         Dim marginX As Integer = 1, marginY As Integer = PanelEx2.Location.Y
         ' The panel moves right by half the extra width, relative to where it sits now. With a

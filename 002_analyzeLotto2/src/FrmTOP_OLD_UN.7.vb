@@ -35,12 +35,12 @@ Partial Public Class FrmTOP_OLD_UN
         Next x
 
     End Sub
-    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' This stops refresh ticks from running against a closed form.
         TimerRefresh.Enabled = False
 
     End Sub
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         IS_LOADed = False
         ' This needs at least two entries in ComboBox1, or it throws.
         ComboBox1.SelectedIndex = 1

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmTOP_OLD_UN
     Inherits DevComponents.DotNetBar.Office2007Form
 

@@ -97,11 +97,11 @@ Partial Public Class FrmTOPกระจาย
 
     End Sub
 
-    Private Sub FrmTOPkeep_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPkeep_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         CUST_ID = ""
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Return3ตรง.Clear()
         ReturnNUMBER.Clear()
         IS_กระจาย = ""

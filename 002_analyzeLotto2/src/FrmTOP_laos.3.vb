@@ -11,11 +11,11 @@ Partial Public Class FrmTOP_laos
     ''' <summary>
     ''' Stops TimerRefresh so no refresh tick runs after the form starts closing.
     ''' </summary>
-    Private Sub FrmTOP_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         TimerRefresh.Enabled = False
     End Sub
 
-    Private Sub FrmTOP_Load(sender As Object, e As EventArgs)
+    Private Sub FrmTOP_Load(sender As Object, e As EventArgs) Handles Me.Load
 
 
         ' A non-empty MODE switches both the label and the window caption.

@@ -1,7 +1,6 @@
 Partial Public Class FrmTOP_laos
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim หน้าต่าง_W As Integer
 
     ''' <summary>
     ''' Search highlights every row in all seven lists whose number equals the input. All matches
@@ -156,7 +155,7 @@ Partial Public Class FrmTOP_laos
         End If
     End Sub
 
-    Private Sub FrmTOP_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' หน้าต่าง_W is compared against the width, so resizing before load is ignored.
         If IS_LOADed = True Then
             Dim zz As Integer = 1

@@ -45,7 +45,7 @@ Partial Public Class FrmTOPcust
             SendKeys.Send("{Down}")
         End If
     End Sub
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = "ตีเลขลูกค้า " & SELECT_CUST
         Label1.Text = "ตีเลขลูกค้า " & SELECT_CUST
 

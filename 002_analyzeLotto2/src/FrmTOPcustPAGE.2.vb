@@ -47,7 +47,7 @@ Partial Public Class FrmTOPcustPAGE
         End If
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Text = "รายการยอดทดลอง " & SELECT_CUST & " รหัส " & SELECT_CUST_page
         Label1.Text = "รายการยอดทดลอง " & SELECT_CUST & " รหัส " & SELECT_CUST_page
         ' Limits are loaded before Timer1 starts, so its ticks run with the keep boxes already
