@@ -10,6 +10,7 @@ Imports AxWMPLib
 
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim STOCKCODE As String
 
 #Region "DragMouse"
 #End Region

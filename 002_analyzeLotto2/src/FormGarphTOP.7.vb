@@ -1,6 +1,7 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim tablenamedata As String
 
     ''' <summary>
     ''' Adds each row's stake to the Name of the grid control whose index equals the three-digit

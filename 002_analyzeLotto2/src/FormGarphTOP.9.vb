@@ -4,6 +4,7 @@ Imports System.Drawing.Printing
 Imports Microsoft.Office.Interop
 Partial Public Class FormGarphTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim tb As String
 
     ''' <summary>
     ''' Adds every two-digit entry's stakes onto the chart cells in Panel2. Each cell's Name holds

@@ -5,6 +5,7 @@ Imports System.Text
 
 Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim SPEC, THA_Text, VR_2TD, VR_DN2, VR_UP2 As String
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then 'พิมพ์

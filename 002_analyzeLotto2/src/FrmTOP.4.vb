@@ -6,6 +6,7 @@ Imports CrystalDecisions.Shared
 
 Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim chrTOPM, chrTOPM_2DOWN, chrTOPM_3UP, chrTOPW, tbBlockList As String
 
     ''' <summary>
     ''' Adds each blocked entry's amounts into arr2down, then sets ok2down once every row has been

@@ -2,6 +2,7 @@ Imports System.IO
 
 Partial Public Class FrmTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim className2, className2b, className2tod, className3, className3b, className3tod, className7, classRunDown, classRunUp, r_Price, r_number, r_paytype, tb As String
 
     ''' <summary>
     ''' Adds each single-digit row's price of pay type className3 into arrrundown at that digit,

@@ -2,6 +2,7 @@ Imports C1.Win.C1FlexGrid
 
 Partial Public Class FrmTOP_OLD
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim DateENG, strDataBaseName As String
 
     Sub PrintALL()
         ' Cleared first so repeated prints do not append to rows left from an earlier report.

@@ -9,6 +9,7 @@ Imports Microsoft.Office.Interop
 
 Partial Public Class FrmTOP_OLD
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim G1Down12 As New Label
 
     ''' <summary>
     ''' Handles F1, F2 and Escape before the focused control sees them.

@@ -3,6 +3,7 @@ Imports DevComponents.Editors
 
 Partial Public Class FrmTOP_OLD
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim Tb As String
 
 #Region "รวม 2 ตัว กับ 3 ตัว"
 

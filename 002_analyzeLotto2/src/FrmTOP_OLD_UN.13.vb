@@ -4,6 +4,7 @@ Imports System.Drawing.Drawing2D
 
 Partial Public Class FrmTOP_OLD_UN
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim chqnumber, localTemp, temp_bon, temp_shecknet, temp_shoot, temp_type As String
 
 #Region "AllSubRoutine"
 

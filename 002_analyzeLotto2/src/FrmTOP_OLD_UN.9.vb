@@ -1,5 +1,6 @@
 Partial Public Class FrmTOP_OLD_UN
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim dbNum1 As String
 
     Public Sub Run()
         Lno.Items.Clear()

@@ -1,5 +1,6 @@
 Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim LINE_TOD2_TH, LINE_TOD3_RES, LINE_TOD_TH, LINE_TOP_TH As String
 
     Sub Load2Tod()
         Me.PanelEx3.Text = "กำลังวิเคราะห์เลข 2 ตัวโต๊ด...."

@@ -110,7 +110,7 @@ Partial Public Class FrmTOPกระจาย
                 ' The return amount is stored negated and without the added percentage, and
                 ' NumberRANDOM fills both RANDOMNUMBER and INS_DATE.
                 Dim Sql As String = String.Format("INSERT INTO RETURN1TIPS (RETURN1ตัว,RETURN1ชุด,2ตัวตรง,RETURN2ชุด,3ตรง,RETURN3ชุด,3โต๊ด,RETURN3โต๊ด,2ตัวโต๊ด,RETURN2ตัวโต๊ด,3กลับ,RETURN3กลับ,2ตัวกลับ,RETURN2ตัวกลับ,RANDOMNUMBER,คอมเม้น,หยุดยอด,COUNTCLICK,INS_DATE,IS_REPORT_PARE,PASSWORD) 
-VALUES ('{0}','{1}','{2}','{3}','{4}','','','','','','','','','','{6}','{5}','{7}','{8}','{6}','0','')", MySql.Data.MySqlClient.MySqlHelper.EscapeString(ReturnNUMBER(im)(0)), CDec(ReturnNUMBER(im)(1)) * -1, "", "", "", "/ยอดกระจาย", NumberRANDOM, "/หยุดกระจาย", C_App) : connect(Sql)
+VALUES ('{0}','{1}','{2}','{3}','{4}','','','','','','','','','','{6}','{5}','{7}','{8}','{6}','0','')", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(ReturnNUMBER(im)(0)), CDec(ReturnNUMBER(im)(1)) * -1, "", "", "", "/ยอดกระจาย", NumberRANDOM, "/หยุดกระจาย", C_App) : connect(Sql)
                 ' The local table gets the same values as the database row so the two stay in
                 ' step.
                 data_local.DataInDB.AddDataInDBRow(ReturnNUMBER(im)(0), CDec(ReturnNUMBER(im)(1)) * -1, "", "", "", "/ยอดกระจาย", "/หยุดกระจาย", C_App, NumberRANDOM, "0", "")
@@ -119,7 +119,7 @@ VALUES ('{0}','{1}','{2}','{3}','{4}','','','','','','','','','','{6}','{5}','{7
                 Dim NumberRANDOM As String = Format(Date.Now, "yyyyMMdd" & RANDOM_ALL())
                 PanelEx3.Text = "กำลังบันทึก 3ตรง " & (im + 1) & "/" & Return3ตรง.Count
                 Dim Sql As String = String.Format("INSERT INTO RETURN1TIPS (RETURN1ตัว,RETURN1ชุด,2ตัวตรง,RETURN2ชุด,3ตรง,RETURN3ชุด,3โต๊ด,RETURN3โต๊ด,2ตัวโต๊ด,RETURN2ตัวโต๊ด,3กลับ,RETURN3กลับ,2ตัวกลับ,RETURN2ตัวกลับ,RANDOMNUMBER,คอมเม้น,หยุดยอด,COUNTCLICK,INS_DATE,IS_REPORT_PARE,PASSWORD) 
-VALUES ('{0}','{1}','{2}','{3}','{4}','','','','','','','','','','{6}','{5}','{7}','{8}','{6}','0','')", MySql.Data.MySqlClient.MySqlHelper.EscapeString(Return3ตรง(im)(0)), MySql.Data.MySqlClient.MySqlHelper.EscapeString(Return3ตรง(im)(1)), "", "", "", "/ยอดกระจาย", NumberRANDOM, "/หยุดกระจาย", C_App) : connect(Sql)
+VALUES ('{0}','{1}','{2}','{3}','{4}','','','','','','','','','','{6}','{5}','{7}','{8}','{6}','0','')", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Return3ตรง(im)(0)), Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Return3ตรง(im)(1)), "", "", "", "/ยอดกระจาย", NumberRANDOM, "/หยุดกระจาย", C_App) : connect(Sql)
                 data_local.DataInDB.AddDataInDBRow(Return3ตรง(im)(0), Return3ตรง(im)(1), "", "", "", "/ยอดกระจาย", "/หยุดกระจาย", C_App, NumberRANDOM, "0", "")
             Next
             IS_กระจาย = C_App

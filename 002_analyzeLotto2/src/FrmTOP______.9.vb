@@ -1,5 +1,6 @@
 Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim JB As String
 
     Private Sub B22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         ' A zero threshold is refused before anything is cleared or written.

@@ -2,6 +2,7 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOP_laos
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim gsFRS_UP, gsFormatD, gsFormatDT, gsLST_DOWN, gsLST_UP, gsSQL_MYSQL, gsTIME As String
 
     Sub PrintALL()
         ' Cleared first so rows from an earlier print do not carry into this report.

@@ -6,6 +6,7 @@ Imports System.Net.Mail
 
 Partial Public Class FrmTOPcustPAGE
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim DBNumData, mydata As String
 
 #Region "run3Down"
     ''' <summary>

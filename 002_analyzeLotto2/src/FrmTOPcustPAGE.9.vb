@@ -3,6 +3,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Partial Public Class FrmTOPcustPAGE
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim COMMAND_GET_BRANCH As String
 
 #Region "PrintAll"
     ''' <summary>

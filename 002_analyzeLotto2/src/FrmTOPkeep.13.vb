@@ -1,5 +1,6 @@
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim demo_2double, demo_2undown_run_number, demo_2upDn, demo_2upDn_run_number, demo_5up_run_number, demo_dn2_run_number, demo_dn2_up_run_number, demo_up2_dn_run_number, demo_up2_run_number, demo_updn_run_number, demo_updn_sum_run_number, digit1_run_number, digit2_run_number, digit3_run_number, field_kind, field_moneys, field_moneys2, field_type_no, tb_tmp, tb_tmp_rand, type_2down, type_2upDn As String
 
 
     ''' <summary>

@@ -3,6 +3,7 @@ Imports excel = Microsoft.Office.Interop.Excel
 
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim _aco, _down, _loyrrate, _setting, _tod, _words As String
 
 #Region "คำนวณเลขชุด ชุด 3 ตัวล่าง"
 

@@ -12,6 +12,7 @@ Imports DevComponents.Editors
 Imports DevComponents.AdvTree
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim ColorL2Down, ColorL2tod, ColorL3down, ColorL3tod, ColorL3up, ColorrunDown, ColorrunUp As String
 
     Private Sub TimerCheckCut_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerCheckCut.Tick
         Dim a As Integer = 0

@@ -13,6 +13,7 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim Mode_Offline1, Mode_Online As String
 
 #Region "Funtion & Sub"
 

@@ -1,6 +1,7 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim _2tod, _3tod, _3top, _Complete, _Lotto, _STcharge1, _STcharge2, _STname, _STstatus, _delet, _runUP As String
 
 
 

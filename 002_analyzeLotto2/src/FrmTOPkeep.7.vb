@@ -3,6 +3,7 @@ Imports System.IO
 
 Partial Public Class FrmTOPkeep
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim Lotto_prefix2, Lotto_remainderTH, _2down, _2up, _timt_nameTH, _toco_tital, _tofi_numx, tb_vale As String
 
 
 

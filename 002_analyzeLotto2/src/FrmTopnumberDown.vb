@@ -3,6 +3,7 @@ Imports MySql.Data.MySqlClient
 
 Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
+    Dim iduser As String
 
     ''' <summary>
     ''' This escapes values that are concatenated into SQL text.

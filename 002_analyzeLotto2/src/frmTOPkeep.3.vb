@@ -5,6 +5,7 @@ Imports System.Math
 Imports System.Drawing.Bitmap
 Partial Public Class FrmTOPkeep
     Inherits Office2007Form
+    Dim columnSetCh As String
 
     ''' <summary>
     ''' Walks every row of tb_lotto_detail in data_local and adds its stake amounts into arr2Up,
