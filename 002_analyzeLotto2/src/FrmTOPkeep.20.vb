@@ -282,4 +282,20 @@ Partial Public Class FrmTOPkeep
         SendKeys.Send("{F11}")
     End Sub
 
+    Private Sub TextBoxX3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxX3.TextChanged
+
+    End Sub
+
+    Private Sub TextBoxX19_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBoxX19.MouseClick
+        ' The click is turned into an F8 keystroke.
+        SendKeys.Send("{F8}")
+    End Sub
+
+    Private Sub TextBoxX19_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxX19.TextChanged
+
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+    End Sub
+
 End Class
