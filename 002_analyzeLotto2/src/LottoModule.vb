@@ -59,6 +59,7 @@ Partial Module LottoModule
     Public ปิดระบบดูเลขในหน้ากรอกตัวเลข As Boolean = False
     Public ใช้ระบบ45โต๊ด As Boolean = False
     Public ไม่แสดงยอดเก็บ0 As Boolean = True
+    Public vDown2_R As String = "2ตัว/ล่าง"
     Public CHK_BLOCK As Boolean = False
     Public CHK_VERSION As Boolean = False
     Public CHK_text As String = ""
