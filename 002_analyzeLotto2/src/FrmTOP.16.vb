@@ -250,7 +250,7 @@ Partial Public Class FrmTOP
                                     num = values(num(0).ToString) & values(num(1).ToString) & values(num(2).ToString)
 
                                     ck = False
-                                    For c = 0 To lts.Count - 1
+                                    For c As Integer = 0 To lts.Count - 1
                                         If lts(c) = num Then ck = True
                                     Next
                                     If ck = False Then lts.Add(num)

@@ -172,7 +172,7 @@ Partial Public Class FrmTOP_OLD_UN
                                     ' positions, e.g. 1123 yields 112 twice, but it is listed
                                     ' once.
                                     Dim ch As Boolean = False
-                                    For c = 0 To nCount.Count - 1
+                                    For c As Integer = 0 To nCount.Count - 1
                                         If nCount(c) = n1 Then ch = True
                                     Next
                                     If ch = False Then nCount.Add(n1)

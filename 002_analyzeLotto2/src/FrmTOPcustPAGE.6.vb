@@ -106,7 +106,7 @@ Partial Public Class FrmTOPcustPAGE
                 If ll = 1 Then
 
                     Dim numberone As String = ds.Tables("allamounts").Rows(i).Item("amount_number")
-                    For c = 0 To 999
+                    For c As Integer = 0 To 999
                         If Format(c, "000").ToString.IndexOf(numberone) = -1 Then Continue For
 
                         Dim found As Boolean = False

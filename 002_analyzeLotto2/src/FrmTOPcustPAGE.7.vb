@@ -164,7 +164,7 @@ Partial Public Class FrmTOPcustPAGE
                         Next
                         If dabsedNum3 = True Then
                         Else
-                            For c = 0 To strNeed.Length - 1
+                            For c As Integer = 0 To strNeed.Length - 1
                                 strGa = a & b
                                 Dim dabsedGand3 As Boolean = False
                                 For d = 0 To strGa.Length - 1

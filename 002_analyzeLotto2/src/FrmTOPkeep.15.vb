@@ -196,7 +196,7 @@ Partial Public Class FrmTOPkeep
                                 Dim ar As New ArrayList
                                 Dim snum As String = num
 
-                                For c = 0 To snum.Length - 1
+                                For c As Integer = 0 To snum.Length - 1
                                     Dim s1 As String = ""
                                     For c2 = 0 To snum.Length - 1
                                         s1 = CStr(c)
@@ -214,7 +214,7 @@ Partial Public Class FrmTOPkeep
 
 
                                         Else
-                                            For c1 = 0 To snum.Length - 1
+                                            For c1 As Integer = 0 To snum.Length - 1
                                                 s1 = c & c2
                                                 Dim b_check As Boolean = False
                                                 For c4 = 0 To s1.Length - 1

@@ -126,7 +126,7 @@ Partial Public Class FrmTOPkeep
                             Next
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
                                     If arr2Up(c) = sT(0) & j & sT(1) Then
                                         ok01 = True
                                     End If
@@ -135,7 +135,7 @@ Partial Public Class FrmTOPkeep
                             Next
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
                                     If arr2Up(c) = sT & j Then
                                         ok01 = True
                                     End If
@@ -154,7 +154,7 @@ Partial Public Class FrmTOPkeep
 
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
                                     If arr2Up(c) = sT(0) & j & sT(1) Then
                                         ok01 = True
                                     End If
@@ -164,7 +164,7 @@ Partial Public Class FrmTOPkeep
 
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
                                     If arr2Up(c) = sT & j Then
                                         ok01 = True
                                     End If
@@ -177,7 +177,7 @@ Partial Public Class FrmTOPkeep
 
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
                                     If arr2Up(c) = j & sT Then
                                         ok01 = True
                                     End If
@@ -190,7 +190,7 @@ Partial Public Class FrmTOPkeep
 
                                 Dim ok01 As Boolean = False
 
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
 
                                     If arr2Up(c) = sT(0) & i1 & sT(1) Then
                                         ok01 = True
@@ -205,7 +205,7 @@ Partial Public Class FrmTOPkeep
 
                             For j = 0 To 9
                                 Dim ok01 As Boolean = False
-                                For c = 0 To arr2Up.Count - 1
+                                For c As Integer = 0 To arr2Up.Count - 1
 
                                     If arr2Up(c) = sT & j Then
                                         ok01 = True
@@ -240,7 +240,7 @@ Partial Public Class FrmTOPkeep
                             End If
 
                             Dim ok01 As Boolean = False
-                            For c = 0 To arr2Up.Count - 1
+                            For c As Integer = 0 To arr2Up.Count - 1
 
                                 If arr2Up(c) = s01 Then
                                     ok01 = True
@@ -265,7 +265,7 @@ Partial Public Class FrmTOPkeep
                                 ' These checks keep the three position indices distinct.
                                 st01 = i1
                                 Dim ok00 As Boolean = False
-                                For c = 0 To st01.Length - 1
+                                For c As Integer = 0 To st01.Length - 1
                                     If st01(c) = j1.ToString Then
                                         ok00 = True
                                     End If
@@ -275,7 +275,7 @@ Partial Public Class FrmTOPkeep
                                     For j = 0 To sT.Length - 1
                                         st01 = i1 & j1
                                         Dim ok01 As Boolean = False
-                                        For c = 0 To st01.Length - 1
+                                        For c As Integer = 0 To st01.Length - 1
                                             If st01(c) = j.ToString Then
                                                 ok01 = True
                                             End If
@@ -289,7 +289,7 @@ Partial Public Class FrmTOPkeep
                                             st01 = sT(st01(0).ToString) & sT(st01(1).ToString) & sT(st01(2).ToString)
 
                                             Dim ok02 As Boolean = False
-                                            For c = 0 To arr2Up.Count - 1
+                                            For c As Integer = 0 To arr2Up.Count - 1
 
                                                 If arr2Up(c) = st01 Then
                                                     ok02 = True
