@@ -3,9 +3,6 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
     Dim Dataปิด As DataSet
     ''' <summary>
     ''' Any exception from Abort is swallowed, including the one raised when tr was never assigned,

@@ -5,7 +5,6 @@ Imports analyze_Lotto2.DBControl
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, ชื่อบุคคล, แผ่นที่ As String
 
     ''' <summary>
     ''' Every path falls through without a Return, so the result is always False and each shortcut

@@ -7,12 +7,9 @@ Imports System.ServiceProcess
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
-
-    Private ชื่อบุคคล As String
 
 
-    Private แผ่นที่ As String
+
 
     ''' <summary>
     ''' Adds one bet's "down" stake P1 to the overall, customer and sheet totals, picked by the

@@ -6,9 +6,6 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 #Region "ประกาศตัวแปร"
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 #End Region
 #Region "0.0 ฟังก์ชั่นหลัก"
     ''' <summary>

@@ -8,15 +8,6 @@ Imports analyze_Lotto2.SP4
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, ชื่อบุคคล, แผ่นที่ As String
-
-    ''' <summary>
-    ''' Doubles single quotes so the value stays inside a quoted SQL literal; Nothing becomes an
-    ''' empty string.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 
     Public Sub ปักเลข()
         ' Only blocks when the server status is "0" and the login mode is not "0".

@@ -1084,12 +1084,4 @@ Partial Public Class FrmLottoSP4
         StartThreadSound()
     End Sub
 
-    ''' <summary>
-    ''' Convert.ToString turns Nothing and DBNull into "", and EscapeString escapes quotes and
-    ''' backslashes. The result is meant only for use inside single-quoted SQL literals.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(value))
-    End Function
-
 End Class

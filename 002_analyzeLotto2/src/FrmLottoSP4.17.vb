@@ -14,7 +14,6 @@ Partial Public Class FrmLottoSP4
     Friend WithEvents Timerเลขปิด As Timer
     Friend WithEvents Timerโปรแกรมหลุด As Timer
 
-    Dim Dataปิด As DataSet 'ผลลัพธ์เลขปิด
 
 
     ''' <summary>

@@ -62,7 +62,6 @@ Partial Public Class FrmLottoSP4
     Dim ISfocus As Boolean = False
     Dim n As String = ""
     Dim Art_Count As Integer = 0
-    Dim Dataปิด As DataSet
     Dim BackupAllRows As Integer = 0
     ''' <summary>
     ''' Field initializers run in declaration order when the form is constructed, so these copy the

@@ -6,7 +6,7 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim Dataปิด, Dataอั้น As DataSet
+    Dim Dataอั้น As DataSet
 
     Private Sub ShowLoadAlert()
 

@@ -10,10 +10,6 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
-    Dim Dataปิด As DataSet
 
 
 #Region "load com c4"

@@ -309,9 +309,6 @@ Partial Public Class FrmLottoSP4
 #Region "ตัวแปรใหม่"
 
 
-    Private รหัสบุคคล As String
-    Private ชื่อบุคคล As String
-    Private แผ่นที่ As String
 
 
 #End Region

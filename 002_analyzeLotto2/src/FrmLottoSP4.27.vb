@@ -4,18 +4,6 @@ Imports System.Media
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
-
-    ''' <summary>
-    ''' Doubles backslashes and single quotes so the value stays inside a MySQL single-quoted
-    ''' literal. Nothing becomes an empty string.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return value.Replace("\", "\\").Replace("'", "''")
-    End Function
 
     Private Sub SF1_Click(ByVal sender As System.Object, ByVal ev As System.EventArgs) Handles SF1.Click
         BeforeReport("บน-ตรง", "")

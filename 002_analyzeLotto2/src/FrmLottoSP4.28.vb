@@ -67,10 +67,7 @@ Partial Public Class FrmLottoSP4
 
     ' Get Chang Focus
 
-    Dim รหัสบุคคล As String
 
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
 
 #End Region

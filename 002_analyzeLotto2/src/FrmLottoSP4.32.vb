@@ -5,9 +5,6 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
     Private Sub DG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DG.Click
         Try

@@ -4,7 +4,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, ชื่อบุคคล, แผ่นที่ As String
 
     Private Sub ลางขอมลแผนToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ลางขอมลแผนToolStripMenuItem.Click
         If Server_STATUS = "0" And program_login_mode <> "SERVER" Then

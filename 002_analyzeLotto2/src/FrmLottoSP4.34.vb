@@ -10,9 +10,6 @@ Imports System.Security.Cryptography
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
     Public Sub BEFORE_REPORT_SLIP()
 

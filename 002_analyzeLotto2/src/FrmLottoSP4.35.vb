@@ -3,9 +3,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
 
     Private Sub เปลยนเลขแผนToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles เปลยนเลขแผนToolStripMenuItem.Click

@@ -10,9 +10,6 @@ Imports System.Data.OleDb
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
     Private Sub ทำToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ทำToolStripMenuItem.Click
 

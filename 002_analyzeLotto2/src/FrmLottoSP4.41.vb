@@ -6,10 +6,6 @@ Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
-    Dim Dataปิด As DataSet
 
 #Region "ใส่ข้อมูล"
 

@@ -5,14 +5,10 @@ Imports Microsoft.Win32
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 
 
 
 
-    Dim Dataปิด As DataSet
 
 
     Private Sub ButtonX10_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -13,9 +13,6 @@ Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region " Code Area"
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
 #End Region
     ''' <summary>
     ''' Multiplies the pl_price_pak and pl_price_tod rates of every row for this customer, the

@@ -183,8 +183,5 @@ Partial Public Class FrmLottoSP4
 
 #End Region
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim Dataปิด As DataSet
 
 End Class

@@ -9,7 +9,6 @@ Partial Class FrmLottoSP4
     Friend WithEvents PanelServer As DevComponents.DotNetBar.PanelEx
     Friend WithEvents LabelX14 As DevComponents.DotNetBar.LabelX
     Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents Timerเลขปิด As System.Windows.Forms.Timer
     Friend WithEvents Labelshowkey As System.Windows.Forms.Label
     Friend WithEvents ButtonShowkey As System.Windows.Forms.Button
     Friend WithEvents CheckBoxMoney2 As System.Windows.Forms.CheckBox
@@ -33,7 +32,6 @@ Partial Class FrmLottoSP4
     Friend WithEvents ButtonRefreshCust As DevComponents.DotNetBar.ButtonX
     Friend WithEvents Panelart As DevComponents.DotNetBar.PanelEx
     Friend WithEvents TimerArt As System.Windows.Forms.Timer
-    Friend WithEvents Timerโปรแกรมหลุด As System.Windows.Forms.Timer
     Friend WithEvents ButtonX9 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonX10 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents เปลยนจำนวนเงนเชนอตราแลกเปลยนเปนเงนบาทToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -16,7 +16,6 @@ Imports Microsoft.Win32
 Imports System.Runtime.InteropServices
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
-    Dim Dataอั้น As DataSet
 
     ''' <summary>
     ''' Maps the bet type held in n to its voice clip. An unmatched or empty n leaves path_mp3

@@ -63,8 +63,6 @@ Partial Public Class FrmLottoSP4
     Friend WithEvents พมพ25กดEnterใสเงน100กดEnterจะได25บน100บาทToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ตวอยางการกรอกลางแถบสเขยวToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล, แผ่นที่ As String
     ''' <summary>
     ''' Code running on ts, tr, tb or t must not touch controls directly. Windows Forms controls may
     ''' only be used on the thread that created them, so updates from these threads go through
@@ -80,16 +78,13 @@ Partial Public Class FrmLottoSP4
     ''' Dataปิด and Dataอั้น are Nothing until assigned, and so is custt. Reading .Tables on any of
     ''' them before then throws NullReferenceException.
     ''' </summary>
-    Dim Dataปิด, Dataอั้น As DataSet
     Dim custt As DataSet
     Private t As Threading.Thread
     Private tc As Boolean
 
     Dim m_AlertOnLoad As DevComponents.DotNetBar.Balloon
 
-    Dim บังคับปิด As Boolean
 
     Dim Sound_Arr As String
-    Dim ไม่แสดงแจ้งเตือน As Boolean
 
 End Class

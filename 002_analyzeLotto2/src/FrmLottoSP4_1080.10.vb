@@ -13,7 +13,6 @@ Partial Public Class FrmLottoSP4_1080
     ''' Current customer. SUM_UP adds to the _c totals only when a line's customer equals this
     ''' value.
     ''' </summary>
-    Private รหัสบุคคล As String
 
     ''' <summary>
     ''' The If chains are independent, so Ctrl+Z is tested apart from the function-key chains below.

@@ -3,7 +3,6 @@ Imports StringProtection
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     ''' <summary>
     ''' Adds one down entry to the overall total, to the customer total when cust matches รหัสบุคคล,

@@ -8,7 +8,6 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่ As String
 
     Sub SUM_group(ByVal N1 As String, ByVal P1 As String, ByVal P2 As String, ByVal op As String, ByVal cust As String, ByVal page As String)
         If N1 = "" Then Exit Sub

@@ -931,8 +931,4 @@ Partial Public Class FrmLottoSP4_1080
         End If
     End Sub
 
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
-
 End Class

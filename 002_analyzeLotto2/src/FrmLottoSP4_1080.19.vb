@@ -4,18 +4,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
-
-    ''' <summary>
-    ''' Returns an empty string for Nothing or DBNull, so a NULL column comes back as '' rather than
-    ''' NULL. Backslashes are doubled because MySQL treats a backslash in a string literal as an
-    ''' escape by default. Without this, a value ending in a backslash would swallow its closing
-    ''' quote.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
-        Return CStr(value).Replace("\", "\\").Replace("'", "''")
-    End Function
 
     ''' <summary>
     ''' When art is True, a message box confirms success. Any exception ends the backup with no

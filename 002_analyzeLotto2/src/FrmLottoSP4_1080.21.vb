@@ -9,7 +9,6 @@ Partial Public Class FrmLottoSP4_1080
 
 #Region "สี"
 #End Region
-    Dim รหัสบุคคล As String
 
     Public Sub loadcust()
 

@@ -9,7 +9,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub SF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SF1.Click
         BeforeReport("2UP", "")

@@ -13,7 +13,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub TextBoxX2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX1.LostFocus, TextBoxX2.LostFocus
         If sender.Name = TextBoxX1.Name Then

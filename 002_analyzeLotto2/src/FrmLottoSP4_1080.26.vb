@@ -1,7 +1,6 @@
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
     ''' <summary>
     ''' Selects the topmost of the trailing rows whose column 1 is empty, scanning upward from the
     ''' last row and stopping at the first filled one. If the last row is filled, row 0 is selected.

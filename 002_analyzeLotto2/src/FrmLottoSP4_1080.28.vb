@@ -2,7 +2,6 @@ Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Private รหัสบุคคล As String
     Private Sub DG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DG.Click
         Try
             ' ตรวจการเปลี่ยน โหมด บน

@@ -15,7 +15,6 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
     Private Sub ลางขอมลแผนToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ลางขอมลแผนToolStripMenuItem.Click
         ' Deleting is refused when Server_STATUS is "0" unless program_login_mode is "1".
         If Server_STATUS = "0" And program_login_mode <> "1" Then
@@ -205,13 +204,5 @@ Partial Public Class FrmLottoSP4_1080
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         ButtonX1.Expanded = True
     End Sub
-
-    ''' <summary>
-    ''' Convert.ToString turns Nothing into an empty string. The result is escaped for use inside
-    ''' single quotes, and the caller adds the quotes.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(value))
-    End Function
 
 End Class

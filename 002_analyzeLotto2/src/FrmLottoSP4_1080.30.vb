@@ -7,7 +7,6 @@ Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Dim รหัสบุคคล As String
     Public Sub BEFORE_REPORT_SLIP()
 
         ' Cleared first so that printing the same sheet twice does not stack its rows twice.

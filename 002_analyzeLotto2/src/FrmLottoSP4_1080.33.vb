@@ -20,7 +20,6 @@ Partial Public Class FrmLottoSP4_1080
         Tnum.Text = ""
         Tnum.Focus()
     End Sub
-    Private รหัสบุคคล, แผ่นที่, n As String
 
     Private Sub Tnum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tnum.KeyPress
         ' '.' is let through with no action, and '/' exits early so it also reaches the text.

@@ -5,7 +5,6 @@ Imports System.IO
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
 #Region " Drag & drop form A500 "
     Private Sub ทำToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ทำToolStripMenuItem.Click
         Dim ds As DataSet

@@ -9,7 +9,6 @@ Imports System.Management
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         ButtonShowkey_Click(Nothing, Nothing)
@@ -78,10 +77,6 @@ Partial Public Class FrmLottoSP4_1080
     Private Sub TimerServer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         loadเลขปิด()
     End Sub
-
-    Private Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 
     Private Sub ButtonX10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Server_STATUS = "OFF" And program_login_mode <> "1" Then

@@ -6,7 +6,6 @@ Imports NetFwTypeLib
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
 #Region "Threading"
     Private Sub CancelThreadRows()

@@ -6,7 +6,6 @@ Imports analyze_Lotto2.clsUtil
 Imports MySql.Data.MySqlClient
 Imports C1.Win.C1FlexGrid
 Imports System.Text.RegularExpressions
-Imports System.Runtime.InteropServices.UCOMIConnectionPoint
 Imports analyze_Lotto2.CLS_LOAD_FILE_KEY
 Imports System.Threading.Thread
 
@@ -61,8 +60,6 @@ Partial Public Class FrmLottoSP4_1080
     ''' A String field starts as Nothing. VB's = operator and Len treat Nothing like an empty
     ''' string, but calling a member such as Length on it throws NullReferenceException.
     ''' </summary>
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     ''' <summary>
     ''' Windows Forms controls may only be touched from the thread that created them. Any work run
@@ -84,6 +81,5 @@ Partial Public Class FrmLottoSP4_1080
     Dim tc As Boolean
 
     Dim m_AlertOnLoad As DevComponents.DotNetBar.Balloon
-    Dim บังคับปิด As Boolean
     Dim Sound_Arr As String
 End Class

@@ -5,10 +5,7 @@ Partial Public Class FrmLottoSP4_LAOS
 
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim ตัวคูณ As Decimal
 
-    Dim รหัสบุคคล As String
-    Dim บังคับปิด As Boolean
 
     Private Sub Form1_Load(ByVal sender As Object, _
            ByVal e As System.EventArgs)

@@ -5,8 +5,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่ As String
-    Dim บังคับปิด As Boolean
 
     ''' <summary>
     ''' Builds the workstation buttons and the com_use menu from strselect_com. This method can run

@@ -2,7 +2,6 @@ Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "มาตรฐาน"
-    Dim รหัสบุคคล As String
 
 #End Region
 

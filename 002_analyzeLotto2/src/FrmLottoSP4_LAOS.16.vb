@@ -8,8 +8,6 @@ Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
     'ประกาศตัวแปร
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     ''' <summary>
     ''' Doubles each single quote so the value can sit inside a quoted SQL literal. Nothing becomes

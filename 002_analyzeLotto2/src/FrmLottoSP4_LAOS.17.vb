@@ -2,8 +2,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     Private Sub DG_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DG.MouseClick
         ' Edits are refused while the server is unreachable, unless the login mode is Local.

@@ -12,14 +12,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
-
-    Private Shared Function SqlText(value As Object) As String
-        ' Doubles single quotes so the value can sit inside a single-quoted SQL literal, e.g.
-        ' O'Neil becomes O''Neil. Nothing becomes an empty string.
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 
     Private Sub เปลยนชอเบอรโทรToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles เปลยนชอเบอรโทรToolStripMenuItem.Click
         If ListView1.SelectedItems.Count <> 0 Then

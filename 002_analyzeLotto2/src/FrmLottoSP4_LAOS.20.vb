@@ -14,8 +14,6 @@ Partial Public Class FrmLottoSP4_LAOS
 
 #Region "Other"
 
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
     Private Sub LabelX10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelX10.Click
 
         Dim Dataset_temp As DataSet

@@ -1,9 +1,7 @@
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่ As String
 
-    Dim บังคับปิด As Boolean
     Private Sub ทำToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ทำToolStripMenuItem.Click
         If Server_STATUS = Base64Decode("U0dWeVpTQlBY") And program_login_mode <> Base64Decode("Tg==") Then
             MessageBox.Show(Base64Decode("4Lmg4Liu4Liy4Lii4LmB4Lih4LmI4Lin4LmI4LiyKOC5hOC4oeC5iOC4quC4suC4oeC4suC4o+C4luC5gOC4guC5ieC4suC4quC4ueC5iOC4o+C4sOC4muC4muC5hSk="), Base64Decode("4LmE4Lih4LmI4Liq4Liy4Lih4Liy4Lij4LiW4LmA4LiB4LmJ4Liy4LiC4LmJ4Lit4Lih4Li54LilKCk="), MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -13,13 +13,11 @@ Imports analyze_Lotto2.LottoModule
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private บังคับปิด As Boolean
 
     ''' <summary>
     ''' Both report builders filter on these, so they must hold the member number (and, for the page
     ''' report, the page) before either is called.
     ''' </summary>
-    Private รหัสบุคคล, แผ่นที่ As String
 
     Private Sub ButtonRows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRows.Click
         ' The button's own text holds the toggle state, so changing either caption string here

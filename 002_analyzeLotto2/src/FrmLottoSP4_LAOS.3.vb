@@ -15,7 +15,6 @@ Imports System.Data.OleDb
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim LAST_NUM, UP, DOWN, TOD, GROUP, รหัสบุคคล, แผ่นที่, n As String
 
 
     Private Sub ProcessThreadSound7()

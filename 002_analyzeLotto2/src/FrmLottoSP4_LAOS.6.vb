@@ -1,8 +1,6 @@
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
     Public Sub กด_กลับ(ByVal แสดงทั้งหมด As Boolean)
 
         FrmSP_กลับเลข4ตัว.TextBox1.Text = DG.Item(DG.Row, 1)

@@ -205,7 +205,6 @@ Partial Public Class FrmLottoSP4_LAOS
 
     End Sub
 
-    Private บังคับปิด As Boolean
     Private Sub FrmLottoSP4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         ' Closing hands back through frmMain1.ButtonItem1_Click, with no sender or arguments, only
         ' when IS_SHOW_NEW is set.

@@ -4,7 +4,6 @@ Partial Public Class FrmLottoSP4_LAO_server
 
 #Region "ตัวแปรภาษา"
 
-    Dim รหัสบุคคล As String
 #End Region
     Private Sub F3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles F3.Click
         ' BeforeReport always runs before the report form opens, and is given the report file this

@@ -4,7 +4,6 @@ Partial Public Class FrmLottoSP4_LAO_server
     '******************เก็บรหัสประเภท รหัสข้อความ รหัสกลุ่ม************************
     '******************เช็คค่า event rowcheck*************************************
     '******************เก็บรหัสบุคคลที่เลือก****************************************
-    Dim รหัสบุคคล, แผ่นที่, SEARCH_COM As String
     '******************เก็บสถานะฟอร์ม*********************************************
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged

@@ -1,7 +1,6 @@
 Partial Public Class FrmLottoSP4_LAO_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
 
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
 

@@ -9,7 +9,6 @@ Imports System.Threading 'ใช้กับฟังก์ชั่น Thread.S
 Partial Public Class FrmLottoSP4_LAO_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub ButtonItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem10.Click
         ' Printing needs a selected customer code. Without one, the slip would have no rows.

@@ -9,7 +9,6 @@ Imports C1.C1Excel
 Partial Public Class FrmLottoSP4_LAO_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub ProcessThread()
 

@@ -47,9 +47,6 @@ Partial Public Class FrmLottoSP4_LAO_server
     ''' Decimal keeps base-ten amounts exact when multiplying and summing. For example, 0.1 + 0.2
     ''' gives exactly 0.3, where Double would give 0.30000000000000004.
     ''' </summary>
-    Private ตัวคูณ As Decimal
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
 
     ''' <summary>
     ''' Controls on this form belong to the thread that created them. Code running on this thread

@@ -6,14 +6,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class FrmLottoSP4_SEMI
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
-
-    Private Shared Function SqlValue(value As Object) As String
-        ' Doubles backslashes and single quotes so the value can sit inside a quoted SQL literal,
-        ' e.g. O'Neil becomes O''Neil and a\b becomes a\\b.
-        Return Replace(Replace(Convert.ToString(value), "\", "\\"), "'", "''")
-    End Function
 
     Private Sub DG_MouseClick(sender As Object, e As MouseEventArgs) Handles DG.MouseClick
         If Server_STATUS = "connected" And Not program_login_mode = "member" Then

@@ -1,8 +1,6 @@
 Partial Public Class FrmLottoSP4_SEMI
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
 
 #Region "Custom Functions"
     Public Sub clearbox(Optional ByVal art As Boolean = True)

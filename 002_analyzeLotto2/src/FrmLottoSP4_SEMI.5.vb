@@ -15,7 +15,6 @@ Partial Public Class FrmLottoSP4_SEMI
     ''' A stake reaches the _c labels only when cust equals รหัสบุคคล. It reaches the _p labels only
     ''' when page also equals แผ่นที่, because the sheet update sits inside the customer check.
     ''' </summary>
-    Dim รหัสบุคคล, แผ่นที่ As String
 
     ''' <summary>
     ''' Adds a tod stake to the running totals, and the length of N1 selects the two-digit,

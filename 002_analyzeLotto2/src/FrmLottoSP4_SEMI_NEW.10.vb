@@ -7,9 +7,6 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
   
 #Region "function chkDATA"
-    Private Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("\", "\\").Replace("'", "''")
-    End Function
 
     Sub CHKROW(ByVal CCC As C1.Win.C1FlexGrid.CellRange)
 

@@ -3,7 +3,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim บังคับปิด As Boolean
 
     Private Sub ShowLoadAlert()
 

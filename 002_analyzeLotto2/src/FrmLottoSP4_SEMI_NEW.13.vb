@@ -10,9 +10,6 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "FOR000-Variable"
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
-    Private บังคับปิด As Boolean
 #End Region
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -10,7 +10,6 @@ Imports System.Management
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่ As String
 
 
     Private Sub DG_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DG.MouseClick

@@ -3,8 +3,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
 
 #Region "SET DG "
     Private Sub DG_Click(sender As Object, e As System.EventArgs) Handles DG.Click

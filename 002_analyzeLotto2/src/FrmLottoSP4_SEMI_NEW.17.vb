@@ -6,7 +6,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่, n As String
 
     ''' <summary>
     ''' Runs at most once per request: IS_INSERT is cleared before the prompt, so answering No also

@@ -6,8 +6,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     Sub CHK_S()
         If Server_STATUS <> "ONLINE" Then

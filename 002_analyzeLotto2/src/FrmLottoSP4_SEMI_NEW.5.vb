@@ -23,8 +23,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     ''' <summary>
     ''' Sets tcr so a running loop can stop on its own. Join(0) does not wait; it only tells whether

@@ -1,7 +1,6 @@
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
 
 
 #Region " SUM_UP "

@@ -11,7 +11,6 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 	
 #End Region 
 
-    Dim รหัสบุคคล As String 'ใช้จัดการเรื่องผู้ใช้
     ''' <summary>
     ''' Expands N1 into every three-digit number it covers and adds NUM.Count * P1 to L3up_c, but
     ''' only for the current person's bets. An empty N1 adds nothing.

@@ -1382,14 +1382,5 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
     End Sub
 
-    ''' <summary>
-    ''' Returns "" for Nothing or DBNull. It doubles every single quote so the value can sit inside
-    ''' a '...' SQL literal, for example a'b becomes a''b.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
-        Return CStr(value).Replace("'", "''")
-    End Function
-
 
 End Class

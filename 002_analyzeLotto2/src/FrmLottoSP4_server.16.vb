@@ -4,7 +4,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
     Private Sub ListView2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.SelectedIndexChanged
         ' SelectedIndexChanged also fires when the selection is cleared, so an empty selection is
         ' ignored.

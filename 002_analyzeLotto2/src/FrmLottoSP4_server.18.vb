@@ -7,7 +7,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล As String
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ButtonX2.Expanded = True

@@ -13,7 +13,6 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
-    Dim รหัสบุคคล As String
 
 #Region "แปลง2โต๊ด"
     ''' <summary>

@@ -3,7 +3,6 @@ Imports CrystalDecisions.Shared
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim รหัสบุคคล, แผ่นที่ As String
     Public Sub BEFORE_REPORT_SLIP_PAGE()
         ' Cleared first so the slip holds only this person and sheet, not rows left from an
         ' earlier build.

@@ -7,7 +7,6 @@ Partial Public Class FrmLottoSP4_server
     ''' <summary>
     ''' Compared with the cust argument to decide whether the per-customer (_c) totals also grow.
     ''' </summary>
-    Dim รหัสบุคคล As String
 
     ''' <summary>
     ''' Adds one entry's stakes to the top-result totals. An empty N1 changes nothing. Only lengths

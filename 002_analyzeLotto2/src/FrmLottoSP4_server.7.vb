@@ -11,7 +11,6 @@ Partial Public Class FrmLottoSP4_server
     ''' <summary>
     ''' Compared with the cust and page arguments to decide which running totals also get the stake.
     ''' </summary>
-    Dim รหัสบุคคล, แผ่นที่ As String
 
     ''' <summary>
     ''' Adds the P1 stake to the two- or three-digit tod totals. Any other N1 length changes

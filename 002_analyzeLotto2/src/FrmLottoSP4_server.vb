@@ -52,13 +52,10 @@ Partial Public Class FrmLottoSP4_server
     Friend WithEvents Label55 As System.Windows.Forms.Label
     Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
 
-    Dim ไม่ให้แปลงเลข As Boolean
 
 
     'พวกนี้ไว้เช็คเลขสุดท้าย
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
     Private t As Thread
 

@@ -25,8 +25,6 @@ Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Dim รหัสบุคคล As String
-    Dim แผ่นที่ As String
 
 
     Private Sub ButtonItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem9.Click

@@ -14,7 +14,6 @@ Partial Class FrmLottoSP4_1080
     Friend WithEvents PanelServer As DevComponents.DotNetBar.PanelEx
     Friend WithEvents LabelX14 As DevComponents.DotNetBar.LabelX
     Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents Timerเลขปิด As System.Windows.Forms.Timer
     Friend WithEvents Labelshowkey As System.Windows.Forms.Label
     Friend WithEvents ButtonShowkey As System.Windows.Forms.Button
     Friend WithEvents CheckBoxMoney2 As System.Windows.Forms.CheckBox

@@ -5,12 +5,10 @@ Partial Public Class FrmLottoSP4_SEMI
     ''' <summary>
     ''' Compared with the cust argument; a bet reaches the _c labels only when they match.
     ''' </summary>
-    Dim รหัสบุคคล As String
     ''' <summary>
     ''' Compared with page only for bets whose cust already matched, so a _p label never gains an
     ''' amount that its _c label did not.
     ''' </summary>
-    Dim แผ่นที่ As String
 
     ''' <summary>
     ''' Adds one bet to the top totals. The length of N1 picks the category: 1 is running, 2 is
