@@ -154,7 +154,7 @@ NEXTTIES:
 
             ProcessThreadBackup("")
 
-            Dim F As New FrmLottoSP4_server2
+            Dim F As New FrmLottoSP4_server
 
             If Screen.PrimaryScreen.Bounds.Width >= 1436 Then
                 F.Width = 1436

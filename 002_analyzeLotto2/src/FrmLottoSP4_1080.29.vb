@@ -163,7 +163,7 @@ Partial Public Class FrmLottoSP4_1080
             ' The timer is paused while the server dialog is open, and only in program_login_mode
             ' "1".
             Timer_Backup.Enabled = False
-            Dim ff As New FrmLottoSP4_server2
+            Dim ff As New FrmLottoSP4_server
 
             ff.ShowDialog()
             Timer_Backup.Enabled = True

@@ -115,7 +115,7 @@ Partial Public Class FrmLottoSP4_LAOS
     Private Sub Button20_Click(sender As System.Object, e As System.EventArgs)
         If program_login_mode = "server" Then
             Timer_Backup.Enabled = False
-            Dim FrmLottoSP4_server2b As New FrmLottoSP4_server2
+            Dim FrmLottoSP4_server2b As New FrmLottoSP4_server
             FrmLottoSP4_server2b.ShowDialog()
             ' Backups are paused while the server dialog is open.
             Timer_Backup.Enabled = True

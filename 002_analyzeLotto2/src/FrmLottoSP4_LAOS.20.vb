@@ -87,9 +87,9 @@ Partial Public Class FrmLottoSP4_LAOS
 
             Dim DataSet_temp As DataSet
             Dim รหัส_บุคคลของฉัน As Object = "" ' จะเก็บรหัสในเขตที่เลือก
-            FrmSelectCust_LAOS.ShowDialog()
-            If FrmSelectCust_LAOS.CUST_ID <> "" Then
-                รหัส_บุคคลของฉัน = FrmSelectCust_LAOS.CUST_ID
+            FrmSelectCust.ShowDialog()
+            If FrmSelectCust.CUST_ID <> "" Then
+                รหัส_บุคคลของฉัน = FrmSelectCust.CUST_ID
             Else
                 Exit Sub
             End If

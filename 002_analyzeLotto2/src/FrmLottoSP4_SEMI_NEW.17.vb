@@ -75,7 +75,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             ' The backup timer is paused while the modal server screen is open and is restarted
             ' after it closes.
             Timer_Backup.Enabled = False
-            Dim FRM As New FrmLottoSP4_server2
+            Dim FRM As New FrmLottoSP4_server
             FRM.ShowDialog()
             Timer_Backup.Enabled = True
             ' These keystrokes are queued to this form once the dialog has closed: Ctrl+Home, then
