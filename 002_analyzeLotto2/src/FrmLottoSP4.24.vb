@@ -14,7 +14,7 @@ Partial Public Class FrmLottoSP4
     ''' value becomes an empty string, so the quotes around it still pair up.
     ''' </summary>
     Private Shared Function SqlText(ByVal value As String) As String
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(value, ""))
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(value, ""))
     End Function
 
     ''' <summary>

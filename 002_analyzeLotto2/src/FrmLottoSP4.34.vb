@@ -36,23 +36,23 @@ Partial Public Class FrmLottoSP4
                 ' D1D2 is converted from text to a number, floored and formatted to at least two
                 ' digits, so "7" prints as "07" and "123" stays "123". Non-numeric text throws
                 ' here, and CDbl on the label throws if its text is not a number.
-                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(data_local.DataInDB.Rows(i)("D1D2").ToString), "00") & " บน", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
+                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(i)("D1D2").ToString)), "00") & " บน", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
             End If
         Next
         For i = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(i)("CID").ToString = รหัสบุคคล And data_local.DataInDB.Rows(i)("TYP").ToString = "2 โต๊ด" Then
-                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(data_local.DataInDB.Rows(i)("D1D2").ToString), "00") & " โต๊ด", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
+                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(i)("D1D2").ToString)), "00") & " โต๊ด", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
             End If
         Next
         For i = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(i)("CID").ToString = รหัสบุคคล And data_local.DataInDB.Rows(i)("TYP").ToString = "3 บน" Then
                 ' The label word on the slip differs from the TYP value this loop matches.
-                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(data_local.DataInDB.Rows(i)("D1D2").ToString), "00") & " เต็ง", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
+                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(i)("D1D2").ToString)), "00") & " เต็ง", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
             End If
         Next
         For i = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(i)("CID").ToString = รหัสบุคคล And data_local.DataInDB.Rows(i)("TYP").ToString = "วิ่งบน" Then
-                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(data_local.DataInDB.Rows(i)("D1D2").ToString), "00") & " วิ่งบน", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
+                data_local.ReportSlip1.AddReportSlip1Row("เลขท้าย " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(i)("D1D2").ToString)), "00") & " วิ่งบน", data_local.DataInDB.Rows(i)("COUNT").ToString, data_local.DataInDB.Rows(i)("BETS").ToString, data_local.DataInDB.Rows(i)("TOTAL").ToString, data_local.DataInDB.Rows(i)("PRZ2").ToString, CDbl(LTOTAL_c.Text), NUM)
             End If
         Next
 

@@ -160,7 +160,7 @@ Partial Public Class FrmLottoSP4_1080
 
     Private Shared Function EscapeSqlText(ByVal value As Object) As String
         ' Convert.ToString turns Nothing into "", so empty cells are sent as empty strings.
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(value))
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(value))
     End Function
 
     Private Sub COM01ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles COM01ToolStripMenuItem.Click

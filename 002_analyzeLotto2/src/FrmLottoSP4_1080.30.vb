@@ -28,25 +28,25 @@ Partial Public Class FrmLottoSP4_1080
             If data_local.DataInDB.Rows(l)("รหัสบุคคล").ToString = รหัสบุคคล And data_local.DataInDB.Rows(l)("ประกาศ").ToString = "บน" Then
                 ' Math.Floor drops the fraction before formatting. For example, a ยอดรวม of
                 ' 1234.75 prints as "1,234.00". LTOTAL_c must hold a number or CDbl throws.
-                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(data_local.DataInDB.Rows(l)("ยอดรวม").ToString), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
+                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(l)("ยอดรวม").ToString)), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
             End If
         Next
 
         For l = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(l)("รหัสบุคคล").ToString = รหัสบุคคล And data_local.DataInDB.Rows(l)("ประกาศ").ToString = "ล่าง" Then
-                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(data_local.DataInDB.Rows(l)("ยอดรวม").ToString), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
+                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(l)("ยอดรวม").ToString)), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
             End If
         Next
 
         For l = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(l)("รหัสบุคคล").ToString = รหัสบุคคล And data_local.DataInDB.Rows(l)("ประกาศ").ToString = "โต๊ด" Then
-                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(data_local.DataInDB.Rows(l)("ยอดรวม").ToString), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
+                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(l)("ยอดรวม").ToString)), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
             End If
         Next
 
         For l = 0 To data_local.DataInDB.Rows.Count - 1
             If data_local.DataInDB.Rows(l)("รหัสบุคคล").ToString = รหัสบุคคล And data_local.DataInDB.Rows(l)("ประกาศ").ToString = "หวย" Then
-                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(data_local.DataInDB.Rows(l)("ยอดรวม").ToString), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
+                data_local.ReportSlip1.AddReportSlip1Row("ยอดรวม : " & Format(Math.Floor(CDbl(data_local.DataInDB.Rows(l)("ยอดรวม").ToString)), "0,0.00") & " บาท", data_local.DataInDB.Rows(l)("เลขตัว").ToString, data_local.DataInDB.Rows(l)("เบอร์").ToString, data_local.DataInDB.Rows(l)("ประกาศ").ToString, data_local.DataInDB.Rows(l)("ประกาศเต็ม").ToString, CDbl(LTOTAL_c.Text), รหัสแทง)
             End If
         Next
 

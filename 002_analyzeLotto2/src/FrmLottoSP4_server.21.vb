@@ -89,7 +89,7 @@ Partial Public Class FrmLottoSP4_server
                     ' Lets the progress panel repaint while the inserts run on the UI thread.
                     Application.DoEvents()
                     Dim date_time_now2 As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & RANDOM_ALL())
-                    Dim sql61 = String.Format("INSERT INTO `data_2tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Format(kKK, "0#"), arr2tod(kKK) * -1, "", "", "ยกเลิก", MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now2, "ชุด", page)
+                    Dim sql61 = String.Format("INSERT INTO `data_2tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Format(kKK, "0#"), arr2tod(kKK) * -1, "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now2, "ชุด", page)
                     connect(sql61)
                     ' Each row also goes into data_local, the dataset the slip reports are bound
                     ' to.
@@ -104,7 +104,7 @@ Partial Public Class FrmLottoSP4_server
                     Application.DoEvents()
 
                     Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & Format(Date.Now.Millisecond + 1, "000"))
-                    Dim sql6 = String.Format("INSERT INTO `data_2tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
+                    Dim sql6 = String.Format("INSERT INTO `data_2tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
                     connect(sql6)
                     data_local.DataInDB.AddDataInDBRow(Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", FC_Frm_Main1.txtlotto_type.Text, "ชุด", page, date_time_now, "0", FC_Frm_Main1.txtuser.Text)
                 Next
@@ -220,7 +220,7 @@ Partial Public Class FrmLottoSP4_server
                     PanelEx3.Visible = True
                     Application.DoEvents()
                     Dim date_time_now2 As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & RANDOM_ALL())
-                    Dim sql61 = String.Format("INSERT INTO `data_3tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Format(kKK, "000"), arr3tod(kKK) * -1, "", "", "ยกเลิก", MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now2, "ชุด", page)
+                    Dim sql61 = String.Format("INSERT INTO `data_3tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Format(kKK, "000"), arr3tod(kKK) * -1, "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now2, "ชุด", page)
                     connect(sql61)
                     data_local.DataInDB.AddDataInDBRow(Format(kKK, "000"), arr3tod(kKK) * -1, "", "", "ยกเลิก", FC_Frm_Main1.txtlotto_type.Text, "ชุด", page, date_time_now2, "0", FC_Frm_Main1.txtuser.Text)
 
@@ -232,7 +232,7 @@ Partial Public Class FrmLottoSP4_server
                     PanelEx3.Visible = True
                     Application.DoEvents()
                     Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & Format(Date.Now.Millisecond + 1, "000"))
-                    Dim sql6 = String.Format("INSERT INTO `data_3tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
+                    Dim sql6 = String.Format("INSERT INTO `data_3tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
 
                     connect(sql6)
                     data_local.DataInDB.AddDataInDBRow(Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", FC_Frm_Main1.txtlotto_type.Text, "ชุด", page, date_time_now, "0", FC_Frm_Main1.txtuser.Text)
