@@ -220,7 +220,7 @@ Partial Public Class FrmLottoSP4
 
     End Sub
 
-    Private Sub FrmLottoSP4_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLottoSP4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' TimerISError and TimerShowSum run only while this form is active. Deactivate turns both
         ' off again.
         TimerISError.Enabled = True
@@ -229,16 +229,16 @@ Partial Public Class FrmLottoSP4
 
     End Sub
 
-    Private Sub FrmLottoSP4_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLottoSP4_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         TimerISError.Enabled = False
         TimerShowSum.Enabled = False
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLottoSP4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If IS_SHOW_NEW Then frmMain1.ButtonItem1_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A pending ISCLICK cancels this one close attempt and clears the flag, so the next close
         ' goes through.
         If ISCLICK Then

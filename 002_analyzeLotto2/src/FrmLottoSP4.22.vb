@@ -10,7 +10,7 @@ Partial Public Class FrmLottoSP4
     ''' after it, timers included: a missing main machine name, or an unreadable first row of
     ''' setg_user.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Captions are switched only for "ENG". Any other value keeps the designer text. The grid
         ' captions below use fixed column indexes, so DG must already have those columns.

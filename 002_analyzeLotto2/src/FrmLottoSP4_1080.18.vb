@@ -245,16 +245,16 @@ Partial Public Class FrmLottoSP4_1080
     ''' The error timer runs only while this form is the active window, and Deactivate stops it
     ''' again.
     ''' </summary>
-    Private Sub FrmLottoSP4_Activated(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmLottoSP4_Activated(sender As System.Object, e As System.EventArgs) Handles Me.Activated
         TimerISError.Enabled = True
     End Sub
 
-    Private Sub FrmLottoSP4_Deactivate(sender As Object, e As System.EventArgs)
+    Private Sub FrmLottoSP4_Deactivate(sender As Object, e As System.EventArgs) Handles Me.Deactivate
         TimerISError.Enabled = False
     End Sub
 
 
-    Private Sub FrmLottoSP4_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLottoSP4_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If IS_SHOW_NEW Then
             ' The handler is called directly with Nothing for both sender and arguments, so it
             ' must not rely on them.
@@ -262,7 +262,7 @@ Partial Public Class FrmLottoSP4_1080
         End If
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
         ' When ISCLICK is set, one close request is cancelled and the flag is cleared, so the next

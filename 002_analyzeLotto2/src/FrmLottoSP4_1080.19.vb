@@ -55,7 +55,7 @@ Partial Public Class FrmLottoSP4_1080
         End Try
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' On screens 768 pixels tall or less, the panel is shrunk and moved 100 pixels down.
         If Screen.PrimaryScreen.Bounds.Height <= 768 Then
             Panel1.Size = New System.Drawing.Size(366, 262)

@@ -8,7 +8,7 @@ Partial Public Class FrmLottoSP4_LAOS
 
 
     Private Sub Form1_Load(ByVal sender As Object, _
-           ByVal e As System.EventArgs)
+           ByVal e As System.EventArgs) Handles MyBase.Load
         ' These price globals are cleared every time this form opens, so no value set before it
         ' opened carries over.
         LAO_PRICE4ตรง = Nothing

@@ -205,12 +205,12 @@ Partial Public Class FrmLottoSP4_LAOS
 
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLottoSP4_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing hands back through frmMain1.ButtonItem1_Click, with no sender or arguments, only
         ' when IS_SHOW_NEW is set.
         If IS_SHOW_NEW = True Then frmMain1.ButtonItem1_Click(Nothing, Nothing)
     End Sub
-    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A pending click cancels this one close and clears the flag, so the next close goes
         ' through.
         If ISCLICK = True Then

@@ -238,15 +238,15 @@ Partial Public Class FrmLottoSP4_LAO_server
     End Sub
 
 
-    Private Sub FrmLottoSP4_LAO_server_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmLottoSP4_LAO_server_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         FRMIS_ACT = True
 
     End Sub
 
-    Private Sub FrmLottoSP4_LAO_server_Deactivate(sender As Object, e As EventArgs)
+    Private Sub FrmLottoSP4_LAO_server_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
         FRMIS_ACT = False
     End Sub
-    Private Sub FrmLottoSP4_server_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLottoSP4_server_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' IS_SHOW_NEW is set to False on load, so this call only happens if it is set True later.
         If IS_SHOW_NEW Then
@@ -263,7 +263,7 @@ Partial Public Class FrmLottoSP4_LAO_server
     ''' The timers stop first so none fires while the form closes. If the close is then cancelled,
     ''' they are started again.
     ''' </summary>
-    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         TimerAuto.Enabled = False
 
@@ -303,7 +303,7 @@ Partial Public Class FrmLottoSP4_LAO_server
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' In premium mode the form closes before anything is loaded.
         If ISPremium Then
             Me.Close()

@@ -237,7 +237,7 @@ Partial Public Class FrmLottoSP4_SEMI
             m_AlertOnLoad.Show(False)
         End If
     End Sub
-    Private Sub FrmLottoSP4_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' CHK_แทรก runs while the timers are still enabled. They are stopped afterwards so none
         ' fires after closing.
         CHK_แทรก()

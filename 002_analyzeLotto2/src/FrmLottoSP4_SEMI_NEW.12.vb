@@ -240,22 +240,22 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             m_AlertOnLoad.Show(False)
         End If
     End Sub
-    Private Sub FrmLottoSP4_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmLottoSP4_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' TimerISError runs only while this form is the active window.
         TimerISError.Enabled = True
     End Sub
 
-    Private Sub FrmLottoSP4_Deactivate(sender As Object, e As EventArgs)
+    Private Sub FrmLottoSP4_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
         TimerISError.Enabled = False
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub FrmLottoSP4_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         If IS_SHOW_NEW = True Then
             frmMain1.ButtonItem1_Click(Nothing, Nothing)
         End If
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A pending ISCLICK cancels exactly one close attempt and clears itself, so the next close
         ' goes through.
         If ISCLICK = True Then

@@ -12,7 +12,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 #Region "FOR000-Variable"
 #End Region
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Art_Count = 0
         IS_ERROR = False
         ' An empty main-computer name closes the form here, and none of the loading, sound setup

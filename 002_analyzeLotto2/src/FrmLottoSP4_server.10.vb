@@ -178,7 +178,7 @@ Partial Public Class FrmLottoSP4_server
         End If
     End Sub
 
-    Private Sub FrmLottoSP4_server_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLottoSP4_server_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If IS_SHOW_NEW = True Then
             ' Calls the handler with null sender and event args, so that handler must not use
             ' them.
@@ -186,7 +186,7 @@ Partial Public Class FrmLottoSP4_server
         End If
     End Sub
 
-    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoSP4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         TimerAuto.Enabled = False
         TimerShowSum.Enabled = False
         Timeronline.Enabled = False
@@ -214,11 +214,11 @@ Partial Public Class FrmLottoSP4_server
     End Sub
 
 #End Region
-    Private Sub frmMain1_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ACT = True
     End Sub
 
-    Private Sub frmMain1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         ACT = False
     End Sub
 

@@ -10,10 +10,9 @@ Partial Public Class FrmLottoSP4_server
 
 
     ''' <summary>
-    ''' Runs only through an explicit handler, since no Handles clause is shown; premium mode closes
-    ''' the form before anything else runs.
+    ''' Premium mode closes the form before anything else runs.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If ISPremium = True Then
             Me.Close()
             Return
