@@ -273,4 +273,181 @@ Partial Public Class FrmLottoSP4_server
     Private Sub DG_RowValidated(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles DG.RowValidated
         run_row()
     End Sub
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        ' The event also fires when the selection is cleared, which is ignored.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
+        For i As Integer = 0 To ListView1.Items.Count - 1
+            ListView1.Items(i).BackColor = Color.LightSkyBlue
+        Next
+        ListView1.SelectedItems(0).BackColor = Color.Cyan
+        รหัสบุคคล = ListView1.SelectedItems(0).SubItems(0).Text
+        typecsutid = รหัสบุคคล
+        typecsutname = ListView1.SelectedItems(0).SubItems(1).Text
+        TextBoxX1.Text = รหัสบุคคล
+        Label_NAME.Text = "รหัส : " & รหัสบุคคล & " " & typecsutname
+        ' A new customer starts with no sheet; ListView2 lists the sheets of this customer among
+        ' the loaded bets, each with the machine it came from.
+        แผ่นที่ = ""
+        SEARCH_COM = ""
+        TextBoxX2.Text = ""
+        Label_PAGE.Text = ""
+        Label_COM_NAME.Text = ""
+        ListView2.Items.Clear()
+        For Each row As DataRow In data_local.DataInDB.Select("ประเภทจับ='" & Replace(รหัสบุคคล, "'", "''") & "'")
+            Dim found As Boolean = False
+            For Each item As ListViewItem In ListView2.Items
+                If item.SubItems(0).Text = row("ผู้ใช้ระบบ").ToString And item.SubItems(1).Text = row("เลขหลัก").ToString Then found = True
+            Next
+            If Not found Then ListView2.Items.Add(row("ผู้ใช้ระบบ").ToString).SubItems.Add(row("เลขหลัก").ToString)
+        Next
+        LOADแผ่น()
+        PanelEx2.Visible = True
+        TextBoxX2.Focus()
+    End Sub
+
+    Private Sub TextBoxX1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxX1.KeyDown
+        ' Enter picks the customer whose code was typed, as a click on the list does.
+        If e.KeyData <> Keys.Enter Then Exit Sub
+        For Each item As ListViewItem In ListView1.Items
+            If item.SubItems(0).Text = TextBoxX1.Text Then
+                item.Selected = True
+                item.EnsureVisible()
+                ListView1_SelectedIndexChanged(Nothing, Nothing)
+                Exit Sub
+            End If
+        Next
+        MessageBox.Show("ไม่พบรหัส " & TextBoxX1.Text)
+        TextBoxX1.SelectAll()
+    End Sub
+
+    Private Sub TextBoxX1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX1.TextChanged
+
+    End Sub
+
+    Private Sub TextBoxX2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX1.GotFocus, TextBoxX2.GotFocus
+        CType(sender, TextBox).SelectAll()
+    End Sub
+
+    Private Sub TextBoxX2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxX2.KeyDown
+        ' Enter opens the sheet whose number was typed; a number not in ListView2 starts a new
+        ' sheet of this machine.
+        If e.KeyData <> Keys.Enter Then Exit Sub
+        If TextBoxX2.Text = "" OrElse IsNumeric(TextBoxX2.Text) = False Then
+            MessageBox.Show("กรุณาใส่หมายเลขแผ่น")
+            Exit Sub
+        End If
+        Dim found As ListViewItem = Nothing
+        For Each item As ListViewItem In ListView2.Items
+            item.BackColor = Color.MistyRose
+            If found Is Nothing AndAlso item.SubItems(0).Text = TextBoxX2.Text Then found = item
+        Next
+        If found Is Nothing Then
+            found = ListView2.Items.Add(TextBoxX2.Text)
+            found.SubItems.Add(com_name)
+        End If
+        found.BackColor = Color.Cyan
+        แผ่นที่ = found.SubItems(0).Text
+        SEARCH_COM = found.SubItems(1).Text
+        LOADแผ่น()
+        Label_PAGE.Text = แผ่นที่
+        Label_COM_NAME.Text = SEARCH_COM
+        DG.Focus()
+    End Sub
+
+    Private Sub DG_MouseEnterCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles DG.MouseEnterCell
+        SELECTROW = e.Row
+    End Sub
+
+    Private Sub DG_MouseLeaveCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles DG.MouseLeaveCell
+        SELECTROW = 0
+        SELECTMODE = ""
+    End Sub
+
+    Private Sub DG_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DG.MouseClick
+
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        ยอดรวมสงออกToolStripMenuItem_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        ตงคาหวกระดาษToolStripMenuItem_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        Panel3.Visible = Not Panel3.Visible
+    End Sub
+
+    ''' <summary>
+    ''' The ALT+F keys show the report of their F key, from the bets of the chosen customer only.
+    ''' </summary>
+    Private Sub ShowCustReport(ByVal MM As String, ByVal report As Form)
+        If typecsutid = "" Then
+            MessageBox.Show("ยังไม่ได้เลือกลูกค่าที่ต้องการ")
+            TextBoxX1.Focus()
+            Exit Sub
+        End If
+        BeforeReport(MM, typecsutid)
+        SELECT_CUST = typecsutname
+        SELECT_CUST_ID = typecsutid
+        report.ShowDialog()
+    End Sub
+
+    Private Sub ALT_F1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F1.Click
+        Dim f As New Frm2UP
+        f.MODE = DesEncrypt("16241|63159")
+        ShowCustReport(UP, f)
+    End Sub
+
+    Private Sub ALT_F2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F2.Click
+        Dim f As New Frm3UP
+        f.MODE = DesEncrypt("16241|63159")
+        ShowCustReport(DesEncrypt("155440|17930|63420"), f)
+    End Sub
+
+    Private Sub ALT_F3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F3.Click
+        Dim f As New Frm2Down
+        f.MODE = DesEncrypt("16241|63159")
+        ShowCustReport(DesEncrypt("23350|54079|18459"), f)
+    End Sub
+
+    Private Sub ALT_F4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F4.Click
+        Dim f As New Frm3Down
+        f.MODE = DesEncrypt("16241|63159")
+        ShowCustReport(DesEncrypt("10523|18990|63420"), f)
+    End Sub
+
+    Private Sub ALT_F5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F5.Click
+        Dim f As New Frm2tod
+        f.MODE = "UP"
+        ShowCustReport("3ตัว", f)
+    End Sub
+
+    Private Sub ALT_F6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F6.Click
+        Dim f As New Frm3tod
+        f.MODE = "UP"
+        ShowCustReport("3ตัวตรง", f)
+    End Sub
+
+    Private Sub ALT_F7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F7.Click
+        Dim f As New FrmRunUP
+        f.MODE = "UP"
+        ShowCustReport("วิ่งบน", f)
+    End Sub
+
+    Private Sub ALT_F8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F8.Click
+        Dim f As New FrmRunDown
+        f.MODE = "ADD"
+        ShowCustReport("0", f)
+    End Sub
+
+    Private Sub ALT_F9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALT_F9.Click
+        ShowCustReport("", New FrmTOPcust)
+    End Sub
+
 End Class
