@@ -6,6 +6,18 @@ Imports analyze_Lotto2.LottoModule
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The mode of a 2-digit row that takes the reversed number, as กลับ.
+    Private Const BUtuy As String = "กลับ"
+
+    ''' <summary>
+    ''' The MySQL database that holds data_in_db.
+    ''' </summary>
+    Private ReadOnly Property database_local As String
+        Get
+            Return MSSQL.MysqlDatabase
+        End Get
+    End Property
+
     ''' <summary>
     ''' This handles every key in the entry grid. Column 1 holds the number, 2 its label, 3
     ''' stake 1, 4 the mode, 5 stake 2 and 6 the serial key. Keys become cell text here, while

@@ -1,6 +1,9 @@
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private Const BACKUP_PATH As String = "\Backup"
+    Private ReadOnly LT_Name As String = Application.ProductName
+
     ''' <summary>
     ''' Writes one replace statement per local ticket, with that ticket's first save_win record
     ''' whose no equals its bookno. Passing art as True shows a confirmation box.

@@ -7,6 +7,8 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private ReadOnly program As String = Application.ProductName
+
 #Region "frmlosp4 3"
 #Region "กรอกอย่างง่าย"
 #Region "กรอกอย่างง่าย"

@@ -7,6 +7,12 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The paytype of each bet kind, in the order UP, DOWN, TOD, GROUP.
+    Private Const START_CUTCOM As String = "บน"
+    Private Const START_CUTCOM2 As String = "ล่าง"
+    Private Const START_CUTCOM3 As String = "โต๊ด"
+    Private Const START_CUTCOM4 As String = "กลุ่ม"
+
     Public Sub LOADแผ่นลูกค้า()
         debugSMS(6411)
         ListView2.Items.Clear()

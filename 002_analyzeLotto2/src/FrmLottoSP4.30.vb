@@ -4,6 +4,14 @@ Imports System.Data.SqlClient
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private Const N0011 As String = "ไม่พบรหัสบุคคลนี้"
+    Private Const N0012 As String = "กรุณาเลือกลูกค้าก่อน"
+    ' What checkชื่อ holds until the code is found in ListView1.
+    Private Const CANTFIND As String = "<ไม่พบ>"
+    ' The login mode of a child window opened to edit, and the Wait_For it leaves.
+    Private Const CHILDMODIFY As String = "CHILDMODIFY"
+    Private Const NORMALRT As String = "NORMAL"
+
 
 
     ''' <summary>

@@ -5,6 +5,9 @@ Imports System.Data.OleDb.OleDbCommand
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table that ButtonX2 writes the won numbers to and deletes them from.
+    Private Const tb_thCurrent As String = "th_current"
+
 
 
 #Region "ใส่ข้อมูล"

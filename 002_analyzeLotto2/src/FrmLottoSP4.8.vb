@@ -7,6 +7,33 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The values of n that ProcessThreadSound4 plays, the same keys as ProcessThreadSound6.
+    Private Const KUEN As String = "0"
+    Private Const KUFRONT2STR As String = "1"
+    Private Const KU3FRONT As String = "2"
+    Private Const KU3BACK As String = "3"
+    Private Const KU3TOTAL As String = "4"
+    Private Const KU2FRONT As String = "5"
+    Private Const KU2BACK As String = "6"
+    Private Const KU2TOTAL As String = "7"
+    Private Const KULANG2 As String = "8"
+    Private Const KUTEN2 As String = "9"
+    Private Const KUHAT As String = "han"
+    Private Const KUJUD As String = "jud"
+    Private Const KUKUNLANG As String = "kunlang"
+    Private Const KUKAB As String = "kab"
+    Private Const KU3TODBACK As String = "sam"
+    Private Const KU3KABTAODBACK As String = "tao"
+    Private Const KU3TAOKABTAODBACK As String = "taokub"
+    Private Const KULANGLANG As String = "bon"
+    Private Const KULANG3 As String = "llang"
+    Private Const KUTODTAO As String = "ttod"
+    Private Const KU4SUD As String = "laksud"
+    Private Const KU3LANG As String = "lang"
+    Private Const KUFC As String = "part0"
+    Private Const KUPEOPLE As String = "people"
+    Private Const KUPAGE As String = "page"
+
     Private Sub ProcessThreadSound4()
         ' Only the first matching category plays; a value of n matching none plays nothing.
         If n = KUEN Then

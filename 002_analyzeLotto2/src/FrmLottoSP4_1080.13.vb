@@ -1,6 +1,20 @@
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The grid columns of the number, its first amount and the mode of its second amount.
+    Private Const C_NUM1 As Integer = 1
+    Private Const C_jum1 As Integer = 3
+    Private Const C_jum2 As Integer = 4
+
+    ''' <summary>
+    ''' The bet kind that a new row is saved under: the one Label1 shows.
+    ''' </summary>
+    Private ReadOnly Property มุม As String
+        Get
+            Return Label1.Text
+        End Get
+    End Property
+
     Private Sub C1FlexGrid1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DG.KeyDown
         If Server_STATUS = "DISABLE" And program_login_mode <> "admin" Then
             MessageBox.Show("gardadex ปิดระบบชั่วคราว", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Error)

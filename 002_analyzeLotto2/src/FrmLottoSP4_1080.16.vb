@@ -7,6 +7,14 @@ Imports System.Data.SqlClient
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The bet kind each row is saved under, and the insert and delete marks of a saved row.
+    Private Const vbUP As String = MYSQLprogram.UP
+    Private Const vbDOWN As String = MYSQLprogram.DOWN
+    Private Const vbTOD As String = MYSQLprogram.TOD
+    Private Const vbGROUP As String = MYSQLprogram.GROUP
+    Private Const redColor As String = C_D
+    Private Const blackColor As String = C_U
+
     ''' <summary>
     ''' Checks and stores one grid row after an edit. CCC.r1 is the row and CCC.c1 the edited
     ''' column. Rows whose column 1 holds UP, DOWN, TOD or GROUP are skipped. Column 6 is the key

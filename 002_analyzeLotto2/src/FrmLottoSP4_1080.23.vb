@@ -7,6 +7,15 @@ Imports System.Data.OleDb
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The report kinds of BeforeReport, as FrmLottoSP4's Constants names them.
+    Private Const Return2โต As String = Constants.M4
+    Private Const Return3บน As String = Constants.M3
+    Private Const Return3ล่าง As String = Constants.L61
+    Private Const ReturnVariable2 As String = Constants.L72
+    Private Const ReturnVariable1 As String = Constants.L62
+    Private Const Return2ล่าง As String = Constants.L71
+    Private Const Return2Variable As String = Constants.M2
+
     Public Sub BeforeReportWin(Optional MM As String = "", Optional cust_id As String = "")
         ' Clearing first makes each call replace the report rows; repeated calls would
         ' otherwise stack duplicates.

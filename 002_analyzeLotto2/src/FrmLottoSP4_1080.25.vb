@@ -13,6 +13,21 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The marks in columns 7 and 8 that a click turns into inserting or deleting the row.
+    Private Const C_D As String = "Ins"
+    Private Const C_U As String = "Del"
+    ' The table the rows of this form are saved to.
+    Private Const มาตราฐาน_TB As String = "list_no"
+
+    ''' <summary>
+    ''' The MySQL database that holds the customer table.
+    ''' </summary>
+    Private ReadOnly Property ชื่อฐานข้อมูล As String
+        Get
+            Return MSSQL.MysqlDatabase
+        End Get
+    End Property
+
 
     Private Sub TextBoxX2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX1.LostFocus, TextBoxX2.LostFocus
         If sender.Name = TextBoxX1.Name Then

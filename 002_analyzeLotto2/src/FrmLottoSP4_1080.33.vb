@@ -1,6 +1,8 @@
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private ReadOnly ลิขซิท__0 As String = Application.ProductName
+
     ''' <summary>
     ''' This disables all three stake boxes and empties the number. The error message shows only
     ''' when art is True. In money mode the stake texts are kept.

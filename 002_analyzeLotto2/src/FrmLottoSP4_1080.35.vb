@@ -5,6 +5,12 @@ Imports System.IO
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The kind of a row that takes away (ลบ) or adds to a number, and the insert its rows are
+    ' saved with: number, amount, mode, second amount, kind, machine, key, customer, sheet.
+    Private Const DB_ZOOM As String = "ลบ"
+    Private Const DB_ADJ As String = "ปรับ"
+    Private Const Sql_Save As String = "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`new_red`,`รหัสบุคคล`,`แผ่น`) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')"
+
 #Region " Drag & drop form A500 "
     Private Sub ทำToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ทำToolStripMenuItem.Click
         Dim ds As DataSet
