@@ -5,6 +5,15 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The login mode that only sends data out, which keeps the machine panel, and the name of
+    ' the button of this machine in it.
+    Private Const DATAOUTONLY As String = "DATAOUTONLY"
+    Private Const mainPC As String = "MAIN"
+    ' The machines of this customer, one row each, named in column com.
+    Private Const strselect_com As String = "SELECT * FROM coms ORDER BY ID ASC"
+    Private Const com As String = "COM_SYSNAME"
+    Private ReadOnly cMsgTitleCompany As String = Application.ProductName
+
 
     ''' <summary>
     ''' Builds the workstation buttons and the com_use menu from strselect_com. This method can run

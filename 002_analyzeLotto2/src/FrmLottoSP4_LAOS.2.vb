@@ -14,12 +14,12 @@ Partial Public Class FrmLottoSP4_LAOS
 
         If USE_SSSSOOUND Then
             If Trim(USE_SOUND_NO) = "000000" Then
-                ProcessThreadSound6(SoundFile)
+                ProcessThreadSound6(n)
             ElseIf Trim(USE_SOUND_NO) = "111111" Then
                 ProcessThreadSound7()
             Else
                 If USE_SOUND_THREAD Then
-                    SOUND_CHAR = SoundFile
+                    SOUND_CHAR = n
                 Else
                     ProcessThreadSound()
                 End If
@@ -114,54 +114,54 @@ Partial Public Class FrmLottoSP4_LAOS
         ' Matches exact, case-sensitive names, so ".MP3" and ".Mp3" spellings must match the
         ' caller. A digit plays the player one number above it, for example "0.Mp3" plays
         ' NoTread_Sound1. Unknown names play nothing.
-        If SoundFile = ".Mp3" Then
+        If n = ".Mp3" Then
             NoTread_Sound0.Play()
-        ElseIf SoundFile = "0.Mp3" Then
+        ElseIf n = "0.Mp3" Then
             NoTread_Sound1.Play()
-        ElseIf SoundFile = "1.Mp3" Then
+        ElseIf n = "1.Mp3" Then
             NoTread_Sound2.Play()
-        ElseIf SoundFile = "2.Mp3" Then
+        ElseIf n = "2.Mp3" Then
             NoTread_Sound3.Play()
-        ElseIf SoundFile = "3.Mp3" Then
+        ElseIf n = "3.Mp3" Then
             NoTread_Sound4.Play()
-        ElseIf SoundFile = "4.Mp3" Then
+        ElseIf n = "4.Mp3" Then
             NoTread_Sound5.Play()
-        ElseIf SoundFile = "5.Mp3" Then
+        ElseIf n = "5.Mp3" Then
             NoTread_Sound6.Play()
-        ElseIf SoundFile = "6.Mp3" Then
+        ElseIf n = "6.Mp3" Then
             NoTread_Sound7.Play()
-        ElseIf SoundFile = "7.Mp3" Then
+        ElseIf n = "7.Mp3" Then
             NoTread_Sound8.Play()
-        ElseIf SoundFile = "8.Mp3" Then
+        ElseIf n = "8.Mp3" Then
             NoTread_Sound9.Play()
-        ElseIf SoundFile = "HAN.Mp3" Then
+        ElseIf n = "HAN.Mp3" Then
             NoTread_SoundHan.Play()
-        ElseIf SoundFile = "JUD.Mp3" Then
+        ElseIf n = "JUD.Mp3" Then
             NoTread_SoundJUD.Play()
-        ElseIf SoundFile = "KUNLANG.Mp3" Then
+        ElseIf n = "KUNLANG.Mp3" Then
             NoTread_SoundKUNLANG.Play()
-        ElseIf SoundFile = "KAB.Mp3" Then
+        ElseIf n = "KAB.Mp3" Then
             NoTread_SoundKAB.Play()
-        ElseIf SoundFile = "3TOD.Mp3" Then
+        ElseIf n = "3TOD.Mp3" Then
             NoTread_Sound3TOD.Play()
-        ElseIf SoundFile = "KAB.Mp3" Then
+        ElseIf n = "KAB.Mp3" Then
             NoTread_SoundKAB.Play()
-        ElseIf SoundFile = "taokub.Mp3" Then
+        ElseIf n = "taokub.Mp3" Then
             NoTread_Soundtaokub.Play()
-        ElseIf SoundFile = "BON.MP3" Then
+        ElseIf n = "BON.MP3" Then
             NoTread_SoundBON.Play()
-        ElseIf SoundFile = "LANG.MP3" Then
+        ElseIf n = "LANG.MP3" Then
             NoTread_SoundLANG.Play()
-        ElseIf SoundFile = "TOD.MP3" Then
+        ElseIf n = "TOD.MP3" Then
             NoTread_SoundTOD.Play()
-        ElseIf SoundFile = "SUD.Mp3" Then
+        ElseIf n = "SUD.Mp3" Then
             NoTread_SoundSUD.Play()
-        ElseIf SoundFile = "3LANG.Mp3" Then
+        ElseIf n = "3LANG.Mp3" Then
             NoTread_Sound3LANG.Play()
-        ElseIf SoundFile = "GIN.Mp3" Then
-        ElseIf SoundFile = "PEOPLE.Mp3" Then
+        ElseIf n = "GIN.Mp3" Then
+        ElseIf n = "PEOPLE.Mp3" Then
             NoTread_SoundPEOPLE.Play()
-        ElseIf SoundFile = "PAGE.Mp3" Then
+        ElseIf n = "PAGE.Mp3" Then
             NoTread_SoundPAGE.Play()
         End If
 

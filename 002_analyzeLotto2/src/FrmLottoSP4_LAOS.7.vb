@@ -6,6 +6,14 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The kind each saved row takes, from the section Label1 shows.
+    Private Const TYPE_3_TOP As String = "ตรง"
+    Private Const TYPE_3_BOT As String = "โต"
+    Private Const TYPE_3_TOD As String = "โต๊ด"
+    Private Const TYPE_3_GROUP As String = "กลุ่ม"
+    ' The time stamp at the head of a row key.
+    Private Const DATE_FORMAT_SAVE As String = "yyyy-MM-dd HH:mm:ss"
+
     ''' <summary>
     ''' Checks the grid row of the edited range's top row (r1) and saves or deletes its bet; c1
     ''' decides which column's edit is handled. Column 6 holds the NUM_TIME key that links the row

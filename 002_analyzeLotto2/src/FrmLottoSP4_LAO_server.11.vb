@@ -1,6 +1,12 @@
 Partial Public Class FrmLottoSP4_LAO_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The report kinds that BeforeReport takes for the three-digit, two-digit lower and
+    ' three-digit tod reports.
+    Private Const UPTOP As String = "名号2"
+    Private Const DOWNTOP As String = "邊"
+    Private Const _3ตรง As String = "邊1"
+
     '******************เก็บรหัสประเภท รหัสข้อความ รหัสกลุ่ม************************
     '******************เช็คค่า event rowcheck*************************************
     '******************เก็บรหัสบุคคลที่เลือก****************************************

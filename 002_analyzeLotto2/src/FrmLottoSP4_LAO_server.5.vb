@@ -9,6 +9,14 @@ Imports C1.C1Excel
 Partial Public Class FrmLottoSP4_LAO_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The kind each saved row of this form carries (modename), read back to find its section,
+    ' and the kind of a one-digit bet, which adds nothing to the two-digit totals.
+    Private Const ชื่อแทง As String = "x"
+    Private Const ชื่อแทง_ As String = "y"
+    Private Const ชื่อแทง__ As String = "z"
+    Private Const ชื่อแทง___ As String = "g"
+    Private Const ชื่อ_เลขตัวเดียว_บาท As String = "1"
+
 
     Private Sub ProcessThread()
 

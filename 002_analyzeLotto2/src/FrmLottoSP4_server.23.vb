@@ -47,7 +47,7 @@ Partial Public Class FrmLottoSP4_server
 
                 ' CInt rounds half to even, so 12.5 is stored as 12 and 13.5 as 14. A value beyond
                 ' Int32 throws and is swallowed by the Catch before anything is saved.
-                LottoModule.connect("UPDATE BillLotto SET qty=" & LottoModule.sql_servertime & ",cost=" & CInt(qty_value) & " WHERE id=" & VER)
+                LottoModule.connect("UPDATE BillLotto SET qty=" & LottoModule.get_sql_servertime() & ",cost=" & CInt(qty_value) & " WHERE id=" & VER)
 
                 For i = 0 To LottoModule.data_local.DataInDB.Rows.Count - 1
                     ' Column 10 holds the record id, and only the first cached row with that id is
@@ -94,7 +94,7 @@ Partial Public Class FrmLottoSP4_server
                     Exit Sub
                 End If
 
-                LottoModule.connect("UPDATE BillLotto SET qty=" & LottoModule.sql_servertime & ",cost2=" & CInt(qty_value) & " WHERE id=" & VER)
+                LottoModule.connect("UPDATE BillLotto SET qty=" & LottoModule.get_sql_servertime() & ",cost2=" & CInt(qty_value) & " WHERE id=" & VER)
 
                 For i = 0 To LottoModule.data_local.DataInDB.Rows.Count - 1
                     If LottoModule.data_local.DataInDB.Rows(i)("id") = VER Then

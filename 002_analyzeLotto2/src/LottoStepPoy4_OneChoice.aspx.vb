@@ -24,6 +24,10 @@ Imports System.Drawing.Drawing2D
 Partial Public Class FrmLottoSP4_LAOS
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The Database_Mode of an Access file and of SQL Server, which take TOP 1 in place of LIMIT.
+    Private Const OPEN_FILE_ACCESS_NAME As String = "MSSQLSERVER2008"
+    Private Const OPEN_FILE_SQL_NAME As String = "SQL_SERVER"
+
 
 
 
