@@ -1,6 +1,11 @@
 Partial Public Class FrmLottoSP4_SEMI
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The server state that closes betting, and the login mode that may still bet then.
+    Private Const OFF As String = "OFF"
+    Private Const ADDMIN As String = "ADMIN"
+    Private ReadOnly OVER_LIMITx As String = Application.ProductName
+
     ''' <summary>
     ''' Adds the bet typed in Tnum to DG, one row per amount or amount pair. When CheckBoxกลับ is
     ''' ticked it also adds the swapped 2-digit number or the other orderings of a 3-digit number.

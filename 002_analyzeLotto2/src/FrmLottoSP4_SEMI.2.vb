@@ -1,6 +1,29 @@
 Partial Public Class FrmLottoSP4_SEMI
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The columns of data_local.DataInDBsemi that SUM reads: the number, its amount, the mode of
+    ' the second amount, the second amount, the kind, the customer and the sheet.
+    Private Const c_type As Integer = 0
+    Private Const c_amount As Integer = 1
+    Private Const c_typeLotto As Integer = 2
+    Private Const c_price As Integer = 3
+    Private Const c_number As Integer = 4
+    Private Const c_idReq As Integer = 6
+    Private Const c_page As Integer = 7
+    ' The kinds a limited row is saved under (STRMODE), and the modes of a second amount.
+    Private Const MODE_UP As String = "อั้นบน"
+    Private Const MODE_DOWN As String = "อั้นล่าง"
+    Private Const MODE_TOD As String = "อั้นโต๊ด"
+    Private Const MODE_GROUP As String = "อั้นกลุ่ม"
+    Private Const MODE_TOP As String = "แม่+"
+    Private Const MODE_BOTTOM As String = "M-"
+    Private Const MODE_BACK As String = "M+"
+    ' The marks of a two-digit number that stands for several: ** for the ten doubles, * before
+    ' or after a digit for its ten numbers, and / for the nineteen that hold a digit.
+    Private Const twoUpTodHead As String = "**"
+    Private Const RUN_MARK As String = "*"
+    Private Const DOOR_MARK As String = "/"
+
     ''' <summary>
     ''' Walks DataInDBsemi in row order and adds each bet row to the form-level totals. The
     ''' totals are only added to here, never reset, so a second run on the same rows counts them

@@ -5,6 +5,9 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoSP4_SEMI
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' An amount typed as this counts as 0.
+    Private Const ZeroValueNumber As String = "-"
+
     ''' <summary>
     ''' Convert.ToString turns Nothing into "", so empty cells are stored as empty strings. The
     ''' result is escaped only for use inside quoted MySQL literals.

@@ -14,6 +14,13 @@ Imports LottoModule.MyClasses
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The price types of the tod and group sections, and the reports that join the upper
+    ' section with the group or the lower one.
+    Private Const TD As String = "TD"
+    Private Const TG As String = "TG"
+    Private Const ONE_TECH As String = "AG"
+    Private Const LOOPP As String = "AB"
+
     ''' <summary>
     ''' Rebuilds DataInReport from DataInDB_SEMI_NEWW, keeping only rows that match the price
     ''' category MM and, if given, customer cust_id. An empty MM keeps every category. An MM value

@@ -3,6 +3,11 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The server state that closes betting and the login mode that may still change it.
+    Private Const STATUS_CLOSING As String = "CLOSE"
+    Private Const module_MODE_DATA_INPUT As String = "ADMIN"
+    Private ReadOnly program_name As String = Application.ProductName
+
 
 #Region "SET DG "
     Private Sub DG_Click(sender As Object, e As System.EventArgs) Handles DG.Click

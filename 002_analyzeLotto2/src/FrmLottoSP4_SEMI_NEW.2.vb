@@ -4,6 +4,33 @@ Imports System.Threading
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The values of n that ProcessThreadSound plays, the same keys as ProcessThreadSound6.
+    Private Const SOUND_0 As String = "0"
+    Private Const SOUND_1 As String = "1"
+    Private Const SOUND_2 As String = "2"
+    Private Const SOUND_3 As String = "3"
+    Private Const SOUND_4 As String = "4"
+    Private Const SOUND_5 As String = "5"
+    Private Const SOUND_6 As String = "6"
+    Private Const SOUND_7 As String = "7"
+    Private Const SOUND_8 As String = "8"
+    Private Const SOUND_9 As String = "9"
+    Private Const SOUND_Hun As String = "han"
+    Private Const SOUND_Jud As String = "jud"
+    Private Const SOUND_Kun As String = "kunlang"
+    Private Const SOUND_Kab As String = "kab"
+    Private Const SOUND_3T As String = "sam"
+    Private Const SOUND_FUND As String = "tao"
+    Private Const SOUND_TAOKUB As String = "taokub"
+    Private Const SOUND_BON As String = "bon"
+    Private Const SOUND_LANG As String = "llang"
+    Private Const SOUND_TOD As String = "ttod"
+    Private Const SOUND_SUD As String = "laksud"
+    Private Const SOUND_3LANG As String = "lang"
+    Private Const SOUND_9999 As String = "part0"
+    Private Const SOUND_PEOPLE As String = "people"
+    Private Const SOUND_PAGE As String = "page"
+
 #Region "   save load อย่างง่าย"
     ''' <summary>
     ''' Writes one value per line in a fixed order (1 money, 2-7 bet types, 8 panel, 9 calculation,
@@ -186,7 +213,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             If USE_SOUND_THREAD Then
                 ' Threaded mode only stores the cue in SOUND_CHAR; nothing is played during this
                 ' call.
-                SOUND_CHAR = SOUND_CURRENT
+                SOUND_CHAR = n
             Else
                 ' Direct mode plays on the calling thread.
                 ProcessThreadSound()
@@ -205,56 +232,56 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
     Private Sub ProcessThreadSound()
 
         ' The first matching constant wins, and a value that matches none plays nothing.
-        If SOUND_CURRENT = SOUND_0 Then
+        If n = SOUND_0 Then
             NoTread_Sound0.Play()
-        ElseIf SOUND_CURRENT = SOUND_1 Then
+        ElseIf n = SOUND_1 Then
             NoTread_Sound1.Play()
-        ElseIf SOUND_CURRENT = SOUND_2 Then
+        ElseIf n = SOUND_2 Then
             NoTread_Sound2.Play()
-        ElseIf SOUND_CURRENT = SOUND_3 Then
+        ElseIf n = SOUND_3 Then
             NoTread_Sound3.Play()
-        ElseIf SOUND_CURRENT = SOUND_4 Then
+        ElseIf n = SOUND_4 Then
             NoTread_Sound4.Play()
-        ElseIf SOUND_CURRENT = SOUND_5 Then
+        ElseIf n = SOUND_5 Then
             NoTread_Sound5.Play()
-        ElseIf SOUND_CURRENT = SOUND_6 Then
+        ElseIf n = SOUND_6 Then
             NoTread_Sound6.Play()
-        ElseIf SOUND_CURRENT = SOUND_7 Then
+        ElseIf n = SOUND_7 Then
             NoTread_Sound7.Play()
-        ElseIf SOUND_CURRENT = SOUND_8 Then
+        ElseIf n = SOUND_8 Then
             NoTread_Sound8.Play()
-        ElseIf SOUND_CURRENT = SOUND_9 Then
+        ElseIf n = SOUND_9 Then
             NoTread_Sound9.Play()
-        ElseIf SOUND_CURRENT = SOUND_Hun Then
+        ElseIf n = SOUND_Hun Then
             NoTread_SoundHan.Play()
-        ElseIf SOUND_CURRENT = SOUND_Jud Then
+        ElseIf n = SOUND_Jud Then
             NoTread_SoundJUD.Play()
-        ElseIf SOUND_CURRENT = SOUND_Kun Then
+        ElseIf n = SOUND_Kun Then
             NoTread_SoundKUNLANG.Play()
-        ElseIf SOUND_CURRENT = SOUND_Kab Then
+        ElseIf n = SOUND_Kab Then
             NoTread_SoundKAB.Play()
-        ElseIf SOUND_CURRENT = SOUND_3T Then
+        ElseIf n = SOUND_3T Then
             NoTread_Sound3TOD.Play()
-        ElseIf SOUND_CURRENT = SOUND_FUND Then
+        ElseIf n = SOUND_FUND Then
             NoTread_SoundKAB.Play()
-        ElseIf SOUND_CURRENT = SOUND_TAOKUB Then
+        ElseIf n = SOUND_TAOKUB Then
             NoTread_Soundtaokub.Play()
-        ElseIf SOUND_CURRENT = SOUND_BON Then
+        ElseIf n = SOUND_BON Then
             NoTread_SoundBON.Play()
-        ElseIf SOUND_CURRENT = SOUND_LANG Then
+        ElseIf n = SOUND_LANG Then
             NoTread_SoundLANG.Play()
-        ElseIf SOUND_CURRENT = SOUND_TOD Then
+        ElseIf n = SOUND_TOD Then
             NoTread_SoundTOD.Play()
-        ElseIf SOUND_CURRENT = SOUND_SUD Then
+        ElseIf n = SOUND_SUD Then
             NoTread_SoundSUD.Play()
-        ElseIf SOUND_CURRENT = SOUND_3LANG Then
+        ElseIf n = SOUND_3LANG Then
             NoTread_Sound3LANG.Play()
-        ElseIf SOUND_CURRENT = SOUND_9999 Then
+        ElseIf n = SOUND_9999 Then
             ' SOUND_9999 is matched explicitly and plays nothing.
             Exit Sub
-        ElseIf SOUND_CURRENT = SOUND_PEOPLE Then
+        ElseIf n = SOUND_PEOPLE Then
             NoTread_SoundPEOPLE.Play()
-        ElseIf SOUND_CURRENT = SOUND_PAGE Then
+        ElseIf n = SOUND_PAGE Then
             NoTread_SoundPAGE.Play()
         End If
     End Sub

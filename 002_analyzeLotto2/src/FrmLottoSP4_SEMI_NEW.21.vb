@@ -6,6 +6,8 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private Const SQL_DATETIME_LONG As String = "yyyy-MM-dd HH:mm:ss"
+
 
     Sub CHK_S()
         If Server_STATUS <> "ONLINE" Then

@@ -1,6 +1,15 @@
 Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The marks of a two-digit number that stands for several (** the ten doubles, * before or
+    ' after a digit its ten numbers, / the nineteen that hold a digit) and the modes of a second
+    ' amount: the lower number, or the number reversed.
+    Private Const vbRK_184 As String = "**"
+    Private Const vbRK_492 As String = "*"
+    Private Const vbRK_447 As String = "/"
+    Private Const vbRK_170 As String = "ล่าง"
+    Private Const vbRK_420 As String = "กลับ"
+
 
 
 #Region " SUM_UP "
