@@ -3,6 +3,28 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' What ButtonItem36 asks, runs and says when it wipes the bets.
+    Private Const MSG0105 As String = "ต้องการลบข้อมูลการแทงทั้งหมดใช่หรือไม่"
+    Private Const MSG0239 As String = "DELETE FROM datainDB"
+    Private Const MSG0433 As String = "DELETE FROM data_2tod"
+    Private Const MSG0313 As String = "DELETE FROM data_3tod"
+    Private Const MSG0252 As String = "ลบข้อมูลเรียบร้อยแล้ว"
+    ' The bet types that CheckAutoConvert converts, and what it shows while converting.
+    Private Const PLAY_2up As String = "2up"
+    Private Const PLAY_2down As String = "2down"
+    Private Const PLAY_3up As String = "3up"
+    Private Const PLAY_3todup As String = "3todup"
+    Private Const MSG0618 As String = "กำลังแปลงเลข"
+    Private Const MSG0659 As String = "กำลังแปลงวิ่งบน"
+    Private Const MSG0667 As String = "กำลังแปลงวิ่งล่าง"
+    Private Const MSG0675 As String = "กำลังแปลง 2 ตัวโต๊ด"
+    Private Const MSG0684 As String = "กำลังแปลง 3 ตัวโต๊ด"
+    ' The 3-digit rate, its first row when there is none, and the sheets (com) the converted
+    ' bets were saved under, so the next conversion takes the next sheet.
+    Private Const MsgHttp1pwZESLYfq As String = "SELECT * FROM rate_3tod"
+    Private Const MsgHttp1p As String = "INSERT INTO rate_3tod (rate) VALUES (1)"
+    Private Const MsgHttp15E3F6 As String = "SELECT page AS com FROM data_2tod UNION ALL SELECT page AS com FROM data_3tod"
+
 
     'ตัดต้น
     Private Sub ButtonItem36_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem36.Click

@@ -4,6 +4,15 @@ Imports System.Data.SqlClient
 Partial Public Class FrmLottoSP4_server
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The marks of a two-digit number that stands for several (** the ten doubles, * before or
+    ' after a digit its ten numbers, / the nineteen that hold a digit) and the modes of a second
+    ' amount: the lower number, or the tod of three digits.
+    Private Const STR_L2up As String = "**"
+    Private Const STR_L2_side As String = "*"
+    Private Const STR_L2up_tod As String = "/"
+    Private Const STR_L2down As String = "ล่าง"
+    Private Const STR_L3up_tod As String = "โต๊ด"
+
     ''' <summary>
     ''' Compared with the cust argument to decide whether the per-customer (_c) totals also grow.
     ''' </summary>
