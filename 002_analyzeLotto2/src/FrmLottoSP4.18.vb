@@ -165,7 +165,7 @@ Partial Public Class FrmLottoSP4
                     Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
                     connect(sqlins)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
-                    lastsong = "01.wav"
+                    n = "01.wav"
                     StartThreadSound()
                 Else
                     ' The database row is renamed to the server time so the old id no longer
@@ -180,7 +180,7 @@ Partial Public Class FrmLottoSP4
                     ' The grid keeps the previous id, and column 9 marks the row as updated.
                     DG.Item(CCC.r1, 6) = XNUM
                     DG.Item(CCC.r1, 9) = "Y"
-                    lastsong = "01.wav"
+                    n = "01.wav"
                     StartThreadSound()
                     ' Finds the cached row by the previous id. Only the first match is changed.
                     For row = 0 To data_local.DataInDB.Rows.Count - 1
@@ -229,7 +229,7 @@ Partial Public Class FrmLottoSP4
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
 
                     Else
@@ -240,7 +240,7 @@ Partial Public Class FrmLottoSP4
                         Dim sqlins = String.Format(sql_update_stamp, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
 
                         connect(sqlins)
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
                         DG.Item(CCC.r1, 6) = xnum
                         DG.Item(CCC.r1, 9) = "Y"
@@ -286,7 +286,7 @@ Partial Public Class FrmLottoSP4
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
                     Else
                         Dim stampid As String = get_sql_servertime()
@@ -299,7 +299,7 @@ Partial Public Class FrmLottoSP4
                         connect(sqlins)
                         DG.Item(CCC.r1, 6) = xnum
                         DG.Item(CCC.r1, 9) = "Y"
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
                         For row = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(row).Item("row_id") = xnum Then
@@ -343,7 +343,7 @@ Partial Public Class FrmLottoSP4
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
                     Else
                         Dim stampid As String = get_sql_servertime()
@@ -356,7 +356,7 @@ Partial Public Class FrmLottoSP4
                         connect(sqlins)
                         DG.Item(CCC.r1, 6) = xnum
                         DG.Item(CCC.r1, 9) = "Y"
-                        lastsong = "01.wav"
+                        n = "01.wav"
                         StartThreadSound()
                         For row = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(row).Item("row_id") = xnum Then

@@ -21,7 +21,7 @@ Partial Public Class FrmLottoSP4_1080
             Exit Sub
         End If
 
-        n_mode = ""
+        n = ""
         Dim KEY_INPUT As String
 
         'เลือกโหมดก่อน
@@ -201,7 +201,7 @@ Partial Public Class FrmLottoSP4_1080
                 End If
                 DG(DG.Row, 2) = "ปิด"
 
-                If e.KeyData = Keys.Enter Then n_mode = "{right}"
+                If e.KeyData = Keys.Enter Then n = "{right}"
                 If CStr(DG(DG.Row, C_jum1)) = "" And (e.KeyData = Keys.Multiply Or e.KeyData = (Keys.Shift Or Keys.D8)) And DG(DG.Row, 1) <> "" Then 'กดเพื่อใส่ประตู
                     DG(DG.Row, C_jum1) = "0"
                 End If
@@ -403,13 +403,13 @@ Partial Public Class FrmLottoSP4_1080
             End If
             searchLastMode()
             If MODE = UP Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = DOWN Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = TOD Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = GROUP Then
-                n_mode = "{down}"
+                n = "{down}"
             End If
         End If
         If KEY_INPUT = "/" Then 'กลับก่อน
@@ -418,7 +418,7 @@ Partial Public Class FrmLottoSP4_1080
                     DG(DG.Row, C_jum2) = artmode.th_rod
                     DG(DG.Row, 5) = 0
                     DG.Select(DG.Row, 5)
-                    n_mode = "{right}"
+                    n = "{right}"
 
                 ElseIf CStr(DG(DG.Row, C_NUM1)).Length = 2 Then
                     Dim x As Integer = DG.Row
@@ -468,13 +468,13 @@ Partial Public Class FrmLottoSP4_1080
                             connect(query)
                             data_local.DataInDB.AddDataInDBRow(DG(x + 1, 1), DG(x + 1, C_jum1), DG(x + 1, C_jum2), DG(x + 1, 5), มุม, com_use.Text, รหัสบุคคล, แผ่นที่, DG(x + 1, 6), "ข้อมูลใหม่", "")
                             DG.Select(x + 2, 1)
-                            n_mode = "{down}"
+                            n = "{down}"
                         Else
                             DG.Select(x, C_jum1)
-                            n_mode = ""
+                            n = ""
                         End If
                     Else
-                        n_mode = ""
+                        n = ""
                         KEY_INPUT = ""
                     End If
                 End If
@@ -488,7 +488,7 @@ Partial Public Class FrmLottoSP4_1080
                     DG(DG.Row + 1, 4) = artmode.th_rod
                     DG(DG.Row + 1, 5) = DG(DG.Row, 5)
                     DG.Select(DG.Row + 1, 5)
-                    n_mode = "{right}"
+                    n = "{right}"
                     keychange = True
                 End If
 
@@ -544,7 +544,7 @@ Partial Public Class FrmLottoSP4_1080
                             DG(DG.Row, 4) = artmode.rod
                             DG(DG.Row, 5) = 0
                             DG.Select(DG.Row, 5)
-                            n_mode = "{down}"
+                            n = "{down}"
                         Else
 
 
@@ -558,7 +558,7 @@ Partial Public Class FrmLottoSP4_1080
                             End Try
                             If B = "" Then
                                 DG.Select(x + 1, C_NUM1)
-                                n_mode = "{down}"
+                                n = "{down}"
                                 StartThreadSound()
                                 DG.Rows.Add()
                                 DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -578,7 +578,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -622,7 +622,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
 
 
@@ -637,7 +637,7 @@ Partial Public Class FrmLottoSP4_1080
                         End Try
                         If B = "" Then
                             DG.Select(x + 1, C_NUM1)
-                            n_mode = "{down}"
+                            n = "{down}"
                             StartThreadSound()
                             DG.Rows.Add()
                             DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -655,7 +655,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -706,9 +706,9 @@ Partial Public Class FrmLottoSP4_1080
                         DG.Select(DG.Row + 1, 5)
                     End If
                     If CStr(DG(DG.Row, 1)).Length = 2 Then
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
-                        n_mode = "{left}"
+                        n = "{left}"
                     End If
                     keychange = True
                 End If
@@ -768,12 +768,12 @@ Partial Public Class FrmLottoSP4_1080
                         End If
                         DG.Select(DG.Row, 5)
                         If CStr(DG(DG.Row, 1)).Length = 2 Then
-                            n_mode = "{right}"
+                            n = "{right}"
                             If ระบบบนไม่เอาตัวล่าง = True Then
-                                n_mode = "{down}"
+                                n = "{down}"
                             End If
                         ElseIf CStr(DG(DG.Row, 1)).Length = 3 Then
-                            n_mode = "{*}"
+                            n = "{*}"
                         End If
 
                     Else
@@ -785,7 +785,7 @@ Partial Public Class FrmLottoSP4_1080
                                     DG(DG.Row, 5) = 0
                                     DG.Select(DG.Row, 5)
 
-                                    n_mode = "{right}"
+                                    n = "{right}"
                                 Else
 
                                     Dim x As Integer = DG.Row
@@ -798,7 +798,7 @@ Partial Public Class FrmLottoSP4_1080
                                     End Try
                                     If B = "" Then
                                         DG.Select(x + 1, C_NUM1)
-                                        n_mode = "{down}"
+                                        n = "{down}"
                                         StartThreadSound()
                                         DG.Rows.Add()
                                         DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -814,7 +814,7 @@ Partial Public Class FrmLottoSP4_1080
                             DG(DG.Row, 4) = artmode.tod
                             DG(DG.Row, 5) = 0
                             DG.Select(DG.Row, 5)
-                            n_mode = "{*}"
+                            n = "{*}"
                         End If
                     End If
                 End If
@@ -825,7 +825,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
                         Dim x As Integer = DG.Row
                         Dim M As String = DG(DG.Row, C_jum1)
@@ -838,7 +838,7 @@ Partial Public Class FrmLottoSP4_1080
                         End Try
                         If B = "" Then
                             DG.Select(x + 1, C_NUM1)
-                            n_mode = "{down}"
+                            n = "{down}"
                             StartThreadSound()
                             DG.Rows.Add()
                             DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -856,7 +856,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -907,12 +907,12 @@ Partial Public Class FrmLottoSP4_1080
                         DG.Select(DG.Row + 1, 5)
                     End If
                     If CStr(DG(DG.Row, 1)).Length = 2 Then
-                        n_mode = "{right}"
+                        n = "{right}"
                         If ระบบบนไม่เอาตัวล่าง = True Then
-                            n_mode = "{down}"
+                            n = "{down}"
                         End If
                     Else
-                        n_mode = "{*}"
+                        n = "{*}"
                     End If
                     keychange = True
                 End If
@@ -937,8 +937,8 @@ Partial Public Class FrmLottoSP4_1080
                 End If
             End If
         End If
-        If n_mode = "" Then
-            n_mode = KEY_INPUT
+        If n = "" Then
+            n = KEY_INPUT
         End If
         If CheckBox1.Checked Then
             StartThreadSound()

@@ -177,7 +177,7 @@ Partial Public Class FrmLottoSP4_1080
                     รหัสบุคคล, แผ่นที่, _
                     DG.Item(CCC.r1, 6), "0", _
                     "เลขไม่ผ่าน")
-                    เปิดเสียง = "เลขไม่ผ่าน"
+                    n = "เลขไม่ผ่าน"
                     Call StartThreadSound()
                 Else
                     ' A changed line sends one batch: an insert under the new key, the server-time
@@ -199,7 +199,7 @@ Partial Public Class FrmLottoSP4_1080
                     ' does not change.
                     DG.Item(CCC.r1, 6) = red
                     DG.Item(CCC.r1, 9) = "0"
-                    เปิดเสียง = "เลขไม่ผ่าน"
+                    n = "เลขไม่ผ่าน"
                     Call StartThreadSound()
                     ' Only the first DataInDB row with the old key is updated.
                     For i = 0 To data_local.DataInDB.Rows.Count - 1
@@ -261,7 +261,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -275,7 +275,7 @@ Partial Public Class FrmLottoSP4_1080
                                             SqlText(DG.Item(CCC.r1, 5)), SqlText(str), SqlText(com_use.Text), _
                                             SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         Call connect(sql)
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
@@ -337,7 +337,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -353,7 +353,7 @@ Partial Public Class FrmLottoSP4_1080
                         Call connect(sql)
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         For i = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(i).Item("เลขที่") = red Then
@@ -413,7 +413,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -429,7 +429,7 @@ Partial Public Class FrmLottoSP4_1080
                         Call connect(sql)
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         For i = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(i).Item("เลขที่") = red Then

@@ -142,7 +142,7 @@ Partial Public Class FrmLottoSP4_LAOS
                 ' แผ่นที่, and the flags come as "1","0". Keep both lists in step when either
                 ' changes.
                 data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
-                change_text_sound = "text"
+                n = "text"
                 StartThreadSound()
             Else
                 Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
@@ -154,7 +154,7 @@ Partial Public Class FrmLottoSP4_LAOS
                 DG.Item(CCC.r1, 6) = GETNUMBERTIME
                 ' On this path column 9 is "0", while a fresh insert leaves "1".
                 DG.Item(CCC.r1, 9) = "0"
-                change_text_sound = "text"
+                n = "text"
                 StartThreadSound()
                 For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
                     ' Only the first row with a matching key is updated. NUM_TIME is rewritten
@@ -206,7 +206,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     connect(sqlstr)
 
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
 
                 Else
@@ -214,7 +214,7 @@ Partial Public Class FrmLottoSP4_LAOS
 
                     Dim sqlstrA As String = String.Format(strSql, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstrA)
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
@@ -263,7 +263,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstr)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
                 Else
                     Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
@@ -272,7 +272,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     connect(sqlstrA)
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
                     For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
                         If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then
@@ -318,7 +318,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstr)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
                 Else
                     Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
@@ -327,7 +327,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     connect(sqlstrA)
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
-                    change_text_sound = "text"
+                    n = "text"
                     StartThreadSound()
                     For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
                         If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then

@@ -379,8 +379,25 @@ Partial Public Class FrmLottoSP4_server
         Me.Close()
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+    Private Sub F10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Panel3.Visible = Not Panel3.Visible
+    End Sub
+
+    ''' <summary>
+    ''' Clears the amounts that a three-digit number may not carry: the tod amount (column 5) of
+    ''' one under UP whose mode is the three-digit tod, and the amount (column 3) of one under TOD.
+    ''' A row whose column 1 is UP, DOWN, TOD or GROUP starts the section of the rows below it.
+    ''' </summary>
+    Sub Clear3TOD()
+        Dim section As String = ""
+        For i As Integer = 1 To DG.Rows.Count - 1
+            If DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP Then
+                section = DG(i, 1)
+            ElseIf CStr(DG(i, 1)).Length = 3 Then
+                If section = UP And CStr(DG(i, 4)) = STR_L3up_tod Then DG(i, 5) = 0
+                If section = TOD Then DG(i, 3) = 0
+            End If
+        Next
     End Sub
 
     ''' <summary>

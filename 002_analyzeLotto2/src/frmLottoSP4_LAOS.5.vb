@@ -15,7 +15,7 @@ Partial Public Class FrmLottoSP4_LAOS
             MessageBox.Show("ไม่พบข้อมูลบน Server ไม่สามารถบันทึกได้", "พบข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        sendnumber = ""
+        n = ""
         ' Rows whose column 1 holds a mode marker cannot be edited.
         If DG(DG.Row, 1) = UP Or DG(DG.Row, 1) = DOWN Or DG(DG.Row, 1) = TOD Or DG(DG.Row, 1) = GROUP Then
             Exit Sub
@@ -269,7 +269,7 @@ ENDNEWKEY:
                 Dim flag As Boolean = False
 
                 If e.KeyData = Keys.Return Then
-                    sendnumber = "มอบหมาย"
+                    n = "มอบหมาย"
 
 
                     ' In this mode the stake defaults to "1". A second Enter is sent so the row is
@@ -399,13 +399,13 @@ ENDNEWKEY:
             searchLastMode()
 
             If MODE = UP Then
-                sendnumber = "สามตัวบน"
+                n = "สามตัวบน"
             ElseIf MODE = DOWN Then
-                sendnumber = "สามตัวบน"
+                n = "สามตัวบน"
             ElseIf MODE = TOD Then
-                sendnumber = "สามตัวบน"
+                n = "สามตัวบน"
             ElseIf MODE = GROUP Then
-                sendnumber = "สามตัวบน"
+                n = "สามตัวบน"
             End If
         End If
 
@@ -487,9 +487,9 @@ ENDNEWKEY:
             End If
         End If
 
-        ' sendnumber keeps the word set for Enter or *, and otherwise holds the typed character.
-        If sendnumber = "" Then
-            sendnumber = key
+        ' n keeps the word set for Enter or *, and otherwise holds the typed character.
+        If n = "" Then
+            n = key
         End If
         If ButtonSound.Text = "ตั้งค่าไม่เปิดเสียง" Then
             StartThreadSound()
