@@ -226,7 +226,7 @@ Partial Public Class frmMain1
     End Sub
 
     Private Sub ButtonItem40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem40.Click
-        Dim F As New FrmLottoSP4_server2
+        Dim F As New FrmLottoSP4_server
         Dim sz As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
         ' A screen 1436 or wider gets width 1436. From 1068 up to that, the form is screen width
         ' minus 40, so 1280 gives 1240. Narrower screens keep the designer width.
