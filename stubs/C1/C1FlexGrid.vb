@@ -556,6 +556,11 @@ Namespace C1.Win.C1FlexGrid
             End Set
         End Property
 
+        ''' <summary>Select with the flag that brings the cell into view, which Select does anyway.</summary>
+        Public Overloads Sub [Select](ByVal row As Integer, ByVal col As Integer, ByVal show As Boolean)
+            [Select](row, col)
+        End Sub
+
         ''' <summary>Scrolls so that the row is shown.</summary>
         Public Sub ShowCell(ByVal row As Integer, ByVal col As Integer)
             If row < Rows.Fixed Then Return
