@@ -5,13 +5,10 @@ Partial Public Class FrmLottoSP4_LAOS
 
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim ตัวคูณ As Decimal
 
-    Dim รหัสบุคคล As String
-    Dim บังคับปิด As Boolean
 
     Private Sub Form1_Load(ByVal sender As Object, _
-           ByVal e As System.EventArgs)
+           ByVal e As System.EventArgs) Handles MyBase.Load
         ' These price globals are cleared every time this form opens, so no value set before it
         ' opened carries over.
         LAO_PRICE4ตรง = Nothing
