@@ -41,6 +41,26 @@ Partial Class FrmTOPkeep
     End Function
 End Class
 
+' Three entry screens hide strings behind a key that is not a number: a list of keys, or text.
+' Each hands its key back as it is.
+Partial Class FrmLottoSP4_server
+    Private Shared Function DesEncrypt(ByVal key As String) As String
+        Return key
+    End Function
+End Class
+
+Partial Class FrmLottoSP4_LAOS
+    Private Shared Function Base64Decode(ByVal key As String) As String
+        Return key
+    End Function
+End Class
+
+Partial Class FrmLottoSP4_SEMI_NEW
+    Private Shared Function CheckNulltoSpaceInTextboxAndConvert(ByVal key As String) As String
+        Return key
+    End Function
+End Class
+
 Friend Class StringTable
     Friend Shared Function GetString(ByVal key As Integer) As String
         Return HiddenString.Text(key)
