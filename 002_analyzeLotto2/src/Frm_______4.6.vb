@@ -207,7 +207,7 @@ Partial Public Class Frm_สู้รวม4
                                             aString = aString & wtf
                                         Next
                                         Dim b As Boolean = False
-                                        For num = 0 To listStr.Count - 1 'ถ้ามีตัวที่ซ้ำ
+                                        For num As Integer = 0 To listStr.Count - 1 'ถ้ามีตัวที่ซ้ำ
                                             If listStr.Item(num) = aString Then
                                                 b = True
                                             End If
