@@ -1,7 +1,7 @@
 Partial Public Class Formความเสี่ยง
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub Formความเสี่ยง_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Formความเสี่ยง_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Enabling the timer here instead of calculating directly lets the form paint first, so
         ' the long recalculation starts only after the window is up.
         Timer1.Enabled = True

@@ -166,7 +166,7 @@ Partial Public Class FrmBalanceAll
         Next
     End Sub
 
-    Private Sub FrmBalanceAll_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FrmBalanceAll_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Stops the timer so it does not keep ticking while the form closes.
         Me.Timer2.Enabled = False
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class FrmBalanceAll
 
 
 
-    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ButtonX1.Text = "ทดสอบ"
 
 

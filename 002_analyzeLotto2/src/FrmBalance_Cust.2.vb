@@ -7,7 +7,7 @@ Partial Public Class FrmBalance_Cust
     ''' Shows the draw name from the first row of g_lotto_win, fills both lists, then sizes the
     ''' window for small screens.
     ''' </summary>
-    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim ds_win As DataSet = connect("select * from g_lotto_win ")
         ' With no rows, LabelWin keeps its designer text.

@@ -5,7 +5,7 @@ Imports CrystalDecisions.Shared
 Partial Public Class FrmBalance_Cust_old
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         loadcust()
         ' loadcust_price only updates items already in ListView2, so it has to run after loadcust

@@ -275,7 +275,7 @@ Partial Public Class FrmLottoMain
 
     End Sub
 
-    Private Sub FrmLottoMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Gives the main menu items back their state, then stops Timer1, which set_cust_doIT
         ' starts.
         frmMain1.m1.Checked = False

@@ -21,7 +21,7 @@ Partial Public Class FrmLottoMain
     ''' On load this clears the working tables and totals, then forces the round count in round_time
     ''' to match the mode chosen in Formถามปะหน้า. The timer starts only at the end.
     ''' </summary>
-    Private Sub FrmPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmMain1.Cursor = Cursors.Default
         Dim rs As DataSet = connect("select * from  data_store where store_id=")
         If rs.Tables(0).Rows.Count = 0 Then

@@ -101,7 +101,7 @@ Partial Public Class FrmLottoMainF5
         Application.DoEvents()
     End Sub
 
-    Private Sub FrmLottoMainF5_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLottoMainF5_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ProgressBarX1.Maximum = 1
         ProgressBarX1.Value = 1
 

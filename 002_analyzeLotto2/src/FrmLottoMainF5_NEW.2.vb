@@ -75,7 +75,7 @@ Partial Public Class FrmLottoMainF5_NEW
         End If
 
     End Function
-    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim I As Integer
         Dim SUMPOLD As Decimal
         Dim SUMPNEW As Decimal
@@ -120,11 +120,11 @@ Partial Public Class FrmLottoMainF5_NEW
 
     End Sub
 
-    Private Sub FrmLottoMainF5_NEW_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs)
+    Private Sub FrmLottoMainF5_NEW_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles Me.GiveFeedback
 
     End Sub
 
-    Private Sub FrmLottoMainF5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmLottoMainF5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     End Sub
 

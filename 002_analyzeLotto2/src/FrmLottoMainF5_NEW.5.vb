@@ -18,7 +18,7 @@ Partial Public Class FrmLottoMainF5_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Private Sub FrmLottoMainF5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmLottoMainF5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ProgressBarX1.Maximum = 1
         ProgressBarX1.Value = 1
 

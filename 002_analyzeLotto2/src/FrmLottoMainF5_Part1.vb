@@ -102,7 +102,7 @@ Partial Public Class FrmLottoMainF5
     ''' 100 in, 60 and 50 out gives 110 &gt; 100, so closing is cancelled and the cursor goes to
     ''' that row's column 2.
     ''' </summary>
-    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If isscreenShort = "" Then
             For i As Integer = 0 To DataGridView1.Rows.Count - 1
                 Dim totin As Decimal = 0
@@ -146,7 +146,7 @@ Partial Public Class FrmLottoMainF5
         End If
     End Sub
 
-    Private Sub FrmLottoMainF5_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmLottoMainF5_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     End Sub
 End Class

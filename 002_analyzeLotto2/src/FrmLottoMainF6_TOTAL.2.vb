@@ -19,14 +19,14 @@ Partial Public Class FrmLottoMainF6_TOTAL
         End If
 
     End Function
-    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
     ''' <summary>
     ''' Runs when the form opens: PanelEx3 is hidden first, then RunGrid and RunCus load the data,
     ''' and the window is maximized only after both have returned.
     ''' </summary>
-    Private Sub FrmLottoMainF5_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLottoMainF5_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PanelEx3.Visible = False
         ' The wait cursor stays up for both loads and goes back to the default only after RunCus
         ' returns.

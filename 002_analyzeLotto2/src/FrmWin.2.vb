@@ -81,7 +81,7 @@ Partial Public Class FrmWin
     ''' Closing is cancelled whenever chk returns False, so save runs only after the entries pass
     ''' chk and the form stays open for correction.
     ''' </summary>
-    Private Sub FrmWin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmWin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If chk() = False Then
             e.Cancel = True
             Exit Sub
@@ -92,7 +92,7 @@ Partial Public Class FrmWin
     ''' Pro_busy is True only while loadundata and LoadDA run; loadun runs after it is cleared, so
     ''' keep that order when adding load steps.
     ''' </summary>
-    Private Sub FrmWin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmWin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Pro_busy = True
         loadundata()
         LoadDA()

@@ -41,12 +41,12 @@ Partial Public Class Frm_สู้รวม
         Next
     End Sub
 
-    Private Sub FrmTOP_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Stops the refresh timer so it no longer ticks while the form is closing.
         TimerRefresh.Enabled = False
     End Sub
 
-    Private Sub FrmTOP_Load(sender As Object, e As EventArgs)
+    Private Sub FrmTOP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         arr2UPkeep.Clear()
         arr3UPkeep.Clear()
         arr2TODkeep.Clear()

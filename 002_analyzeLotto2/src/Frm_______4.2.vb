@@ -30,11 +30,11 @@ Partial Public Class Frm_สู้รวม4
     ''' <summary>
     ''' Turns the refresh timer off so its Tick cannot fire while the form is closing.
     ''' </summary>
-    Private Sub FrmTOP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         TimerRefresh.Enabled = False
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IS_OK = False
         L3tod_KEEP.Items.Clear()
         L2UP_KEEP.Items.Clear()
