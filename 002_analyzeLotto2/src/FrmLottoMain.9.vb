@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports System.IO.File
 Imports System.ServiceProcess
 Imports System.Management
 Partial Public Class FrmLottoMain
