@@ -204,7 +204,7 @@ Partial Public Class Frm_สู้รวม
                     For j = 0 To 9
                         arrList.Add(j & NX)
                     Next
-                    For c1 = 0 To 9
+                    For c1 As Integer = 0 To 9
                         Dim AriClick As Boolean = False
                         For cc As Integer = 0 To arrList.Count - 1
                             If arrList(cc) = NX(0) & c1 & NX(1) Then
