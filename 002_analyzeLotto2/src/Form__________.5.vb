@@ -19,7 +19,7 @@ Partial Public Class Formความเสี่ยง
             textold = L3TOD_เก็บ.Text
         ElseIf sender.name = L3DOWN_ได้.Name Then
             textold = L3DOWN_เก็บ.Text
-        ElseIf sender.name = L2UP_ได้.Name Then
+        ElseIf sender.name = L2UP_เสี่งได้.Name Then
             textold = L2UP_เก็บ.Text
         ElseIf sender.name = L2TOD_ได้.Name Then
             textold = L2TOD_เก็บ.Text
@@ -60,7 +60,7 @@ Partial Public Class Formความเสี่ยง
             L3DOWN_เก็บ.Text = kkk
             คำนวน3ล่าง()
 
-        ElseIf sender.name = L2UP_ได้.Name Then
+        ElseIf sender.name = L2UP_เสี่งได้.Name Then
             L2UP_เก็บ.Text = kkk
             คำนวน2บน()
 
