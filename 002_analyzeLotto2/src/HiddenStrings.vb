@@ -61,6 +61,37 @@ Partial Class FrmLottoSP4_SEMI_NEW
     End Function
 End Class
 
+' FrmLottoMainF6_TOTAL's report hides its cultures and number format behind
+' EncryptKBThaiSub.DeCode of the Data_Other texts: each text is its own name, handed back as it is.
+Friend NotInheritable Class EncryptKBThaiSub
+    Friend Shared Function DeCode(ByVal key As String) As String
+        Return key
+    End Function
+End Class
+
+Partial Class FrmLottoMainF6_TOTAL
+    Private Shared ReadOnly Data_Other As String = NameOf(Data_Other)
+    Private Shared ReadOnly Data_Other1 As String = NameOf(Data_Other1)
+    Private Shared ReadOnly Data_Other6 As String = NameOf(Data_Other6)
+    Private Shared ReadOnly Data_Other_UI As String = NameOf(Data_Other_UI)
+End Class
+
+' Frm_สู้รวม reads its texts and formats from numbered SEP members, each giving its own name.
+Partial Class Frm_สู้รวม
+    Private Shared ReadOnly SEP4 As String = NameOf(SEP4)
+    Private Shared ReadOnly SEP5 As String = NameOf(SEP5)
+    Private Shared ReadOnly SEP23 As String = NameOf(SEP23)
+    Private Shared ReadOnly SEP29 As String = NameOf(SEP29)
+    Private Shared ReadOnly SEP30 As String = NameOf(SEP30)
+    Private Shared ReadOnly SEP46 As String = NameOf(SEP46)
+    Private Shared ReadOnly SEP47 As String = NameOf(SEP47)
+    Private Shared ReadOnly SEP48 As String = NameOf(SEP48)
+    Private Shared ReadOnly SEP52 As String = NameOf(SEP52)
+    Private Shared ReadOnly SEP53 As String = NameOf(SEP53)
+    Private Shared ReadOnly SEP54 As String = NameOf(SEP54)
+    Private Shared ReadOnly SEP146 As String = NameOf(SEP146)
+End Class
+
 Friend Class StringTable
     Friend Shared Function GetString(ByVal key As Integer) As String
         Return HiddenString.Text(key)
