@@ -2,6 +2,11 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The grid styles that FrmBalance_Load adds: a loss, a large win and a small win.
+    Private Const STYLE4 As String = "RED2"
+    Private Const STYLE3 As String = "Green2"
+    Private Const STYLE5 As String = C06_CS_NAME
+
 
 
     ''' <summary>

@@ -8,6 +8,19 @@ Imports Microsoft.Office.Interop
 Partial Public Class FrmBalanceAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The queries of the sales, the numbers sold and the numbers passed on, the columns read from
+    ' them, the name of the light-green grid style, and the format of amounts that CDec reads back.
+    Private Const SQL_WIN_ALL As String = "SQL_WIN_ALL"
+    Private Const SQL_numAll As String = "SQL_numAll"
+    Private Const SQL_numCUT As String = "SQL_numCUT"
+    Private Const C02_NAME As String = "C02_NAME"
+    Private Const C03_vDG As String = "C03_vDG"
+    Private Const C04_NAME As String = "C04_NAME"
+    Private Const C05_vDG As String = "C05_vDG"
+    Private Const C_DIS As String = "C_DIS"
+    Private Const C06_CS_NAME As String = "C06_CS_NAME"
+    Private Const C09_Style As String = "#,##0.00"
+
 
 
     Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

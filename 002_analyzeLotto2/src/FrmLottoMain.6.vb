@@ -5,6 +5,10 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class FrmLottoMain
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The customer and vendor tables that SvaeEDIT updates.
+    Private Const tb_control_ds As String = "tb_control_ds"
+    Private Const tb_control_vendor As String = "tb_control_vendor"
+
 
     Public Sub SvaeEDIT()
 

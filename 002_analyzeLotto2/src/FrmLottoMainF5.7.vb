@@ -7,6 +7,9 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoMainF5
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The first value of the page marker that ButtonX5_Click and its twin set to 1 once a page holds rows.
+    Private Const VO As String = "VO"
+
     Private Sub ButtonX5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
         ดึง_45โต๊ด = False
         Dim MAX_ROW As DataSet

@@ -8,6 +8,11 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoMainF5_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The licence query and the two halves of the query of a customer's bets, which ButtonX5_Click runs.
+    Private Const txt_license As String = "txt_license"
+    Private Const txt_ReadingLotoInDB As String = "txt_ReadingLotoInDB"
+    Private Const txt_ReadingLotoInDB2 As String = "txt_ReadingLotoInDB2"
+
     Private Sub ButtonX5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
         Dim maxPage As Integer = 0
         Dim chkk As DataSet = connect(txt_license)

@@ -15,6 +15,10 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmLottoMainF5_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The formats of the totals: FORMAT_STRING with two decimals, FORMAT_STRING_NON_CDEC without.
+    Private Const FORMAT_STRING As String = "#,##0.00"
+    Private Const FORMAT_STRING_NON_CDEC As String = "#,##0"
+
 
     ''' <summary>
     ''' Recomputes the whole sheet from the grid: row totals in column 23, per-column totals,

@@ -1,6 +1,10 @@
 Partial Public Class FrmLottoMainF5_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The Database_Mode values of the MySQL server and of the Access file, as LottoModule names them.
+    Private Const constMySQL As String = "MYSQL"
+    Private Const constAccess As String = "ACCESS"
+
     Public Sub AUTOIN(ByVal RUN_CUST As String)
         ดึง_45โต๊ด = False
 

@@ -3,6 +3,9 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoMainF6_TOTAL
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The format of the totals, which CDec reads back.
+    Private Const DecimalFormat As String = "#,##0.00"
+
     Public Sub RunCus()
 
         ' This is reset because the running total below adds to the box's current text.

@@ -6,6 +6,14 @@ Imports System.Runtime.InteropServices.Marshal
 Partial Public Class Frm_สู้รวม
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table of semi bets and its columns, which the LOAD_SEMI_3Down, 2Tod and 3Tod tallies read.
+    Private Const TABLENAME As String = "TABLENAME"
+    Private Const FIELD_list_set As String = "list_set"
+    Private Const FIELD_price_list_33 As String = "price_list_33"
+    Private Const FIELD_price_list_23 As String = "price_list_23"
+    Private Const FIELD_type_list_33 As String = "type_list_33"
+    Private Const FIELD_type_list_23 As String = "type_list_23"
+
     ''' <summary>
     ''' Each item of L3down is found by its index, so the list must hold items 0 to 999 in number
     ''' order, and column 1 must hold a decimal total.

@@ -1,6 +1,10 @@
 Partial Public Class Frm_สู้รวม4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The canc values of the agent's and the special-price rows that the tod tallies count.
+    Private Const price_agent As String = "price_agent"
+    Private Const price_special As String = "price_special"
+
     ''' <summary>
     ''' Adds each row's stake to the L3down row whose position equals the number, so item n must
     ''' stand for number n until the final sort.

@@ -1,6 +1,9 @@
 Partial Public Class Frm_สู้รวม4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table of semi bets that the LOAD_SEMI_3Down, 2Tod and 3Tod tallies read.
+    Private Const tablename As String = "tablename"
+
 #Region "Semi"
   Sub LOAD_SEMI_3Down()
 

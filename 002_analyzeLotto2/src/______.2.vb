@@ -9,6 +9,9 @@ Imports DevComponents.DotNetBar.Metro
 Partial Public Class Frm_สู้รวม
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table of results that LOAD_SEMI_2UP tallies.
+    Private Const g_Result As String = "g_Result"
+
     ''' <summary>
     ''' Adds each semi2over bet into the L2up totals list. Nothing here resets the totals, so they
     ''' must already hold their starting values before the call.

@@ -3,6 +3,10 @@ Imports DevComponents.DotNetBar
 Partial Public Class Frm_สู้รวม4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table of combined-tally rules and its condition column, which LOAD_SEMI_2UP reads.
+    Private Const tab_haft_pay As String = "tab_haft_pay"
+    Private Const Lotto_Condition As String = "Lotto_Condition"
+
     Sub LOAD_SEMI_2UP()
         PanelEx1.Text = "2 ตัวบน"
 
