@@ -30,7 +30,7 @@ Partial Public Class FrmWin
     End Sub
 
 
-    Private Sub TextBoxX2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สองล่าง.KeyDown
         If e.KeyData = Keys.Up Then
             สามบน.Focus()
         ElseIf e.KeyData = Keys.Enter Then
@@ -40,7 +40,7 @@ Partial Public Class FrmWin
         End If
     End Sub
 
-    Private Sub TextBoxX3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามล่าง1.KeyDown
         If e.KeyData = Keys.Up Then
             สองล่าง.Focus()
         ElseIf e.KeyData = Keys.Enter Then
@@ -50,7 +50,7 @@ Partial Public Class FrmWin
         End If
     End Sub
 
-    Private Sub TextBoxX4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามล่าง2.KeyDown
         If e.KeyData = Keys.Up Then
             สามล่าง1.Focus()
         ElseIf e.KeyData = Keys.Enter Then
@@ -60,7 +60,7 @@ Partial Public Class FrmWin
         End If
     End Sub
 
-    Private Sub TextBoxX5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามหน้า1.KeyDown
         If e.KeyData = Keys.Up Then
             สามล่าง2.Focus()
         ElseIf e.KeyData = Keys.Enter Then
@@ -72,7 +72,7 @@ Partial Public Class FrmWin
     ''' <summary>
     ''' Last field in the chain: only Up moves focus, and Enter or Down leave it where it is.
     ''' </summary>
-    Private Sub TextBoxX6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามหน้า2.KeyDown
         If e.KeyData = Keys.Up Then
             สามหน้า1.Focus()
         End If

@@ -73,23 +73,23 @@ Partial Public Class FrmWin
 
     End Sub
 
-    Private Sub สองล่าง_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub สองล่าง_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สองล่าง.KeyUp
         loadun()
 
     End Sub
 
-    Private Sub สองล่าง_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub สองล่าง_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles สองล่าง.TextChanged
 
 
     End Sub
 
-    Private Sub สามล่าง1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub สามล่าง1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามล่าง1.KeyUp
         loadun()
 
 
     End Sub
 
-    Private Sub สามล่าง1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub สามล่าง1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles สามล่าง1.TextChanged
 
     End Sub
 
@@ -107,30 +107,30 @@ Partial Public Class FrmWin
 
     End Sub
 
-    Private Sub สามล่าง2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub สามล่าง2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามล่าง2.KeyUp
         loadun()
 
     End Sub
 
-    Private Sub สามล่าง2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub สามล่าง2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles สามล่าง2.TextChanged
 
     End Sub
 
-    Private Sub สามหน้า1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub สามหน้า1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามหน้า1.KeyUp
         loadun()
 
     End Sub
 
-    Private Sub สามหน้า1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub สามหน้า1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles สามหน้า1.TextChanged
 
     End Sub
 
-    Private Sub สามหน้า2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub สามหน้า2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles สามหน้า2.KeyUp
         loadun()
 
     End Sub
 
-    Private Sub สามหน้า2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub สามหน้า2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles สามหน้า2.TextChanged
 
     End Sub
 
