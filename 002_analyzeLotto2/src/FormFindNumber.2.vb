@@ -28,13 +28,13 @@ Partial Public Class FormFindNumber
     ''' Clear เลขจาก and ประเภทจาก so the next opening of the form starts without the previous
     ''' values.
     ''' </summary>
-    Private Sub FormFindNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormFindNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         เลขจาก = ""
         ประเภทจาก = ""
     End Sub
 
 
-    Private Sub FormFindNumber_Load(sender As Object, e As EventArgs)
+    Private Sub FormFindNumber_Load(sender As Object, e As EventArgs) Handles Me.Load
         ComboBox_order.SelectedIndex = 0
 
         ListView1.Items.Clear()

@@ -253,12 +253,12 @@ Partial Public Class frmImportExcelDataline
     End Sub
 
 
-    Private Sub frmImportExcelDataline_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmImportExcelDataline_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Call saveline(CheckBox1.Checked)
 
     End Sub
-    Private Sub frmImportExcelDataManual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmImportExcelDataManual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call loadline()
         ISOK = False
