@@ -1,4 +1,7 @@
 Public Class CUST_Frm2UP
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const G_ER_ID_SELECT As String = "G_ER_ID_SELECT"
+
     Public MODE = "2"
     Public PrintOnly As Boolean = False
     Private pay As Decimal = 0

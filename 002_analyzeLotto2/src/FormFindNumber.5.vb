@@ -1,5 +1,23 @@
 Partial Public Class FormFindNumber
     Inherits System.Windows.Forms.Form
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const BAK_TOOT As String = "BAK_TOOT"
+    Private Const DESCRIPTION_COL As String = "DESCRIPTION_COL"
+    Private Const GAIN_ACTUAL_COL As String = "GAIN_ACTUAL_COL"
+    Private Const GAIN_ACTUAL_TOD_COL As String = "GAIN_ACTUAL_TOD_COL"
+    Private Const LOTTO As String = "LOTTO"
+    Private Const LOTTO_15D As String = "LOTTO_15D"
+    Private Const LOTTO_16D As String = "LOTTO_16D"
+    Private Const lotto_type_COL As String = "lotto_type_COL"
+    Private Const pay_name As String = "pay_name"
+    Private Const PEAN As String = "PEAN"
+    Private Const RESULTCOL As String = "RESULTCOL"
+    Private Const SELER_NAME_COL As String = "SELER_NAME_COL"
+    Private Const SELLER_COL As String = "SELLER_COL"
+    Private Const SESSIONCOL As String = "SESSIONCOL"
+    Private Const SLI As String = "SLI"
+    Private Const WARP_GENEALOGY_DATE_COL As String = "WARP_GENEALOGY_DATE_COL"
+
 
     ''' <summary>
     ''' Expands every qualifying two-digit bet in the lotto table into the numbers it covers. Each

@@ -3,6 +3,9 @@ Imports System.Data.SqlClient
 
 Partial Public Class FormFindNumber
     Inherits System.Windows.Forms.Form
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const strTableName As String = "strTableName"
+
 
     Public Sub Load3Down()
         PanelEx1.Text = "โหลดเลข 3 ตัวบน " & TextBox1.Text & " ตัว"

@@ -1,5 +1,18 @@
 Partial Public Class FormFindNumber
     Inherits System.Windows.Forms.Form
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const c_value As String = "c_value"
+    Private Const field_cart As String = "field_cart"
+    Private Const field_date As String = "field_date"
+    Private Const field_m As String = "field_m"
+    Private Const field_pay2 As String = "field_pay2"
+    Private Const field_pay3 As String = "field_pay3"
+    Private Const field_round As String = "field_round"
+    Private Const field_separator As String = "field_separator"
+    Private Const field_w As String = "field_w"
+    Private Const lottery_type_2 As String = "lottery_type_2"
+    Private Const lottery_type_3 As String = "lottery_type_3"
+
 
     ''' <summary>
     ''' Scans every row and adds three-digit results where lottery_type_2 is NumberRunTod3 or

@@ -1,6 +1,9 @@
 Imports MySql.Data.MySqlClient
 Imports DevComponents.DotNetBar
 Public Class Frm2BACK_CUT
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const DataReport_ As String = "DataReport_"
+
     Dim pay, per, keep As Decimal
     Dim SETONLY As DataSet = Nothing
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean

@@ -5,6 +5,10 @@ Imports DevComponents.DotNetBar.Controls
 ''' last two digits. ยอดส่งออก totals the two-digit entries and shows only the part above keep.
 ''' </summary>
 Public Class Frm2Back
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const data_input_table_name As String = "data_input_table_name"
+    Private Const Mode1 As String = "Mode1"
+
 
     ''' <summary>
     ''' Overides the ProcessCmdKey function to include the event handlers

@@ -1,4 +1,16 @@
 Public Class Frm2Down
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const NUMBER_999 As String = "NUMBER_999"
+    Private Const PBX_KEYWORD As String = "PBX_KEYWORD"
+    Private Const ROUND_HEAD_L As String = "ROUND_HEAD_L"
+    Private Const ROUND_HEAD_T As String = "ROUND_HEAD_T"
+    Private Const STRAIGHT_KEYWORD As String = "STRAIGHT_KEYWORD"
+    Private Const tableNUMBER As String = "tableNUMBER"
+    Private Const tableNUMBER_blong As String = "tableNUMBER_blong"
+    Private Const tableNUMBER_number As String = "tableNUMBER_number"
+    Private Const tableNUMBER_reverse As String = "tableNUMBER_reverse"
+    Private Const tableNUMBER_ROUND_HEAD As String = "tableNUMBER_ROUND_HEAD"
+
 
     ''' <summary>
     ''' Chooses which view the timer builds and which print title is used. It is compared with

@@ -2,6 +2,23 @@ Imports C1.Win.C1FlexGrid
 Imports DevComponents.DotNetBar
 
 Public Class Frm2Front
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const ALEKLAO As String = "ALEKLAO"
+    Private Const CHUDLAO As String = "CHUDLAO"
+    Private Const FIELD_KEEP_LIMIT As String = "FIELD_KEEP_LIMIT"
+    Private Const FIELD_NUMBER As String = "FIELD_NUMBER"
+    Private Const FIELD_ONE_TYPE As String = "FIELD_ONE_TYPE"
+    Private Const FIELD_PAY As String = "FIELD_PAY"
+    Private Const FIELD_PAY_TYPE As String = "FIELD_PAY_TYPE"
+    Private Const FIELD_PRICE As String = "FIELD_PRICE"
+    Private Const FIELD_PRICE_SPIN As String = "FIELD_PRICE_SPIN"
+    Private Const LC As String = "LC"
+    Private Const PAY_TYPE_LAO As String = "PAY_TYPE_LAO"
+    Private Const PULDEK As String = "PULDEK"
+    Private Const TABLE_TRAN_DETAIL As String = "TABLE_TRAN_DETAIL"
+    Private Const TAENUAN As String = "TAENUAN"
+    Private Const TEXT_2ตัว As String = "TEXT_2ตัว"
+
     Public MODE As Object = ALEKLAO
     Public PrintOnly As Boolean = False
 

@@ -1,4 +1,15 @@
 Public Class Frm3Back
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const ALL_BACK As String = "ALL_BACK"
+    Private Const COL_ASSOCIATE As String = "COL_ASSOCIATE"
+    Private Const COL_BOTTOM As String = "COL_BOTTOM"
+    Private Const COL_NUMBER As String = "COL_NUMBER"
+    Private Const COL_NUMBER7 As String = "COL_NUMBER7"
+    Private Const COL_POINT As String = "COL_POINT"
+    Private Const COL_TOP As String = "COL_TOP"
+    Private Const LAO As String = "LAO"
+    Private Const TABLE_FILTER As String = "TABLE_FILTER"
+
     Public MODE = LAO
     Public PrintOnly As Boolean = False
 #Region "variable"

@@ -4,6 +4,9 @@
 ''' and Esc closes.
 ''' </summary>
 Public Class Frm3Backtod
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const TABLE_MEMBER3 As String = "TABLE_MEMBER3"
+
     Public MODE = "42"
     Public PrintOnly As Boolean = False
     Dim pay, per, keep As Decimal

@@ -1,6 +1,9 @@
 Imports VB = Microsoft.VisualBasic
 
 Public Class Frm3Front
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const HL1 As String = "HL1"
+
 
     Public MODE = HL1
     Public PrintOnly As Boolean = False

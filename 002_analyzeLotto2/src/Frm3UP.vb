@@ -1,4 +1,10 @@
 Public Partial Class Frm3UP
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const RUBTHING As String = "RUBTHING"
+    Private Const TBL_CAL_BUY As String = "TBL_CAL_BUY"
+    Private Const TYPE_BUY As String = "TYPE_BUY"
+    Private Const TYPE_BUY_RUB As String = "TYPE_BUY_RUB"
+
     ''' <summary>
     ''' per is a percentage used for the discount; keep is the default per-number limit that ยอดรวม
     ''' and ยอดส่งออก compare each total against. Both are filled in Load.

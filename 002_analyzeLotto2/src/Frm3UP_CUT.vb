@@ -478,7 +478,7 @@ c:
 
             If CDec(Sprice) > 0 Then
                 connect("INSERT INTO keep2(id,type,f_num,price,count,sdate) " & _
-                       "VALUES ('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(SID) & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Smode) & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(SNUM) & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Sprice) & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ccount) & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ddate) & "')")
+                       "VALUES ('" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(SID) & "','" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Smode) & "','" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(SNUM) & "','" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Sprice) & "','" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(ccount) & "','" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(ddate) & "')")
             End If
 
         End If

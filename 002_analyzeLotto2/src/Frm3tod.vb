@@ -1,4 +1,14 @@
 Public Class Frm3tod
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const C_COL_1 As String = "C_COL_1"
+    Private Const C_KEY2 As String = "C_KEY2"
+    Private Const C_MONEY_OR_NUMBER As String = "C_MONEY_OR_NUMBER"
+    Private Const C_NUM As String = "C_NUM"
+    Private Const C_TYPE_VOTE As String = "C_TYPE_VOTE"
+    Private Const FORWARD_TYPE As String = "FORWARD_TYPE"
+    Private Const LAST_TYPE As String = "LAST_TYPE"
+    Private Const UPDOWN_TYPE As String = "UPDOWN_TYPE"
+
 
     Public PrintOnly As Boolean = False
 

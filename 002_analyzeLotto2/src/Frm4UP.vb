@@ -7,6 +7,9 @@ Imports System.Windows.Forms.Application
 ''' used directly as an index.
 ''' </summary>
 Public Class Frm4UP
+    ' Names that this form reads and no file declares; each holds its own name.
+    Private Const TABLE As String = "TABLE"
+
 
     Public MODE = "345592"
     Public PrintOnly As Boolean = False

@@ -1,4 +1,7 @@
 Public Class Frm4UP_CUT
+    ' The amount format of the totals, as the form's other totals write it.
+    Private Const msk As String = "#,##0 ต"
+
     ''' <summary>
     ''' F1 to F5 and Escape run the same actions as the buttons.
     ''' </summary>
