@@ -251,9 +251,9 @@ Partial Public Class frmImportExcelDataline
         '
         'RichTextBox2
         '
-        Me.RichTextBox2.Location = New System.Drawing.Point(690, 440)
+        Me.RichTextBox2.Location = New System.Drawing.Point(690, 500)
         Me.RichTextBox2.Name = "RichTextBox2"
-        Me.RichTextBox2.Size = New System.Drawing.Size(300, 180)
+        Me.RichTextBox2.Size = New System.Drawing.Size(300, 120)
         '
         'PanelExtype1
         '
