@@ -192,8 +192,6 @@ Partial Public Class frmReg
 
     End Sub
 
-    Dim FtpUsername As String
-    Dim FtpPassowrd As String
     Public Sub Writekey1(ByVal hostname As String)
 
         Dim request As FtpWebRequest = DirectCast(WebRequest.Create(UpdateUr2), FtpWebRequest)

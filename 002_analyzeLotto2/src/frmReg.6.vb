@@ -14,8 +14,6 @@ Imports C1.Win.C1FlexGrid
 Partial Class frmReg
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Dim FtpUsername As String
-    Dim FtpPassowrd As String
 #Region " test "
     Public Sub Writekey2(ByVal hostname As String)
         ' UPLOAD STEP
