@@ -74,7 +74,7 @@ Partial Class FrmSettings2
     ''' The Timer is a Windows Forms timer, so its Tick runs on the UI thread. It cannot fire until
     ''' this handler returns, even though it is enabled before the lists load.
     ''' </summary>
-    Private Sub FrmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
         LOADSettings()
         List_เก็บรายตัว()

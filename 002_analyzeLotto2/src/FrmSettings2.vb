@@ -84,7 +84,7 @@ Partial Public Class FrmSettings2
         LOG("...บันทึกค่า2ตัว...", 1)
     End Sub
 
-    Private Sub FrmSettings2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmSettings2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         save()
     End Sub
 

@@ -238,7 +238,7 @@ Partial Public Class FrmSettings4_Jaw
         CheckBoxกลับ.Checked = True
     End Sub
 
-    Private Sub FrmSettings4_Jaw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmSettings4_Jaw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadcust()
     End Sub
 

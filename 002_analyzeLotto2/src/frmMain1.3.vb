@@ -11,7 +11,7 @@ Partial Public Class frmMain1
     ''' The server poll runs only on the server instance and only while this window is active, every
     ''' 200 ms. Deactivate stops it.
     ''' </summary>
-    Private Sub frmMain1_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If PROGRAMS_LOADED = True Then
             If ISSERVERRRR = True Then
                 TimerServer.Interval = 200
@@ -22,7 +22,7 @@ Partial Public Class frmMain1
         End If
         formact = True
     End Sub
-    Private Sub frmMain1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         If PROGRAMS_LOADED = True Then
 
             TimerServer.Enabled = False
@@ -35,7 +35,7 @@ Partial Public Class frmMain1
     ''' Logout and the final log entry happen only when POK is set. The connections below are closed
     ''' in every case.
     ''' </summary>
-    Private Sub frmMain1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMain1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If POK = True Then
             Call UserOnline_Disconnect(Label_COMNAME.Text)
 

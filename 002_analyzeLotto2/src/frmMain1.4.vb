@@ -8,7 +8,7 @@ Imports analyze_Lotto2.MSSQL
 Partial Public Class frmMain1
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These flags are reset at the start of every load. PROGRAMS_LOADED becomes True again
         ' only after server detection.

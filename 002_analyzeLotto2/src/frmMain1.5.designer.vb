@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmMain1
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 

@@ -11,7 +11,7 @@ Partial Public Class frmReg
             Me.Close()
         End If
     End Function
-    Private Sub frmReg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmReg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Unless ISOK is True, any way of closing flags the program to exit.
         If ISOK = False Then close_program = 1
         ' Errors from stopping the watcher are swallowed so that closing continues and Meshow is

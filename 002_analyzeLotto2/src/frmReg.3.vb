@@ -19,7 +19,7 @@ Partial Public Class frmReg
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "พยายายาม reg"
-    Private Sub frmReg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmReg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Buttonยกเลิก.Visible = False
         If USEREGG = False Then
             Me.Size = New System.Drawing.Size(Me.Width, 260)

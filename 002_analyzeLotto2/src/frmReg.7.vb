@@ -131,7 +131,7 @@ Partial Public Class frmReg
 
     End Sub
 
-    Private Sub frmReg_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmReg_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         PanelEx1.Top = (Me.Height - PanelEx1.Height) / 2
         PanelEx1.Left = (Me.Width - PanelEx1.Width) / 2
     End Sub
