@@ -111,8 +111,8 @@ Partial Public Class frmReg
     Dim ShowHL As Integer = 0
     Dim LOAD_AT1 As Integer = 0
     Private UpdateUr2 As String = ""
-    Dim FtpUsername = "<FTP_USERNAME>"
-    Dim FtpPassowrd = "<FTP_PASSWORD>"
+    Dim FtpUsername As String = "<FTP_USERNAME>"
+    Dim FtpPassowrd As String = "<FTP_PASSWORD>"
     Dim num As Integer = 0
     Dim Maxnum As Long = 0
     Dim NumF As Integer = 0
