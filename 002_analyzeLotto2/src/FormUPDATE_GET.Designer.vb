@@ -36,6 +36,7 @@ Partial Class FormUPDATE_GET
         Me.Labelip_SHOW = New System.Windows.Forms.Label
         Me.ButtonX2 = New DevComponents.DotNetBar.ButtonX
         Me.Button2 = New DevComponents.DotNetBar.ButtonX
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX
         Me.PanelEx1.SuspendLayout()
         Me.SuspendLayout()
@@ -114,6 +115,7 @@ Partial Class FormUPDATE_GET
         Me.PanelEx1.Controls.Add(Me.Labelip_SHOW)
         Me.PanelEx1.Controls.Add(Me.ButtonX2)
         Me.PanelEx1.Controls.Add(Me.Button2)
+        Me.PanelEx1.Controls.Add(Me.CheckBox1)
         Me.PanelEx1.Controls.Add(Me.ButtonX1)
         Me.PanelEx1.Controls.Add(Me.Label1)
         Me.PanelEx1.Controls.Add(Me.Label_HOST)
@@ -156,6 +158,16 @@ Partial Class FormUPDATE_GET
         Me.ButtonX2.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.ButtonX2.TabIndex = 31
         Me.ButtonX2.Text = "อัปเดทเซิร์ฟเวอร์ใหม่"
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBox1.Location = New System.Drawing.Point(267, 92)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(110, 17)
+        Me.CheckBox1.Text = "อัปเดทอัตโนมัติ"
+        Me.CheckBox1.UseVisualStyleBackColor = False
         '
         'Button2
         '
@@ -220,4 +232,5 @@ Partial Class FormUPDATE_GET
     Friend WithEvents Button2 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents Labelip_SHOW As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 End Class

@@ -57,7 +57,7 @@ Public Class FormUPDATE_GET
         Me.Close()
     End Sub
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+    Public Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         close_program = 1
         Me.Close()
     End Sub

@@ -193,7 +193,7 @@ Partial Public Class frmMain1
     End Sub
 
     Private Sub ButtonItem67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim FrmDelete As New FrmDelete
+        Dim FrmDelete As New FrmDelete2
         FrmDelete.ShowDialog()
         ' Re-reads the server status so the button and the flags reflect whatever the dialog
         ' changed.
@@ -321,7 +321,7 @@ Partial Public Class frmMain1
     Private Sub เริ่มงวดใหม่1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
 
-        Dim FrmDelete As New FrmDelete
+        Dim FrmDelete As New FrmDelete2
         FrmDelete.ShowDialog()
         CHK_SERVER_STATUS()
     End Sub

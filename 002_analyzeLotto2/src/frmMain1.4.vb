@@ -176,7 +176,7 @@ Partial Public Class frmMain1
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        FormUPDATE.load_update()
+        FormUPDATE_GET.load_update()
         TimerUPDATE.Enabled = True
         Me.Cursor = Cursors.Default
 

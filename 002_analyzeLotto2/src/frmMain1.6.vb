@@ -139,7 +139,7 @@ Partial Public Class frmMain1
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
     Private Sub ButtonItem34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem34.Click
-        Dim frm As Form = New settings
+        Dim frm As Form = New FrmSettings
         frm.ShowDialog()
     End Sub
     Private Sub ButtonItem32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -344,7 +344,7 @@ Partial Public Class frmMain1
         End If
     End Sub
     Private Sub ButtonItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim FRM As Form = New FrmDelete
+        Dim FRM As Form = New FrmDelete2
         FRM.ShowDialog()
     End Sub
 

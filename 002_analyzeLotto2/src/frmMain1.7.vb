@@ -94,12 +94,12 @@ Partial Public Class frmMain1
     End Sub
 
     Private Sub ButtonItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem21.Click
-        Dim FormIM As New FormUpload
+        Dim FormIM As New FormUploadFiles
         FormIM.ShowDialog()
     End Sub
 
     Private Sub ButtonItem28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem28.Click
-        Dim FormIM4 As New FormDownload
+        Dim FormIM4 As New FrmDownloadFiles
         FormIM4.ShowDialog()
     End Sub
 #End Region

@@ -166,10 +166,10 @@ Partial Public Class frmMain1
 
     Private Sub TimerUPDATE_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerUPDATE.Tick
         ' Calls the update button handler directly with no sender or event arguments. It runs only
-        ' when CheckBox1 on FormUPDATE is ticked.
-        If FormUPDATE.CheckBox1.Checked = True Then
+        ' when CheckBox1 on FormUPDATE_GET is ticked.
+        If FormUPDATE_GET.CheckBox1.Checked = True Then
             Me.Cursor = Cursors.WaitCursor
-            FormUPDATE.ButtonX1_Click(Nothing, Nothing)
+            FormUPDATE_GET.ButtonX1_Click(Nothing, Nothing)
             Me.Cursor = Cursors.Default
         Else
             Me.labelStatus2.Text = "ไม่เปิดใช้ระบบ Update (Mark ATD เท่ากับ Up-to-Date)"
@@ -177,7 +177,7 @@ Partial Public Class frmMain1
     End Sub
 
     Private Sub ButtonItem46_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem46.Click
-        FormUPDATE.ShowDialog()
+        FormUPDATE_GET.ShowDialog()
     End Sub
     Private Sub ButtonItem39_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem39.Click
         ' A new instance is made on every click. A form shown with ShowDialog is not disposed on

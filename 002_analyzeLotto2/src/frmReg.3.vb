@@ -249,7 +249,7 @@ Partial Public Class frmReg
         End If
         Try
             If เปิดเช่าครั้งแรก = True Then
-                Call StartDetection()
+                Call frmMain1.StartDetection()
             End If
         Catch ex As Exception
 

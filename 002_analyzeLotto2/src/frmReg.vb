@@ -122,6 +122,8 @@ Partial Public Class frmReg
     Dim NFilesUpdate As Integer = 0
     Dim ss As String = ""
     Dim ischeckrent2 As Boolean = False
+    ' This machine's identifiers, which the registration code is checked against.
+    Dim cpu_ตรวจสอบ As ArrayList = get_cpu_ตรวจสอบ()
 
 
 #End Region
