@@ -320,4 +320,69 @@ Partial Public Class frmMain1
     Private Sub Labelแม่_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
+    ''' <summary>
+    ''' The online label names how many machines have been online today, and its tooltip lists them.
+    ''' </summary>
+    Sub query_useronline()
+        Dim count As Integer = UserOnline_Load()
+        ' One machine keeps the single-user text that the blink timer knows; more show the count.
+        If count <= 1 Then
+            Labelonline.Text = "ออนไลน์"
+        Else
+            Labelonline.Text = "ออนไลน์ " & count & " เครื่อง"
+        End If
+        ToolTip1.SetToolTip(Labelonline, onlinecom)
+    End Sub
+
+    ''' <summary>
+    ''' The status-bar gauge shows the share of physical memory in use.
+    ''' </summary>
+    Sub RamStatus()
+        Dim total As Double = My.Computer.Info.TotalPhysicalMemory
+        ProgressBarItem1.Value = CInt((total - My.Computer.Info.AvailablePhysicalMemory) / total * 100)
+        ProgressBarItem1.Tooltip = "RAM " & ProgressBarItem1.Value & "%"
+    End Sub
+
+    ''' <summary>
+    ''' Records in the log which version this start runs.
+    ''' </summary>
+    Sub update_ver()
+        LOG("เปิดโปรแกรม Version " & ProgramVersion, False)
+    End Sub
+
+    Private Sub TimerRam_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRam.Tick
+        RamStatus()
+    End Sub
+
+    Private Sub ButtonItem59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem59.Click
+        ' The language is read at start-up, so the choice takes effect on the next start.
+        saveLang("Thai")
+        MessageBox.Show("กรุณาเปิดโปรแกรมใหม่อีกครั้ง", "ภาษา", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub ButtonItem63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem63.Click
+        saveLang("Eng")
+        MessageBox.Show("Please Restart Program Again", "Language", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub ButtonItem64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem64.Click
+        FrmSettings.ShowDialog()
+    End Sub
+
+    Private Sub Label_COMNAME_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_COMNAME.MouseLeave
+        Label_COMNAME.BackColor = Color.Gainsboro
+    End Sub
+
+    Private Sub Label_REG_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_REG_ALL.Click
+        Dim frm As Form = New frmReg
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub Label_REG_ALL_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_REG_ALL.MouseHover
+        Label_REG_ALL.BackColor = Color.Yellow
+    End Sub
+
+    Private Sub Label_REG_ALL_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_REG_ALL.MouseLeave
+        Label_REG_ALL.BackColor = Color.Gainsboro
+    End Sub
 End Class

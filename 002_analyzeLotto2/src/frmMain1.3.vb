@@ -86,7 +86,7 @@ Partial Public Class frmMain1
 
                 ' When chkWhileLoop returns False, reading stops early and the line read so far is
                 ' used.
-                If Not chkWhileLoop(WhilecountTotal) Then Exit Do
+                If Not chkWhileLoop(WhilecountTotal, "ReadReg") Then Exit Do
 
             Loop
             objReader.Close()

@@ -243,7 +243,7 @@ Partial Public Class frmMain1
         F.Dispose()
     End Sub
 
-    Private Sub ButtonItem41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonItem41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem41.Click
 
     End Sub
     Private Sub ButtonItem42_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem42.Click
