@@ -77,7 +77,7 @@ Public Class FrmAccount
         ' Nothing or empty text becomes an empty SQL string; other text is escaped for single
         ' quotes.
         If String.IsNullOrEmpty(s) Then Return ""
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(s)
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(s)
     End Function
 
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit

@@ -81,7 +81,7 @@ Public Class FrmSettings2_UN
 
     Private Shared Function SqlEscape(ByVal value As Object) As String
         ' Concatenating "" turns a Nothing into an empty string before it is escaped.
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(CStr(value) & "")
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(CStr(value) & "")
     End Function
 
     Public Sub LOAD_DATA()

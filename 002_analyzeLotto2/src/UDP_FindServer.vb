@@ -146,7 +146,7 @@ Public Class UDP_FindServer
 
         ' UDP Client
         Dim ipList As New ArrayList()
-        ipList = IPStuff.get_IP_list()
+        ipList = IPStuff.IP_list
 
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ipList.Count
@@ -252,7 +252,7 @@ Public Class UDP_FindServer
     Private Sub TimerChk2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerChk2.Tick
         TimerChk2.Enabled = False
         Dim ipList As New ArrayList()
-        ipList = IPStuff.get_IP_list()
+        ipList = IPStuff.IP_list
         If ListView1.Items.Count = 0 Then
 
             Dim i As Integer
