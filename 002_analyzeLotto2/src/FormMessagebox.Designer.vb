@@ -27,7 +27,6 @@ Partial Class FormMessagebox
         Me.PanelEx1.Size = New System.Drawing.Size(520, 160)
         Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Near
         Me.PanelEx1.Style.LineAlignment = System.Drawing.StringAlignment.Center
-        Me.PanelEx1.Style.WordWrap = True
         Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.White
         Me.PanelEx1.Style.ForeColor.Color = System.Drawing.Color.Black
         Me.PanelEx1.Name = "PanelEx1"
