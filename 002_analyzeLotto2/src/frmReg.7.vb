@@ -91,6 +91,12 @@ Partial Public Class frmReg
             Exit Sub
         End If
     End Sub
+    ''' <summary>
+    ''' The hidden "GOTO digit" button that Label17 also reaches. Its work is registration code that
+    ''' the files do not hold, so it does nothing and opens no way past the registration.
+    ''' </summary>
+    Private Sub ButtonX12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX12.Click
+    End Sub
     Private Sub ButtonItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem15.Click 'ใบทดลอง
         CHK_COM_ID = Me.TextBox1.Text
         ISTrial = True
