@@ -385,4 +385,24 @@ Partial Public Class frmMain1
     Private Sub Label_REG_ALL_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_REG_ALL.MouseLeave
         Label_REG_ALL.BackColor = Color.Gainsboro
     End Sub
+    ''' <summary>
+    ''' The block list page answers Check_key_Block's request. A serial of this machine that the page
+    ''' names is blocked, and TimerBlock then closes the program.
+    ''' </summary>
+    Private Sub WebBrowserBlock_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowserBlock.DocumentCompleted
+        Dim page As String = WebBrowserBlock.DocumentText
+        For Each sn In arrSN_NAME
+            If sn(0) <> "" AndAlso page.IndexOf(sn(0)) <> -1 Then
+                CHK_BLOCK = True
+                BlockID = sn(0)
+            End If
+        Next
+        If CHK_BLOCK Then TimerBlock.Enabled = True
+    End Sub
+
+    Private Sub TimerBlock_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerBlock.Tick
+        TimerBlock.Enabled = False
+        MessageBox.Show(" การลงทะเบียน เครื่องนี้ " & BlockID & " ได้ถูกระงับการใช้งาน กรุณาติดต่อผู้ขาย ", "ระบบรักษาความปลอดภัย", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Me.Close()
+    End Sub
 End Class
