@@ -7,6 +7,14 @@ Imports System.Data.SqlClient
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The bet kind each row is saved under, and the insert and delete marks of a saved row.
+    Private Const vbUP As String = MYSQLprogram.UP
+    Private Const vbDOWN As String = MYSQLprogram.DOWN
+    Private Const vbTOD As String = MYSQLprogram.TOD
+    Private Const vbGROUP As String = MYSQLprogram.GROUP
+    Private Const redColor As String = C_D
+    Private Const blackColor As String = C_U
+
     ''' <summary>
     ''' Checks and stores one grid row after an edit. CCC.r1 is the row and CCC.c1 the edited
     ''' column. Rows whose column 1 holds UP, DOWN, TOD or GROUP are skipped. Column 6 is the key
@@ -169,7 +177,7 @@ Partial Public Class FrmLottoSP4_1080
                     รหัสบุคคล, แผ่นที่, _
                     DG.Item(CCC.r1, 6), "0", _
                     "เลขไม่ผ่าน")
-                    เปิดเสียง = "เลขไม่ผ่าน"
+                    n = "เลขไม่ผ่าน"
                     Call StartThreadSound()
                 Else
                     ' A changed line sends one batch: an insert under the new key, the server-time
@@ -191,7 +199,7 @@ Partial Public Class FrmLottoSP4_1080
                     ' does not change.
                     DG.Item(CCC.r1, 6) = red
                     DG.Item(CCC.r1, 9) = "0"
-                    เปิดเสียง = "เลขไม่ผ่าน"
+                    n = "เลขไม่ผ่าน"
                     Call StartThreadSound()
                     ' Only the first DataInDB row with the old key is updated.
                     For i = 0 To data_local.DataInDB.Rows.Count - 1
@@ -253,7 +261,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -267,7 +275,7 @@ Partial Public Class FrmLottoSP4_1080
                                             SqlText(DG.Item(CCC.r1, 5)), SqlText(str), SqlText(com_use.Text), _
                                             SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         Call connect(sql)
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
@@ -329,7 +337,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -345,7 +353,7 @@ Partial Public Class FrmLottoSP4_1080
                         Call connect(sql)
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         For i = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(i).Item("เลขที่") = red Then
@@ -405,7 +413,7 @@ Partial Public Class FrmLottoSP4_1080
                         รหัสบุคคล, แผ่นที่, _
                         DG.Item(CCC.r1, 6), "0", _
                         "เลขไม่ผ่าน")
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                     Else
                         Dim sql As String = _
@@ -421,7 +429,7 @@ Partial Public Class FrmLottoSP4_1080
                         Call connect(sql)
                         DG.Item(CCC.r1, 6) = red
                         DG.Item(CCC.r1, 9) = "0"
-                        เปิดเสียง = "เลขไม่ผ่าน"
+                        n = "เลขไม่ผ่าน"
                         Call StartThreadSound()
                         For i = 0 To data_local.DataInDB.Rows.Count - 1
                             If data_local.DataInDB.Rows(i).Item("เลขที่") = red Then

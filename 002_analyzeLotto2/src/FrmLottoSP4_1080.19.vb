@@ -4,18 +4,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private รหัสบุคคล As String
-
-    ''' <summary>
-    ''' Returns an empty string for Nothing or DBNull, so a NULL column comes back as '' rather than
-    ''' NULL. Backslashes are doubled because MySQL treats a backslash in a string literal as an
-    ''' escape by default. Without this, a value ending in a backslash would swallow its closing
-    ''' quote.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
-        Return CStr(value).Replace("\", "\\").Replace("'", "''")
-    End Function
 
     ''' <summary>
     ''' When art is True, a message box confirms success. Any exception ends the backup with no
@@ -67,7 +55,7 @@ Partial Public Class FrmLottoSP4_1080
         End Try
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' On screens 768 pixels tall or less, the panel is shrunk and moved 100 pixels down.
         If Screen.PrimaryScreen.Bounds.Height <= 768 Then
             Panel1.Size = New System.Drawing.Size(366, 262)

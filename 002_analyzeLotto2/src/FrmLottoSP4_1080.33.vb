@@ -1,6 +1,8 @@
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private ReadOnly ลิขซิท__0 As String = Application.ProductName
+
     ''' <summary>
     ''' This disables all three stake boxes and empties the number. The error message shows only
     ''' when art is True. In money mode the stake texts are kept.
@@ -20,7 +22,6 @@ Partial Public Class FrmLottoSP4_1080
         Tnum.Text = ""
         Tnum.Focus()
     End Sub
-    Private รหัสบุคคล, แผ่นที่, n As String
 
     Private Sub Tnum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tnum.KeyPress
         ' '.' is let through with no action, and '/' exits early so it also reaches the text.

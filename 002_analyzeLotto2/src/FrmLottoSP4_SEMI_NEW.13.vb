@@ -10,12 +10,9 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "FOR000-Variable"
-    Private รหัสบุคคล As String
-    Private แผ่นที่ As String
-    Private บังคับปิด As Boolean
 #End Region
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Art_Count = 0
         IS_ERROR = False
         ' An empty main-computer name closes the form here, and none of the loading, sound setup
