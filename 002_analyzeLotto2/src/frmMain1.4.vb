@@ -8,7 +8,7 @@ Imports analyze_Lotto2.MSSQL
 Partial Public Class frmMain1
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These flags are reset at the start of every load. PROGRAMS_LOADED becomes True again
         ' only after server detection.
@@ -176,7 +176,7 @@ Partial Public Class frmMain1
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        FormUPDATE.load_update()
+        FormUPDATE_GET.load_update()
         TimerUPDATE.Enabled = True
         Me.Cursor = Cursors.Default
 
