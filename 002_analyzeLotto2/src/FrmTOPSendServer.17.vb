@@ -6,7 +6,7 @@ Partial Public Class FrmTOPSendServer
     ''' This resets the cut to free with no dealer, so the next load shows "ฟรี" unless the mode is
     ''' set again.
     ''' </summary>
-    Private Sub FrmTOPSendServer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPSendServer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         CUT_CUST = ""
         CUT_MODE = "ฟรี"
     End Sub
@@ -50,7 +50,7 @@ Partial Public Class FrmTOPSendServer
     ''' -1 marks a dealer limit as not chosen. Only limits the dealer dialog changes from -1 are
     ''' copied into the M_ maxima. The others keep their earlier values.
     ''' </summary>
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         อั้นเจ้ามือ2บน = -1
         อั้นเจ้ามือ3บน = -1

@@ -259,7 +259,7 @@ ifFinded:
 
     End Sub
 
-    Private Sub FrmREEE_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmREEE_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
 
 
         Dim x As Integer = 1

@@ -1,7 +1,7 @@
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
         ' Settings are read first, so an exception from the settings query leaves the timer
         ' stopped.

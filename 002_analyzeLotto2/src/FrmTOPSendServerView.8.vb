@@ -157,7 +157,7 @@ Partial Public Class FrmTOPSendServerView
     End Sub
 #End Region
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Lno.ForeColor = Color.Green
         ' CByte throws if a colour part is outside 0 to 255.
         LrunUp.ForeColor = Color.FromArgb(CByte(Color1_R), CByte(Color1_G), CByte(Color1_B))

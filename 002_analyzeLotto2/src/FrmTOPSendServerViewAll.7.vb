@@ -28,11 +28,11 @@ Partial Public Class FrmTOPSendServerViewAll
     ''' <summary>
     ''' Clears the public customer id when the form closes.
     ''' </summary>
-    Private Sub FrmTOPSendServerViewAll_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPSendServerViewAll_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         CUST_ID = ""
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If จำนวนครั้งที่ส่งออก = "" Then
             Label1.Text = "สรุป ขาดทุนแยกประเภท เจ้ามัว"
             ' The report title is also used as the default save file name.

@@ -42,7 +42,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         End If
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The checkboxes on Formถามกระจาย are cleared and enabled again each time this form loads.
         Formถามกระจาย.CheckBox1.Checked = False
         Formถามกระจาย.CheckBox2.Checked = False

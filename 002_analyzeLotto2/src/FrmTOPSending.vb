@@ -172,7 +172,7 @@ Partial Public Class FrmTOPSend
         Next
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
 
         Timer1.Enabled = True

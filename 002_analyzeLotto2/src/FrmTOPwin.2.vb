@@ -66,10 +66,10 @@ Partial Public Class FrmTOPwin
     End Sub
 
 
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
         ' Must run after LoadSettings, because it halves the limits that LoadSettings has just put
         ' in the P boxes. Calling it again halves them again, so a limit of 1000 becomes 500 and

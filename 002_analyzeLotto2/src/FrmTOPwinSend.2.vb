@@ -44,7 +44,7 @@ Partial Public Class FrmTOPwinSend
         End If
     End Sub
 
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Adds this form's two totals to the running sum. Load sets the sum to 0, so after closing
         ' it holds only what this showing added. For example, T1 "1500" and TRUN "200" add 1700.
         Return_Win_Price = Return_Win_Price + (Cdec2(T1.Text, False) + Cdec2(TRUN.Text, False))
@@ -53,7 +53,7 @@ Partial Public Class FrmTOPwinSend
 
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Callers set AutoClose before showing the form. It decides whether the form stays above
         ' other windows.
         Me.TopMost = AutoClose

@@ -46,7 +46,7 @@ Partial Public Class FrmTOPwin_CUST
             SendKeys.Send("DOWN")
         End If
     End Sub
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
     End Sub
@@ -54,7 +54,7 @@ Partial Public Class FrmTOPwin_CUST
     ''' This form does all its work in Load. It fills the boxes, publishes the amounts to shared
     ''' variables and closes before the user sees it.
     ''' </summary>
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
         If winMode <> "" Then Me.Label1.Text = "บิลติดบน : " & winMode
 

@@ -232,10 +232,10 @@ Partial Public Class FrmTOPwin_KEEP
 
     End Sub
 
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' loadอั้น halves whatever rates the P boxes hold, so it runs after LoadSettings and only
         ' once per load.
         LoadSettings()

@@ -201,11 +201,11 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         FrmPrint.ShowDialog()
 
     End Sub
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' loadอั้น halves whatever the P fields hold when it runs. It must therefore run after
         ' they are filled and only once, or the rates are halved again.
         LoadSettings()

@@ -48,10 +48,10 @@ Partial Public Class FrmTOPwin_PAGE
         End If
 
     End Sub
-    Private Sub FrmTOPwin_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
-    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         LoadSettings()
 

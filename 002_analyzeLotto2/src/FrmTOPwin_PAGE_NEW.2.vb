@@ -60,7 +60,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
     End Sub
 
-    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 

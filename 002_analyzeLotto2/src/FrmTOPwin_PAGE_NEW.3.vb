@@ -8,7 +8,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
     ''' Resets every total, reruns all per-type loaders while the notice shows, copies the amounts
     ''' and summaries into the ดึง_ fields, then closes the form.
     ''' </summary>
-    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmTOP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
 
 
