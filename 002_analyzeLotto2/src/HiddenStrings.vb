@@ -61,6 +61,21 @@ Partial Class FrmLottoSP4_SEMI_NEW
     End Function
 End Class
 
+' Two send screens hide strings under names of their own: FrmTOPSendServer_onTOP's layout under
+' ChrW (every key is a number, most beyond any character), FrmTOPwin_PAGE_NEW under Progress, whose
+' key is text and is handed back as it is.
+Partial Class FrmTOPSendServer_onTOP
+    Private Shared Function ChrW(ByVal key As Integer) As String
+        Return HiddenString.Text(key)
+    End Function
+End Class
+
+Partial Class FrmTOPwin_PAGE_NEW
+    Private Shared Function Progress(ByVal key As String) As String
+        Return key
+    End Function
+End Class
+
 Friend Class StringTable
     Friend Shared Function GetString(ByVal key As Integer) As String
         Return HiddenString.Text(key)
