@@ -28,7 +28,7 @@ Partial Public Class FrmTOPSendServer
                 ' The ending is the second and third characters after dots and spaces are removed,
                 ' so "123" gives "23". Each entry needs at least three characters.
                 If ch(1) & ch(2) = thisNum Then
-                    MAXLIMIT_OF_AGENT = Math.Min(MAXLIMIT_OF_AGENT, L3up.Items(lv3up).SubItems(1).Text)
+                    MAXLIMIT_OF_AGENT = Math.Min(MAXLIMIT_OF_AGENT, CDec(L3up.Items(lv3up).SubItems(1).Text))
                     Listnum.Add(ch)
                 End If
             Next

@@ -3,6 +3,9 @@ Imports System.Data.OleDb
 Imports excel = Microsoft.Office.Interop.Excel
 Partial Public Class FrmTOPSendServer
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly L2_TOD As String = NameOf(L2_TOD)
+    Private ReadOnly L3_TOD As String = NameOf(L3_TOD)
+    Private ReadOnly TOD2 As String = NameOf(TOD2)
 
     ''' <summary>
     ''' Cuts column 1 of all eight bet-type lists to the chosen percentage and saves every list
@@ -41,7 +44,7 @@ Partial Public Class FrmTOPSendServer
 
             ' The send number is read once. Every saved row, the customer record and the report
             ' all use it, which ties them together as one send.
-            net_ส่ง = get_id("Net.txt")
+            net_ส่ง = get_id("lotto_send_server_keep", "S_ID")
 
             txt = ""
             If Formถามส่งออก.ComboBoxPer.Text <> "ทั้งหมด" Then txt = "ตัดเป็น%เพื่อส่งออก" & Formถามส่งออก.ComboBoxPer.Text & "-"

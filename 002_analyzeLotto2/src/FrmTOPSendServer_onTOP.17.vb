@@ -1,5 +1,6 @@
 Partial Public Class FrmTOPSendServer_onTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly COMP_VBS2 As String = NameOf(COMP_VBS2)
 
     ''' <summary>
     ''' Subtracts each stored stake for COMP_VBS2 from the remaining limit in column 1 of the
@@ -11,7 +12,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         Dim CommandText As String
         ' COMP_VBS2 is escaped before it goes inside the quotes, so a quote in the value cannot
         ' end the string literal.
-        CommandText = "SELECT * FROM   manage_keep_3_6_company  WHERE COMP = ('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(COMP_VBS2) & "')  "
+        CommandText = "SELECT * FROM   manage_keep_3_6_company  WHERE COMP = ('" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(COMP_VBS2) & "')  "
 
         Dim dsT As DataSet = connect(CommandText)
         ' With no rows, every list stays unchanged. Several rows with the same TYPES and NO add
@@ -54,7 +55,7 @@ Partial Public Class FrmTOPSendServer_onTOP
     Sub LoadKEEP_BEFORE()
 
         Dim CommandText As String
-        CommandText = "SELECT * FROM  manage_keep_3_6_BEFORE  WHERE COMP = ('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(COMP_VBS2) & "')  "
+        CommandText = "SELECT * FROM  manage_keep_3_6_BEFORE  WHERE COMP = ('" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(COMP_VBS2) & "')  "
 
         Dim dsT As DataSet = connect(CommandText)
         For tRow As Integer = 0 To dsT.Tables(0).Rows.Count - 1

@@ -37,7 +37,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                     If CDec(L2up.Items(i).SubItems(1).Text) = 0 Then Exit For
                     ' The "xx" marker is stripped from the number. Date and time are read again
                     ' for each row, so rows can differ by a second.
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2up.Items(i).SubItems(0).Text.Replace("xx", ""), L2up.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2up.Items(i).SubItems(0).Text.Replace("xx", ""), L2up.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "3บน"
                 top = ds_top_now.Tables(0).Rows(0)("three_up")
@@ -46,7 +46,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 For i As Integer = 0 To L3up.Items.Count - 1
                     ' This list has no blank check, so a blank amount reaches CDec and throws.
                     If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3up.Items(i).SubItems(0).Text.Replace("xx", ""), L3up.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3up.Items(i).SubItems(0).Text.Replace("xx", ""), L3up.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "2บน"
                 top = ds_top_now.Tables(0).Rows(0)("two_up")
@@ -55,7 +55,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 For i As Integer = 0 To L2down.Items.Count - 1
                     If L2down.Items(i).SubItems(1).Text = "" Then Exit For
                     If CDec(L2down.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2down.Items(i).SubItems(0).Text.Replace("xx", ""), L2down.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2down.Items(i).SubItems(0).Text.Replace("xx", ""), L2down.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "3โต๊ด"
                 top = ds_top_now.Tables(0).Rows(0)("three_tod")
@@ -63,7 +63,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 sum = Math.Ceiling((bet * top) / 100)
                 For i As Integer = 0 To L3down.Items.Count - 1
                     If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3down.Items(i).SubItems(0).Text.Replace("xx", ""), L3down.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3down.Items(i).SubItems(0).Text.Replace("xx", ""), L3down.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "2โต๊ด"
                 top = ds_top_now.Tables(0).Rows(0)("two_tod")
@@ -72,7 +72,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 For i As Integer = 0 To L2tod.Items.Count - 1
                     If L2tod.Items(i).SubItems(1).Text = "" Then Exit For
                     If CDec(L2tod.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2tod.Items(i).SubItems(0).Text.Replace("xx", ""), L2tod.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L2tod.Items(i).SubItems(0).Text.Replace("xx", ""), L2tod.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "3ตัว"
                 top = ds_top_now.Tables(0).Rows(0)("three_top")
@@ -80,7 +80,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 sum = Math.Ceiling((bet * top) / 100)
                 For i As Integer = 0 To L3tod.Items.Count - 1
                     If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3tod.Items(i).SubItems(0).Text.Replace("xx", ""), L3tod.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", L3tod.Items(i).SubItems(0).Text.Replace("xx", ""), L3tod.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "วิ่งบน"
                 top = ds_top_now.Tables(0).Rows(0)("run_up")
@@ -89,7 +89,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 For i As Integer = 0 To LrunUp.Items.Count - 1
                     If LrunUp.Items(i).SubItems(1).Text = "" Then Exit For
                     If CDec(LrunUp.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", LrunUp.Items(i).SubItems(0).Text.Replace("xx", ""), LrunUp.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", LrunUp.Items(i).SubItems(0).Text.Replace("xx", ""), LrunUp.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
             Case "วิ่งล่าง"
                 top = ds_top_now.Tables(0).Rows(0)("run_down")
@@ -98,7 +98,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 For i As Integer = 0 To LrunDown.Items.Count - 1
                     If LrunDown.Items(i).SubItems(1).Text = "" Then Exit For
                     If CDec(LrunDown.Items(i).SubItems(1).Text) = 0 Then Exit For
-                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", LrunDown.Items(i).SubItems(0).Text.Replace("xx", ""), LrunDown.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
+                    data_local.Data_SEND_ALL.AddData_SEND_ALLRow("top" & ประเภทเลข, "", LrunDown.Items(i).SubItems(0).Text.Replace("xx", ""), LrunDown.Items(i).SubItems(1).Text, (bet), (sum), bet - sum, top, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ds.Tables(0).Rows(0)("number_gamble"), ds.Tables(0).Rows(0)("number_gamble2"), ds.Tables(0).Rows(0)("number_gamble3"), ds.Tables(0).Rows(0)("number_gamble4"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), "", "")
                 Next
         End Select
 

@@ -1,5 +1,16 @@
 Partial Public Class FrmTOPwinSend
     Inherits DevComponents.DotNetBar.Office2007Form
+    ' Column names; the routines' locals of the same letters would take them, so they are read through Me.
+    Private ReadOnly AVG_2U_LANG As String = NameOf(AVG_2U_LANG)
+    Private ReadOnly AVG_2U_VON As String = NameOf(AVG_2U_VON)
+
+    Private ReadOnly NUMDIGIT As String = NameOf(NUMDIGIT)
+    Private ReadOnly TWOU_KLU As String = NameOf(TWOU_KLU)
+    Private ReadOnly TWOU_TD As String = NameOf(TWOU_TD)
+    Private ReadOnly TWOU_TD_NO As String = NameOf(TWOU_TD_NO)
+    Private ReadOnly TWOUP As String = NameOf(TWOUP)
+    Private ReadOnly TWOUP_NO As String = NameOf(TWOUP_NO)
+    Private ReadOnly TXT_DATA As String = NameOf(TXT_DATA)
 
     ''' <summary>
     ''' Adds each row's averaged upper and lower amounts into the running totals in column 1 of
@@ -16,8 +27,8 @@ Partial Public Class FrmTOPwinSend
                 Dim avg_2u_lang As Decimal = Decimal.Zero
                 ' An empty or DBNull cell gives an empty string, so a missing amount counts as
                 ' zero instead of failing the cast.
-                If .Tables(TXT_DATA).Rows(i)(AVG_2U_VON).ToString <> "" Then avg_2u_von = .Tables(TXT_DATA).Rows(i)(AVG_2U_VON)
-                If .Tables(TXT_DATA).Rows(i)(AVG_2U_LANG).ToString <> "" Then avg_2u_lang = .Tables(TXT_DATA).Rows(i)(AVG_2U_LANG)
+                If .Tables(TXT_DATA).Rows(i)(Me.AVG_2U_VON).ToString <> "" Then avg_2u_von = .Tables(TXT_DATA).Rows(i)(Me.AVG_2U_VON)
+                If .Tables(TXT_DATA).Rows(i)(Me.AVG_2U_LANG).ToString <> "" Then avg_2u_lang = .Tables(TXT_DATA).Rows(i)(Me.AVG_2U_LANG)
                 ' Only two-character entries are used, which keeps the ToString(0) and ToString(1)
                 ' reads below in range. Longer or shorter entries add nothing.
                 If .Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString.Length <> 2 Then
@@ -35,7 +46,7 @@ Partial Public Class FrmTOPwinSend
                 Else
                     ' `And` evaluates every operand, but all three are string checks, so none can
                     ' throw. Rows with either marker character get no reversed lower amount.
-                    If (.Tables(TXT_DATA).Rows(i)(AVG_2U_LANG).ToString <> "") And (.Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString.IndexOf("ม") = -1 And .Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString.IndexOf("เ") = -1) Then
+                    If (.Tables(TXT_DATA).Rows(i)(Me.AVG_2U_LANG).ToString <> "") And (.Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString.IndexOf("ม") = -1 And .Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString.IndexOf("เ") = -1) Then
                         ' The two digits are reversed: "37" gives "73". This receives avg_2u_lang
                         ' after the branches below.
                         numkeep1 = .Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString(1) & .Tables(TXT_DATA).Rows(i)(NUMDIGIT).ToString(0)

@@ -1,6 +1,16 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class FrmTOPwin_PAGE2
     Inherits DevComponents.DotNetBar.Office2007Form
+    ' Column names; the routines' locals of the same letters would take them, so they are read through Me.
+    Private ReadOnly MONEY_TAD As String = NameOf(MONEY_TAD)
+    Private ReadOnly MONEY_TOP As String = NameOf(MONEY_TOP)
+
+    Private ReadOnly D_LOCAL As String = NameOf(D_LOCAL)
+    Private ReadOnly FROM_COL As String = NameOf(FROM_COL)
+    Private ReadOnly KEY_2TOD As String = NameOf(KEY_2TOD)
+    Private ReadOnly KEY_3DOWN As String = NameOf(KEY_3DOWN)
+    Private ReadOnly NUMBER_COL As String = NameOf(NUMBER_COL)
+    Private ReadOnly TYPE_COL As String = NameOf(TYPE_COL)
 
     Sub Load3Down()
         PanelEx1.Text = KEY_3DOWN
@@ -16,11 +26,11 @@ Partial Public Class FrmTOPwin_PAGE2
 
                 ' A DBNull cell gives an empty string here, so a missing amount leaves the stake
                 ' at 0 instead of failing the conversion.
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP).ToString <> "" Then
-                    money_top = .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP).ToString <> "" Then
+                    money_top = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP)
                 End If
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD).ToString <> "" Then
-                    money_tad = .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD).ToString <> "" Then
+                    money_tad = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD)
                 End If
                 ' Only numbers of exactly three characters count toward this list.
                 If .Tables(D_LOCAL).Rows(row).Item(NUMBER_COL).ToString.Length <> 3 Then
@@ -107,11 +117,11 @@ Partial Public Class FrmTOPwin_PAGE2
                 Dim money_top As Decimal = Nothing
                 Dim money_tad As Decimal = Nothing
 
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP).ToString <> "" Then
-                    money_top = .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP).ToString <> "" Then
+                    money_top = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP)
                 End If
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD).ToString <> "" Then
-                    money_tad = .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD).ToString <> "" Then
+                    money_tad = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD)
                 End If
 
                 ' Only two-character numbers of type "ตู้ 3" reach this list.
@@ -144,11 +154,11 @@ Partial Public Class FrmTOPwin_PAGE2
                 Dim money_top As Decimal = Nothing
                 Dim money_tad As Decimal = Nothing
 
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP).ToString <> "" Then
-                    money_top = .Tables(D_LOCAL).Rows(row).Item(MONEY_TOP)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP).ToString <> "" Then
+                    money_top = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TOP)
                 End If
-                If .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD).ToString <> "" Then
-                    money_tad = .Tables(D_LOCAL).Rows(row).Item(MONEY_TAD)
+                If .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD).ToString <> "" Then
+                    money_tad = .Tables(D_LOCAL).Rows(row).Item(Me.MONEY_TAD)
                 End If
                 If .Tables(D_LOCAL).Rows(row).Item(NUMBER_COL).ToString.Length < 3 Then
 
