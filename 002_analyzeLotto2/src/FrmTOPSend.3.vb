@@ -3,6 +3,8 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOPSend
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly TABLE低頻號碼 As String = NameOf(TABLE低頻號碼)
+    Private ReadOnly 主獎 As String = NameOf(主獎)
 
 #Region "進行分析"
 

@@ -1,5 +1,10 @@
 Partial Public Class FrmTOPSend
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly special_three_fantay As String = NameOf(special_three_fantay)
+    Private ReadOnly special_three_left As String = NameOf(special_three_left)
+    Private ReadOnly special_three_silp As String = NameOf(special_three_silp)
+    Private ReadOnly special_three_two_silp_crystal As String = NameOf(special_three_two_silp_crystal)
+    Private ReadOnly special_two_silp As String = NameOf(special_two_silp)
 
     ''' <summary>
     ''' Adds each qualifying three-digit row into L3down. The item at index n holds the total for

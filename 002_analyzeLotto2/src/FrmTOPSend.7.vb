@@ -7,6 +7,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class FrmTOPSend
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly FormatNumberDataGrid As String = "#,##0"
 
 
     ''' <summary>

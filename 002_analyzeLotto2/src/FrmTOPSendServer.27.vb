@@ -1,5 +1,18 @@
 Partial Public Class FrmTOPSendServer
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly cut_arr2tod As String = NameOf(cut_arr2tod)
+    Private ReadOnly cutRule_22 As String = NameOf(cutRule_22)
+    Private ReadOnly cutRule_33 As String = NameOf(cutRule_33)
+    Private ReadOnly cutRule_3down As String = NameOf(cutRule_3down)
+    Private ReadOnly false_Renamed As String = "False"
+    Private ReadOnly fld_g7down As String = NameOf(fld_g7down)
+    Private ReadOnly fld_g7up As String = NameOf(fld_g7up)
+    Private ReadOnly fld_no3 As String = NameOf(fld_no3)
+    Private ReadOnly fld_rule As String = NameOf(fld_rule)
+    Private ReadOnly fld_rule3 As String = NameOf(fld_rule3)
+    Private ReadOnly rule3_two_side As String = NameOf(rule3_two_side)
+    Private ReadOnly tb_keep As String = NameOf(tb_keep)
+    Private ReadOnly true_Renamed As String = "True"
 
     Sub thLoad3Down()
         Dim tmpdata As DataSet = data_local

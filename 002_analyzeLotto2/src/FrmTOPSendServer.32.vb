@@ -5,6 +5,7 @@ Imports System.Management
 Imports System.Security.Cryptography
 Partial Public Class FrmTOPSendServer
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly LNO_DATE As String = NameOf(LNO_DATE)
 
     ''' <summary>
     ''' Takes each saved bet's price off the remaining total in column 1 of that number's row.

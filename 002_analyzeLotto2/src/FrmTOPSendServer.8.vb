@@ -2,6 +2,8 @@ Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Controls
 Partial Public Class FrmTOPSendServer
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly MSG0001 As String = NameOf(MSG0001)
+    Private ReadOnly TextNoticeError As String = NameOf(TextNoticeError)
 
     ''' <summary>
     ''' Saves the excess two-digit top totals under one new id, then outputs them in the format

@@ -1,6 +1,8 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly agent_group_name As String = NameOf(agent_group_name)
+    Private ReadOnly server_send_group As String = NameOf(server_send_group)
 
 
     ''' <summary>

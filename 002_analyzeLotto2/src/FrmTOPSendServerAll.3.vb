@@ -1,5 +1,7 @@
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly sql_report As String = NameOf(sql_report)
+    Private ReadOnly sql_setting As String = NameOf(sql_setting)
 
     ''' <summary>
     ''' Fills the shared Data_SEND_ALL table with every number in the list for the given bet

@@ -2,6 +2,10 @@ Imports System.Drawing.Color
 Imports System.Data.SqlClient
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly TMSaleMaster As String = NameOf(TMSaleMaster)
+    Private ReadOnly TYPE_AMPHUR As String = NameOf(TYPE_AMPHUR)
+    Private ReadOnly TYPE_TOP2 As String = NameOf(TYPE_TOP2)
+    Private ReadOnly TYPE_XX As String = NameOf(TYPE_XX)
 
     ''' <summary>
     ''' Adds the sale amounts in the master table to the totals in L2up. L2up must hold 100 items in

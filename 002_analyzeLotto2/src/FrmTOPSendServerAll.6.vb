@@ -4,6 +4,10 @@ Imports System.Math
 
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly cn_tblAtom As String = NameOf(cn_tblAtom)
+    Private ReadOnly type2D As String = NameOf(type2D)
+    Private ReadOnly type2Total As String = NameOf(type2Total)
+    Private ReadOnly type2TotalHhk As String = NameOf(type2TotalHhk)
 
     ''' <summary>
     ''' Adds each row's amount to column 1 of L2down, using the two-digit number as the item index.

@@ -1,6 +1,18 @@
 Imports DevComponents.DotNetBar
 Partial Public Class FrmTOPSendServerAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly col_Owner_Txt As String = NameOf(col_Owner_Txt)
+    Private ReadOnly col_see_box As String = NameOf(col_see_box)
+    Private ReadOnly col_stomFor As String = NameOf(col_stomFor)
+    Private ReadOnly col_Style_Number As String = NameOf(col_Style_Number)
+    Private ReadOnly col_Title_Type As String = NameOf(col_Title_Type)
+    Private ReadOnly tb_sendTohouse As String = NameOf(tb_sendTohouse)
+    Private ReadOnly TitleStyle3Down1 As String = NameOf(TitleStyle3Down1)
+    Private ReadOnly TitleStyle3Down2 As String = NameOf(TitleStyle3Down2)
+    Private ReadOnly TitleStyle3Tod5 As String = NameOf(TitleStyle3Tod5)
+    Private ReadOnly TitleType3Down As String = NameOf(TitleType3Down)
+    Private ReadOnly TitleType3Tod As String = NameOf(TitleType3Tod)
+    Private ReadOnly TitleType3Tod2 As String = NameOf(TitleType3Tod2)
 
     Public Sub Load3Down()
         Me.PanelEx1.Text = "3 ตัว บน"

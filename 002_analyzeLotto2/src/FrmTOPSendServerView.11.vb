@@ -3,6 +3,35 @@ Imports System.Management
 
 Partial Public Class FrmTOPSendServerView
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly c_tranid As String = NameOf(c_tranid)
+    Private ReadOnly cChuadnum As String = NameOf(cChuadnum)
+    Private ReadOnly cChuadnumHead As String = NameOf(cChuadnumHead)
+    Private ReadOnly cTotalTopBuy As String = NameOf(cTotalTopBuy)
+    Private ReadOnly cTotalTopBuySlide As String = NameOf(cTotalTopBuySlide)
+    Private ReadOnly StrHead1TopSet0 As String = NameOf(StrHead1TopSet0)
+    Private ReadOnly StrHead1TopSet1 As String = NameOf(StrHead1TopSet1)
+    Private ReadOnly StrHead1TopSet2 As String = NameOf(StrHead1TopSet2)
+    Private ReadOnly StrHead1TopSet3 As String = NameOf(StrHead1TopSet3)
+    Private ReadOnly StrHead1TopSet4 As String = NameOf(StrHead1TopSet4)
+    Private ReadOnly StrHead1TopSet5 As String = NameOf(StrHead1TopSet5)
+    Private ReadOnly StrHead1TopSet6 As String = NameOf(StrHead1TopSet6)
+    Private ReadOnly StrHead1TopSet7 As String = NameOf(StrHead1TopSet7)
+    Private ReadOnly StrHead1TopSet8 As String = NameOf(StrHead1TopSet8)
+    Private ReadOnly StrHead1TopSet9 As String = NameOf(StrHead1TopSet9)
+    Private ReadOnly StrHead2TopSet As String = NameOf(StrHead2TopSet)
+    Private ReadOnly StrHead2TopSet0 As String = NameOf(StrHead2TopSet0)
+    Private ReadOnly StrHead2TopSet1 As String = NameOf(StrHead2TopSet1)
+    Private ReadOnly StrHead2TopSet10 As String = NameOf(StrHead2TopSet10)
+    Private ReadOnly StrHead2TopSet2 As String = NameOf(StrHead2TopSet2)
+    Private ReadOnly StrHead2TopSet3 As String = NameOf(StrHead2TopSet3)
+    Private ReadOnly StrHead2TopSet4 As String = NameOf(StrHead2TopSet4)
+    Private ReadOnly StrHead2TopSet5 As String = NameOf(StrHead2TopSet5)
+    Private ReadOnly StrHead2TopSet6 As String = NameOf(StrHead2TopSet6)
+    Private ReadOnly StrHead2TopSet7 As String = NameOf(StrHead2TopSet7)
+    Private ReadOnly StrHead3ToSet As String = NameOf(StrHead3ToSet)
+    Private ReadOnly StrToChuad1Set As String = NameOf(StrToChuad1Set)
+    Private ReadOnly StrToChuad2set As String = NameOf(StrToChuad2set)
+    Private ReadOnly StrWinRewardHead3Top As String = NameOf(StrWinRewardHead3Top)
 
 
 #Region "Load2Down"

@@ -8,6 +8,8 @@ Imports PrintableListView
 
 Partial Public Class FrmTOPSendServerView
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly KeepcurDate As String = NameOf(KeepcurDate)
+    Private ReadOnly pcurs5 As String = "#,##0"
 
     ''' <summary>
     ''' Cuts every amount in the eight lists down to what lies above that kind's keep limit,

@@ -2,6 +2,8 @@ Imports MySql.Data.MySqlClient
 Imports System.Data.OleDb
 Partial Public Class FrmTOPSendServerView
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly sql_topsend_view As String = NameOf(sql_topsend_view)
+    Private ReadOnly sql_user_cmd As String = NameOf(sql_user_cmd)
 
     ''' <summary>
     ''' Fills Data_SEND_ALL from the eight bet lists and shows it as a report. The ggroup flag picks

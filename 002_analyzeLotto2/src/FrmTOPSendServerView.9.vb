@@ -1,5 +1,9 @@
 Partial Public Class FrmTOPSendServerView
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly nF1 As String = "0"
+    Private ReadOnly nf2 As String = "00"
+    Private ReadOnly nF3 As String = "000"
+    Private ReadOnly w1 As String = "0"
 
     'ชุดที่ 1
     Sub Run()

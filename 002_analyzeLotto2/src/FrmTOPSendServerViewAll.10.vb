@@ -11,6 +11,8 @@ Imports C1.Win.C1FlexGrid
 Imports Microsoft.Win32
 Partial Public Class FrmTOPSendServerViewAll
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly Chr_TOP_Double As String = NameOf(Chr_TOP_Double)
+    Private ReadOnly Chr_TOP_Single As String = NameOf(Chr_TOP_Single)
 
     Sub Load3UP()
         PanelEx1.Text = "3 บน"

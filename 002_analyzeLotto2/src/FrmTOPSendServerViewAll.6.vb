@@ -3,6 +3,30 @@ Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Controls
 Partial Public Class FrmTOPSendServerViewAll
     Inherits Office2007Form
+    Private ReadOnly _2down As String = NameOf(_2down)
+    Private ReadOnly _2top As String = NameOf(_2top)
+    Private ReadOnly _3down As String = NameOf(_3down)
+    Private ReadOnly _3tod As String = NameOf(_3tod)
+    Private ReadOnly _3todtop As String = NameOf(_3todtop)
+    Private ReadOnly _3top As String = NameOf(_3top)
+    Private ReadOnly _4tod As String = NameOf(_4tod)
+    Private ReadOnly _4todtop As String = NameOf(_4todtop)
+    Private ReadOnly _dateShort As String = "dd/MM/yyyy"
+    Private ReadOnly _dollarFormat As String = "#,##0.00"
+    Private ReadOnly _down2top As String = NameOf(_down2top)
+    Private ReadOnly _down3top As String = NameOf(_down3top)
+    Private ReadOnly _printbySend As String = NameOf(_printbySend)
+    Private ReadOnly _rundown As String = NameOf(_rundown)
+    Private ReadOnly _rundowntop As String = NameOf(_rundowntop)
+    Private ReadOnly _runup As String = NameOf(_runup)
+    Private ReadOnly _runuptop As String = NameOf(_runuptop)
+    Private ReadOnly _timeShort As String = "HH:mm:ss"
+    Private ReadOnly _up2top As String = NameOf(_up2top)
+    Private ReadOnly _up3top As String = NameOf(_up3top)
+    Private ReadOnly numberFormat As String = NameOf(numberFormat)
+    Private ReadOnly tb_shopname As String = NameOf(tb_shopname)
+    Private ReadOnly tbl_account As String = NameOf(tbl_account)
+    Private ReadOnly True_lang As String = "True"
 
 
     ''' <summary>

@@ -1,6 +1,10 @@
 Imports DevComponents.DotNetBar
 Partial Public Class FrmTOPSendServer_onTOP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly L2_Before As String = NameOf(L2_Before)
+    Private ReadOnly L2_Cut As String = NameOf(L2_Cut)
+    Private ReadOnly L2_Num As String = NameOf(L2_Num)
+    Private ReadOnly LottoBetTable As String = NameOf(LottoBetTable)
 
     Sub LoadRunUp()
 

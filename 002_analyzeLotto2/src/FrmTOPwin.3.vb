@@ -7,6 +7,37 @@ Imports System.Drawing.Imaging
 
 Partial Public Class FrmTOPwin
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly CON_ABC_DUB_X As String = NameOf(CON_ABC_DUB_X)
+    Private ReadOnly CON_ABC_EIGHT As String = NameOf(CON_ABC_EIGHT)
+    Private ReadOnly CON_ABC_FIVE As String = NameOf(CON_ABC_FIVE)
+    Private ReadOnly CON_ABC_FOUR As String = NameOf(CON_ABC_FOUR)
+    Private ReadOnly CON_ABC_GROUP_X As String = NameOf(CON_ABC_GROUP_X)
+    Private ReadOnly CON_ABC_LEVEN As String = NameOf(CON_ABC_LEVEN)
+    Private ReadOnly CON_ABC_NIGHT As String = NameOf(CON_ABC_NIGHT)
+    Private ReadOnly CON_ABC_RAW_X As String = NameOf(CON_ABC_RAW_X)
+    Private ReadOnly CON_ABC_SEVEN As String = NameOf(CON_ABC_SEVEN)
+    Private ReadOnly CON_ABC_SIX As String = NameOf(CON_ABC_SIX)
+    Private ReadOnly CON_ABC_SUM_X As String = NameOf(CON_ABC_SUM_X)
+    Private ReadOnly CON_ABC_TEN As String = NameOf(CON_ABC_TEN)
+    Private ReadOnly CON_ABC_THREE As String = NameOf(CON_ABC_THREE)
+    Private ReadOnly CON_ABC_TREE_DUB_X As String = NameOf(CON_ABC_TREE_DUB_X)
+    Private ReadOnly CON_ABC_TWO As String = NameOf(CON_ABC_TWO)
+    Private ReadOnly CON_TWO_TOP_A_AXB_X As String = NameOf(CON_TWO_TOP_A_AXB_X)
+    Private ReadOnly CON_TWO_TOP_ABL_X As String = NameOf(CON_TWO_TOP_ABL_X)
+    Private ReadOnly CON_TWO_TOP_ABR_X As String = NameOf(CON_TWO_TOP_ABR_X)
+    Private ReadOnly CON_TWO_TOP_SPECIAL As String = NameOf(CON_TWO_TOP_SPECIAL)
+    Private ReadOnly CON_TWO_TOP_UNDER As String = NameOf(CON_TWO_TOP_UNDER)
+    Private ReadOnly CON_TWO_TOP_UNDER_X As String = NameOf(CON_TWO_TOP_UNDER_X)
+    Private ReadOnly CON_TWO_TOP_UNDER_XA As String = NameOf(CON_TWO_TOP_UNDER_XA)
+    Private ReadOnly CON_TWO_TOP_UP_X As String = NameOf(CON_TWO_TOP_UP_X)
+    Private ReadOnly CON_TWO_TOP_UP_XA As String = NameOf(CON_TWO_TOP_UP_XA)
+    Private ReadOnly CON_TWO_TYPE_DIRECT As String = NameOf(CON_TWO_TYPE_DIRECT)
+    Private ReadOnly LOTTO_BET_MODIFY As String = NameOf(LOTTO_BET_MODIFY)
+    Private ReadOnly LOTTO_TWO_BLOG As String = NameOf(LOTTO_TWO_BLOG)
+    Private ReadOnly LOTTO_TWO_BLOG_VALUE As String = NameOf(LOTTO_TWO_BLOG_VALUE)
+    Private ReadOnly LOTTO_TWO_CHOOLUE_VALUE As String = NameOf(LOTTO_TWO_CHOOLUE_VALUE)
+    Private ReadOnly LOTTO_TWO_TYPE As String = NameOf(LOTTO_TWO_TYPE)
+    Private ReadOnly TABLE_LOTTO As String = NameOf(TABLE_LOTTO)
 
 
     ''' <summary>

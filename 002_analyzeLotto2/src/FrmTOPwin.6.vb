@@ -1,5 +1,19 @@
 Partial Public Class FrmTOPwin
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly _B As String = NameOf(_B)
+    Private ReadOnly _C As String = NameOf(_C)
+    Private ReadOnly Cmm As String = NameOf(Cmm)
+    Private ReadOnly fpd As String = NameOf(fpd)
+    Private ReadOnly M2 As String = NameOf(M2)
+    Private ReadOnly M3 As String = NameOf(M3)
+    Private ReadOnly M3d As String = NameOf(M3d)
+    Private ReadOnly M3P2 As String = NameOf(M3P2)
+    Private ReadOnly P2xd As String = NameOf(P2xd)
+    Private ReadOnly P3d As String = NameOf(P3d)
+    Private ReadOnly tb_Lotto As String = NameOf(tb_Lotto)
+    Private ReadOnly W3 As String = NameOf(W3)
+    Private ReadOnly W3d As String = NameOf(W3d)
+    Private ReadOnly Win As String = NameOf(Win)
 
     ''' <summary>
     ''' Adds each three-digit bet's amounts to L3down. The item at index n stands for the number n,

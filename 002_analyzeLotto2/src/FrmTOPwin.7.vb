@@ -5,6 +5,10 @@ Imports Microsoft.Office.Interop.Excel
 
 Partial Public Class FrmTOPwin
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly field_digit As String = NameOf(field_digit)
+    Private ReadOnly field_value As String = NameOf(field_value)
+    Private ReadOnly status As String = NameOf(status)
+    Private ReadOnly table_name As String = NameOf(table_name)
 
     Sub LoadRunUp()
         PanelEx1.Text = "เลขยอดลืม"

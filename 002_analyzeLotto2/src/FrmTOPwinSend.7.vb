@@ -2,6 +2,18 @@ Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Controls
 Partial Public Class FrmTOPwinSend
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly desc_3t As String = NameOf(desc_3t)
+    Private ReadOnly desc_3u As String = NameOf(desc_3u)
+    Private ReadOnly desc_up As String = NameOf(desc_up)
+    Private ReadOnly FieldDescType As String = NameOf(FieldDescType)
+    Private ReadOnly FieldNumber As String = NameOf(FieldNumber)
+    Private ReadOnly FieldRate3t As String = NameOf(FieldRate3t)
+    Private ReadOnly FieldRate3u As String = NameOf(FieldRate3u)
+    Private ReadOnly FieldTypeId As String = NameOf(FieldTypeId)
+    Private ReadOnly LottoSingleChildName As String = NameOf(LottoSingleChildName)
+    Private ReadOnly type_2T As String = NameOf(type_2T)
+    Private ReadOnly type_2U As String = NameOf(type_2U)
+    Private ReadOnly type_3U As String = NameOf(type_3U)
 
     Sub Load3Down()
         PanelEx1.Text = "ตัวเลขท๊อปวิ่งบน"

@@ -5,6 +5,11 @@ Imports System
 Imports ADODB
 Partial Public Class FrmTOPwin_CUST
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly _TableName As String = NameOf(_TableName)
+    Private ReadOnly ColumnNum123_Amt As String = NameOf(ColumnNum123_Amt)
+    Private ReadOnly ColumnNum123_Str As String = NameOf(ColumnNum123_Str)
+    Private ReadOnly ColumnNum456_Amt As String = NameOf(ColumnNum456_Amt)
+    Private ReadOnly ColumnNumKei As String = NameOf(ColumnNumKei)
 
 #Region "Function ปู้ม และตัวเลือกที่ต้องการนำเสนอ"
 

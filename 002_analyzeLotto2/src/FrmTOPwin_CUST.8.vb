@@ -3,6 +3,11 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOPwin_CUST
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly LOCAL_RUNNINGTABLE As String = NameOf(LOCAL_RUNNINGTABLE)
+    Private ReadOnly LTypHead_TBL As String = NameOf(LTypHead_TBL)
+    Private ReadOnly LTypTail_TBL As String = NameOf(LTypTail_TBL)
+    Private ReadOnly LUni_RUNNDOWN As String = NameOf(LUni_RUNNDOWN)
+    Private ReadOnly LUni_RUNNUP As String = NameOf(LUni_RUNNUP)
 
 
   ''' <summary>

@@ -1,5 +1,12 @@
 Partial Public Class FrmTOPwin_KEEP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly RevWinGroup2 As String = NameOf(RevWinGroup2)
+    Private ReadOnly RevWinGroup3 As String = NameOf(RevWinGroup3)
+    Private ReadOnly RevWinLabledsheet As String = NameOf(RevWinLabledsheet)
+    Private ReadOnly RevWinLimit3x As String = NameOf(RevWinLimit3x)
+    Private ReadOnly RevWinLimit6TPD75x3x As String = NameOf(RevWinLimit6TPD75x3x)
+    Private ReadOnly RevWinLimit9TPD310x3x As String = NameOf(RevWinLimit9TPD310x3x)
+    Private ReadOnly tablenamedetail As String = NameOf(tablenamedetail)
 
     ''' <summary>
     ''' Adds 3-digit-lower totals per number. Rows whose d is not exactly 3 characters are ignored.

@@ -6,6 +6,7 @@ Imports System.Math
 Imports DevComponents.DotNetBar
 Partial Public Class FrmTOPwin_KEEP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly Sql_check As String = NameOf(Sql_check)
 
     ''' <summary>
     ''' Reconciles one draw. It discounts each category's sales, keeps only the winning rows in each

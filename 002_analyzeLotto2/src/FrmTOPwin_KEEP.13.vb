@@ -1,5 +1,8 @@
 Partial Public Class FrmTOPwin_KEEP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly BillTable As String = NameOf(BillTable)
+    Private ReadOnly HaveID As String = NameOf(HaveID)
+    Private ReadOnly winnerTable As String = NameOf(winnerTable)
 
     ''' <summary>
     ''' Repaints the first two columns of every row in the eight result lists lime green. Lno is not

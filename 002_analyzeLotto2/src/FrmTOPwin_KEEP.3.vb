@@ -13,6 +13,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 
 Partial Public Class FrmTOPwin_KEEP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly LottoName As String = NameOf(LottoName)
 
     ''' <summary>
     ''' Every key falls through to the default return value of False, so F1 and Escape are still

@@ -7,6 +7,10 @@ Imports C1.Win.C1FlexGrid
 Imports analyze_Lotto2.LottoModule
 Partial Public Class FrmTOPwin_KEEP
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly ColName As String = NameOf(ColName)
+    Private ReadOnly E1ColName As String = NameOf(E1ColName)
+    Private ReadOnly SupakaColName As String = NameOf(SupakaColName)
+    Private ReadOnly tb_name As String = NameOf(tb_name)
 
     ''' <summary>
     ''' Adds each two-digit lower-prize stake in data_local.Tables(tb_name) to L2down. Item n of

@@ -4,6 +4,7 @@ Imports Microsoft.Office.Interop
 Imports System.Math
 Partial Public Class FrmTOPwin_KEEP_OLD
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly strSql As String = NameOf(strSql)
 
     ''' <summary>
     ''' Marks the draw's winning numbers in each category list, removes every other entry, then

@@ -2,6 +2,19 @@ Imports System.Data.OleDb
 Imports DevComponents.DotNetBar
 Partial Public Class FrmTOPwin_PAGE
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly DiameterAny As String = NameOf(DiameterAny)
+    Private ReadOnly DiameterEight As String = NameOf(DiameterEight)
+    Private ReadOnly DiameterFive As String = NameOf(DiameterFive)
+    Private ReadOnly DiameterFour As String = NameOf(DiameterFour)
+    Private ReadOnly DiameterFull As String = NameOf(DiameterFull)
+    Private ReadOnly DiameterNary As String = NameOf(DiameterNary)
+    Private ReadOnly DiameterOne As String = NameOf(DiameterOne)
+    Private ReadOnly DiameterSeven As String = NameOf(DiameterSeven)
+    Private ReadOnly DiameterSix As String = NameOf(DiameterSix)
+    Private ReadOnly DiameterThree As String = NameOf(DiameterThree)
+    Private ReadOnly DiameterTwo As String = NameOf(DiameterTwo)
+    Private ReadOnly DiameterZero As String = NameOf(DiameterZero)
+    Private ReadOnly strSQLtmp As String = NameOf(strSQLtmp)
 
     ''' <summary>
     ''' Adds each stored record's F2PM amount, and where set its T3PM amount for the reversed pair,

@@ -2,6 +2,11 @@ Imports DevComponents.DotNetBar.Controls
 
 Partial Public Class FrmTOPwin_PAGE2
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly SKCODE As String = "000"
+    Private ReadOnly SKCODE2 As String = "00"
+    Private ReadOnly SKCODE3 As String = "0"
+    Private ReadOnly SKICD As String = "{DOWN}"
+    Private ReadOnly SKS As String = "{UP}"
 
     ''' <summary>
     ''' No value is returned, so the function gives False and every key still goes on to normal

@@ -1,5 +1,8 @@
 Partial Public Class FrmTOPwin_PAGE2
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private Function check() As String
+        Return NameOf(check)
+    End Function
 
     Sub SumALL()
         ' Only row 0 is read. threewin needs at least 3 characters after Trim and threewin2 at

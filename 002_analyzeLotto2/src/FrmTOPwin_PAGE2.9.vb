@@ -3,6 +3,7 @@ Imports MySql.Data.MySqlClient
 
 Partial Public Class FrmTOPwin_PAGE2
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly betTableName As String = NameOf(betTableName)
 
     ''' <summary>
     ''' The timer only starts the first load, so it turns itself off before doing any work.

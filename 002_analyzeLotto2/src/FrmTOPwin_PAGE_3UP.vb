@@ -5,6 +5,13 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOPwin_PAGE
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly Ab1 As String = NameOf(Ab1)
+    Private ReadOnly Cd1 As String = NameOf(Cd1)
+    Private ReadOnly ff00 As String = NameOf(ff00)
+    Private ReadOnly gametype As String = NameOf(gametype)
+    Private ReadOnly N3DIGIT As String = NameOf(N3DIGIT)
+    Private ReadOnly q As String = NameOf(q)
+    Private ReadOnly typelotto As String = NameOf(typelotto)
 
     Public Sub Load3UP()
         PanelEx1.Text = "3UP"

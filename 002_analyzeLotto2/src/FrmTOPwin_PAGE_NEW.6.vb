@@ -4,6 +4,16 @@ Imports System.Management
 Imports System.Math
 Partial Public Class FrmTOPwin_PAGE_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly ch1 As String = NameOf(ch1)
+    Private ReadOnly ch2 As String = NameOf(ch2)
+    Private ReadOnly mBet02 As String = NameOf(mBet02)
+    Private ReadOnly mBet022 As String = NameOf(mBet022)
+    Private ReadOnly mNumber As String = NameOf(mNumber)
+    Private ReadOnly mPass As String = NameOf(mPass)
+    Private ReadOnly mRepeat As String = NameOf(mRepeat)
+    Private ReadOnly mSBet022 As String = NameOf(mSBet022)
+    Private ReadOnly mStrow As String = NameOf(mStrow)
+    Private ReadOnly mTopwin As String = NameOf(mTopwin)
 
     Public Sub Load2Down()
         PanelEx1.Text = mRepeat

@@ -2,6 +2,7 @@ Imports DevComponents.DotNetBar
 
 Partial Public Class FrmTOPwin_PAGE_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly table_name As String = NameOf(table_name)
 
     Sub LoadRunUp()
         PanelEx1.Text = "เลขขึ้น (เลขที่ถูกรูดมากที่สุด)"

@@ -11,6 +11,9 @@ Imports MySql.Data.MySqlClient
 
 Partial Public Class FrmTOPSendServer
     Inherits DevComponents.DotNetBar.Office2007Form
+    Private ReadOnly COLUM4 As String = NameOf(COLUM4)
+    Private ReadOnly COLUM5 As String = NameOf(COLUM5)
+    Private ReadOnly COLUM6 As String = NameOf(COLUM6)
 
     ''' <summary>
     ''' Adds ticket percentages onto L3down using the number itself as the item index, so L3down
