@@ -31,6 +31,24 @@ Partial Public Class DataLocal
     
     Public Delegate Sub DataInReportEachRowChangeEventHandler(ByVal sender As Object, ByVal e As DataInReportEachRowChangeEvent)
     
+    Public Delegate Sub localRowChangeEventHandler(ByVal sender As Object, ByVal e As localRowChangeEvent)
+    
+    Public Delegate Sub ReportF6RowChangeEventHandler(ByVal sender As Object, ByVal e As ReportF6RowChangeEvent)
+    
+    Public Delegate Sub ReportSlip1RowChangeEventHandler(ByVal sender As Object, ByVal e As ReportSlip1RowChangeEvent)
+    
+    Public Delegate Sub ReportSlipLaosRowChangeEventHandler(ByVal sender As Object, ByVal e As ReportSlipLaosRowChangeEvent)
+    
+    Public Delegate Sub ReportTOTALRowChangeEventHandler(ByVal sender As Object, ByVal e As ReportTOTALRowChangeEvent)
+    
+    Public Delegate Sub ReportWInWinRowChangeEventHandler(ByVal sender As Object, ByVal e As ReportWInWinRowChangeEvent)
+    
+    Public Delegate Sub Report_1RowChangeEventHandler(ByVal sender As Object, ByVal e As Report_1RowChangeEvent)
+    
+    Public Delegate Sub Report_1_laosRowChangeEventHandler(ByVal sender As Object, ByVal e As Report_1_laosRowChangeEvent)
+    
+    Public Delegate Sub ReportสรุปRowChangeEventHandler(ByVal sender As Object, ByVal e As ReportสรุปRowChangeEvent)
+    
     Partial Public Class ReportF61RowChangeEvent
         Inherits Global.System.EventArgs
         

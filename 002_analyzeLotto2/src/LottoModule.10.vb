@@ -6,16 +6,7 @@ Imports System.Management
 Partial Module LottoModule
 
 
-    Public อั้นเจ้ามือ2ล่าง, อั้นเจ้ามือ3ล่าง, อั้นเจ้ามือวิ่งล่าง As Decimal
-    Public ใช่คำนวนแบบใหม่ As Boolean
-    Public ให้ตัดยอดรายบุคคลได้ As Boolean
-    Public แปลงเลข_วิ่งล่าง As Boolean
-    Public ระบบบนไม่เอาตัวล่าง As Boolean
 
-    Public โหมดกรอกอย่างง่าย As String
-    Public ดึง_สองตัวล่าง, ดึง_สามตัวล่าง, ดึง_วิ่งล่าง, ดึง_เงิน_สองตัวล่าง, ดึง_เงิน_สามตัวล่าง, ดึง_เงิน_วิ่งล่าง As String
-    Public setแบ่งกลุ่ม As Boolean
-    Public setReport3บนโต๊ดล่าง As Boolean
     ''' <summary>
     ''' The file holds one value per line, in this order: setแบ่งกลุ่ม, setReport3แนวนอน,
     ''' setReport3บนโต๊ดล่าง. A missing file is created with all three False.

@@ -14,10 +14,6 @@ Imports System.ServiceProcess
 
 
 Partial Module LottoModule
-    Public โหมดลงทะเบียน As String
-    Public การลงทะเบียน As String
-    Public ดึง_หัวแผ่น As String
-    Public ดึง_แผ่น As String
     ''' <summary>
     ''' Strips commas and appends "%". Blank, non-numeric and "0" all come back as an empty string
     ''' with no "%", but "0.00" counts as non-zero and gets one.

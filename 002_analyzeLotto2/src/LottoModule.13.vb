@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.IO
 Partial Module LottoModule
-    Public AconStr As String
     ''' <summary>
     ''' Reads the selection from FormSelectDB and connects to one of four back-ends, picked by
     ''' marker strings in the selection. The fields are split on "|": server or path, user,

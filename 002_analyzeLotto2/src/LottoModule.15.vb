@@ -11,7 +11,6 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Imports System.Management
 Partial Module LottoModule
-    Public รหัสเครื่อง_ไม่แสดง As String
     Function get_cpu_ตรวจสอบ() As ArrayList
         Dim mc As ManagementObjectCollection
         ' arrSN_NAME must already exist before this call, because Clear runs outside any Try.

@@ -6,9 +6,7 @@ Imports System.IO
 
 Partial Module LottoModule
 
-    Public รหัสเครื่อง_ที่ซ้ำ As String
 
-    Public บังคับแสดงทุกSN As Boolean
     ''' <summary>
     ''' Builds the list of {id, label} pairs shown at registration, then removes ids listed in
     ''' รหัสเครื่อง_ที่ซ้ำ. ArrCOMIDNotUse must already be created because it is cleared here.
@@ -263,8 +261,6 @@ Partial Module LottoModule
         End Try
     End Function
 
-    Public รหัสเครื่อง_ไม่แสดง As String
 
 
-    Public คัดลอกโต๊ดเป็นกลับ As Boolean
 End Module

@@ -22,10 +22,6 @@ Imports Microsoft.Office.Interop
 Imports System.ServiceProcess
 Imports ADODB
 Partial Module LottoModule
-    Public ลงทะเบียนผ่านHardlock As String
-    Public โหมดลงทะเบียน As String
-    Public การลงทะเบียน As String
-    Public ดึงข้อมูล As String
 
     Public Function OpenConnection(ByVal ConString As String) As Boolean
         If (ConnF Is Nothing) Then

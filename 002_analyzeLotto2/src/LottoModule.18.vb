@@ -6,7 +6,6 @@ Imports System.ServiceProcess
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports DevComponents.DotNetBar
 Partial Module LottoModule
-    Public AccessError As String
     ''' <summary>
     ''' Logs the query, then rewrites date syntax for the active Database_Mode. Any other mode value
     ''' falls through and returns Nothing.

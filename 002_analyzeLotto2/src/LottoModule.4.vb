@@ -16,9 +16,6 @@ Imports System.Threading
 
 Partial Module LottoModule
 
-    Public LAO_PRICE2หลัง As Decimal
-    Public use_ครั้ง As Integer
-    Public ดึง_เงินรวม_วิ่ง As String
 
     Public Sub CopyListViewToClipboardAll_PrintableListView(ByVal lv As PrintableListView.PrintableListView, Optional ByVal startcol As Integer = 0)
         Dim sb As New System.Text.StringBuilder

@@ -9,7 +9,6 @@ Imports System.Text
 
 Partial Module LottoModule
 
-    Public อั้นเจ้ามือ2ล่าง, อั้นเจ้ามือ3ล่าง, อั้นเจ้ามือ2โต๊ด, อั้นเจ้ามือ3โต๊ด, อั้นเจ้ามือวิ่งล่าง As Decimal
     ''' <summary>
     ''' value must not be Nothing, because For Each over a null string throws.
     ''' </summary>
@@ -21,19 +20,6 @@ Partial Module LottoModule
         Return cnt
     End Function
 
-    Public ใช้ระบบ45โต๊ด As Boolean
-    Public แปลงเลข_2โต๊ด, แปลงเลข_วิ่งล่าง, แปลงเลข_3โต๊ด As Boolean
-    Public LAO_PRICE3โต๊ด As Decimal
-    Public ระบบบนไม่เอาตัวล่าง As Boolean
-    Public ชื่อเครื่องหลัก As String
-    Public USE_SOUND_PROCESS As Boolean
-    Public USE_SOUND_PROCESS_SYNC As Boolean
-    Public login_Name As String
-    Public ดึง_สองตัวล่าง, ดึง_สามตัวล่าง, ดึง_สองโต๊ด, ดึง_โต๊ด, ดึง_วิ่งล่าง, ดึง_4โต๊ด, ดึง_5โต๊ด As String
-    Public ดึง_เงิน_สองตัวล่าง, ดึง_เงิน_สามตัวล่าง, ดึง_เงิน_สองโต๊ด, ดึง_เงิน_โต๊ด, ดึง_เงิน_วิ่งล่าง, ดึง_เงิน_4โต๊ด, ดึง_เงิน_5โต๊ด As String
-    Public ดึง_45โต๊ด As Boolean
-    Public เรียงเลขล่าสุด As Boolean
-    Public setReport3บนโต๊ดล่าง As Boolean
 
     Public Sub UserOnline_Disconnect(ByVal COMNAME As String)
         Dim ds As DataSet
@@ -369,7 +355,6 @@ Partial Module LottoModule
 
         End Try
     End Sub
-    Public หักยอดส่งออก_หน้ายอดรวม As Boolean
     Public Sub loadหัดยอดส่งออก()
         Try
 
@@ -395,7 +380,6 @@ Partial Module LottoModule
         Catch ex As Exception
         End Try
     End Sub
-    Public คัดลอกโต๊ดเป็นกลับ As Boolean
     Public Sub saveคัดลอก1(ByVal save_ As String)
         Try
             Dim SW As System.IO.StreamWriter
@@ -431,7 +415,6 @@ Partial Module LottoModule
         End Try
     End Sub
 
-    Public คัดลอก2กลับเป็นโต๊ด As Boolean
     Public Sub saveคัดลอก2(ByVal save_ As String)
         Try
             Dim SW As System.IO.StreamWriter

@@ -10,21 +10,7 @@ Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
 Partial Module LottoModule
 #Region "seting"
-    Public อั้นเจ้ามือ2ล่าง As Decimal
-    Public อั้นเจ้ามือ3ล่าง As Decimal
-    Public อั้นเจ้ามือวิ่งล่าง As Decimal
-    Public แปลงเลข_วิ่งล่าง As Boolean
 
-    Public LAO_PRICE2หน้า As Decimal
-    Public ระบบบนไม่เอาตัวล่าง As Boolean
-    Public ปัดเลข As Integer
-    Public ดึง_สองตัวล่าง As String
-    Public ดึง_สามตัวล่าง As String
-    Public ดึง_วิ่งล่าง As String
-    Public ดึง_เงิน_สองตัวล่าง As String
-    Public ดึง_เงิน_สามตัวล่าง As String
-    Public ดึง_เงิน_วิ่งล่าง As String
-    Public setReport3บนโต๊ดล่าง As Boolean
 
     Public Sub loadSaveบนล่าง()
         Dim sLine As String
