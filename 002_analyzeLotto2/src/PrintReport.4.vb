@@ -1,4 +1,4 @@
-Module PrintReport
+Partial Module PrintReport
 
     Public Sub PrintSumStart()
         ' Rows accumulate across PrintSum and PrintSumLaos calls until this runs again, so call it

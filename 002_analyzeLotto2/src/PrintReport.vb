@@ -1,5 +1,5 @@
 Imports System.Drawing.Printing
-Module PrintReport
+Partial Module PrintReport
     Public PrintSet As New PrintDialog()
     Function ShowPrinter() As Boolean
         If (PrintSet.ShowDialog() = Windows.Forms.DialogResult.OK) Then
