@@ -191,6 +191,10 @@ Partial Module LottoModule
     Public data_reg As New register
     Public groupname As String = ""
     Public Branch_ID As Integer = 1
+    ''' <summary>
+    ''' Amount formats of PrintSum (Thai) and PrintSumLaos.
+    ''' </summary>
+    Public gsDigit As String = "#,##0.00", glsDigit As String = "#,##0"
     Public DELETE_ID As String = ""
     Public program_login_mode As String = "admin"
     Public โหมดกรอกอย่างง่าย As String = "ง่าย"

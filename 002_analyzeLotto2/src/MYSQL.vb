@@ -21,6 +21,16 @@ Module MYSQL
     ''' </summary>
     Public MYSQL_CONNECT_ERROR As String = ""
 
+    Public connstr As String
+    ''' <summary>
+    ''' True when the last ExCommandMysql failed on an open connection (a faulty statement).
+    ''' </summary>
+    Public CodeErr As Boolean = False
+    ''' <summary>
+    ''' Whether connectMy offers the reconnect dialog and a retry; frmMain1 turns it on.
+    ''' </summary>
+    Public SHOW_CONNECT_SQL As Boolean = False
+
     ''' <summary>
     ''' Opens conn_MYSQL against the configured database. It never throws. MYSQL_CONNECT_ERROR is ""
     ''' after a successful open and holds the exception message otherwise, so callers have to test

@@ -1,6 +1,15 @@
 Imports System.Data.OleDb
 Imports CrystalDecisions.CrystalReports.Engine
 Partial Module PrintReport
+    ''' <summary>
+    ''' Print_INV's names: the prefix of each record's detail table, the amount format of the head
+    ''' rows, and the print types of lot_stock.print_type that pick a layout.
+    ''' </summary>
+    Public t_detail As String = "t_detail"
+    Public Head_Format_n2 As String = "#,##0.00"
+    Public Const showl05B1 As String = "showl05B1", showlB1 As String = "showlB1", showlB12 As String = "showlB12"
+    Public Const showlB3 As String = "showlB3", showl05 As String = "showl05", showl10_1_3 As String = "showl10_1_3"
+
 
     Public Sub Print_INV(id As ArrayList, preview As Boolean, Optional ByVal สำเนา As Boolean = True, Optional report_type As Integer = 0)
         ' Under th-TH, dates format with the Thai Buddhist calendar and numbers with Thai culture
