@@ -37,7 +37,6 @@ Partial Class FormART
         '
         'Timer1
         '
-        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 3000
         '
         'FormART
