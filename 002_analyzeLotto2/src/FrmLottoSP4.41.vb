@@ -5,11 +5,10 @@ Imports System.Data.OleDb.OleDbCommand
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The table that ButtonX2 writes the won numbers to and deletes them from.
+    Private Const tb_thCurrent As String = "th_current"
 
-    Dim รหัสบุคคล As String
-    Dim ชื่อบุคคล As String
-    Dim แผ่นที่ As String
-    Dim Dataปิด As DataSet
+
 
 #Region "ใส่ข้อมูล"
 

@@ -1,13 +1,27 @@
 Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    ' The grid columns of the number, its first amount and the mode of its second amount.
+    Private Const C_NUM1 As Integer = 1
+    Private Const C_jum1 As Integer = 3
+    Private Const C_jum2 As Integer = 4
+
+    ''' <summary>
+    ''' The bet kind that a new row is saved under: the one Label1 shows.
+    ''' </summary>
+    Private ReadOnly Property มุม As String
+        Get
+            Return Label1.Text
+        End Get
+    End Property
+
     Private Sub C1FlexGrid1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DG.KeyDown
         If Server_STATUS = "DISABLE" And program_login_mode <> "admin" Then
             MessageBox.Show("gardadex ปิดระบบชั่วคราว", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
-        n_mode = ""
+        n = ""
         Dim KEY_INPUT As String
 
         'เลือกโหมดก่อน
@@ -187,7 +201,7 @@ Partial Public Class FrmLottoSP4_1080
                 End If
                 DG(DG.Row, 2) = "ปิด"
 
-                If e.KeyData = Keys.Enter Then n_mode = "{right}"
+                If e.KeyData = Keys.Enter Then n = "{right}"
                 If CStr(DG(DG.Row, C_jum1)) = "" And (e.KeyData = Keys.Multiply Or e.KeyData = (Keys.Shift Or Keys.D8)) And DG(DG.Row, 1) <> "" Then 'กดเพื่อใส่ประตู
                     DG(DG.Row, C_jum1) = "0"
                 End If
@@ -389,13 +403,13 @@ Partial Public Class FrmLottoSP4_1080
             End If
             searchLastMode()
             If MODE = UP Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = DOWN Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = TOD Then
-                n_mode = "{down}"
+                n = "{down}"
             ElseIf MODE = GROUP Then
-                n_mode = "{down}"
+                n = "{down}"
             End If
         End If
         If KEY_INPUT = "/" Then 'กลับก่อน
@@ -404,7 +418,7 @@ Partial Public Class FrmLottoSP4_1080
                     DG(DG.Row, C_jum2) = artmode.th_rod
                     DG(DG.Row, 5) = 0
                     DG.Select(DG.Row, 5)
-                    n_mode = "{right}"
+                    n = "{right}"
 
                 ElseIf CStr(DG(DG.Row, C_NUM1)).Length = 2 Then
                     Dim x As Integer = DG.Row
@@ -454,13 +468,13 @@ Partial Public Class FrmLottoSP4_1080
                             connect(query)
                             data_local.DataInDB.AddDataInDBRow(DG(x + 1, 1), DG(x + 1, C_jum1), DG(x + 1, C_jum2), DG(x + 1, 5), มุม, com_use.Text, รหัสบุคคล, แผ่นที่, DG(x + 1, 6), "ข้อมูลใหม่", "")
                             DG.Select(x + 2, 1)
-                            n_mode = "{down}"
+                            n = "{down}"
                         Else
                             DG.Select(x, C_jum1)
-                            n_mode = ""
+                            n = ""
                         End If
                     Else
-                        n_mode = ""
+                        n = ""
                         KEY_INPUT = ""
                     End If
                 End If
@@ -474,7 +488,7 @@ Partial Public Class FrmLottoSP4_1080
                     DG(DG.Row + 1, 4) = artmode.th_rod
                     DG(DG.Row + 1, 5) = DG(DG.Row, 5)
                     DG.Select(DG.Row + 1, 5)
-                    n_mode = "{right}"
+                    n = "{right}"
                     keychange = True
                 End If
 
@@ -530,7 +544,7 @@ Partial Public Class FrmLottoSP4_1080
                             DG(DG.Row, 4) = artmode.rod
                             DG(DG.Row, 5) = 0
                             DG.Select(DG.Row, 5)
-                            n_mode = "{down}"
+                            n = "{down}"
                         Else
 
 
@@ -544,7 +558,7 @@ Partial Public Class FrmLottoSP4_1080
                             End Try
                             If B = "" Then
                                 DG.Select(x + 1, C_NUM1)
-                                n_mode = "{down}"
+                                n = "{down}"
                                 StartThreadSound()
                                 DG.Rows.Add()
                                 DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -564,7 +578,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -608,7 +622,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
 
 
@@ -623,7 +637,7 @@ Partial Public Class FrmLottoSP4_1080
                         End Try
                         If B = "" Then
                             DG.Select(x + 1, C_NUM1)
-                            n_mode = "{down}"
+                            n = "{down}"
                             StartThreadSound()
                             DG.Rows.Add()
                             DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -641,7 +655,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -692,9 +706,9 @@ Partial Public Class FrmLottoSP4_1080
                         DG.Select(DG.Row + 1, 5)
                     End If
                     If CStr(DG(DG.Row, 1)).Length = 2 Then
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
-                        n_mode = "{left}"
+                        n = "{left}"
                     End If
                     keychange = True
                 End If
@@ -754,12 +768,12 @@ Partial Public Class FrmLottoSP4_1080
                         End If
                         DG.Select(DG.Row, 5)
                         If CStr(DG(DG.Row, 1)).Length = 2 Then
-                            n_mode = "{right}"
+                            n = "{right}"
                             If ระบบบนไม่เอาตัวล่าง = True Then
-                                n_mode = "{down}"
+                                n = "{down}"
                             End If
                         ElseIf CStr(DG(DG.Row, 1)).Length = 3 Then
-                            n_mode = "{*}"
+                            n = "{*}"
                         End If
 
                     Else
@@ -771,7 +785,7 @@ Partial Public Class FrmLottoSP4_1080
                                     DG(DG.Row, 5) = 0
                                     DG.Select(DG.Row, 5)
 
-                                    n_mode = "{right}"
+                                    n = "{right}"
                                 Else
 
                                     Dim x As Integer = DG.Row
@@ -784,7 +798,7 @@ Partial Public Class FrmLottoSP4_1080
                                     End Try
                                     If B = "" Then
                                         DG.Select(x + 1, C_NUM1)
-                                        n_mode = "{down}"
+                                        n = "{down}"
                                         StartThreadSound()
                                         DG.Rows.Add()
                                         DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -800,7 +814,7 @@ Partial Public Class FrmLottoSP4_1080
                             DG(DG.Row, 4) = artmode.tod
                             DG(DG.Row, 5) = 0
                             DG.Select(DG.Row, 5)
-                            n_mode = "{*}"
+                            n = "{*}"
                         End If
                     End If
                 End If
@@ -811,7 +825,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{down}"
+                        n = "{down}"
                     Else
                         Dim x As Integer = DG.Row
                         Dim M As String = DG(DG.Row, C_jum1)
@@ -824,7 +838,7 @@ Partial Public Class FrmLottoSP4_1080
                         End Try
                         If B = "" Then
                             DG.Select(x + 1, C_NUM1)
-                            n_mode = "{down}"
+                            n = "{down}"
                             StartThreadSound()
                             DG.Rows.Add()
                             DG(x + 1, C_NUM1) = A(1) & A(0)
@@ -842,7 +856,7 @@ Partial Public Class FrmLottoSP4_1080
                         DG(DG.Row, 4) = artmode.rod
                         DG(DG.Row, 5) = 0
                         DG.Select(DG.Row, 5)
-                        n_mode = "{left}"
+                        n = "{left}"
                     Else
                         FrmSP_กลับเลข3ตัว.TextBox1.Text = DG(DG.Row, C_NUM1)
                         FrmSP_กลับเลข3ตัว.TextBox3.Text = DG(DG.Row, C_jum1)
@@ -893,12 +907,12 @@ Partial Public Class FrmLottoSP4_1080
                         DG.Select(DG.Row + 1, 5)
                     End If
                     If CStr(DG(DG.Row, 1)).Length = 2 Then
-                        n_mode = "{right}"
+                        n = "{right}"
                         If ระบบบนไม่เอาตัวล่าง = True Then
-                            n_mode = "{down}"
+                            n = "{down}"
                         End If
                     Else
-                        n_mode = "{*}"
+                        n = "{*}"
                     End If
                     keychange = True
                 End If
@@ -923,16 +937,12 @@ Partial Public Class FrmLottoSP4_1080
                 End If
             End If
         End If
-        If n_mode = "" Then
-            n_mode = KEY_INPUT
+        If n = "" Then
+            n = KEY_INPUT
         End If
         If CheckBox1.Checked Then
             StartThreadSound()
         End If
     End Sub
-
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 
 End Class

@@ -2,7 +2,6 @@ Partial Public Class FrmLottoSP4_1080
     Inherits DevComponents.DotNetBar.Office2007Form
 
 
-    Private รหัสบุคคล As String
     Private Sub DG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DG.Click
         Try
             ' ตรวจการเปลี่ยน โหมด บน
@@ -161,7 +160,7 @@ Partial Public Class FrmLottoSP4_1080
 
     Private Shared Function EscapeSqlText(ByVal value As Object) As String
         ' Convert.ToString turns Nothing into "", so empty cells are sent as empty strings.
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(value))
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(value))
     End Function
 
     Private Sub COM01ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles COM01ToolStripMenuItem.Click
