@@ -77,9 +77,9 @@ Partial Module LottoModule
             Dim objDR As DriveInfo
             For Each objDR In DriveInfo.GetDrives
                 If objDR.IsReady = True Then
-                    If objDR.Name.Substring(0, 2).ToString().ToUpper() = "A:" Then
+                    If Left(objDR.Name, 2).ToUpper() = "A:" Then
                     Else
-                        If objDR.Name.Substring(0, 2).ToString().ToUpper() = "B:" Then
+                        If Left(objDR.Name, 2).ToUpper() = "B:" Then
                         Else
                             Try
                                 DriveSN_READCODE(objDR.Name.Substring(0, 2))
