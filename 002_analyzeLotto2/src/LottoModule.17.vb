@@ -22,10 +22,6 @@ Imports Microsoft.Office.Interop
 Imports System.ServiceProcess
 Imports ADODB
 Partial Module LottoModule
-    Public ลงทะเบียนผ่านHardlock As String
-    Public โหมดลงทะเบียน As String
-    Public การลงทะเบียน As String
-    Public ดึงข้อมูล As String
 
     Public Function OpenConnection(ByVal ConString As String) As Boolean
         If (ConnF Is Nothing) Then
@@ -81,9 +77,9 @@ Partial Module LottoModule
             Dim objDR As DriveInfo
             For Each objDR In DriveInfo.GetDrives
                 If objDR.IsReady = True Then
-                    If objDR.Name.Substring(0, 2).ToString().ToUpper() = "A:" Then
+                    If Left(objDR.Name, 2).ToUpper() = "A:" Then
                     Else
-                        If objDR.Name.Substring(0, 2).ToString().ToUpper() = "B:" Then
+                        If Left(objDR.Name, 2).ToUpper() = "B:" Then
                         Else
                             Try
                                 DriveSN_READCODE(objDR.Name.Substring(0, 2))
