@@ -28,7 +28,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns(0) & i & Ns(1) Then
                             Chk = True
                         End If
@@ -40,7 +40,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns & i Then
                             Chk = True
                         End If
@@ -59,7 +59,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns(0) & i & Ns(1) Then
                             Chk = True
                         End If
@@ -71,7 +71,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns & i Then
                             Chk = True
                         End If
@@ -86,7 +86,7 @@ Partial Public Class FrmLottoSP4_1080
                 Ns = Ns(1) & Ns(0)
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = i & Ns Then
                             Chk = True
                         End If
@@ -98,7 +98,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns(0) & i & Ns(1) Then
                             Chk = True
                         End If
@@ -110,7 +110,7 @@ Partial Public Class FrmLottoSP4_1080
 
                 For i = 0 To 9
                     Dim Chk = False
-                    For x = 0 To DT.Count - 1
+                    For x As Integer = 0 To DT.Count - 1
                         If DT.Item(x) = Ns & i Then
                             Chk = True
                         End If
@@ -142,7 +142,7 @@ Partial Public Class FrmLottoSP4_1080
                 End If
 
                 Dim Chk = False
-                For x = 0 To DT.Count - 1
+                For x As Integer = 0 To DT.Count - 1
                     If DT.Item(x) = Ch Then
                         Chk = True
                     End If
@@ -156,7 +156,7 @@ Partial Public Class FrmLottoSP4_1080
             Dim Ns = N1
             ' For four or more digits, x, i and i2 are three different positions, chosen in order,
             ' that together build one three-digit number.
-            For x = 0 To Ns.Length - 1
+            For x As Integer = 0 To Ns.Length - 1
 
                 Dim NN = ""
                 For i = 0 To Ns.Length - 1

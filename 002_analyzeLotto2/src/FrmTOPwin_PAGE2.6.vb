@@ -228,7 +228,7 @@ Partial Public Class FrmTOPwin_PAGE2
                                                         check = check & item
                                                     Next
                                                     Dim have_If_in_list As Boolean = False
-                                                    For x = 0 To lottolist.Count - 1
+                                                    For x As Integer = 0 To lottolist.Count - 1
                                                         If lottolist(x) = check Then
                                                             have_If_in_list = True
                                                         End If

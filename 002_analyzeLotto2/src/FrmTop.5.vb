@@ -270,7 +270,7 @@ Partial Public Class FrmTOP
                                 Next
                                 If ghX = True Then
                                 Else
-                                    For x = 0 To ch_num.Length - 1
+                                    For x As Integer = 0 To ch_num.Length - 1
                                         ' Rebuilds the two chosen positions so the third one can
                                         ' be checked against both.
                                         ch_num_tmp = kN & ax
