@@ -111,8 +111,8 @@ Partial Public Class frmReg
     Dim ShowHL As Integer = 0
     Dim LOAD_AT1 As Integer = 0
     Private UpdateUr2 As String = ""
-    Dim FtpUsername = "<FTP_USERNAME>"
-    Dim FtpPassowrd = "<FTP_PASSWORD>"
+    Dim FtpUsername As String = "<FTP_USERNAME>"
+    Dim FtpPassowrd As String = "<FTP_PASSWORD>"
     Dim num As Integer = 0
     Dim Maxnum As Long = 0
     Dim NumF As Integer = 0
@@ -122,6 +122,8 @@ Partial Public Class frmReg
     Dim NFilesUpdate As Integer = 0
     Dim ss As String = ""
     Dim ischeckrent2 As Boolean = False
+    ' This machine's identifiers, which the registration code is checked against.
+    Dim cpu_ตรวจสอบ As ArrayList = get_cpu_ตรวจสอบ()
 
 
 #End Region
