@@ -344,7 +344,7 @@ Partial Public Class FrmBalance_Cust
                                                    TOTAL_4โต๊ด.Text, TOTAL_3หน้า.Text, TOTAL_3หลัง.Text, TOTAL_3โต๊ด.Text, TOTAL_2หน้า.Text, TOTAL_2หลัง.Text, TOTAL_WIN.Text, _
                                                    "", "", "", "", "", "", "", _
                                                    TatolBalance, balance.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
-                                                   "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
+                                                   "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
                                                    Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), DAteWin, Labelสรุป.Text, balance.Text, Label1.Text, _
                                                    WIN_3โต๊ดหน้า.Text, PRICE_3โต๊ดหน้า.Text, TOTAL_3โต๊ดหน้า.Text, _
                                                    WIN_2หน้ากลับ.Text, PRICE_2หน้ากลับ.Text, TOTAL_2หน้ากลับ.Text, _
