@@ -1,0 +1,61 @@
+Imports MySql.Data.MySqlClient
+Imports analyze_Lotto2
+
+''' <summary>
+''' The winning-number entry (FrmWin) on a throwaway database at 127.0.0.1 that holds no draw yet:
+''' the form loads empty, the two-digit top number follows the three-digit one, and Down or Enter
+''' moves from each number box to the next.
+''' </summary>
+Public Class FrmWinTests
+    Implements IDisposable
+
+    Private ReadOnly database As String = "balance_test_" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    Private ReadOnly closer As New DialogCloser()
+
+    Public Sub New()
+        MSSQL.MysqlServer = "127.0.0.1"
+        MSSQL.MysqlUsername = "lotto"
+        MSSQL.MysqlPassword = "lotto"
+        MSSQL.MysqlDatabase = database
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
+        End Using
+        LottoModule.Database_Mode = "MYSQL"
+        analyze_Lotto2.MYSQL.connectmysql()
+        LottoModule.connect("CREATE TABLE data_win_lotto (date varchar(20), lotto_no varchar(20))")
+        LottoModule.connect("CREATE TABLE option1 (ID int)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTwoTopFollowsTheThreeTopAndDownMovesAlongTheBoxes()
+        Dim f As New FrmWin
+        ' The designer names the controls through hidden strings, so each box is read from its field.
+        Dim box = Function(name As String) CType(GetType(FrmWin).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Control)
+        Dim keyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal(Date.Now.Date, CType(box("DateTimePicker1"), DateTimePicker).Value.Date)
+
+        box("สามบน").Text = "507"
+        Assert.Equal("07", box("สองบน").Text)
+
+        Dim chain = {"สามบน", "สองล่าง", "สามล่าง1", "สามล่าง2", "สามหน้า1", "สามหน้า2"}
+        For i As Integer = 0 To chain.Length - 2
+            box(chain(i)).Focus()
+            keyDown.Invoke(box(chain(i)), New Object() {New KeyEventArgs(Keys.Down)})
+            Assert.True(box(chain(i + 1)).Focused, chain(i) & " -> " & chain(i + 1))
+        Next
+        f.Dispose()
+    End Sub
+
+End Class
