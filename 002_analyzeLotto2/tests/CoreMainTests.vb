@@ -1,0 +1,191 @@
+Imports MySql.Data.MySqlClient
+Imports analyze_Lotto2
+
+''' <summary>
+''' Answers every message box that opens while it is alive with the button that gives the chosen
+''' result (or closes it when there is none), so that a test can confirm or refuse a question.
+''' </summary>
+Friend NotInheritable Class DialogAnswer
+    Implements IDisposable
+
+    Private stopped As Boolean
+    Private ReadOnly worker As Threading.Thread
+    Private ReadOnly answer As DialogResult
+
+    Public Sub New(ByVal answer As DialogResult)
+        Me.answer = answer
+        worker = New Threading.Thread(AddressOf Answer_) With {.IsBackground = True}
+        worker.Start()
+    End Sub
+
+    Private Sub Answer_()
+        While Not stopped
+            Threading.Thread.Sleep(100)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.GetType().Name.Contains("MessageBox") Then
+                    Try
+                        f.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                Dim b = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = answer OrElse x.Text.Replace("&", "") = answer.ToString())
+                                If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                            End Sub))
+                    Catch ex As InvalidOperationException
+                        ' It closed in the meantime.
+                    End Try
+                End If
+            Next
+        End While
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        stopped = True
+        worker.Join()
+    End Sub
+End Class
+
+''' <summary>
+''' The server settings dialog (FrmSettingsServer): what it saves in server.ini beside the program
+''' is what it shows again the next time it opens.
+''' </summary>
+Public Class FrmSettingsServerTests
+    Implements IDisposable
+
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly closer As New DialogCloser()
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(folder)
+        LottoModule.Path = folder
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    Private Shared Function Opened() As FrmSettingsServer
+        Dim f As New FrmSettingsServer()
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub TheOtherMachineSettingsSavedAreShownAgainWhenTheDialogOpens()
+        Dim f = Opened()
+        f.ComboBox1.SelectedIndex = 2
+        f.Tcode.Text = "127.0.0.1"
+        f.TextBox_user.Text = "lotto"
+        f.TextBox_password.Text = "secret"
+        f.Tdbname.Text = "lotto_db"
+        f.ButtonX3.PerformClick()
+        f.Close()
+
+        f = Opened()
+        Assert.Equal(2, f.ComboBox1.SelectedIndex)
+        Assert.Equal(New String() {"127.0.0.1", "lotto", "secret", "lotto_db"},
+                     New String() {f.Tcode.Text, f.TextBox_user.Text, f.TextBox_password.Text, f.Tdbname.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ServerSettingsWithoutAUserAreNotSaved()
+        Dim f = Opened()
+        f.ComboBox1.SelectedIndex = 1
+        f.Tcode.Text = "127.0.0.1"
+        f.TextBox_password.Text = "secret"
+        f.ButtonX3.PerformClick()
+        f.Close()
+
+        Assert.Equal("", IO.File.ReadAllText(folder & "server.ini").Trim())
+    End Sub
+
+End Class
+
+''' <summary>
+''' Backup and restore of the MySQL database from the main window: the backup item of frmMain1
+''' writes a script through FormSQLBackup.blank, and FormSQLBackup restores a listed script after
+''' the user confirms. The database is a throwaway one on the MariaDB server at 127.0.0.1 (the
+''' program's own MYSQL.Create_MysqlDatabase can't make one: MySQL refuses its LIMIT_RUM table).
+''' </summary>
+Public Class SqlBackupTests
+    Implements IDisposable
+
+    Private ReadOnly database As String = "lotto_test_tests_core_main_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(folder)
+        LottoModule.Path = folder
+        MSSQL.MysqlServer = "127.0.0.1"
+        MSSQL.MysqlUsername = "lotto"
+        MSSQL.MysqlPassword = "lotto"
+        MSSQL.MysqlDatabase = database
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
+        End Using
+        LottoModule.Database_Mode = "MYSQL"
+        analyze_Lotto2.MYSQL.connectmysql()
+        Assert.Equal("", analyze_Lotto2.MYSQL.MYSQL_CONNECT_ERROR)
+        LottoModule.connect("CREATE TABLE `MEMBER` (`Id` int NOT NULL, `name` varchar(20), `DateInput` date, PRIMARY KEY (`Id`))")
+        LottoModule.connect("INSERT INTO `MEMBER` VALUES (7, 'ก''7', '2026-12-01')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
+        End Using
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    Private Shared Function MemberIds() As Integer()
+        Return LottoModule.connect("SELECT `Id` FROM `MEMBER` ORDER BY `Id`").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
+    End Function
+
+    ''' <summary>Backs up from the main window as the administrator of a server on this machine.</summary>
+    Private Shared Sub BackUpFromTheMainWindow()
+        Dim main As New frmMain1()
+        main.Label_IP_MAIN.Text = "DataBase : 127.0.0.1"
+        LottoModule.program_login_mode = "sadmin"
+        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.m7, Nothing)
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Opens the restore window, picks the one backup it lists and presses restore.</summary>
+    Private Shared Sub RestoreTheListedBackup(ByVal answer As DialogResult)
+        Dim f As New FormSQLBackup()
+        f.Show()
+        Assert.Equal(1, f.ListBox1.Items.Count)
+        f.ListBox1.SelectedIndex = 0
+        Using New DialogAnswer(answer)
+            f.ButtonX1.PerformClick()
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ARestoreBringsBackTheRowsOfTheBackup()
+        BackUpFromTheMainWindow()
+        LottoModule.connect("DELETE FROM `MEMBER`")
+        LottoModule.connect("INSERT INTO `MEMBER` (`Id`) VALUES (8)")
+
+        RestoreTheListedBackup(DialogResult.Yes)
+
+        Dim rows = LottoModule.connect("SELECT * FROM `MEMBER`").Tables(0).Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal(New Object() {7, "ก'7", New Date(2026, 12, 1)}, rows(0).ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub ARestoreTheUserDoesNotConfirmChangesNothing()
+        BackUpFromTheMainWindow()
+        LottoModule.connect("INSERT INTO `MEMBER` (`Id`) VALUES (8)")
+
+        RestoreTheListedBackup(DialogResult.No)
+
+        Assert.Equal(New Integer() {7, 8}, MemberIds())
+    End Sub
+
+End Class
