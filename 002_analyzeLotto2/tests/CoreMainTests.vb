@@ -189,3 +189,68 @@ Public Class SqlBackupTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The colour theme chosen in the main window's ribbon is kept beside the program and applied
+''' again when the main window next starts (frmMain1.saveTheme / loadTheme).
+''' </summary>
+Public Class MainWindowThemeTests
+    Implements IDisposable
+
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(folder)
+        LottoModule.Path = folder
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub TheChosenThemeIsAppliedAgainAtTheNextStart()
+        Dim main As New frmMain1()
+        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.ButtonItem53, Nothing)
+        main.Dispose()
+
+        main = New frmMain1()
+        main.loadTheme()
+        Assert.Equal(DevComponents.DotNetBar.eStyle.Office2007Blue, main.StyleManager1.ManagerStyle)
+        main.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' Rules of LottoModule that the entry and send screens rest on.
+''' </summary>
+Public Class LottoModuleRulesTests
+
+    <Fact>
+    Public Sub AThreeDigitNumberReversesToSixOrdersOrToThreeWhenADigitRepeats()
+        Assert.Equal(New Object() {"123", "132", "213", "231", "312", "321"}, LottoModule.Returnกลับ3และ6ประตู("123").ToArray())
+        Assert.Equal(New Object() {"211", "121", "112"}, LottoModule.Returnกลับ3และ6ประตู("121").ToArray())
+        ' The reversals of a number entered with "กลับ" leave the number itself out.
+        Assert.Equal(New Object() {"211", "121"}, LottoModule.กลับ3ตัว("112").ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ExportAmountsRoundUpOrDownToTheChosenStep()
+        Try
+            LottoModule.ปัดเลข = 1
+            Assert.Equal(New Integer() {15, 5, 0}, {"12", "3", "0"}.Select(AddressOf LottoModule.ปัดเลขส่งออก).ToArray())
+            LottoModule.ปัดเลข = 8
+            Assert.Equal(New Integer() {100, 0, -30}, {"199", "99", "-30"}.Select(AddressOf LottoModule.ปัดเลขส่งออก).ToArray())
+        Finally
+            LottoModule.ปัดเลข = 0
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheAddressesOfANetworkRunFromItsNetworkAddressToItsBroadcast()
+        ' The server search sends to the last address of each range, the broadcast.
+        Assert.Equal(New String() {"192.168.1.4", "192.168.1.5", "192.168.1.6", "192.168.1.7"}, IPStuff.ipRange("192.168.1.6", "255.255.255.252").ToArray())
+    End Sub
+
+End Class
