@@ -137,7 +137,7 @@ Partial Module LottoModule
     ''' </summary>
     Public Sub save19(ByVal save_ As String)
         Try
-            Dim str_writer As New IO.StreamWriter(Path & "lotto_not.ini")
+            Dim str_writer As New IO.StreamWriter(Path & "LottoNot.bin")
             str_writer.Write(save_)
             str_writer.Close()
         Catch ex As Exception

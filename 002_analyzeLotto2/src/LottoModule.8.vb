@@ -251,7 +251,7 @@ Partial Module LottoModule
         Try
             Dim SW As System.IO.StreamWriter
             ' Overwrites the whole file. Write errors are ignored.
-            SW = New System.IO.StreamWriter(Path & "soundplay.log")
+            SW = New System.IO.StreamWriter(Path & "SaveSound.bin")
             SW.Write(save_)
             SW.Close()
 
@@ -334,7 +334,7 @@ Partial Module LottoModule
     Public Sub savesaveบนล่าง(ByVal save_ As String)
         Try
             Dim SW As System.IO.StreamWriter
-            SW = New System.IO.StreamWriter(Path & "chk_บนล่าง.log")
+            SW = New System.IO.StreamWriter(Path & "SaveB3_2ล่าง.bin")
             SW.Write(save_)
             SW.Close()
 

@@ -325,7 +325,7 @@ OUTWHILE:
     End Sub
     Public Sub saveNormalSound(ByVal save_ As String)
         Try
-            Dim sw As StreamWriter = New StreamWriter(Path & "SaveNormalSound.bin")
+            Dim sw As StreamWriter = New StreamWriter(Path & "normalsound.ini")
             sw.Write(save_)
             sw.Close()
         Catch ex As Exception
@@ -334,7 +334,7 @@ OUTWHILE:
     End Sub
     Public Sub savecalthread(ByVal save_ As String)
         Try
-            Dim sw As StreamWriter = New StreamWriter(Path & "savecalthread.bin")
+            Dim sw As StreamWriter = New StreamWriter(Path & "calthread.ini")
             sw.Write(save_)
             sw.Close()
         Catch ex As Exception
@@ -343,7 +343,7 @@ OUTWHILE:
     End Sub
     Public Sub savecutcust(ByVal save_ As String)
         Try
-            Dim sw As StreamWriter = New StreamWriter(Path & "savecutcust.bin")
+            Dim sw As StreamWriter = New StreamWriter(Path & "cutcust.ini")
             sw.Write(save_)
             sw.Close()
         Catch ex As Exception
@@ -352,7 +352,7 @@ OUTWHILE:
     End Sub
     Public Sub saveDelay(ByVal save_ As String)
         Try
-            Dim sw As StreamWriter = New StreamWriter(Path & "SaveDelayKeyTemp.bin")
+            Dim sw As StreamWriter = New StreamWriter(Path & "DelayKey.ini")
             sw.Write(save_)
             sw.Close()
         Catch ex As Exception
