@@ -223,6 +223,57 @@ Public Class MainWindowThemeTests
 End Class
 
 ''' <summary>
+''' The options of the settings dialogs (FrmSettings3, FrmSettings3_Client) that LottoModule keeps in
+''' files beside the program: what the dialog saves is what the main window reads at its next start.
+''' </summary>
+Public Class SettingsFilesTests
+    Implements IDisposable
+
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(folder)
+        LottoModule.Path = folder
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub TheOptionsSavedAreReadBackAtTheNextStart()
+        ' Each is saved with the opposite of the value that its file holds when it is missing.
+        LottoModule.savesaveบนล่าง(False)
+        LottoModule.savesaveSound(True)
+        LottoModule.saveNormalSound(False)
+        LottoModule.savecalthread(False)
+        LottoModule.savecutcust(True)
+        LottoModule.saveDelay("7")
+        LottoModule.save19(False)
+        LottoModule.ระบบบนไม่เอาตัวล่าง = True
+        LottoModule.USE_SAVE_SOUND = False
+        LottoModule.USE_SOUND_THREAD = True
+        LottoModule.ใช่คำนวนแบบใหม่ = True
+        LottoModule.ให้ตัดยอดรายบุคคลได้ = False
+        LottoModule.delayKey = 1
+        LottoModule.Lotto_not = True
+
+        LottoModule.loadSaveบนล่าง()
+        LottoModule.loadSaveSound()
+        LottoModule.loadNormalSound()
+        LottoModule.loadcalthread()
+        LottoModule.loadcutcust()
+        LottoModule.loadDelay()
+        LottoModule.load19()
+
+        Assert.Equal(New Object() {False, True, False, False, True, 7, False},
+                     New Object() {LottoModule.ระบบบนไม่เอาตัวล่าง, LottoModule.USE_SAVE_SOUND, LottoModule.USE_SOUND_THREAD,
+                                   LottoModule.ใช่คำนวนแบบใหม่, LottoModule.ให้ตัดยอดรายบุคคลได้, LottoModule.delayKey, LottoModule.Lotto_not})
+    End Sub
+
+End Class
+
+''' <summary>
 ''' Rules of LottoModule that the entry and send screens rest on.
 ''' </summary>
 Public Class LottoModuleRulesTests
