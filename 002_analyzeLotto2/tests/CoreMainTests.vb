@@ -99,6 +99,21 @@ Public Class FrmSettingsServerTests
         Assert.Equal("", IO.File.ReadAllText(folder & "server.ini").Trim())
     End Sub
 
+    <Fact>
+    Public Sub SettingsLockedReadOnlyAreNotOverwritten()
+        Dim f = Opened()
+        f.ComboBox1.SelectedIndex = 0
+        f.Tcode.Text = "first"
+        f.ButtonX3.PerformClick()
+        f.ButtonX6.PerformClick()
+        f.Tcode.Text = "second"
+        f.ButtonX3.PerformClick()
+        f.Close()
+
+        Assert.Equal("first", IO.File.ReadAllText(folder & "server.ini").Trim())
+        IO.File.SetAttributes(folder & "server.ini", IO.FileAttributes.Normal)
+    End Sub
+
 End Class
 
 ''' <summary>
