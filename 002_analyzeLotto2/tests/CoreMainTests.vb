@@ -320,3 +320,36 @@ Public Class LottoModuleRulesTests
     End Sub
 
 End Class
+
+''' <summary>
+''' LottoModule.connect when the MySQL server can't be reached: every screen then gets one empty
+''' table and the failure is recorded, without the reconnect dialog that only frmMain1 turns on.
+''' </summary>
+Public Class MysqlUnreachableTests
+
+    <Fact>
+    Public Sub AStatementWithNoServerGivesOneEmptyTableAndRecordsTheFailure()
+        MSSQL.MysqlServer = "127.0.0.1"
+        MSSQL.MysqlUsername = "lotto"
+        MSSQL.MysqlPassword = "lotto"
+        LottoModule.Database_Mode = "MYSQL"
+        analyze_Lotto2.MYSQL.MysqlPort = "1"
+        analyze_Lotto2.MYSQL.IS_ERROR = False
+        Try
+            Using New DialogCloser()
+                analyze_Lotto2.MYSQL.connectmysql()
+                Assert.NotEqual("", analyze_Lotto2.MYSQL.MYSQL_CONNECT_ERROR)
+
+                Dim ds As DataSet = LottoModule.connect("SELECT 1")
+
+                Assert.Equal(1, ds.Tables.Count)
+                Assert.Equal(0, ds.Tables(0).Rows.Count)
+                Assert.True(analyze_Lotto2.MYSQL.IS_ERROR)
+                Assert.Equal("", MSSQL.DataError)
+            End Using
+        Finally
+            analyze_Lotto2.MYSQL.MysqlPort = "3306"
+        End Try
+    End Sub
+
+End Class
