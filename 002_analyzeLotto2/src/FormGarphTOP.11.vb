@@ -210,6 +210,20 @@ Partial Public Class FormGarphTOP
 
     End Sub
 
+    ''' <summary>
+    ''' SUM_ONLY restarts Timer4 after each recalculation, so once the keep amount settles the list
+    ''' shows each number with what is left after it pays (arrnum: red numbers below zero).
+    ''' </summary>
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        Timer4.Enabled = False
+        ListView1.BeginUpdate()
+        ListView1.Items.Clear()
+        For Each n In arrnum
+            ListView1.Items.Add(n(0)).SubItems.Add(Format(n(1), "#,##0"))
+        Next
+        ListView1.EndUpdate()
+    End Sub
+
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         PanelEx2.Visible = True
         Application.DoEvents()

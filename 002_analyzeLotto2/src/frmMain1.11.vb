@@ -386,6 +386,15 @@ Partial Public Class frmMain1
         Label_REG_ALL.BackColor = Color.Gainsboro
     End Sub
     ''' <summary>
+    ''' The debug item of the status bar turns debug mode on or off: save_debug keeps the choice in
+    ''' debug.ini and load_debug reads it back into isdebug and the item's text and image.
+    ''' </summary>
+    Private Sub LabelItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelItem3.Click
+        isdebug = Not isdebug
+        save_debug()
+        load_debug()
+    End Sub
+    ''' <summary>
     ''' The block list page answers Check_key_Block's request. A serial of this machine that the page
     ''' names is blocked, and TimerBlock then closes the program.
     ''' </summary>

@@ -187,7 +187,7 @@ Partial Public Class frmReg
         FrmUpdate.ShowDialog()
     End Sub
 
-    Private Sub ButtonX9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem13.Click
         If MessageBox.Show("ยืนยันแจ้งว่าเครื่องนี้เปลี่ยนเครื่อง", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
             If Me.Lreg.Text.Length < 6 Then Exit Sub
             FormReportChange.COM_ID = Me.Lreg.Text
@@ -215,6 +215,16 @@ Partial Public Class frmReg
     End Sub
     Private Sub ButtonX14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX14.Click
         ButtonX14.Expanded = True
+    End Sub
+    Private Sub ButtonX10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX10.Click
+        ButtonX10.Expanded = True
+    End Sub
+    ''' <summary>
+    ''' The arrow at the end of the machine box opens and closes the list of this machine's codes;
+    ''' ListView1_SelectedIndexChanged hides the list again once a code is picked.
+    ''' </summary>
+    Private Sub Panel1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseClick
+        ListView1.Visible = Not ListView1.Visible
     End Sub
 
 
