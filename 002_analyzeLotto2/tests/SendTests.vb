@@ -91,7 +91,7 @@ End Class
 
 ''' <summary>
 ''' FrmTOPSend, the send-out screen that FrmLottoSP4 opens from its menu: it shows the keep amount
-''' of each bet kind from Settings.
+''' of each bet kind from Settings, and F1 prints its lists.
 ''' </summary>
 Public Class FrmTOPSendTests
     Inherits SendScreenDatabase
@@ -107,6 +107,49 @@ Public Class FrmTOPSendTests
             Assert.Equal({"1000", "900", "800", "700", "600", "500", "400", "300"},
                          {frm.Keep2Up.Text, frm.Keep2Down.Text, frm.Keep3Up.Text, frm.Keep3Down.Text, frm.Keep2tod.Text, frm.Keep3tod.Text, frm.KeepRunUp.Text, frm.KeepRunDown.Text})
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintingRanksEachBetKindsNumbersUpToItsFirstBlankUnderTheHeading()
+        LottoModule.connect("CREATE TABLE Head_tob (Sblank1 varchar(20), Stitle varchar(20), Sname varchar(20), top varchar(20))")
+        LottoModule.connect("INSERT INTO Head_tob VALUES ('H1', 'Title', 'Name', 'Top')")
+
+        Using frm As New FrmTOPSend
+            frm.L2up.Items.Add(New ListViewItem({"12", "500"}))
+            frm.L2up.Items.Add(New ListViewItem({"34", "300"}))
+            frm.L2up.Items.Add(New ListViewItem({"", ""}))
+            frm.L2up.Items.Add(New ListViewItem({"56", "100"}))
+            frm.L3up.Items.Add(New ListViewItem({"123", "90"}))
+            frm.T2Up.Text = "800"
+            ClosePrintPreviewOnceShown()
+
+            frm.PrintALL()
+
+            Dim rows = LottoModule.data_local.Data_SEND_ALL.Rows.Cast(Of DataRow).ToList()
+            Assert.Equal(2, rows.Count)
+            Assert.Equal({"1", "12", "500", "123", "90"}, rows(0).ItemArray.Skip(1).Take(5).Select(Function(v) CStr(v)).ToArray())
+            Assert.Equal({"2", "34", "300", "", ""}, rows(1).ItemArray.Skip(1).Take(5).Select(Function(v) CStr(v)).ToArray())
+            ' Then the 2-up total and the heading of Head_tob, on every row.
+            Assert.Equal({"800", "H1", "Title"}, {CStr(rows(1)(18)), CStr(rows(1)(26)), CStr(rows(1)(27))})
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' PrintALL shows the print preview (FrmPrint) as a dialog; it is closed once it shows.
+    ''' </summary>
+    Private Shared Sub ClosePrintPreviewOnceShown()
+        Dim closer As New Threading.Thread(
+            Sub()
+                For attempt = 1 To 100
+                    Threading.Thread.Sleep(100)
+                    Dim preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
+                    If preview IsNot Nothing Then
+                        preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
+                        Exit For
+                    End If
+                Next
+            End Sub) With {.IsBackground = True}
+        closer.Start()
     End Sub
 
 End Class
