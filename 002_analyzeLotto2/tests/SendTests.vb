@@ -134,6 +134,50 @@ Public Class FrmTOPSendTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub F2WritesEachNumbersAmountsUpToEachListsFirstZeroAndTheirSums()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "tests-send-" & Guid.NewGuid().ToString("N") & ".csv")
+        Using frm As New FrmTOPSend
+            frm.L2up.Items.Add(New ListViewItem({"12", "500"}))
+            frm.L2up.Items.Add(New ListViewItem({"34", "0"}))
+            frm.L2up.Items.Add(New ListViewItem({"56", "70"}))
+            frm.L3up.Items.Add(New ListViewItem({"123", "90"}))
+            frm.L2down.Items.Add(New ListViewItem({"12", "40"}))
+            frm.L2tod.Items.Add(New ListViewItem({"21", "15"}))
+            frm.LrunUp.Items.Add(New ListViewItem({"5", "10"}))
+            frm.SaveFileDialog1.FileName = file
+            AcceptTheFileDialogOnceShown()
+
+            GetType(FrmTOPSend).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {New Message(), Keys.F2})
+        End Using
+
+        Try
+            ' Numbers 0-9 come first, then 00-99, then 000-999; 56 comes after 2 up's first zero.
+            Assert.Equal({"number,toup,todown,tod", "'5,10,,", "'12,500,40,", "'21,,,15", "'123,90,,", "SUM,600,40,15,655"}, IO.File.ReadAllLines(file))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The F2 export asks for a file name (SaveFileDialog); the name set on it is accepted once the
+    ''' dialog shows.
+    ''' </summary>
+    Private Shared Sub AcceptTheFileDialogOnceShown()
+        Dim accepter As New Threading.Thread(
+            Sub()
+                For attempt = 1 To 100
+                    Threading.Thread.Sleep(100)
+                    Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.AcceptButton IsNot Nothing AndAlso Not TypeOf f Is FrmTOPSend)
+                    If dialog IsNot Nothing Then
+                        dialog.BeginInvoke(New MethodInvoker(Sub() dialog.AcceptButton.PerformClick()))
+                        Exit For
+                    End If
+                Next
+            End Sub) With {.IsBackground = True}
+        accepter.Start()
+    End Sub
+
     ''' <summary>
     ''' PrintALL shows the print preview (FrmPrint) as a dialog; it is closed once it shows.
     ''' </summary>
