@@ -32,6 +32,24 @@ Public MustInherit Class SendScreenDatabase
         Return CInt(LottoModule.connect("SELECT COUNT(*) FROM " & table).Tables(0).Rows(0)(0))
     End Function
 
+    ''' <summary>
+    ''' The print keys show the print preview (FrmPrint) as a dialog; it is closed once it shows.
+    ''' </summary>
+    Protected Shared Sub ClosePrintPreviewOnceShown()
+        Dim closer As New Threading.Thread(
+            Sub()
+                For attempt = 1 To 100
+                    Threading.Thread.Sleep(100)
+                    Dim preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
+                    If preview IsNot Nothing Then
+                        preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
+                        Exit For
+                    End If
+                Next
+            End Sub) With {.IsBackground = True}
+        closer.Start()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
         analyze_Lotto2.MYSQL.conn_MYSQL.Close()
@@ -178,30 +196,12 @@ Public Class FrmTOPSendTests
         accepter.Start()
     End Sub
 
-    ''' <summary>
-    ''' PrintALL shows the print preview (FrmPrint) as a dialog; it is closed once it shows.
-    ''' </summary>
-    Private Shared Sub ClosePrintPreviewOnceShown()
-        Dim closer As New Threading.Thread(
-            Sub()
-                For attempt = 1 To 100
-                    Threading.Thread.Sleep(100)
-                    Dim preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
-                    If preview IsNot Nothing Then
-                        preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
-                        Exit For
-                    End If
-                Next
-            End Sub) With {.IsBackground = True}
-        closer.Start()
-    End Sub
-
 End Class
 
 ''' <summary>
 ''' FrmTOPwin_KEEP_OLD, the profit and loss summary that FrmLottoSP4_server and
-''' FrmLottoSP4_LAO_server open: it shows the payout rate and share of each bet kind, and pays
-''' half the rate on a kind that setting marks as restricted.
+''' FrmLottoSP4_LAO_server open: it shows the payout rate and share of each bet kind, pays half the
+''' rate on a kind that setting marks as restricted, and F1 prints it.
 ''' </summary>
 Public Class FrmTOPwin_KEEP_OLDTests
     Inherits SendScreenDatabase
@@ -223,6 +223,27 @@ Public Class FrmTOPwin_KEEP_OLDTests
             Assert.Equal(Drawing.Color.Yellow, frm.P2Up.BackColor)
             Assert.NotEqual(Drawing.Color.Yellow, frm.P3Up.BackColor)
             Assert.Equal({"70%", "77%"}, {frm.PER2Up.Text, frm.PERrunDown.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintingMarksEachTotalShownInRedAsOverTheLimit()
+        Using frm As New FrmTOPwin_KEEP_OLD
+            frm.L2up.Items.Add(New ListViewItem({"12", "500"}))
+            frm.L3up.Items.Add(New ListViewItem({"123", "90"}))
+            frm.L2down.Items.Add(New ListViewItem({"45", "70"}))
+            frm.TTOTAL2Up.Text = "1500"
+            frm.TTOTAL2Up.BackColor = Drawing.Color.Red
+            frm.TTOTAL3Up.Text = "200"
+            ClosePrintPreviewOnceShown()
+
+            frm.print()
+
+            Dim row = LottoModule.data_local.ReportWInWin.Rows.Cast(Of DataRow).Single()
+            Assert.Equal({"12-500", "123-90", "45-70", ""}, row.ItemArray.Take(4).Select(Function(v) CStr(v)).ToArray())
+            ' The totals of 2 up and 3 up come after the lists' entries and the rates and amounts.
+            Assert.Equal({"ตี 1500", "200"}, {CStr(row(72)), CStr(row(73))})
+            Assert.Equal("1500", frm.TTOTAL2Up.Text)
         End Using
     End Sub
 
