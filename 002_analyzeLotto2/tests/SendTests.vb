@@ -109,7 +109,7 @@ End Class
 
 ''' <summary>
 ''' FrmTOPSend, the send-out screen that FrmLottoSP4 opens from its menu: it shows the keep amount
-''' of each bet kind from Settings, and F1 prints its lists.
+''' of each bet kind from Settings; F1 prints its lists and F2 exports them to a file.
 ''' </summary>
 Public Class FrmTOPSendTests
     Inherits SendScreenDatabase
