@@ -142,7 +142,7 @@ Public Class Frm100X100
         dt = data_local.Tables("DataSortNUM")
         Dim dv As DataView
         dv = dt.DefaultView
-        dv.Sort = " SumAmt DESC"
+        dv.Sort = " จำนวนเงิน DESC"
         dt = dv.ToTable()
         ' The old list is blanked first so a higher limit leaves no stale entries.
         For cols As Integer = 1 To DG.Rows.Count - 1
@@ -153,10 +153,10 @@ Public Class Frm100X100
         Next
         Dim countOver As Integer = 0
         For rc As Integer = 0 To dt.Rows.Count - 1
-            If dt.Rows(rc).Item("SumAmt") > Cdec0(Label_SET.Text) Then
+            If dt.Rows(rc).Item("จำนวนเงิน") > Cdec0(Label_SET.Text) Then
                 countOver = countOver + 1
-                DG.Item(countOver, 11) = dt.Rows(rc).Item("Number")
-                DG.Item(countOver, 12) = dt.Rows(rc).Item("SumAmt")
+                DG.Item(countOver, 11) = dt.Rows(rc).Item("ตัวเลข")
+                DG.Item(countOver, 12) = dt.Rows(rc).Item("จำนวนเงิน")
             End If
 
             ' Twenty matches the data rows 1 to 20 of the list.
