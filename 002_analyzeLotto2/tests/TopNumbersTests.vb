@@ -122,6 +122,61 @@ Public Class ImportExcelDataTests
 End Class
 
 ''' <summary>
+''' The customer search that the bet-entry screens open with the typed name in CUST_Search
+''' (FrmLottoSP4, FrmLottoSP4_1080, FrmLottoSP4_LAOS) and read CUST_ID from afterwards.
+''' </summary>
+Public Class FrmFindCustTests
+    Implements IDisposable
+
+    Private ReadOnly db As New TopNumbersDatabase()
+    Private ReadOnly closer As New DialogCloser()
+
+    Public Sub New()
+        LottoModule.connect("CREATE TABLE lotto_customer (CUST_NAME varchar(50), memo varchar(50))")
+        LottoModule.connect("INSERT INTO lotto_customer VALUES ('มานะ','A'), ('สมศรี','B'), ('สมชาย','C')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        db.Dispose()
+    End Sub
+
+    Private Shared Function Opened(ByVal search As String) As FrmFindCust
+        Dim f As New FrmFindCust()
+        f.CUST_Search = search
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ListsTheCustomersWhoseNameHoldsTheSearchAndGivesBackTheOneChosen()
+        Dim f = Opened("สม")
+        Assert.Equal(New String() {"สมชาย", "สมศรี"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+
+        f.ListView1.Items(1).Selected = True
+        f.ButtonX1.PerformClick()
+
+        Assert.True(f.IS_OK)
+        Assert.Equal("สมศรี", f.CUST_ID)
+        Assert.False(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmingWithNoCustomerFoundIsRefusedAndTheWindowStays()
+        Dim f = Opened("ไม่มี")
+        Assert.Equal(0, f.ListView1.Items.Count)
+
+        f.ButtonX1.PerformClick()
+
+        Assert.False(f.IS_OK)
+        Assert.Equal("", f.CUST_ID)
+        Assert.True(f.Visible)
+        f.Close()
+    End Sub
+
+End Class
+
+''' <summary>
 ''' The 100-number view that a two-digit screen's F4 opens (Frm2UP.F4 sets its caption, the limit in
 ''' Label_SET and the numbers with their totals in numberArr): it shows how much lies above the
 ''' limit, what is kept, and the numbers over the limit, largest first.
