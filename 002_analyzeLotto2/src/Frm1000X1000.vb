@@ -226,7 +226,7 @@ Public Class Frm1000X1000
         Dim Dt As New DataTable
 
         Dt = data_local.Tables("DataSortNUM")
-        Dt.DefaultView.Sort = "amt desc"
+        Dt.DefaultView.Sort = "จำนวนเงิน desc"
         Dt = Dt.DefaultView.ToTable
 
         ' Cleared first so that a later call with fewer over-limit numbers leaves no stale ranks.
@@ -239,10 +239,10 @@ Public Class Frm1000X1000
         Next
         Dim I As Integer = 0
         For I1 As Integer = 0 To Dt.Rows.Count - 1
-            If Dt.Rows(I1).Item("amt") > Cdec0(Label_SET.Text) Then
+            If Dt.Rows(I1).Item("จำนวนเงิน") > Cdec0(Label_SET.Text) Then
                 I += 1
-                DG.Item(I, 41) = Dt.Rows(I1).Item("num")
-                DG.Item(I, 42) = Dt.Rows(I1).Item("amt")
+                DG.Item(I, 41) = Dt.Rows(I1).Item("ตัวเลข")
+                DG.Item(I, 42) = Dt.Rows(I1).Item("จำนวนเงิน")
             End If
             ' Only 50 rows exist under the header, so the ranking stops at the top 50.
             If I = 50 Then
