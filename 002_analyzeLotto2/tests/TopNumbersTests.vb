@@ -225,3 +225,31 @@ Public Class Frm100X100Tests
     End Sub
 
 End Class
+
+''' <summary>
+''' The 1,000-number view that a three-digit screen's F4 opens (Frm3Back sets its caption, the
+''' limit and numberArr the same way): fifty numbers down each pair of columns, the ranking of the
+''' numbers over the limit in the last pair.
+''' </summary>
+Public Class Frm1000X1000Tests
+
+    <Fact>
+    Public Sub ShowsTheTotalTheAmountAboveTheLimitAndTheNumbersOverIt()
+        Dim f As New Frm1000X1000()
+        f.Label_SET.Text = "100"
+        f.numberArr.Add(New Object() {"123", "250"})
+        f.numberArr.Add(New Object() {"05", "100"})
+        f.numberArr.Add(New Object() {"999", "400"})
+        f.Show()
+
+        Assert.Equal("750.00", f.Label_TOTAL.Text)
+        Assert.Equal("450.00", f.Label_OVER.Text)
+        Assert.Equal("300.00", f.Label_AMT.Text)
+        ' 123 is the 24th number of the third pair of columns.
+        Assert.Equal("123", CStr(f.DG(24, 5)))
+        Assert.Equal("250", CStr(f.DG(24, 6)))
+        Assert.Equal(New String() {"999=400", "123=250"}, Enumerable.Range(1, 50).Select(Function(r) CStr(f.DG(r, 41)) & "=" & CStr(f.DG(r, 42))).Where(Function(x) x <> "=").ToArray())
+        f.Close()
+    End Sub
+
+End Class
