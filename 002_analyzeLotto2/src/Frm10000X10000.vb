@@ -209,7 +209,7 @@ Public Class Frm10000X10000
         Dim DataView1 As DataView
         DataTable1 = data_local.Tables("DataSortNUM")
         DataView1 = DataTable1.DefaultView
-        DataView1.Sort = "bet DESC"
+        DataView1.Sort = "จำนวนเงิน DESC"
         DataTable1 = DataView1.ToTable
         ' The old list is cleared first, because a new limit can leave fewer numbers over it.
         For R2 = 1 To DG.Rows.Count - 1
@@ -223,10 +223,10 @@ Public Class Frm10000X10000
         For N = 0 To DataTable1.Rows.Count - 1
             ' This uses the same strict ">" as the highlight, so a bet equal to the limit is not
             ' listed.
-            If DataTable1.Rows(N)("bet") > Cdec0(Label_SET.Text) Then
+            If DataTable1.Rows(N)("จำนวนเงิน") > Cdec0(Label_SET.Text) Then
                 i += 1
-                DG.Item(i, 41) = DataTable1.Rows(N)("num")
-                DG.Item(i, 42) = DataTable1.Rows(N)("bet")
+                DG.Item(i, 41) = DataTable1.Rows(N)("ตัวเลข")
+                DG.Item(i, 42) = DataTable1.Rows(N)("จำนวนเงิน")
             End If
             ' The cap matches the 500 data rows in the grid.
             If i = 500 Then
