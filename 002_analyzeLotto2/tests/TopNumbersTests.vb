@@ -253,3 +253,30 @@ Public Class Frm1000X1000Tests
     End Sub
 
 End Class
+
+''' <summary>
+''' The 10,000-number view that a four-digit screen's F4 opens (Frm4UP sets its caption, the
+''' limit and numberArr): 500 numbers down each pair of columns, the ranking in the last pair.
+''' </summary>
+Public Class Frm10000X10000Tests
+
+    <Fact>
+    Public Sub ShowsTheTotalTheAmountAboveTheLimitAndTheNumbersOverIt()
+        Dim f As New Frm10000X10000()
+        f.Label_SET.Text = "100"
+        f.numberArr.Add(New Object() {"1234", "250"})
+        f.numberArr.Add(New Object() {"0005", "100"})
+        f.numberArr.Add(New Object() {"9999", "1400"})
+        f.Show()
+
+        Assert.Equal("1,750", f.Label_TOTAL.Text)
+        Assert.Equal("1,450", f.Label_OVER.Text)
+        Assert.Equal("300", f.Label_AMT.Text)
+        ' 1234 is the 235th number of the third pair of columns.
+        Assert.Equal("1234", CStr(f.DG(235, 5)))
+        Assert.Equal("250", CStr(f.DG(235, 6)))
+        Assert.Equal(New String() {"9999=1400", "1234=250"}, Enumerable.Range(1, 500).Select(Function(r) CStr(f.DG(r, 41)) & "=" & CStr(f.DG(r, 42))).Where(Function(x) x <> "=").ToArray())
+        f.Close()
+    End Sub
+
+End Class
