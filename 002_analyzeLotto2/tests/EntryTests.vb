@@ -1,0 +1,186 @@
+Imports MySql.Data.MySqlClient
+Imports analyze_Lotto2
+
+''' <summary>
+''' The bet-entry screen FrmLottoSP4: the number box decides which amounts a number takes, and a
+''' number that is not digits is refused. Handlers are raised through the controls' own On...
+''' methods, as a key press or a focus change raises them.
+''' </summary>
+Public Class FrmLottoSP4Tests
+
+    Friend Shared Sub Raise(control As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, New Object() {e})
+    End Sub
+
+    Private Shared Function EnterNumber(f As FrmLottoSP4, number As String) As Boolean()
+        f.Tnum.Text = number
+        Raise(f.Tnum, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Return {f.Tup.Enabled, f.Tdown.Enabled, f.Ttod.Enabled}
+    End Function
+
+    <Fact>
+    Public Sub EnteringANumberOpensTheAmountsThatItsLengthTakes()
+        Using f As New FrmLottoSP4
+            Assert.Equal({True, True, True}, EnterNumber(f, "12"))
+
+            f.Tup.Text = "50"
+            Assert.Equal({False, False, True}, EnterNumber(f, "1234"))
+            Assert.Equal("", f.Tup.Text)
+
+            ' A kind that the screen closes for two-digit numbers keeps its box shut.
+            f.Check2UP.Checked = True
+            Assert.Equal({False, True, True}, EnterNumber(f, "12"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANumberThatIsNotDigitsIsRefusedAndTheEntryCleared()
+        Using closer As New DialogCloser(), f As New FrmLottoSP4
+            f.Tup.Text = "50"
+            Assert.Equal({False, False, False}, EnterNumber(f, "1a"))
+            Assert.Equal("", f.Tnum.Text)
+            Assert.Equal("", f.Tup.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheNumberOffersItsReversedOrders()
+        Using f As New FrmLottoSP4
+            f.Tnum.Text = "12"
+            Raise(f.Tnum, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal("กลับ 12 21", f.CheckBoxกลับ.Text)
+
+            ' A repeated digit gives three orders, not six.
+            f.Tnum.Text = "112"
+            Raise(f.Tnum, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal("กลับ#211#121#112", f.CheckBoxกลับ.Text)
+            Assert.True(f.CheckBoxกลับ.Enabled)
+
+            ' Three equal digits have no other order.
+            f.Tnum.Text = "111"
+            Raise(f.Tnum, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal("กลับ", f.CheckBoxกลับ.Text)
+            Assert.False(f.CheckBoxกลับ.Enabled)
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' FrmLottoSP4 with its customers in a throwaway database on the MariaDB server at 127.0.0.1
+''' (user lotto, password lotto): the customer list, choosing a customer by code, and the stake
+''' limit read for that customer.
+''' </summary>
+Public Class FrmLottoSP4CustomerTests
+    Implements IDisposable
+
+    Private ReadOnly database As String = "lotto_test_entry_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+    ' The screen's queries of tables that this test does not make show a message box each.
+    Private ReadOnly closer As New DialogCloser()
+    Private ReadOnly shownCustomers As String = LottoModule.รหัสบุคคลแสดง
+    Private ReadOnly f As FrmLottoSP4
+
+    Public Sub New()
+        MSSQL.MysqlServer = "127.0.0.1"
+        MSSQL.MysqlUsername = "lotto"
+        MSSQL.MysqlPassword = "lotto"
+        MSSQL.MysqlDatabase = database
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
+        End Using
+        LottoModule.Database_Mode = "MYSQL"
+        analyze_Lotto2.MYSQL.connectmysql()
+        LottoModule.connect("CREATE TABLE my_customer (CUS_ID varchar(20), CUS_Name_Sname varchar(20), CUS_Code varchar(20), CUS_Bank varchar(20), CUS_BankName varchar(20))")
+        LottoModule.connect("INSERT INTO my_customer VALUES ('1', 'A1', 'Somchai', '5000', ''), ('2', 'B2', 'Somsak', '', '')")
+        LottoModule.connect("CREATE TABLE Cdec0_Limit (CUSTNO varchar(20), Xlimit1 varchar(20))")
+        LottoModule.connect("INSERT INTO Cdec0_Limit VALUES ('A1', '100')")
+        ' "0" lists every customer.
+        LottoModule.รหัสบุคคลแสดง = "0"
+        f = New FrmLottoSP4
+        f.loadcust()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+        LottoModule.รหัสบุคคลแสดง = shownCustomers
+        closer.Dispose()
+        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Sub ChooseCustomer(code As String)
+        f.TextBoxX1.Text = code
+        FrmLottoSP4Tests.Raise(f.TextBoxX1, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingACustomerByCodeMarksItAndShowsItsLimit()
+        ' The list shows each customer's code, name and limit; no limit given is the largest.
+        Assert.Equal({"A1", "B2"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.Equal("5000", f.ListView1.Items(0).SubItems(2).Text)
+        Assert.Equal("10000000", f.ListView1.Items(1).SubItems(2).Text)
+
+        ChooseCustomer("A1")
+
+        Assert.Equal(Drawing.Color.Cyan, f.ListView1.Items(0).BackColor)
+        Assert.Equal(Drawing.Color.LightSkyBlue, f.ListView1.Items(1).BackColor)
+        ' The customer's stake limit replaces the one the list showed.
+        Assert.Equal("100", f.ListView1.Items(0).SubItems(2).Text)
+        ' A fresh sheet starts with the heading of the first kind, the upper number.
+        Assert.Equal("บน", f.DG(1, 1))
+    End Sub
+
+    <Fact>
+    Public Sub AStakeAtTheCustomersLimitIsRefused()
+        ChooseCustomer("A1")
+        Dim rows = f.DG.Rows.Count
+        f.Tnum.Text = "12"
+        f.Tup.Text = "60"
+        f.Tdown.Text = "40"
+
+        f.DO_COMMAND()
+
+        ' Refused before anything is written: the number stays in its box, the grid is as it was.
+        Assert.Equal("12", f.Tnum.Text)
+        Assert.Equal(rows, f.DG.Rows.Count)
+        Assert.DoesNotContain("12", Enumerable.Range(0, f.DG.Rows.Count).Select(Function(r) CStr(f.DG(r, 1))))
+    End Sub
+
+End Class
+
+''' <summary>
+''' The dialog that FrmLottoSP4 opens for a customer code it doesn't know: it shows the code, takes
+''' a name and a limit, and tells the caller whether to add the customer.
+''' </summary>
+Public Class FormAddCustTests
+
+    <Fact>
+    Public Sub TheDialogShowsTheCodeAndTellsOkFromCancel()
+        Using f As New FormAddCust
+            f.รหัส = "C9"
+            f.TextBox1.Text = "old name"
+            Dim shownCode As String = Nothing, shownName As String = Nothing
+            Dim press As Button = f.ButtonOK
+            AddHandler f.VisibleChanged, Sub()
+                                             If Not f.Visible Then Return
+                                             shownCode = f.LabelCode.Text
+                                             shownName = f.TextBox1.Text
+                                             f.BeginInvoke(New MethodInvoker(AddressOf press.PerformClick))
+                                         End Sub
+            f.ShowDialog()
+            Assert.Equal("C9", shownCode)
+            Assert.Equal("", shownName)
+            Assert.True(f.ISOK)
+
+            ' Shown again, it starts over as not confirmed; Cancel leaves it so.
+            press = f.ButtonCancel
+            f.ShowDialog()
+            Assert.False(f.ISOK)
+        End Using
+    End Sub
+
+End Class
