@@ -20,7 +20,8 @@ Public Class FrmLottoSP4Tests
 
     <Fact>
     Public Sub EnteringANumberOpensTheAmountsThatItsLengthTakes()
-        Using f As New FrmLottoSP4
+        ' A number that opens no amount is refused with a message box.
+        Using closer As New DialogCloser(), f As New FrmLottoSP4
             Assert.Equal({True, True, True}, EnterNumber(f, "12"))
 
             f.Tup.Text = "50"
@@ -176,7 +177,7 @@ Public Class FormAddCustTests
             Assert.Equal("", shownName)
             Assert.True(f.ISOK)
 
-            ' Shown again, it starts over as not confirmed; Cancel leaves it so.
+            ' Cancel answers that the customer is not to be added.
             press = f.ButtonCancel
             f.ShowDialog()
             Assert.False(f.ISOK)
