@@ -37,6 +37,14 @@ Public Class FrmLottoSP4Tests
     <Fact>
     Public Sub ANumberThatIsNotDigitsIsRefusedAndTheEntryCleared()
         Using closer As New DialogCloser(), f As New FrmLottoSP4
+            ' Typed, a letter is swallowed and a digit goes through.
+            Dim letter As New KeyPressEventArgs("a"c), digit As New KeyPressEventArgs("1"c)
+            Raise(f.Tnum, "OnKeyPress", letter)
+            Raise(f.Tnum, "OnKeyPress", digit)
+            Assert.True(letter.Handled)
+            Assert.False(digit.Handled)
+
+            ' Pasted, it is refused when the number is entered.
             f.Tup.Text = "50"
             Assert.Equal({False, False, False}, EnterNumber(f, "1a"))
             Assert.Equal("", f.Tnum.Text)
