@@ -77,8 +77,8 @@ End Class
 
 ''' <summary>
 ''' FrmLottoSP4 with its customers in a throwaway database on the MariaDB server at 127.0.0.1
-''' (user lotto, password lotto): the customer list, choosing a customer by code, and the stake
-''' limit read for that customer.
+''' (user lotto, password lotto): the customer list, choosing a customer by code, adding one through
+''' the FormAddCust dialog, and the stake limit read for that customer.
 ''' </summary>
 Public Class FrmLottoSP4CustomerTests
     Implements IDisposable
@@ -104,6 +104,7 @@ Public Class FrmLottoSP4CustomerTests
         LottoModule.connect("INSERT INTO my_customer VALUES ('1', 'A1', 'Somchai', '5000', ''), ('2', 'B2', 'Somsak', '', '')")
         LottoModule.connect("CREATE TABLE Cdec0_Limit (CUSTNO varchar(20), Xlimit1 varchar(20))")
         LottoModule.connect("INSERT INTO Cdec0_Limit VALUES ('A1', '100')")
+        LottoModule.connect("CREATE TABLE cust (CUSTNO varchar(20), NAME varchar(20), `LIMIT` varchar(20))")
         ' "0" lists every customer.
         LottoModule.รหัสบุคคลแสดง = "0"
         f = New FrmLottoSP4
@@ -144,6 +145,39 @@ Public Class FrmLottoSP4CustomerTests
     End Sub
 
     <Fact>
+    Public Sub AnUnknownCodeAddsTheCustomerThroughTheAddDialog()
+        Dim dialog = analyze_Lotto2.My.MyProject.Forms.FormAddCust
+        Dim shownCode As String = Nothing
+        Dim answer As Button = dialog.ButtonCancel
+        Dim answerOnShow As EventHandler = Sub()
+                                               If Not dialog.Visible Then Return
+                                               shownCode = dialog.LabelCode.Text
+                                               dialog.TextBox1.Text = "Somying"
+                                               dialog.TextBox2.Text = "300"
+                                               dialog.BeginInvoke(New MethodInvoker(AddressOf answer.PerformClick))
+                                           End Sub
+        AddHandler dialog.VisibleChanged, answerOnShow
+        Try
+            ' Cancelled, nothing is added and the code box goes back to the customer before.
+            ChooseCustomer("C9")
+            Assert.Equal("C9", shownCode)
+            Assert.Equal(2, f.ListView1.Items.Count)
+            Assert.Equal("", f.TextBoxX1.Text)
+
+            answer = dialog.ButtonOK
+            ChooseCustomer("C9")
+
+            Dim added = f.ListView1.Items(2)
+            Assert.Equal({"C9", "Somying", "300"}, added.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(i) i.Text).ToArray())
+            Assert.Equal(Drawing.Color.Cyan, added.BackColor)
+            Dim row = LottoModule.connect("SELECT CUSTNO, NAME, `LIMIT` FROM cust").Tables(0).Rows.Cast(Of DataRow).Single()
+            Assert.Equal(New Object() {"C9", "Somying", "300"}, row.ItemArray)
+        Finally
+            RemoveHandler dialog.VisibleChanged, answerOnShow
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AStakeAtTheCustomersLimitIsRefused()
         ChooseCustomer("A1")
         Dim rows = f.DG.Rows.Count
@@ -157,39 +191,6 @@ Public Class FrmLottoSP4CustomerTests
         Assert.Equal("12", f.Tnum.Text)
         Assert.Equal(rows, f.DG.Rows.Count)
         Assert.DoesNotContain("12", Enumerable.Range(0, f.DG.Rows.Count).Select(Function(r) CStr(f.DG(r, 1))))
-    End Sub
-
-End Class
-
-''' <summary>
-''' The dialog that FrmLottoSP4 opens for a customer code it doesn't know: it shows the code, takes
-''' a name and a limit, and tells the caller whether to add the customer.
-''' </summary>
-Public Class FormAddCustTests
-
-    <Fact>
-    Public Sub TheDialogShowsTheCodeAndTellsOkFromCancel()
-        Using f As New FormAddCust
-            f.รหัส = "C9"
-            f.TextBox1.Text = "old name"
-            Dim shownCode As String = Nothing, shownName As String = Nothing
-            Dim press As Button = f.ButtonOK
-            AddHandler f.VisibleChanged, Sub()
-                                             If Not f.Visible Then Return
-                                             shownCode = f.LabelCode.Text
-                                             shownName = f.TextBox1.Text
-                                             f.BeginInvoke(New MethodInvoker(AddressOf press.PerformClick))
-                                         End Sub
-            f.ShowDialog()
-            Assert.Equal("C9", shownCode)
-            Assert.Equal("", shownName)
-            Assert.True(f.ISOK)
-
-            ' Cancel answers that the customer is not to be added.
-            press = f.ButtonCancel
-            f.ShowDialog()
-            Assert.False(f.ISOK)
-        End Using
     End Sub
 
 End Class
