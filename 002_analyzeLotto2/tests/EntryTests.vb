@@ -83,23 +83,13 @@ End Class
 Public Class FrmLottoSP4CustomerTests
     Implements IDisposable
 
-    Private ReadOnly database As String = "lotto_test_entry_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+    Private ReadOnly database As New EntryDatabase()
     ' The screen's queries of tables that this test does not make show a message box each.
     Private ReadOnly closer As New DialogCloser()
     Private ReadOnly shownCustomers As String = LottoModule.รหัสบุคคลแสดง
     Private ReadOnly f As FrmLottoSP4
 
     Public Sub New()
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = database
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
-        End Using
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
         LottoModule.connect("CREATE TABLE my_customer (CUS_ID varchar(20), CUS_Name_Sname varchar(20), CUS_Code varchar(20), CUS_Bank varchar(20), CUS_BankName varchar(20))")
         LottoModule.connect("INSERT INTO my_customer VALUES ('1', 'A1', 'Somchai', '5000', ''), ('2', 'B2', 'Somsak', '', '')")
         LottoModule.connect("CREATE TABLE Cdec0_Limit (CUSTNO varchar(20), Xlimit1 varchar(20))")
@@ -115,11 +105,7 @@ Public Class FrmLottoSP4CustomerTests
         f.Dispose()
         LottoModule.รหัสบุคคลแสดง = shownCustomers
         closer.Dispose()
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
-        End Using
+        database.Dispose()
     End Sub
 
     Private Sub ChooseCustomer(code As String)
@@ -193,4 +179,78 @@ Public Class FrmLottoSP4CustomerTests
         Assert.DoesNotContain("12", Enumerable.Range(0, f.DG.Rows.Count).Select(Function(r) CStr(f.DG(r, 1))))
     End Sub
 
+End Class
+
+''' <summary>
+''' The Lao bet-entry screen FrmLottoSP4_LAOS: reversing the four-digit number of the current grid
+''' row through the dialog FrmSP_กลับเลข4ตัว adds the reversed number with the same amount, to the
+''' grid, to data_local.DataInDB and to data_main in a throwaway database.
+''' </summary>
+Public Class FrmLottoSP4_LAOSTests
+
+    <Fact>
+    Public Sub ReversingTheRowsNumberAddsTheReversedBet()
+        Dim database As New EntryDatabase()
+        Dim dialog = analyze_Lotto2.My.MyProject.Forms.FrmSP_กลับเลข4ตัว
+        Dim answerOnShow As EventHandler = Sub()
+                                               If dialog.Visible Then dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Button1.PerformClick))
+                                           End Sub
+        AddHandler dialog.VisibleChanged, answerOnShow
+        Try
+            Using closer As New DialogCloser(), f As New FrmLottoSP4_LAOS
+                LottoModule.connect("CREATE TABLE data_main (number varchar(20), Tod_top varchar(20), Tod_bottom varchar(20), Tod7 varchar(20), Up_Down varchar(20), u_type_pay varchar(20), user_id varchar(20), UserPage varchar(20), Save_Times_Mobile varchar(40))")
+                f.DG(1, 1) = "1234"
+                f.DG(1, 3) = "20"
+                f.DG.Select(1, 1)
+                Dim before = LottoModule.data_local.DataInDB.Rows.Count
+
+                f.กด_กลับ(False)
+
+                ' The reversed number goes to the next empty row, with the row's amount, as a bet
+                ' not yet sent.
+                Assert.Equal(New Object() {"4321", "โต๊ด", "20", "ค้าง"}, {f.DG(2, 1), f.DG(2, 2), f.DG(2, 3), f.DG(2, 7)})
+                Dim saved = LottoModule.connect("SELECT number, Tod_top, Up_Down FROM data_main").Tables(0).Rows.Cast(Of DataRow).Single()
+                Assert.Equal(New Object() {"4321", "20", "บน"}, saved.ItemArray)
+                Assert.Equal(before + 1, LottoModule.data_local.DataInDB.Rows.Count)
+                Dim kept = LottoModule.data_local.DataInDB.Rows(before)
+                Assert.Equal(New Object() {"4321", "20"}, {kept(0), kept(1)})
+            End Using
+        Finally
+            RemoveHandler dialog.VisibleChanged, answerOnShow
+            database.Dispose()
+        End Try
+    End Sub
+
+End Class
+
+''' <summary>
+''' A throwaway database on the MariaDB server at 127.0.0.1 (user lotto, password lotto) that
+''' LottoModule.connect reaches, dropped on Dispose.
+''' </summary>
+Friend NotInheritable Class EntryDatabase
+    Implements IDisposable
+
+    Private ReadOnly name As String = "lotto_test_entry_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+
+    Public Sub New()
+        MSSQL.MysqlServer = "127.0.0.1"
+        MSSQL.MysqlUsername = "lotto"
+        MSSQL.MysqlPassword = "lotto"
+        MSSQL.MysqlDatabase = name
+        Run("CREATE DATABASE `" & name & "`")
+        LottoModule.Database_Mode = "MYSQL"
+        analyze_Lotto2.MYSQL.connectmysql()
+    End Sub
+
+    Private Shared Sub Run(sql As String)
+        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
+            c.Open()
+            Call New MySqlCommand(sql, c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
+        Run("DROP DATABASE IF EXISTS `" & name & "`")
+    End Sub
 End Class
