@@ -321,6 +321,11 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class Slider
         Inherits TrackBar
         Public ReadOnly Property BackgroundStyle As New ElementStyle
+
+        ''' <summary>The slider's range is 0 to 100 until a form sets it: FormTestSound sets Value 100 first.</summary>
+        Public Sub New()
+            Maximum = 100
+        End Sub
         Public Property Style As eDotNetBarStyle
         Public Property LabelWidth As Integer
     End Class
