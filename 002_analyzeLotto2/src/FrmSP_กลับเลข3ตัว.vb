@@ -1,23 +1,11 @@
 Public Class FrmSP_กลับเลข3ตัว
+    Inherits FrmSP_เลือกเลข
 
-    ''' <summary>
-    ''' The numbers that the caller writes to its grid after the dialog closes. It is emptied
-    ''' each time the dialog opens and stays empty when the dialog is cancelled.
-    ''' </summary>
-    Public ReturnNNNN As New List(Of String)
-
-    Private Sub FrmSP_กลับเลข3ตัว_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Me.Visible Then
-            ReturnNNNN.Clear()
-            ListNumbers()
-        End If
+    Public Sub New()
+        Text = "กลับเลข 3 ตัว"
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-        ListNumbers()
-    End Sub
-
-    Private Sub ListNumbers()
+    Protected Overrides Sub ListNumbers()
         ListBox1.Items.Clear()
         For Each n As String In DigitOrders(TextBox1.Text.Trim)
             ListBox1.Items.Add(n)
@@ -44,19 +32,6 @@ Public Class FrmSP_กลับเลข3ตัว
         For i As Integer = 0 To rest.Length - 1
             AddOrders(head & rest(i), rest.Remove(i, 1), orders)
         Next
-    End Sub
-
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ReturnNNNN.Clear()
-        For Each n As String In ListBox1.Items
-            ReturnNNNN.Add(n)
-        Next
-        Me.Close()
-    End Sub
-
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ReturnNNNN.Clear()
-        Me.Close()
     End Sub
 
 End Class

@@ -1,20 +1,8 @@
 Public Class FrmSP_ปักเลข4ตัว
+    Inherits FrmSP_เลือกเลข
 
-    ''' <summary>
-    ''' The numbers that the caller writes to its grid after the dialog closes. It is emptied
-    ''' each time the dialog opens and stays empty when the dialog is cancelled.
-    ''' </summary>
-    Public ReturnNNNN As New List(Of String)
-
-    Private Sub FrmSP_ปักเลข4ตัว_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Me.Visible Then
-            ReturnNNNN.Clear()
-            ListNumbers()
-        End If
-    End Sub
-
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-        ListNumbers()
+    Public Sub New()
+        Text = "ปักเลข 4 ตัว"
     End Sub
 
     ''' <summary>
@@ -22,7 +10,7 @@ Public Class FrmSP_ปักเลข4ตัว
     ''' missing digits, each from 0 to 9: "12/" gives 1200 to 1299, and "1/5" gives 1005, 1015 to
     ''' 1995. A pattern without "/" is taken as it is.
     ''' </summary>
-    Private Sub ListNumbers()
+    Protected Overrides Sub ListNumbers()
         ListBox1.Items.Clear()
         Dim pattern As String = TextBox1.Text.Trim
         Dim cut As Integer = pattern.IndexOf("/")
@@ -34,19 +22,6 @@ Public Class FrmSP_ปักเลข4ตัว
         For i As Integer = 0 To CInt(10 ^ missing) - 1
             ListBox1.Items.Add(head & If(missing = 0, "", i.ToString(New String("0"c, missing))) & tail)
         Next
-    End Sub
-
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ReturnNNNN.Clear()
-        For Each n As String In ListBox1.Items
-            ReturnNNNN.Add(n)
-        Next
-        Me.Close()
-    End Sub
-
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ReturnNNNN.Clear()
-        Me.Close()
     End Sub
 
 End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FrmSP_กลับเลข10ตัว
+Partial Class FrmSP_เลือกเลข
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -86,7 +86,7 @@ Partial Class FrmSP_กลับเลข10ตัว
         Me.Button2.Text = "ยกเลิก"
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'FrmSP_กลับเลข10ตัว
+        'FrmSP_เลือกเลข
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -102,9 +102,8 @@ Partial Class FrmSP_กลับเลข10ตัว
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "FrmSP_กลับเลข10ตัว"
+        Me.Name = "FrmSP_เลือกเลข"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "กลับเลข 10 ตัว"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
