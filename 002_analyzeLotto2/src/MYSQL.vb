@@ -300,6 +300,7 @@ Module MYSQL
         Sql.Append("PRIMARY KEY  (`idMember`)")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
 
+        Dim limitRumStart As Integer = Sql.Length
         Sql.Append("CREATE TABLE IF NOT EXISTS `LIMIT_RUM` ")
         Sql.Append("(`idLimith` int(11) NOT NULL auto_increment,")
         Sql.Append("`CODE` INT(11) NOT NULL,")
@@ -820,7 +821,11 @@ Module MYSQL
         Sql.Append("`S1` VARCHAR(255) default NULL,")
         Sql.Append("`S2` LONGTEXT default NULL,")
         Sql.Append("PRIMARY KEY  (`idLimith`)")
-        Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        Sql.Append(") ENGINE=MyISAM  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        ' No MySQL row holds more than 65,535 bytes, and LIMIT_RUM's 509 VARCHAR(255) utf8 columns
+        ' would need six times that: they are TEXT, which counts a few bytes each, in MyISAM, as
+        ' InnoDB can't keep so many TEXT columns in one row either.
+        Sql.Replace("VARCHAR(255)", "TEXT", limitRumStart, Sql.Length - limitRumStart)
 
         Sql.Append("CREATE TABLE IF NOT EXISTS `CUS_LOTHAI` ")
         Sql.Append("(`Id` int(11) NOT NULL auto_increment,")
