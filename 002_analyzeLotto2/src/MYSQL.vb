@@ -953,6 +953,12 @@ Module MYSQL
         Sql.Append("`close_time` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("PRIMARY KEY  (`Id`)")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        ' The tables of the start, login, users, online users, settings, new period and delete jobs.
+
+        ' The tables of the bet entry jobs (Thai and Lao).
+
+        ' The tables of the imports, top numbers and limits, send-out and account book jobs.
+
         ' The views are dropped and created again on every run because MySQL expands SELECT * into
         ' a fixed column list when a view is created. Recreating them makes each view match the
         ' columns its table has at that moment, including a table that already existed with an
