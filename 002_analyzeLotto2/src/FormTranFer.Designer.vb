@@ -22,7 +22,7 @@ Partial Class FormTranFer
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser
+        Me.WebBrowser1 = New PlainBrowser.WebBrowser
         Me.SuspendLayout()
         '
         'WebBrowser1
@@ -49,5 +49,5 @@ Partial Class FormTranFer
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As PlainBrowser.WebBrowser
 End Class

@@ -28,7 +28,7 @@ Partial Class FormUPDATE_GET
         Me.Label_HOST = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label_IP = New System.Windows.Forms.Label
-        Me.WebBrowser3_UPDATEI_IP = New System.Windows.Forms.WebBrowser
+        Me.WebBrowser3_UPDATEI_IP = New PlainBrowser.WebBrowser
         Me.Label_status = New System.Windows.Forms.Label
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.TimerGo = New System.Windows.Forms.Timer(Me.components)
@@ -223,7 +223,7 @@ Partial Class FormUPDATE_GET
     Friend WithEvents Label_HOST As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label_IP As System.Windows.Forms.Label
-    Friend WithEvents WebBrowser3_UPDATEI_IP As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser3_UPDATEI_IP As PlainBrowser.WebBrowser
     Friend WithEvents Label_status As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents TimerGo As System.Windows.Forms.Timer

@@ -30,7 +30,7 @@ Partial Class FrmNewUpdate2
         Me.Label4 = New System.Windows.Forms.Label
         Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX
         Me.PanelEx4 = New DevComponents.DotNetBar.PanelEx
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser
+        Me.WebBrowser1 = New PlainBrowser.WebBrowser
         Me.Label7 = New System.Windows.Forms.Label
         Me.ProgressBarX1 = New System.Windows.Forms.ProgressBar
         Me.Label6 = New System.Windows.Forms.Label
@@ -317,7 +317,7 @@ Partial Class FrmNewUpdate2
     Friend WithEvents Button1 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As PlainBrowser.WebBrowser
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx

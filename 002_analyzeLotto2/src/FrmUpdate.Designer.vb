@@ -22,7 +22,7 @@ Partial Class FrmUpdate
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmUpdate))
         Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx()
-        Me.WebBrowser2 = New System.Windows.Forms.WebBrowser()
+        Me.WebBrowser2 = New PlainBrowser.WebBrowser()
         Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
         Me.PanelEx3 = New DevComponents.DotNetBar.PanelEx()
         Me.Button1 = New DevComponents.DotNetBar.ButtonX()
@@ -32,7 +32,7 @@ Partial Class FrmUpdate
         Me.Label4 = New System.Windows.Forms.Label()
         Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX()
         Me.PanelEx4 = New DevComponents.DotNetBar.PanelEx()
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
+        Me.WebBrowser1 = New PlainBrowser.WebBrowser()
         Me.ProgressBarX1 = New System.Windows.Forms.ProgressBar()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -327,12 +327,12 @@ Partial Class FrmUpdate
     Friend WithEvents Button1 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As PlainBrowser.WebBrowser
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Timerclose As System.Windows.Forms.Timer
-    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser2 As PlainBrowser.WebBrowser
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
 End Class

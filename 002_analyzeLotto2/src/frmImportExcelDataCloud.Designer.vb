@@ -35,7 +35,7 @@ Partial Class frmImportExcelDataCloud
         Me.LabelTime = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.MaskedTextBox1 = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
+        Me.WebBrowser1 = New PlainBrowser.WebBrowser()
         Me.PanelEx5 = New DevComponents.DotNetBar.PanelEx()
         Me.TextBoxX1 = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelName = New System.Windows.Forms.Label()
@@ -623,7 +623,7 @@ Partial Class frmImportExcelDataCloud
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As PlainBrowser.WebBrowser
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents TextBoxX1 As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents Timer2 As System.Windows.Forms.Timer

@@ -30,13 +30,13 @@ Partial Class frmMain1
     Friend WithEvents Labelแม่ As DevComponents.DotNetBar.LabelItem
     Friend WithEvents TimerAreartOK As System.Windows.Forms.Timer
     Friend WithEvents TimerBlock As System.Windows.Forms.Timer
-    Friend WithEvents WebBrowserBlock As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowserBlock As PlainBrowser.WebBrowser
     Friend WithEvents ButtonItem60 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents Label_COMNAME As System.Windows.Forms.Label
     Friend WithEvents Label_REG_ALL As System.Windows.Forms.Label
     Friend WithEvents Label_IP_MAIN As System.Windows.Forms.Label
     Friend WithEvents Label_IP As System.Windows.Forms.Label
-    Friend WithEvents WebBrowserRent As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowserRent As PlainBrowser.WebBrowser
     Friend WithEvents LabelALLonline As System.Windows.Forms.Label
     Friend WithEvents LabelItem3 As DevComponents.DotNetBar.LabelItem
 

@@ -10,6 +10,6 @@ Partial Class frmMain1
     Friend WithEvents ButtonItem63 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents RibbonBar14 As DevComponents.DotNetBar.RibbonBar
     Friend WithEvents ButtonItem64 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents WebAll1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebAll1 As PlainBrowser.WebBrowser
     Friend WithEvents StyleManager1 As DevComponents.DotNetBar.StyleManager
 End Class

@@ -203,9 +203,9 @@ Partial Class frmMain1
         Me.LabelALLonline = New System.Windows.Forms.Label
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker
         Me.TimerRam = New System.Windows.Forms.Timer(Me.components)
-        Me.WebBrowserBlock = New System.Windows.Forms.WebBrowser
-        Me.WebBrowserRent = New System.Windows.Forms.WebBrowser
-        Me.WebAll1 = New System.Windows.Forms.WebBrowser
+        Me.WebBrowserBlock = New PlainBrowser.WebBrowser
+        Me.WebBrowserRent = New PlainBrowser.WebBrowser
+        Me.WebAll1 = New PlainBrowser.WebBrowser
         CType(Me.barStatus, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ribbonControl1.SuspendLayout()
         Me.ribbonPanel1.SuspendLayout()

@@ -37,7 +37,7 @@ Partial Class frmReg
     Friend WithEvents ButtonItem15 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem16 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents LabelRef As System.Windows.Forms.Label
-    Friend WithEvents WebRENT As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebRENT As PlainBrowser.WebBrowser
     Friend WithEvents Label_reg_drvice As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents TimerShowRef As System.Windows.Forms.Timer

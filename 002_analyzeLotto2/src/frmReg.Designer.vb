@@ -27,12 +27,12 @@ Partial Class frmReg
         Me.ButtonX14 = New DevComponents.DotNetBar.ButtonX
         Me.ภาษาไทย = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem10 = New DevComponents.DotNetBar.ButtonItem
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser
+        Me.WebBrowser1 = New PlainBrowser.WebBrowser
         Me.ListView1 = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.PanelEx5 = New DevComponents.DotNetBar.PanelEx
-        Me.WebRENT = New System.Windows.Forms.WebBrowser
+        Me.WebRENT = New PlainBrowser.WebBrowser
         Me.ButtonX10 = New DevComponents.DotNetBar.ButtonX
         Me.LabelItem4 = New DevComponents.DotNetBar.LabelItem
         Me.ButtonItem13 = New DevComponents.DotNetBar.ButtonItem

@@ -93,7 +93,7 @@ Partial Public Class frmReg
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As PlainBrowser.WebBrowser
     Friend WithEvents ButtonX14 As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ภาษาไทย As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
