@@ -158,16 +158,15 @@ Partial Public Class FrmLottoSP4
         ' The local table is cleared first, so a reload never mixes rows from two customers.
         data_local.DataInDB.Rows.Clear()
 
-        ' Concat with '' returns Number, up and down as strings next to the raw columns. Rows are
-        ' sorted by Number, then Down, up, God and Tod.
-        data_Buy = connect("SELECT *,Concat(`Number`, '') NNumber,  Concat(`up`, '') upP,  Concat(`down`, '') downD FROM my_buy_number WHERE Cus_Code ='" & SqlText(com_use.Text) & "' ORDER BY Number ASC, Down, up, God, Tod ASC")
+        ' The bets that CHKROW saved in lotto_buy under this workstation, sorted by number.
+        data_Buy = connect("SELECT * FROM lotto_buy WHERE user ='" & SqlText(com_use.Text) & "' ORDER BY number ASC")
 
         cus_ID = ""
         Dim index As Integer = 1
         DG.BeginUpdate()
         For i = 0 To data_Buy.Tables(0).Rows.Count - 1
-            ' Single quotes are stripped from the number and up text, but not from the down text.
-            data_local.DataInDB.AddDataInDBRow(data_Buy.Tables(0).Rows(i).Item("Number"), data_Buy.Tables(0).Rows(i).Item("NNumber").ToString.Replace("'", ""), data_Buy.Tables(0).Rows(i).Item("up"), data_Buy.Tables(0).Rows(i).Item("upP").ToString.Replace("'", ""), data_Buy.Tables(0).Rows(i).Item("down"), data_Buy.Tables(0).Rows(i).Item("downD"), data_Buy.Tables(0).Rows(i).Item("Tod"), data_Buy.Tables(0).Rows(i).Item("God"), data_Buy.Tables(0).Rows(i).Item("Price"), data_Buy.Tables(0).Rows(i).Item("DBid").ToString, "")
+            ' The columns go in the order in which CHKROW's AddDataInDBRow fills DataInDB.
+            data_local.DataInDB.AddDataInDBRow(data_Buy.Tables(0).Rows(i).Item("number"), data_Buy.Tables(0).Rows(i).Item("price1"), data_Buy.Tables(0).Rows(i).Item("price2"), data_Buy.Tables(0).Rows(i).Item("price3"), data_Buy.Tables(0).Rows(i).Item("row_mode"), data_Buy.Tables(0).Rows(i).Item("user"), data_Buy.Tables(0).Rows(i).Item("pers_id"), data_Buy.Tables(0).Rows(i).Item("buy_phase"), data_Buy.Tables(0).Rows(i).Item("row_id"), data_Buy.Tables(0).Rows(i).Item("op"), "")
         Next
         DG.EndUpdate()
 
@@ -183,9 +182,9 @@ Partial Public Class FrmLottoSP4
 
 
 
-        ' Row 1 is removed once for each row counted before the loop, so row 0 is never removed.
-        ' Five blank rows are then added and the cursor goes to row 1, column 1.
-        For i = 0 To DG.Rows.Count - 1
+        ' Row 1 is removed once for each row below row 0, so row 0 is never removed. Five blank
+        ' rows are then added and the cursor goes to row 1, column 1.
+        For i = 1 To DG.Rows.Count - 1
             DG.RemoveItem(1)
 
         Next
@@ -215,12 +214,11 @@ Partial Public Class FrmLottoSP4
 
         CUS_Code = com_use.Text
 
-        data_Buy = connect("SELECT *,Concat(`Number`, '') NNumber,  Concat(`up`, '') upP,  Concat(`down`, '') downD FROM my_buy_number WHERE Cus_Code ='" & SqlText(CUS_Code) & "' ORDER BY Number ASC, Down, up, God, Tod ASC")
+        data_Buy = connect("SELECT * FROM lotto_buy WHERE user ='" & SqlText(CUS_Code) & "' ORDER BY number ASC")
 
         For i = 0 To data_Buy.Tables(0).Rows.Count - 1
-            ' Unlike Loaddata, this passes the text columns unchanged and leaves the grid,
-            ' BackUpRows and ISbuSy untouched.
-            data_local.DataInDB.AddDataInDBRow(data_Buy.Tables(0).Rows(i).Item("Number"), data_Buy.Tables(0).Rows(i).Item("NNumber"), data_Buy.Tables(0).Rows(i).Item("up"), data_Buy.Tables(0).Rows(i).Item("upP"), data_Buy.Tables(0).Rows(i).Item("down"), data_Buy.Tables(0).Rows(i).Item("downD"), data_Buy.Tables(0).Rows(i).Item("Tod"), data_Buy.Tables(0).Rows(i).Item("God"), data_Buy.Tables(0).Rows(i).Item("Price"), data_Buy.Tables(0).Rows(i).Item("DBid").ToString, "")
+            ' Unlike Loaddata, this leaves the grid, BackUpRows and ISbuSy untouched.
+            data_local.DataInDB.AddDataInDBRow(data_Buy.Tables(0).Rows(i).Item("number"), data_Buy.Tables(0).Rows(i).Item("price1"), data_Buy.Tables(0).Rows(i).Item("price2"), data_Buy.Tables(0).Rows(i).Item("price3"), data_Buy.Tables(0).Rows(i).Item("row_mode"), data_Buy.Tables(0).Rows(i).Item("user"), data_Buy.Tables(0).Rows(i).Item("pers_id"), data_Buy.Tables(0).Rows(i).Item("buy_phase"), data_Buy.Tables(0).Rows(i).Item("row_id"), data_Buy.Tables(0).Rows(i).Item("op"), "")
         Next
 
     End Sub

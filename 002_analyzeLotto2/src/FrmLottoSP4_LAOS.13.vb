@@ -123,9 +123,9 @@ Partial Public Class FrmLottoSP4_LAOS
         keychange = True
         SUM()
 
-        ' The bound is read once. Row 0 is never removed, and each pass drops the row just below
-        ' it.
-        For i As Integer = 0 To DG.Rows.Count - 1
+        ' The bound is read once: one pass for each row below row 0, which is never removed, and
+        ' each pass drops the row just below it.
+        For i As Integer = 1 To DG.Rows.Count - 1
             DG.RemoveItem(1)
         Next
 
