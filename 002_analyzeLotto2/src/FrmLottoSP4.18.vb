@@ -47,7 +47,7 @@ Partial Public Class FrmLottoSP4
 
                     ' The quote doubling is for DataTable.Select expression syntax, which is
                     ' separate from the MySQL escaping used for the query above.
-                    Dim sdr() As DataRow = data_local.DataInDB.Select("row_id='" & Convert.ToString(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
+                    Dim sdr() As DataRow = data_local.DataInDB.Select("C_time='" & Convert.ToString(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
                     If sdr IsNot Nothing AndAlso sdr.Length > 0 Then
                         For row = 0 To sdr.Length - 1
                             sdr(row).Delete()
@@ -162,7 +162,7 @@ Partial Public Class FrmLottoSP4
                 If XNUM = "" Then
 
                     Dim insert_phase1 As String = "insert into lotto_buy(number,price1,price2,price3,row_mode,user,pers_id,buy_phase,row_id,op) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}')"
-                    Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
+                    Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่), SqlLiteralText(DG.Item(CCC.r1, 6)), "N")
                     connect(sqlins)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
                     n = "01.wav"
@@ -170,7 +170,7 @@ Partial Public Class FrmLottoSP4
                 Else
                     ' The database row is renamed to the server time so the old id no longer
                     ' matches there.
-                    Dim stampid As String = get_sql_servertime()
+                    Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
                     Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
 
                     Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(XNUM), SqlLiteralText(com_use.Text))
@@ -184,16 +184,16 @@ Partial Public Class FrmLottoSP4
                     StartThreadSound()
                     ' Finds the cached row by the previous id. Only the first match is changed.
                     For row = 0 To data_local.DataInDB.Rows.Count - 1
-                        If data_local.DataInDB.Rows(row).Item("row_id") = XNUM Then
-                            data_local.DataInDB.Rows(row).Item("number") = DG.Item(CCC.r1, 1)
-                            data_local.DataInDB.Rows(row).Item("price1") = DG.Item(CCC.r1, 3)
-                            data_local.DataInDB.Rows(row).Item("price2") = DG.Item(CCC.r1, 4)
-                            data_local.DataInDB.Rows(row).Item("price3") = DG.Item(CCC.r1, 5)
-                            data_local.DataInDB.Rows(row).Item("row_mode") = row_mode
-                            data_local.DataInDB.Rows(row).Item("user") = com_use.Text
-                            data_local.DataInDB.Rows(row).Item("pers_id") = รหัสบุคคล
-                            data_local.DataInDB.Rows(row).Item("buy_phase") = แผ่นที่
-                            data_local.DataInDB.Rows(row).Item("row_id") = DG.Item(CCC.r1, 6)
+                        If data_local.DataInDB.Rows(row).Item("C_time") = XNUM Then
+                            data_local.DataInDB.Rows(row).Item("N1") = DG.Item(CCC.r1, 1)
+                            data_local.DataInDB.Rows(row).Item("Price1") = DG.Item(CCC.r1, 3)
+                            data_local.DataInDB.Rows(row).Item("Mode") = DG.Item(CCC.r1, 4)
+                            data_local.DataInDB.Rows(row).Item("Price2") = DG.Item(CCC.r1, 5)
+                            data_local.DataInDB.Rows(row).Item("Chanel") = row_mode
+                            data_local.DataInDB.Rows(row).Item("C_Com") = com_use.Text
+                            data_local.DataInDB.Rows(row).Item("C_Cust") = รหัสบุคคล
+                            data_local.DataInDB.Rows(row).Item("C_Page") = แผ่นที่
+                            data_local.DataInDB.Rows(row).Item("C_time") = DG.Item(CCC.r1, 6)
                             Exit For
                         End If
                     Next
@@ -225,7 +225,7 @@ Partial Public Class FrmLottoSP4
                     ตรวจสอบเลขปิด(CCC.r1)
                     If xnum = "" Then
                         Dim insert_phase1 As String = "insert into lotto_buy(number,price1,price2,price3,row_mode,user,pers_id,buy_phase,row_id,op) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}')"
-                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
+                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่), SqlLiteralText(DG.Item(CCC.r1, 6)), "N")
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
@@ -233,7 +233,7 @@ Partial Public Class FrmLottoSP4
                         StartThreadSound()
 
                     Else
-                        Dim stampid As String = get_sql_servertime()
+                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
                         Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
 
                         Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(xnum), SqlLiteralText(com_use.Text))
@@ -246,16 +246,16 @@ Partial Public Class FrmLottoSP4
                         DG.Item(CCC.r1, 9) = "Y"
 
                         For row = 0 To data_local.DataInDB.Rows.Count - 1
-                            If data_local.DataInDB.Rows(row).Item("row_id") = xnum Then
-                                data_local.DataInDB.Rows(row).Item("number") = DG.Item(CCC.r1, 1)
-                                data_local.DataInDB.Rows(row).Item("price1") = DG.Item(CCC.r1, 3)
-                                data_local.DataInDB.Rows(row).Item("price2") = DG.Item(CCC.r1, 4)
-                                data_local.DataInDB.Rows(row).Item("price3") = DG.Item(CCC.r1, 5)
-                                data_local.DataInDB.Rows(row).Item("row_mode") = row_mode
-                                data_local.DataInDB.Rows(row).Item("user") = com_use.Text
-                                data_local.DataInDB.Rows(row).Item("pers_id") = รหัสบุคคล
-                                data_local.DataInDB.Rows(row).Item("buy_phase") = แผ่นที่
-                                data_local.DataInDB.Rows(row).Item("row_id") = DG.Item(CCC.r1, 6)
+                            If data_local.DataInDB.Rows(row).Item("C_time") = xnum Then
+                                data_local.DataInDB.Rows(row).Item("N1") = DG.Item(CCC.r1, 1)
+                                data_local.DataInDB.Rows(row).Item("Price1") = DG.Item(CCC.r1, 3)
+                                data_local.DataInDB.Rows(row).Item("Mode") = DG.Item(CCC.r1, 4)
+                                data_local.DataInDB.Rows(row).Item("Price2") = DG.Item(CCC.r1, 5)
+                                data_local.DataInDB.Rows(row).Item("Chanel") = row_mode
+                                data_local.DataInDB.Rows(row).Item("C_Com") = com_use.Text
+                                data_local.DataInDB.Rows(row).Item("C_Cust") = รหัสบุคคล
+                                data_local.DataInDB.Rows(row).Item("C_Page") = แผ่นที่
+                                data_local.DataInDB.Rows(row).Item("C_time") = DG.Item(CCC.r1, 6)
                                 Exit For
                             End If
                         Next
@@ -282,14 +282,14 @@ Partial Public Class FrmLottoSP4
                     ตรวจสอบเลขปิด(CCC.r1)
                     If xnum = "" Then
                         Dim insert_phase1 As String = "insert into lotto_buy(number,price1,price2,price3,row_mode,user,pers_id,buy_phase,row_id,op) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}')"
-                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
+                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่), SqlLiteralText(DG.Item(CCC.r1, 6)), "N")
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
                         n = "01.wav"
                         StartThreadSound()
                     Else
-                        Dim stampid As String = get_sql_servertime()
+                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
 
                         Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
 
@@ -302,16 +302,16 @@ Partial Public Class FrmLottoSP4
                         n = "01.wav"
                         StartThreadSound()
                         For row = 0 To data_local.DataInDB.Rows.Count - 1
-                            If data_local.DataInDB.Rows(row).Item("row_id") = xnum Then
-                                data_local.DataInDB.Rows(row).Item("number") = DG.Item(CCC.r1, 1)
-                                data_local.DataInDB.Rows(row).Item("price1") = DG.Item(CCC.r1, 3)
-                                data_local.DataInDB.Rows(row).Item("price2") = DG.Item(CCC.r1, 4)
-                                data_local.DataInDB.Rows(row).Item("price3") = DG.Item(CCC.r1, 5)
-                                data_local.DataInDB.Rows(row).Item("row_mode") = row_mode
-                                data_local.DataInDB.Rows(row).Item("user") = com_use.Text
-                                data_local.DataInDB.Rows(row).Item("pers_id") = รหัสบุคคล
-                                data_local.DataInDB.Rows(row).Item("buy_phase") = แผ่นที่
-                                data_local.DataInDB.Rows(row).Item("row_id") = DG.Item(CCC.r1, 6)
+                            If data_local.DataInDB.Rows(row).Item("C_time") = xnum Then
+                                data_local.DataInDB.Rows(row).Item("N1") = DG.Item(CCC.r1, 1)
+                                data_local.DataInDB.Rows(row).Item("Price1") = DG.Item(CCC.r1, 3)
+                                data_local.DataInDB.Rows(row).Item("Mode") = DG.Item(CCC.r1, 4)
+                                data_local.DataInDB.Rows(row).Item("Price2") = DG.Item(CCC.r1, 5)
+                                data_local.DataInDB.Rows(row).Item("Chanel") = row_mode
+                                data_local.DataInDB.Rows(row).Item("C_Com") = com_use.Text
+                                data_local.DataInDB.Rows(row).Item("C_Cust") = รหัสบุคคล
+                                data_local.DataInDB.Rows(row).Item("C_Page") = แผ่นที่
+                                data_local.DataInDB.Rows(row).Item("C_time") = DG.Item(CCC.r1, 6)
                                 Exit For
                             End If
                         Next
@@ -339,14 +339,14 @@ Partial Public Class FrmLottoSP4
 
                     If xnum = "" Then
                         Dim insert_phase1 As String = "insert into lotto_buy(number,price1,price2,price3,row_mode,user,pers_id,buy_phase,row_id,op) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}')"
-                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
+                        Dim sqlins = String.Format(insert_phase1, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่), SqlLiteralText(DG.Item(CCC.r1, 6)), "N")
 
                         connect(sqlins)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), row_mode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "N", "N")
                         n = "01.wav"
                         StartThreadSound()
                     Else
-                        Dim stampid As String = get_sql_servertime()
+                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
 
                         Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
 
@@ -359,16 +359,16 @@ Partial Public Class FrmLottoSP4
                         n = "01.wav"
                         StartThreadSound()
                         For row = 0 To data_local.DataInDB.Rows.Count - 1
-                            If data_local.DataInDB.Rows(row).Item("row_id") = xnum Then
-                                data_local.DataInDB.Rows(row).Item("number") = DG.Item(CCC.r1, 1)
-                                data_local.DataInDB.Rows(row).Item("price1") = DG.Item(CCC.r1, 3)
-                                data_local.DataInDB.Rows(row).Item("price2") = DG.Item(CCC.r1, 4)
-                                data_local.DataInDB.Rows(row).Item("price3") = DG.Item(CCC.r1, 5)
-                                data_local.DataInDB.Rows(row).Item("row_mode") = row_mode
-                                data_local.DataInDB.Rows(row).Item("user") = com_use.Text
-                                data_local.DataInDB.Rows(row).Item("pers_id") = รหัสบุคคล
-                                data_local.DataInDB.Rows(row).Item("buy_phase") = แผ่นที่
-                                data_local.DataInDB.Rows(row).Item("row_id") = DG.Item(CCC.r1, 6)
+                            If data_local.DataInDB.Rows(row).Item("C_time") = xnum Then
+                                data_local.DataInDB.Rows(row).Item("N1") = DG.Item(CCC.r1, 1)
+                                data_local.DataInDB.Rows(row).Item("Price1") = DG.Item(CCC.r1, 3)
+                                data_local.DataInDB.Rows(row).Item("Mode") = DG.Item(CCC.r1, 4)
+                                data_local.DataInDB.Rows(row).Item("Price2") = DG.Item(CCC.r1, 5)
+                                data_local.DataInDB.Rows(row).Item("Chanel") = row_mode
+                                data_local.DataInDB.Rows(row).Item("C_Com") = com_use.Text
+                                data_local.DataInDB.Rows(row).Item("C_Cust") = รหัสบุคคล
+                                data_local.DataInDB.Rows(row).Item("C_Page") = แผ่นที่
+                                data_local.DataInDB.Rows(row).Item("C_time") = DG.Item(CCC.r1, 6)
                                 Exit For
                             End If
                         Next
