@@ -7,10 +7,11 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmLottoSP4
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    ' The paytype of each bet kind, in the order UP, DOWN, TOD, GROUP.
+    ' The paytype of each bet kind, in the order UP, DOWN, TOD, GROUP: the row_mode that CHKROW
+    ' saves for it.
     Private Const START_CUTCOM As String = "บน"
     Private Const START_CUTCOM2 As String = "ล่าง"
-    Private Const START_CUTCOM3 As String = "โต๊ด"
+    Private Const START_CUTCOM3 As String = "เต็ง"
     Private Const START_CUTCOM4 As String = "กลุ่ม"
 
     Public Sub LOADแผ่นลูกค้า()
@@ -23,14 +24,14 @@ Partial Public Class FrmLottoSP4
         If ds_cust.Tables(0).Rows.Count <> 0 Then
             typecsutname = ds_cust.Tables(0).Rows(0)("cus_name")
         End If
-        Dim SQL_ID As String = " sub_id from sub_cutcom3 "
+        Dim SQL_ID As String = " sub_id "
 
         If Database_Mode = "Access" Then
-            SQL_ID = " id from sub_cutcom2 "
+            SQL_ID = " id "
         ElseIf Database_Mode = "MySQL" Then
-            SQL_ID = " id from sub_cutcom2 "
+            SQL_ID = " id "
         Else
-            SQL_ID = " sub_id from sub_cutcom2 "
+            SQL_ID = " sub_id "
         End If
         Dim ds As DataSet = connect("select * from count_subcom where cus_id = '" & Replace(รหัสบุคคล, "'", "''") & "' order by " & SQL_ID)
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
@@ -211,7 +212,7 @@ Partial Public Class FrmLottoSP4
         DG.Select(1, 1)
 
         ' The filter expression is a quoted literal, so single quotes are doubled as in SQL.
-        Dim dss() As DataRow = LottoModule.data_local.DataInDB.Select("customer_id = '" & Replace(แผ่นที่, "'", "''") & "' and cus_id = '" & Replace(รหัสบุคคล, "'", "''") & "' and com= '" & Replace(SEARCH_COM, "'", "''") & "'")
+        Dim dss() As DataRow = LottoModule.data_local.DataInDB.Select("C_Page = '" & Replace(แผ่นที่, "'", "''") & "' and C_Cust = '" & Replace(รหัสบุคคล, "'", "''") & "' and C_Com= '" & Replace(SEARCH_COM, "'", "''") & "'")
 
 
         Dim name2 As String = ""
@@ -224,8 +225,8 @@ Partial Public Class FrmLottoSP4
 
                 ' A header row is written only when paytype differs from the previous record, so
                 ' records of one bet type must arrive next to each other or the header repeats.
-                If name2 <> dss(QW)("paytype").ToString Then
-                    name2 = dss(QW)("paytype").ToString
+                If name2 <> dss(QW)("Chanel").ToString Then
+                    name2 = dss(QW)("Chanel").ToString
                     ' Stays empty when paytype matches none of the four bet types, giving a blank
                     ' header and no row style.
                     Dim payfirst As String = ""
@@ -264,15 +265,15 @@ Partial Public Class FrmLottoSP4
                     j = j + 1
                 End If
                 DG.AddItem("")
-                DG(QW + j, 1) = dss(QW)("subdetail").ToString
+                DG(QW + j, 1) = dss(QW)("N1").ToString
                 DG(QW + j, 2) = ""
-                DG(QW + j, 3) = dss(QW)("sub1").ToString
-                DG(QW + j, 4) = dss(QW)("pay1").ToString
-                DG(QW + j, 5) = dss(QW)("sub2").ToString
-                DG(QW + j, 6) = dss(QW)("pay2").ToString
+                DG(QW + j, 3) = dss(QW)("Price1").ToString
+                DG(QW + j, 4) = dss(QW)("Mode").ToString
+                DG(QW + j, 5) = dss(QW)("Price2").ToString
+                DG(QW + j, 6) = dss(QW)("C_time").ToString
                 DG(QW + j, 7) = ""
                 DG(QW + j, 8) = ""
-                DG(QW + j, 9) = dss(QW)("pay3").ToString
+                DG(QW + j, 9) = dss(QW)("server_time").ToString
                 If name2 = START_CUTCOM Then
                     ' The style name is the bet prefix plus a fixed suffix, and it must exist in
                     ' DG.Styles.
