@@ -21,10 +21,10 @@ Partial Public Class FrmLottoSP4
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerShowSum.Tick
         'ตัวเลขรวม----------------'
         LTrun.Text = CDec(LrunUpT) + CDec(LrunDownT)
-        LT2.Text = CDec(L2upT) + CDec(L2down.Text) + CDec(L2todT)
-        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3tod.Text)
+        LT2.Text = CDec(L2upT) + CDec(L2downT) + CDec(L2todT)
+        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3todT)
 
-        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2down.Text) + CDec(L3downT) + CDec(L2todT) + CDec(L3tod.Text) + CDec(L4tod.Text) + CDec(L5tod.Text)
+        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2downT) + CDec(L3downT) + CDec(L2todT) + CDec(L3todT) + CDec(L4todT) + CDec(L5todT)
         'ตัวเลขเครดิต----------------'
         LTrun_c.Text = CDec(LrunUp_cT) + CDec(LrunDown_cT)
         ' The two-digit and three-digit groups each add up, down and permuted (tod) amounts. The
@@ -98,10 +98,11 @@ Partial Public Class FrmLottoSP4
 
 
         ' These combined two- and three-digit figures are computed from the labels after
-        ' formatting, so they depend on CDec accepting the thousands-separated text just written.
-        LTOTAL_p23.Text = Format(CDec(LT2_p.Text) + CDec(LT3_p.Text), "#,###,##0.00;-#,###,##0.00; ")
-        LTOTAL_c23.Text = Format(CDec(LT2_c.Text) + CDec(LT3_c.Text), "#,###,##0.00;-#,###,##0.00; ")
-        LTOTAL23.Text = Format(CDec(LT2.Text) + CDec(LT3.Text), "#,###,##0.00;-#,###,##0.00; ")
+        ' formatting, so Cdec0 reads the thousands-separated text just written and the blank of a
+        ' zero.
+        LTOTAL_p23.Text = Format(Cdec0(LT2_p.Text) + Cdec0(LT3_p.Text), "#,###,##0.00;-#,###,##0.00; ")
+        LTOTAL_c23.Text = Format(Cdec0(LT2_c.Text) + Cdec0(LT3_c.Text), "#,###,##0.00;-#,###,##0.00; ")
+        LTOTAL23.Text = Format(Cdec0(LT2.Text) + Cdec0(LT3.Text), "#,###,##0.00;-#,###,##0.00; ")
 
     End Sub
 
