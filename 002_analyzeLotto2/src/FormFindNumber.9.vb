@@ -163,7 +163,7 @@ LinenextI:
         MessageBox.Show("เรียงลำดับ")
     End Sub
 
-    Private Sub CheckBoxแผ่น_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxแผ่น_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxแผ่น.CheckedChanged
         If CheckBoxแผ่น.Checked = True Then
             CheckBoxแถว.Enabled = True
         Else

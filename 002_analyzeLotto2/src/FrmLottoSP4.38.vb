@@ -377,13 +377,13 @@ Partial Public Class FrmLottoSP4
     End Sub
 
 
-    Private Sub CheckBoxกลับ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxกลับ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxกลับ.Click
 
         Tnum.Focus()
 
     End Sub
 
-    Private Sub CheckBoxกลับ_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxกลับ_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxกลับ.EnabledChanged
         ' An unchecked state is forced so a hidden reverse option is never applied.
         If Not CheckBoxกลับ.Enabled Then
             CheckBoxกลับ.Checked = False

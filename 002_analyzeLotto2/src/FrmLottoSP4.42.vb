@@ -279,7 +279,7 @@ Partial Public Class FrmLottoSP4
     End Sub
 
 
-    Private Sub Timerโปรแกรมหลุด_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timerโปรแกรมหลุด_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timerโปรแกรมหลุด.Tick
         If MSSQL.DataError <> "" Then
             ' The timer turns itself off first, so ticks cannot pile up while the backup runs.
             Timerโปรแกรมหลุด.Enabled = False

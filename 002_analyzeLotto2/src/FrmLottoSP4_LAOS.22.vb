@@ -58,7 +58,7 @@ Partial Public Class FrmLottoSP4_LAOS
         TimerGoTORows.Enabled = True
 
     End Sub
-    Private Sub Timerโปรแกรมหลุด_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timerโปรแกรมหลุด_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timerโปรแกรมหลุด.Tick
         If DataError <> "" Then
             ' The timer is stopped before the backup so no further tick can start a second one.
             ' This handler never turns it back on.

@@ -403,10 +403,10 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
     Private Sub Tdown_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tdown.TextChanged
 
     End Sub
-    Private Sub CheckBoxกลับ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxกลับ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxกลับ.Click
         Tnum.Focus()
     End Sub
-    Private Sub CheckBoxกลับ_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxกลับ_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxกลับ.EnabledChanged
         If CheckBoxกลับ.Enabled = False Then
             CheckBoxกลับ.Checked = False
         End If
