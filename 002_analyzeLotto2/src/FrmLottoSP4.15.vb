@@ -38,15 +38,15 @@ Partial Public Class FrmLottoSP4
         End If
 
         ' Once LTOTAL_c reaches ยอดlimit, keys in columns 1, 3 and 5 stop here. Columns 2 and
-        ' 4 are not checked.
+        ' 4 are not checked. Cdec0 reads the label's thousands separators and its blank for zero.
         If DG.Col = 1 Then
-            If CDec(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
+            If Cdec0(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
         End If
         If DG.Col = 3 Then
-            If CDec(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
+            If Cdec0(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
         End If
         If DG.Col = 5 Then
-            If CDec(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
+            If Cdec0(LTOTAL_c.Text) >= ยอดlimit Then ShowErrorLimit() : Exit Sub
         End If
         ' n holds the label for this key and falls back to the typed character at the end.
         n = ""
