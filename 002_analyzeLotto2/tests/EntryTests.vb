@@ -1,4 +1,3 @@
-Imports MySql.Data.MySqlClient
 Imports analyze_Lotto2
 
 ''' <summary>
@@ -65,36 +64,45 @@ Public Class FrmLottoSP4Tests
             Assert.Equal("กลับ#211#121#112", f.CheckBoxกลับ.Text)
             Assert.True(f.CheckBoxกลับ.Enabled)
 
-            ' Three equal digits have no other order.
+            ' Three equal digits have no other order, and a reverse chosen before is dropped.
+            f.CheckBoxกลับ.Checked = True
             f.Tnum.Text = "111"
             Raise(f.Tnum, "OnLostFocus", EventArgs.Empty)
             Assert.Equal("กลับ", f.CheckBoxกลับ.Text)
             Assert.False(f.CheckBoxกลับ.Enabled)
+            Assert.False(f.CheckBoxกลับ.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheOtherEntryScreensDropAReverseOnceItsBoxIsDisabled()
+        Using f1080 As New FrmLottoSP4_1080, semi As New FrmLottoSP4_SEMI_NEW
+            For Each box In {f1080.CheckBoxกลับ, semi.CheckBoxกลับ}
+                box.Checked = True
+                box.Enabled = False
+                Assert.False(box.Checked)
+            Next
         End Using
     End Sub
 
 End Class
 
 ''' <summary>
-''' FrmLottoSP4 with its customers in a throwaway database on the MariaDB server at 127.0.0.1
-''' (user lotto, password lotto): the customer list, choosing a customer by code, adding one through
-''' the FormAddCust dialog, and the stake limit read for that customer.
+''' FrmLottoSP4 with its customers in a database made by MYSQL.Create_MysqlDatabase: the customer
+''' list, choosing a customer by code, adding one through the FormAddCust dialog, and the stake limit
+''' read for that customer.
 ''' </summary>
 Public Class FrmLottoSP4CustomerTests
     Implements IDisposable
 
-    Private ReadOnly database As New EntryDatabase()
-    ' The screen's queries of tables that this test does not make show a message box each.
+    Private ReadOnly database As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
     Private ReadOnly shownCustomers As String = LottoModule.รหัสบุคคลแสดง
     Private ReadOnly f As FrmLottoSP4
 
     Public Sub New()
-        LottoModule.connect("CREATE TABLE my_customer (CUS_ID varchar(20), CUS_Name_Sname varchar(20), CUS_Code varchar(20), CUS_Bank varchar(20), CUS_BankName varchar(20))")
-        LottoModule.connect("INSERT INTO my_customer VALUES ('1', 'A1', 'Somchai', '5000', ''), ('2', 'B2', 'Somsak', '', '')")
-        LottoModule.connect("CREATE TABLE Cdec0_Limit (CUSTNO varchar(20), Xlimit1 varchar(20))")
-        LottoModule.connect("INSERT INTO Cdec0_Limit VALUES ('A1', '100')")
-        LottoModule.connect("CREATE TABLE cust (CUSTNO varchar(20), NAME varchar(20), `LIMIT` varchar(20))")
+        LottoModule.connect("INSERT INTO my_customer (CUS_ID, CUS_Name_Sname, CUS_Code, CUS_Bank, CUS_BankName) VALUES ('1', 'A1', 'Somchai', '5000', ''), ('2', 'B2', 'Somsak', '', '')")
+        LottoModule.connect("INSERT INTO Cdec0_Limit (CUSTNO, Xlimit1) VALUES ('A1', '100')")
         ' "0" lists every customer.
         LottoModule.รหัสบุคคลแสดง = "0"
         f = New FrmLottoSP4
@@ -182,15 +190,40 @@ Public Class FrmLottoSP4CustomerTests
 End Class
 
 ''' <summary>
-''' The Lao bet-entry screen FrmLottoSP4_LAOS: reversing the four-digit number of the current grid
-''' row through the dialog FrmSP_กลับเลข4ตัว adds the reversed number with the same amount, to the
-''' grid, to data_local.DataInDB and to data_main in a throwaway database.
+''' The Lao bet-entry screen FrmLottoSP4_LAOS on a database made by MYSQL.Create_MysqlDatabase: it
+''' opens and lists its customers, and reversing the four-digit number of the current grid row through
+''' the dialog FrmSP_กลับเลข4ตัว adds the reversed number with the same amount, to the grid, to
+''' data_local.DataInDB and to data_main.
 ''' </summary>
 Public Class FrmLottoSP4_LAOSTests
 
     <Fact>
+    Public Sub TheScreenOpensAndListsTheLoggedInCustomer()
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
+        ' The screen's own query of the table named after the workstation shows a message box.
+        Using database As New TestDatabase(), closer As New DialogCloser()
+            LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1'), ('L2', 'Somsak', '1', 'L2')")
+            LottoModule.ชื่อเครื่องหลัก = "PC1"
+            LottoModule.รหัสบุคคลแสดง = "L1"
+            Try
+                Using f As New FrmLottoSP4_LAOS
+                    f.Show()
+
+                    ' Load ran to its end: it read limitcountnumber1's first row and cleared the grid.
+                    Assert.True(f.Visible)
+                    Assert.Equal("L1", f.TextBoxX1.Text)
+                    Assert.Equal({"L1"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                End Using
+            Finally
+                LottoModule.รหัสบุคคลแสดง = shownCustomers
+                LottoModule.ชื่อเครื่องหลัก = mainName
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReversingTheRowsNumberAddsTheReversedBet()
-        Dim database As New EntryDatabase()
+        Dim database As New TestDatabase()
         Dim dialog = analyze_Lotto2.My.MyProject.Forms.FrmSP_กลับเลข4ตัว
         Dim answerOnShow As EventHandler = Sub()
                                                If dialog.Visible Then dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Button1.PerformClick))
@@ -198,7 +231,6 @@ Public Class FrmLottoSP4_LAOSTests
         AddHandler dialog.VisibleChanged, answerOnShow
         Try
             Using closer As New DialogCloser(), f As New FrmLottoSP4_LAOS
-                LottoModule.connect("CREATE TABLE data_main (number varchar(20), Tod_top varchar(20), Tod_bottom varchar(20), Tod7 varchar(20), Up_Down varchar(20), u_type_pay varchar(20), user_id varchar(20), UserPage varchar(20), Save_Times_Mobile varchar(40))")
                 f.DG(1, 1) = "1234"
                 f.DG(1, 3) = "20"
                 f.DG.Select(1, 1)
@@ -224,33 +256,152 @@ Public Class FrmLottoSP4_LAOSTests
 End Class
 
 ''' <summary>
-''' A throwaway database on the MariaDB server at 127.0.0.1 (user lotto, password lotto) that
-''' LottoModule.connect reaches, dropped on Dispose.
+''' Bet entry as frmMain1's ButtonItem6 opens it (a new FrmLottoSP4), on a database made by
+''' MYSQL.Create_MysqlDatabase with one customer, whose code the login has put in รหัสบุคคลแสดง: a bet
+''' typed for a sheet is saved to lotto_buy and shown again when the sheet is chosen again, also by a
+''' screen opened later.
 ''' </summary>
-Friend NotInheritable Class EntryDatabase
+Public Class FrmLottoSP4BetTests
     Implements IDisposable
 
-    Private ReadOnly name As String = "lotto_test_entry_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+    Private ReadOnly database As New TestDatabase()
+    Private ReadOnly closer As New DialogCloser()
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-entry-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly shownCustomers As String = LottoModule.รหัสบุคคลแสดง
+    Private ReadOnly mainName As String = LottoModule.ชื่อเครื่องหลัก
+    Private ReadOnly programPath As String = LottoModule.Path
+    Private ReadOnly f As New FrmLottoSP4
 
     Public Sub New()
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = name
-        Run("CREATE DATABASE `" & name & "`")
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
-    End Sub
-
-    Private Shared Sub Run(sql As String)
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand(sql, c).ExecuteNonQuery()
-        End Using
+        LottoModule.connect("INSERT INTO my_customer (CUS_ID, CUS_Name_Sname, CUS_Code, CUS_Bank) VALUES ('A1', 'A1', 'Somchai', '5000')")
+        LottoModule.connect("INSERT INTO Cdec0_Limit (CUSTNO, Xlimit1) VALUES ('A1', '5000')")
+        ' The backup and the screen's state files go where the program runs.
+        IO.Directory.CreateDirectory(folder)
+        LottoModule.Path = folder
+        LottoModule.ชื่อเครื่องหลัก = "PC1"
+        LottoModule.รหัสบุคคลแสดง = "A1"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Run("DROP DATABASE IF EXISTS `" & name & "`")
+        f.Dispose()
+        LottoModule.รหัสบุคคลแสดง = shownCustomers
+        LottoModule.ชื่อเครื่องหลัก = mainName
+        LottoModule.Path = programPath
+        IO.Directory.Delete(folder, True)
+        closer.Dispose()
+        database.Dispose()
     End Sub
+
+    ''' <summary>Opens the screen; Load runs to its end and fills in the logged-in customer.</summary>
+    Private Sub Open()
+        f.Show()
+        Assert.True(f.Visible)
+        Assert.Equal("A1", f.TextBoxX1.Text)
+    End Sub
+
+    Private Sub ChooseSheet(ByVal sheet As String)
+        f.TextBoxX2.Text = sheet
+        FrmLottoSP4Tests.Raise(f.TextBoxX2, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Types the number, Enter, the amounts, and Enter in the last amount box.</summary>
+    Private Sub Bet(ByVal number As String, ByVal up As String, ByVal down As String, ByVal tod As String)
+        f.Tnum.Text = number
+        FrmLottoSP4Tests.Raise(f.Tnum, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        f.Tup.Text = up
+        f.Tdown.Text = down
+        f.Ttod.Text = tod
+        FrmLottoSP4Tests.Raise(f.Ttod, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    Private Function Cells(ByVal ParamArray cellsAt As Integer()()) As Object()
+        Return cellsAt.Select(Function(c) f.DG(c(0), c(1))).ToArray()
+    End Function
+
+    ''' <summary>The sheet as the grid shows it: the UP heading, the 12 bet, the TOD heading, the 123 bet.</summary>
+    Private Sub AssertSheetShown(ByVal id12 As Object, ByVal id123 As Object)
+        Assert.Equal(New Object() {"บน", "12", "60", "กลับ", "40", id12, "โต๊ด", "123", "20", id123},
+                     Cells({1, 1}, {2, 1}, {2, 3}, {2, 4}, {2, 5}, {2, 6}, {3, 1}, {4, 1}, {4, 3}, {4, 6}))
+    End Sub
+
+    <Fact>
+    Public Sub ABetTypedForASheetIsSavedAndShownAgainWhenTheSheetIsChosenAgain()
+        Open()
+        ChooseSheet("1")
+        Bet("12", "60", "40", "")
+        Bet("123", "", "", "20")
+
+        ' Each bet is a row of lotto_buy with its customer, sheet, workstation and the grid's row id.
+        Dim id12 = f.DG(2, 6), id123 = f.DG(4, 6)
+        Dim saved = LottoModule.connect("SELECT number, price1, price2, price3, row_mode, user, pers_id, buy_phase, row_id, op FROM lotto_buy ORDER BY number").Tables(0).Rows
+        Assert.Equal(New Object() {"12", "60", "กลับ", "40", "บน", "PC1", "A1", "1", id12, "N"}, saved(0).ItemArray)
+        Assert.Equal(New Object() {"123", "20", "", "", "เต็ง", "PC1", "A1", "1", id123, "N"}, saved(1).ItemArray)
+
+        ChooseSheet("2")
+        Assert.Null(f.DG(2, 1))
+        ChooseSheet("1")
+        AssertSheetShown(id12, id123)
+    End Sub
+
+    <Fact>
+    Public Sub AScreenOpenedLaterListsTheSheetsAndShowsTheSavedBetsOfTheOneChosen()
+        LottoModule.connect("INSERT INTO count_subcom (cus_id, id, com, sub_id) VALUES ('A1', '2', 'PC1', 2), ('A1', '1', 'PC1', 1), ('B2', '9', 'PC1', 3)")
+        ' Rows as CHKROW saves them; the last two are another sheet's and another workstation's.
+        LottoModule.connect("INSERT INTO lotto_buy (number, price1, price2, price3, row_mode, user, pers_id, buy_phase, row_id, op) VALUES " &
+                            "('123', '20', '', '', 'เต็ง', 'PC1', 'A1', '1', '09:00:02000002', 'N'), ('12', '60', 'กลับ', '40', 'บน', 'PC1', 'A1', '1', '09:00:01000001', 'N'), " &
+                            "('45', '10', '', '', 'บน', 'PC1', 'A1', '2', '09:00:03000003', 'N'), ('67', '10', '', '', 'บน', 'PC2', 'A1', '1', '09:00:04000004', 'N')")
+        Open()
+
+        ' The customer's sheets in sub_id order, each with its workstation.
+        Assert.Equal({"1 PC1", "2 PC1"}, f.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text).ToArray())
+        f.ListView2.Items(0).Selected = True
+        AssertSheetShown("09:00:01000001", "09:00:02000002")
+        Assert.Null(f.DG(5, 1))
+    End Sub
+
+    <Fact>
+    Public Sub ChangingASavedBetsNumberStampsItsDatabaseRowWithTheServerTime()
+        Open()
+        ChooseSheet("1")
+        Bet("12", "60", "", "")
+        ' The totals are shown once, as their timer does, before the number is typed over.
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TimerShowSum, New Object() {EventArgs.Empty})
+        Dim id = f.DG(2, 6)
+
+        f.DG.Select(2, 1)
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.D1))
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.D3))
+        f.DG.Select(3, 1)
+
+        ' The grid and the screen's cache keep the row id and take the new number; the database
+        ' row keeps its number and is stamped with the server's time of day.
+        Assert.Equal(New Object() {"13", id, "Y"}, Cells({2, 1}, {2, 6}, {2, 9}))
+        Dim cached = LottoModule.data_local.DataInDB.Rows(0)
+        Assert.Equal(New Object() {"13", id}, {cached("N1"), cached("C_time")})
+        Dim row = LottoModule.connect("SELECT number, row_id FROM lotto_buy").Tables(0).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("12", row("number"))
+        Assert.Matches("^\d\d:\d\d:\d\d$", CStr(row("row_id")))
+    End Sub
+
+End Class
+
+''' <summary>
+''' The number finder that FrmLottoSP4's Button22 opens: ordering by row is offered only while the
+''' search keeps to one sheet.
+''' </summary>
+Public Class FormFindNumberTests
+
+    <Fact>
+    Public Sub OrderingByRowIsOfferedOnlyForOneSheet()
+        Using f As New FormFindNumber
+            f.CheckBoxแผ่น.Checked = True
+            Assert.True(f.CheckBoxแถว.Enabled)
+            f.CheckBoxแถว.Checked = True
+
+            f.CheckBoxแผ่น.Checked = False
+            Assert.False(f.CheckBoxแถว.Enabled)
+            Assert.False(f.CheckBoxแถว.Checked)
+        End Using
+    End Sub
+
 End Class
