@@ -902,6 +902,7 @@ Module MYSQL
         Sql.Append("PRIMARY KEY  (`Id`)")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
 
+        Dim memberStart As Integer = Sql.Length
         Sql.Append("CREATE TABLE IF NOT EXISTS `MEMBER` ")
         Sql.Append("(`Id` int(11) NOT NULL auto_increment,")
         Sql.Append("`code` varchar(255) collate utf8_unicode_ci default NULL,")
@@ -917,6 +918,14 @@ Module MYSQL
         Sql.Append("`gat_up_down_rate` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("`link` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("`id_code` varchar(255) collate utf8_unicode_ci default NULL,")
+        ' frmImportExcelData inserts its members by position, nine values: MEMBER shows only its
+        ' nine columns, the ones above are INVISIBLE, which such an insert leaves to their default.
+        Sql.Replace(" default NULL,", " default NULL INVISIBLE,", memberStart, Sql.Length - memberStart)
+        Sql.Replace("auto_increment,", "auto_increment INVISIBLE,", memberStart, Sql.Length - memberStart)
+        Sql.Append("`tableid` varchar(255) default NULL,")
+        For i As Integer = 2 To 9
+            Sql.Append("`c" & i & "` varchar(255) default NULL,")
+        Next
         Sql.Append("PRIMARY KEY  (`Id`)")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
 
@@ -958,6 +967,110 @@ Module MYSQL
         ' The tables of the bet entry jobs (Thai and Lao).
 
         ' The tables of the imports, top numbers and limits, send-out and account book jobs.
+        ' Each of these tables has an auto-increment key, first, and text columns; a column written
+        ' "name type" gets that type. FirstRow gives a table that a screen reads as Rows(0), with
+        ' nothing filling it first, one row of the plainest values.
+        Dim AppendTable = Sub(name As String, key As String, columns As String())
+                              Sql.Append("CREATE TABLE IF NOT EXISTS `" & name & "` (`" & key & "` int(11) NOT NULL auto_increment,")
+                              For Each c As String In columns
+                                  Sql.Append(If(c.Contains(" "), "`" & c.Replace(" ", "` ") & " default NULL,", "`" & c & "` varchar(255) default NULL,"))
+                              Next
+                              Sql.Append("PRIMARY KEY  (`" & key & "`)")
+                              Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+                          End Sub
+        Dim FirstRow = Sub(name As String, columns As String(), value As String)
+                           Sql.Append("INSERT INTO `" & name & "` (`" & String.Join("`,`", columns) & "`) SELECT " & String.Join(",", Enumerable.Repeat(value, columns.Length)) & " FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM `" & name & "`); ")
+                       End Sub
+        Dim Numbered = Function(prefixes As String(), first As Integer, last As Integer, suffix As String) prefixes.SelectMany(Function(p) Enumerable.Range(first, last - first + 1).Select(Function(i) p & i & suffix)).ToArray()
+
+        ' The imports. frmImportExcelData puts nine values by position into member (the columns
+        ' that MEMBER shows, above), lotto, member_laos and lotto_laos; the other columns of lotto
+        ' are INVISIBLE, so such an insert leaves them to their default.
+        Sql.Append("CREATE TABLE IF NOT EXISTS `lotto` (")
+        For i As Integer = 1 To 9
+            Sql.Append("`c" & i & "` varchar(255) default NULL,")
+        Next
+        ' FrmSettings2 shows the kept (status 2) and closed (status 3) number of each bet kind.
+        Sql.Append("`num` varchar(255) default NULL INVISIBLE,")
+        Sql.Append("`list` varchar(255) default NULL INVISIBLE,")
+        Sql.Append("`status` int(11) default NULL INVISIBLE")
+        Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        Sql.Append("CREATE TABLE IF NOT EXISTS `lotto_laos` LIKE `lotto`; ")
+        Sql.Append("CREATE TABLE IF NOT EXISTS `member_laos` (`tableid` varchar(255) default NULL")
+        For i As Integer = 2 To 9
+            Sql.Append(",`c" & i & "` varchar(255) default NULL")
+        Next
+        Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        AppendTable("customer", "Id", {"name", "DBname", "Admin_customer_ALL"})
+        AppendTable("t1", "Id", {"NUMBERS", "DOWN_PAY", "UP_PAY", "WIN int(11)", "NAME", "MYNAMEID", "CUST", "DESTS"})
+        AppendTable("tblcustomer", "Id", {"MEMBER_CODE", "MEMBER_NAME"})
+        ' The next page is MAX(PAGE) + 1, so pages compare as numbers.
+        AppendTable("TBLDATA", "Id", {"NUM", "VALUE", "VALUE_TOD", "VALUE_BACK", "BET_TYPE", "PC_NAME", "TIME_RECCORD", "USER_LOGIN", "PAGE decimal(18,2)"})
+        AppendTable("CUST", "Id", {"CUST_CODE", "CUST_NAME", "cust_id", "parent_id", "cust_page"})
+        AppendTable("LOTTO_SELL", "Id", {"NUMBER", "PRICE", "PERCENT_FALSE", "PERCENT_TOD", "BET_TYPE", "COMPUTER_NAME", "DATE_SELL", "COMPUTER_NAME_CUSTOMER", "PAGE"})
+        ' The customer's credit, which the LINE import checks (LottoModule.CheckPriceAmountThai_Cust).
+        AppendTable("customers", "Id", {"c_id", "customers_limits_total"})
+        AppendTable("bill_temp", "Id", {"c_id", "bill_temp_id", "bill_date", "buy_date", "buy_time", "bill_member", "bill_amount", "bill_type2", "bill_price", "bill_status", "limits_id"})
+        AppendTable("tbl_cust", "Id", {"cust_nameCustomer", "cust_code"})
+        AppendTable("tbl_imexpot", "ID_imexpot", {"tiger", "price", "price3top", "price3tod", "typedate", "cust_name", "import_date", "cust_code", "pageNOW"})
+        ' The customer search that the entry screens open (FrmFindCust).
+        AppendTable("lotto_customer", "Id", {"CUST_NAME", "memo"})
+
+        ' Top numbers and limits: FrmSettings2's limits (its row with refer 0) and held numbers,
+        ' the keep amounts of FrmTOP and FrmTOPSend (one settings row) and FrmTOP's number sets.
+        Dim comLimits As String() = Numbered({"2UP", "3UP", "2DOwn", "3DOwn", "2tod", "3tod", "RUN_UP", "RUN_Down"}, 1, 6, "").Concat({"2UPmax", "3UPmax", "2DOwnMax", "3DOwnMax", "2todMax", "3todMax", "RUN_UPMax", "RUN_DownMax", "Notify_un"}).ToArray()
+        AppendTable("tb_COM", "Id", {"refer"}.Concat(comLimits).ToArray())
+        FirstRow("tb_COM", {"refer"}.Concat(comLimits).ToArray(), "'0'")
+        AppendTable("uncle", "Id", {"catagory", "gay"})
+        Dim keeps As String() = {"KEEP_2_TOP", "KEEP_2_DOWN", "KEEP_3_TOP", "KEEP_3_DOWN", "keep_2_tod", "keep_3_tod", "KEEP_RUN_UP", "KEEP_RUN_down", "2up", "2down", "3up", "3down", "2Tod", "3Tod", "RunUp", "RunDown"}
+        AppendTable("settings", "Id", keeps)
+        FirstRow("settings", keeps, "'0'")
+        AppendTable("custom", "Id", {})
+        AppendTable("number_set", "id", {"number_in_data", "rate_win", "number_out_data", "rate_lose", "when_to_win", "number_price_win", "group_data", "detail_data"})
+
+        ' Send-out: FrmTOPSendServer's keep amounts and limits (configs), its dealers
+        ' (lotto_Expire_math), what it sends (lotto_send_server_*, one row for each send, bet kind
+        ' and number); FrmTOPSend's report heading; FrmTOPwin_KEEP_OLD's rates and restrictions.
+        Dim configs As String() = {"keep2a", "keep2b", "keep3a", "keep3b", "keep2c", "keep3c", "keep_run_a", "keep_run_b", "M_2upMax", "M_3upMax", "M_2downMax", "M_3downMax", "M_2todMax", "M_3todMax", "M_runUpMax", "M_runDownMax"}
+        AppendTable("configs", "Id", configs)
+        FirstRow("configs", configs, "'0'")
+        AppendTable("lotto_Expire_math", "Id", {"c_value int(11)", "c_Name", "c_id int(11)", "c_Counter", "C_Cut_Type", "cut02B", "cut03B", "cut02L", "cut03L", "cut02T", "cut03T", "cut18C", "flag_RunDiff", "cut03TBox"})
+        For Each staging As String In {"lotto_send_server_keep", "lotto_send_server_before_distribute", "lotto_send_server_after_distribute"}
+            Sql.Append("CREATE TABLE IF NOT EXISTS `" & staging & "` (`S_ID` int(11) NOT NULL,`L_type` varchar(100) NOT NULL,`L_number` varchar(100) NOT NULL,`A_price` varchar(255) default NULL,")
+            If staging = "lotto_send_server_keep" Then Sql.Append("`S_count` varchar(255) default NULL,`S_dateCreate` varchar(255) default NULL,")
+            Sql.Append("PRIMARY KEY  (`S_ID`,`L_type`,`L_number`)")
+            Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        Next
+        AppendTable("Head_tob", "Id", {"Sblank1", "Stitle", "Sname", "top"})
+        FirstRow("Head_tob", {"Sblank1", "Stitle", "Sname", "top"}, "''")
+        Dim rates As String() = {"x2up", "x2down", "x3up", "x3down", "x2tod", "x3tod", "xrunUp", "xrunDown"}
+        AppendTable("lotto_config_tb", "Id", rates.Concat(rates.Select(Function(r) "EPR_" & r)).ToArray())
+        FirstRow("lotto_config_tb", rates.Concat(rates.Select(Function(r) "EPR_" & r)).ToArray(), "'0'")
+        ' weekend: whether FrmLottoMainF5_NEW's screenshot keeps the empty lines.
+        Dim restricted As String() = {"poen_BUY_2UP", "poen_BUY_3UP", "poen_BUY_2down", "poen_BUY_3down", "poen_BUY_3tod", "poen_BUY_2tod", "poen_BUY_runup", "poen_BUY_rundown", "weekend"}
+        AppendTable("setting", "Id", restricted)
+        FirstRow("setting", restricted, "'False'")
+        ' frmMain1's export of the last draw (ButtonItem47).
+        AppendTable("lotto_runningnumber", "Id", {"date", "prize_first", "prize_front3", "prize_last3", "prize_last2", "running_up", "running_down", "number", "number_type"})
+        AppendTable("listrunning_now", "Id", {"listrunning_no", "listrunning_netprice", "listrunning_type"})
+
+        ' The account book: FrmLottoMainF5 (the older sheet), FrmLottoMainF5_NEW, FrmAccount.
+        AppendTable("tb_setbranchs", "Id", {"datestart date", "dateend double", "name_branch", "phone", "tringpay_date", "open_date", "close_date"})
+        AppendTable("tb_setup", "Id", {"sql tinyint(1)"})
+        AppendTable("p2_F5_Add", "Id", {"p2id int(11)", "branch_id int(11)", "stat_amount int(11)", "paylotto", "punit2", "punit3", "pcom", "pshare1345", "punitruntot", "pf1245", "paybilltotal", "punit2down", "punit3down", "punitruntop", "punitrundown", "com_limit_p2T", "com_limit_p3T", "LT2up", "LT3up", "LT2down", "LT3d", "LT3u", "LTrun1up", "LTrun1down", "LT2tod"})
+        AppendTable("re_F5_Add", "Id", {"p2id int(11)", "r1", "r2", "c1", "c2", "c3", "c4", "c5", "c6", "t1", "t2", "t3", "t4"})
+        AppendTable("tb_print_detail", "id", {"F5_ID int(11)", "PP_t3_1", "PP_t3_dif"})
+        AppendTable("tb_data1", "Id", {"F5_ID int(11)", "Print_ID", "F5_NAME"}.Concat(Numbered({"PA", "PH", "PP"}, 1, 9, "")).Concat({"PA11", "PH11", "PP11", "T3T1", "T3T2", "T4T1", "T4T2", "T5T1", "T5T2", "TT1", "TT2", "TT3_TEXT", "TT3"}).Concat(Numbered({"PTT"}, 1, 9, "")).Concat({"PP_THANG", "BRANCH_ID", "NPP1", "NPP2", "NPH1", "NPH2", "NNT1", "NNT2"}).Concat(Numbered({"PC"}, 0, 12, "")).Concat({"t4_start", "t4_end", "t5_start", "t5_end", "t4_start_h", "t4_end_h", "t5_start_h", "t5_end_h", "t4_start_p", "t4_end_p"}).ToArray())
+        AppendTable("BRANCH", "Id", {"Open_Date date", "Customer_Code", "Customer_Name", "Phone_No", "Other_Phone_No", "W100", "W200", "W300", "W400", "W500", "R100", "R200", "Road", "Branch_id int(11)", "Branch_CSHID", "Branch_Name1", "Branch_Name2", "Branch_Address1", "Branch_Address2", "Branch_Tel", "Tax_ID", "Branch_CODE"})
+        Dim limited As String() = {"อั้น_2UP", "อั้น_3UP", "อั้น_2DOWN", "อั้น_3DOWN", "อั้น_2TOD", "อั้น_3TOD", "อั้น_RUNUP", "อั้น_RUNDOWN"}
+        AppendTable("BRANCH_CHANGE", "Id", {"Branch_ID int(11)", "Order_Number int(11)", "ค้างเก่า"}.Concat(Numbered({"p", "W"}, 1, 11, "")).Concat(limited).ToArray())
+        AppendTable("f5", "ID", {"BID int(11)", "branch_id int(11)", "NAME", "m_code", "Nameman", "ค้างเก่า", "จ่ายก่อน", "ชำระ", "พิเศษ", "ยอดตก", "ยอดสูญเสีย", "เก็บจ่าย", "F5_pay1", "F5_debt_old", "F5_F3_ID"})
+        AppendTable("F5_num", "ID", {"f5ID int(11)", "s_2up", "c_2up", "S_3TD", "C_3TD", "S_2D", "S_RUNB", "C_2D", "C_RUNB", "b_2up", "R_2D", "R_3up", "R_2up1", "LA_Top2", "LA_2D1", "LA_2down", "LA_WinClose", "TL", "BC", "FC", "FCC", "FX", "LC"})
+        AppendTable("f5_detail", "Id", {"F5_DETAIL_BILL int(11)", "F5_DETAIL_F5_ID int(11)", "F5_TEXT_ID", "F5_DETAIL_COUNT", "F5_DETAIL_SALE", "F5_DETAIL_END", "F5_DETAIL_END_BAHT", "F5_DETAIL_PAY", "F5_DETAIL_PAY1", "F5_DETAIL_PAY2", "F5_DETAIL_PAY_DEBT_OLD", "F5_DETAIL_PAY_LOST", "F5_DETAIL_PAY_LOST_NEW", "F5_DETAIL_PAY_PAY_FOR", "F5_DETAIL_PAY_PAY_USR", "F5_DETAIL_PAY_REMAIN", "F5_DETAIL_PAY_TOTAL"}.Concat(Numbered({"F5_TEXT_BELOW", "F5_TEXT_TOP", "F5_AMT_PAY", "F5_AMT_SALE", "P", "W"}, 1, 11, "")).ToArray())
+        AppendTable("F5_Lotto", "Id", {"F5_Lotto_ref int(11)", "amt_bf", "TOTAL_AMT_OVER"})
+        AppendTable("F5_Lotto_DETAIL", "Id", {"F5_Lotto_DETAIL_ref int(11)", "F5_Lotto_ref", "F5_lotto_name"}.Concat(Numbered({"W", "B"}, 1, 11, "")).Concat(Numbered({"W", "P"}, 1, 11, "_num")).Concat({"sum_price", "sum_win", "remark", "F5_type", "L1", "CarLoss", "BuyBefore", "L2", "SumGrid", "TOTAL_AMT", "PAY", "F5_Reciever", "LOSS", "last_amt", "cntr", "Branch_ID", "save_date datetime", "update_date datetime"}).ToArray())
+        AppendTable("F5_Lotto_DETAIL_A", "Id", {"F5_Lotto_DETAIL_ref int(11)", "Branch_ID"}.Concat(Numbered({"W", "B"}, 1, 11, "")).ToArray())
+        AppendTable("BANK_ACCOUNT", "id", {"ชื้อบัญชี", "ธนาคาร", "สาขา", "จังหวัด", "BA_type", "เลขที่บัญชี", "BA_Branch2"})
 
         ' The views are dropped and created again on every run because MySQL expands SELECT * into
         ' a fixed column list when a view is created. Recreating them makes each view match the
