@@ -98,15 +98,15 @@ Partial Public Class FrmTOP
 
         ' Writes all eight Keep rates whichever box lost focus; the TextBoxX boxes listed in the
         ' handler are normalised but their values are not in the statement.
-        StrSQL = "update  running_number set "
-        StrSQL = StrSQL & "Price=" & SqlNumber(Keep2Up.Text) & ","
-        StrSQL = StrSQL & "PriceSpec=" & SqlNumber(Keep3Up.Text) & ","
-        StrSQL = StrSQL & "PriceSmall=" & SqlNumber(Keep2Down.Text) & ","
-        StrSQL = StrSQL & "PriceSmallSpec=" & SqlNumber(Keep3Down.Text) & ","
-        StrSQL = StrSQL & "todPrice=" & SqlNumber(Keep2tod.Text) & ","
-        StrSQL = StrSQL & "todpriceSpec=" & SqlNumber(Keep3tod.Text) & ","
-        StrSQL = StrSQL & "priceRunUp=" & SqlNumber(KeepRunUp.Text) & ","
-        StrSQL = StrSQL & "priceRundow=" & SqlNumber(KeepRunDown.Text) & ","
+        StrSQL = "update  settings set "
+        StrSQL = StrSQL & "KEEP_2_TOP=" & SqlNumber(Keep2Up.Text) & ","
+        StrSQL = StrSQL & "KEEP_3_TOP=" & SqlNumber(Keep3Up.Text) & ","
+        StrSQL = StrSQL & "KEEP_2_DOWN=" & SqlNumber(Keep2Down.Text) & ","
+        StrSQL = StrSQL & "KEEP_3_DOWN=" & SqlNumber(Keep3Down.Text) & ","
+        StrSQL = StrSQL & "keep_2_tod=" & SqlNumber(Keep2tod.Text) & ","
+        StrSQL = StrSQL & "keep_3_tod=" & SqlNumber(Keep3tod.Text) & ","
+        StrSQL = StrSQL & "KEEP_RUN_UP=" & SqlNumber(KeepRunUp.Text) & ","
+        StrSQL = StrSQL & "KEEP_RUN_down=" & SqlNumber(KeepRunDown.Text)
         Connect(StrSQL)
         ResetColor()
         SumALL()
