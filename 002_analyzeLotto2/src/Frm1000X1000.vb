@@ -139,8 +139,8 @@ Public Class Frm1000X1000
         Dim N As Integer = 0
         C = 1 : R = 1
         Do
-            ' Pads to two digits, so 5 becomes "05" while 123 stays "123".
-            DG.Item(R, C) = Format(N, "00")
+            ' Pads to three digits, as the three-digit screens write them: 5 becomes "005".
+            DG.Item(R, C) = Format(N, "000")
             DG.Item(R, C + 1) = 0
             DG.SetCellStyle(R, C, "LABEL")
             DG.SetCellStyle(R, C + 1, "RUNAMT")
@@ -172,7 +172,7 @@ Public Class Frm1000X1000
             Dim i As Integer = 0
             Do
                 ' Matching is by text, so a number in numberArr must be written the way the grid
-                ' writes it ("05", not "5"). A number with no match is skipped after 1000 cells,
+                ' writes it ("005", not "5"). A number with no match is skipped after 1000 cells,
                 ' and a repeated number overwrites rather than adds.
                 If (DG.Item(ROW1, COL1) = NUM) Then
                     DG.Item(ROW1, COL1 + 1) = Cdec0(AMT)

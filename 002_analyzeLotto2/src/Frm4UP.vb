@@ -102,13 +102,13 @@ Public Class Frm4UP
         Dim sitem As ListViewItem
 
         For i As Integer = 0 To 9999
-            ' Subitem 3 keeps the five-digit number text, for example 42 becomes "00042". Sorting,
+            ' Subitem 3 keeps the four-digit number text, for example 42 becomes "0042". Sorting,
             ' the limit lookup and F4 all read this subitem. Subitem 2 holds the running amount as
             ' text.
-            sitem = New ListViewItem(Format(i, "00000") + " ")
+            sitem = New ListViewItem(Format(i, "0000") + " ")
             sitem.SubItems.Add("")
             sitem.SubItems.Add("0")
-            sitem.SubItems.Add(Format(i, "00000"))
+            sitem.SubItems.Add(Format(i, "0000"))
             Rows.Add(sitem)
         Next
 
