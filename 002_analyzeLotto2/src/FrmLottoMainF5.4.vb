@@ -104,8 +104,8 @@ Partial Public Class FrmLottoMainF5
         PanelEx4.Text = "ข้อมูลอ้างอิง  " & b_date
         'เต็ม====================================
         Dim rs1 As DataSet = connect("SELECT * FROM p2_F5_Add WHERE branch_id=" & Branch_ID & " and p2id=" & F5_ID)
-        p1.Text = Cdec2(rs1.Tables(0).Rows(0)("paylotto"), False) & "%"
-        p2.Text = Cdec2(rs1.Tables(0).Rows(0)("punit2"), False) & "%"
+        p1.Text = Cdec2(rs1.Tables(0).Rows(0)("paylotto"), False) & " %"
+        p2.Text = Cdec2(rs1.Tables(0).Rows(0)("punit2"), False) & " %"
         p3.Text = Cdec2(rs1.Tables(0).Rows(0)("punit3"), True)
         p4.Text = Cdec2(rs1.Tables(0).Rows(0)("pcom"), True)
         p5.Text = Cdec2(rs1.Tables(0).Rows(0)("pshare1345"), True)

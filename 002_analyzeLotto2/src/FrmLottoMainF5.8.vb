@@ -19,7 +19,7 @@ Partial Public Class FrmLottoMainF5
 
     End Sub
 
-    Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
+    Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
         ISEDIT = True
         SUMGRID()
         If isscreenShort = "" Then  'sort เลขที่เมื่อลบแถว

@@ -42,6 +42,8 @@ Partial Public Class FrmLottoMainF5
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Joined only now: Mono raises RowsRemoved while InitializeComponent adds the columns.
+        AddHandler DataGridView1.RowsRemoved, AddressOf DataGridView1_RowsRemoved
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -54,6 +56,8 @@ Partial Public Class FrmLottoMainF5
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        ' Mono raises RowsRemoved again while it disposes the grid, after the boxes it sums.
+        RemoveHandler DataGridView1.RowsRemoved, AddressOf DataGridView1_RowsRemoved
         MyBase.Dispose(disposing)
     End Sub
 
