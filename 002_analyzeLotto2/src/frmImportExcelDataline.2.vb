@@ -149,7 +149,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     End If
@@ -158,7 +158,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "", "", "ล่าง", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "", "", "ล่าง", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     End If
@@ -173,7 +173,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "TRUE", ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "TRUE", ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     Else
@@ -182,7 +182,7 @@ Partial Public Class frmImportExcelDataline
 
                             DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                            Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                            Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "บน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                             Call connect(Sql)
 
                         End If
@@ -191,7 +191,7 @@ Partial Public Class frmImportExcelDataline
 
                             DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                            Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "", "", "ล่าง", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                            Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(2).Text.Replace(" ", ""), "", "", "ล่าง", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                             Call connect(Sql)
 
                         End If
@@ -204,7 +204,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(3).Text.Replace(" ", ""), "", "", "โต๊ด", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(3).Text.Replace(" ", ""), "", "", "โต๊ด", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     End If
@@ -218,7 +218,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "กระดาน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(1).Text.Replace(" ", ""), "", "", "กระดาน", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     End If
@@ -227,7 +227,7 @@ Partial Public Class frmImportExcelDataline
 
                         DATE_SELL = Format(Now, "MM/dd/yyyy hh:mm:ss" & RANDOM_ALL())
 
-                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE,USER_ID) VALUES ({0},{1},{2},{3},'{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(3).Text.Replace(" ", ""), "", "", "โต๊ด", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
+                        Sql = String.Format("INSERT INTO LOTTO_SELL (NUMBER,PRICE,PERCENT_FALSE,PERCENT_TOD,BET_TYPE,COMPUTER_NAME,DATE_SELL,COMPUTER_NAME_CUSTOMER,PAGE) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", digit.Replace(" ", ""), ListView1.Items.Item(i).SubItems(3).Text.Replace(" ", ""), "", "", "โต๊ด", ชื่อเครื่อง2, DATE_SELL, รหัสเจ้ามือ, page)
                         Call connect(Sql)
 
                     End If
@@ -323,7 +323,7 @@ Partial Public Class frmImportExcelDataline
 
             End If
 
-            A_CUST = connect("SELECT * FROM CUST WHERE " & Sql)
+            A_CUST = connect(Sql)
 
         End If
         ComboBoxcust.Items.Clear()

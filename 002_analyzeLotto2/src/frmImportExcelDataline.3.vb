@@ -36,7 +36,7 @@ Partial Public Class frmImportExcelDataline
             Exit Sub
         End If
 
-        Dim arr_c As String = "0123456789*-,;/."
+        Dim arr_c As String = "0123456789*-,;/.|=TB"
         Dim findc As Boolean = False
         Dim ss As String = RichTextBox1.Text
         For g As Integer = 0 To ss.Length - 1
