@@ -1,43 +1,4 @@
-Imports MySql.Data.MySqlClient
 Imports analyze_Lotto2
-
-''' <summary>
-''' A throwaway database on the MariaDB server at 127.0.0.1 (user lotto, password lotto) that
-''' LottoModule.connect reaches on its MySQL path, dropped again on Dispose. The tables a screen
-''' reads are made by the test through LottoModule.connect.
-''' </summary>
-Friend NotInheritable Class TopNumbersDatabase
-    Implements IDisposable
-
-    Private ReadOnly database As String = "lotto_test_tests_top_numbers_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Public Sub New()
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = database
-        Run("CREATE DATABASE `" & database & "` CHARACTER SET utf8")
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
-        Assert.Equal("", analyze_Lotto2.MYSQL.MYSQL_CONNECT_ERROR)
-    End Sub
-
-    Private Shared Sub Run(ByVal sql As String)
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand(sql, c).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Public Function Rows(ByVal sql As String) As DataRow()
-        Return LottoModule.connect(sql).Tables(0).Rows.Cast(Of DataRow).ToArray()
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Run("DROP DATABASE IF EXISTS `" & database & "`")
-    End Sub
-End Class
 
 ''' <summary>
 ''' The import of bets from a file (frmImportExcelData, opened from frmMain1's import menu and by
@@ -47,7 +8,7 @@ End Class
 Public Class ImportExcelDataTests
     Implements IDisposable
 
-    Private ReadOnly db As New TopNumbersDatabase()
+    Private ReadOnly db As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-top-numbers-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly oldPath As String = LottoModule.Path
@@ -57,8 +18,6 @@ Public Class ImportExcelDataTests
         IO.Directory.CreateDirectory(folder)
         ' The program keeps its history.txt in its own folder, Path.
         LottoModule.Path = folder & "/"
-        LottoModule.connect("CREATE TABLE member (tableid varchar(50), c2 varchar(20), c3 int, c4 int, c5 int, c6 varchar(50), c7 varchar(20), c8 int, c9 varchar(50))")
-        LottoModule.connect("CREATE TABLE lotto (c1 varchar(50), c2 varchar(50), c3 varchar(50), c4 varchar(50), c5 varchar(50), c6 varchar(50), c7 varchar(50), c8 varchar(50), c9 varchar(50))")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -68,6 +27,10 @@ Public Class ImportExcelDataTests
         db.Dispose()
         IO.Directory.Delete(folder, True)
     End Sub
+
+    Private Shared Function Rows(ByVal sql As String) As DataRow()
+        Return LottoModule.connect(sql).Tables(0).Rows.Cast(Of DataRow).ToArray()
+    End Function
 
     Private Function Imported(ByVal ParamArray lines As String()) As frmImportExcelData
         Dim file As String = IO.Path.Combine(folder, "bets.txt")
@@ -93,8 +56,8 @@ Public Class ImportExcelDataTests
         f.ButtonX4.PerformClick()
         Assert.True(f.IsDisposed)
 
-        Assert.Equal(New String() {"T1|y1|c1", "T2|y2|c2"}, db.Rows("SELECT * FROM member ORDER BY tableid").Select(Function(r) r("tableid") & "|" & r("c6") & "|" & r("c9")).ToArray())
-        Assert.Equal(New String() {"comp1|12|50|T1", "comp2|34|20|T2", "comp3|56|10|T1"}, db.Rows("SELECT * FROM lotto ORDER BY c1").Select(Function(r) r("c1") & "|" & r("c4") & "|" & r("c5") & "|" & r("c8")).ToArray())
+        Assert.Equal(New String() {"T1|y1|c1", "T2|y2|c2"}, Rows("SELECT * FROM member ORDER BY tableid").Select(Function(r) r("tableid") & "|" & r("c6") & "|" & r("c9")).ToArray())
+        Assert.Equal(New String() {"comp1|12|50|T1", "comp2|34|20|T2", "comp3|56|10|T1"}, Rows("SELECT * FROM lotto ORDER BY c1").Select(Function(r) r("c1") & "|" & r("c4") & "|" & r("c5") & "|" & r("c8")).ToArray())
     End Sub
 
     <Fact>
@@ -102,8 +65,6 @@ Public Class ImportExcelDataTests
         ' Anyone but "รวม" (all) has every ticket filed under their own code. Names of exactly four
         ' characters mark a Lao file, saved to member_laos and lotto_laos; a member there stays.
         LottoModule.รหัสบุคคลแสดง = "P7"
-        LottoModule.connect("CREATE TABLE member_laos LIKE member")
-        LottoModule.connect("CREATE TABLE lotto_laos LIKE lotto")
         LottoModule.connect("INSERT INTO member_laos VALUES ('P7','0',0,0,0,'old','',0,'old')")
         Dim f = Imported("1,com1,id1,บน,12,50,somchai,2026-12-14,T1,note,T1,y1,c1",
                          "1,com2,id2,ล่าง,34,20,somchai,2026-12-14,T2,note,T2,y2,c2")
@@ -114,9 +75,9 @@ Public Class ImportExcelDataTests
 
         f.ButtonX4.PerformClick()
 
-        Assert.Equal(New String() {"P7|old"}, db.Rows("SELECT * FROM member_laos").Select(Function(r) r("tableid") & "|" & r("c6")).ToArray())
-        Assert.Equal(2, db.Rows("SELECT * FROM lotto_laos WHERE c8='P7'").Length)
-        Assert.Empty(db.Rows("SELECT * FROM lotto"))
+        Assert.Equal(New String() {"P7|old"}, Rows("SELECT * FROM member_laos").Select(Function(r) r("tableid") & "|" & r("c6")).ToArray())
+        Assert.Equal(2, Rows("SELECT * FROM lotto_laos WHERE c8='P7'").Length)
+        Assert.Empty(Rows("SELECT * FROM lotto"))
     End Sub
 
 End Class
@@ -128,12 +89,11 @@ End Class
 Public Class FrmFindCustTests
     Implements IDisposable
 
-    Private ReadOnly db As New TopNumbersDatabase()
+    Private ReadOnly db As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
 
     Public Sub New()
-        LottoModule.connect("CREATE TABLE lotto_customer (CUST_NAME varchar(50), memo varchar(50))")
-        LottoModule.connect("INSERT INTO lotto_customer VALUES ('มานะ','A'), ('สมศรี','B'), ('สมชาย','C')")
+        LottoModule.connect("INSERT INTO lotto_customer (CUST_NAME, memo) VALUES ('มานะ','A'), ('สมศรี','B'), ('สมชาย','C')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -227,29 +187,37 @@ Public Class Frm100X100Tests
 End Class
 
 ''' <summary>
-''' The 1,000-number view that a three-digit screen's F4 opens (Frm3Back sets its caption, the
-''' limit and numberArr the same way): fifty numbers down each pair of columns, the ranking of the
-''' numbers over the limit in the last pair.
+''' The 1,000-number view that a three-digit screen's F4 opens (Frm3UP sets its caption, the
+''' limit and numberArr, three-digit numbers with their totals, and shows the view): fifty numbers
+''' down each pair of columns, the ranking of the numbers over the limit in the last pair.
 ''' </summary>
 Public Class Frm1000X1000Tests
 
     <Fact>
-    Public Sub ShowsTheTotalTheAmountAboveTheLimitAndTheNumbersOverIt()
-        Dim f As New Frm1000X1000()
-        f.Label_SET.Text = "100"
-        f.numberArr.Add(New Object() {"123", "250"})
-        f.numberArr.Add(New Object() {"05", "100"})
-        f.numberArr.Add(New Object() {"999", "400"})
-        f.Show()
+    Public Sub ShowsTheTotalsThatFrm3UPHandsItUnderTheirNumbers()
+        Using screen As New Frm3UP()
+            Dim list = CType(screen.Controls.Find("ListViewEx1", True)(0), ListView)
+            For Each row In {({"005", "250"}), ({"123", "100"}), ({"999", "0"})}
+                list.Items.Add(New ListViewItem({row(0) & " = ", "", row(1), row(0)}))
+            Next
+            Dim view = analyze_Lotto2.My.MyProject.Forms.Frm1000X1000
+            Dim closer As New Threading.Thread(
+                Sub()
+                    For attempt = 1 To 100
+                        Threading.Thread.Sleep(100)
+                        If view.Visible Then view.BeginInvoke(New MethodInvoker(AddressOf view.Close)) : Exit For
+                    Next
+                End Sub) With {.IsBackground = True}
+            closer.Start()
 
-        Assert.Equal("750.00", f.Label_TOTAL.Text)
-        Assert.Equal("450.00", f.Label_OVER.Text)
-        Assert.Equal("300.00", f.Label_AMT.Text)
-        ' 123 is the 24th number of the third pair of columns.
-        Assert.Equal("123", CStr(f.DG(24, 5)))
-        Assert.Equal("250", CStr(f.DG(24, 6)))
-        Assert.Equal(New String() {"999=400", "123=250"}, Enumerable.Range(1, 50).Select(Function(r) CStr(f.DG(r, 41)) & "=" & CStr(f.DG(r, 42))).Where(Function(x) x <> "=").ToArray())
-        f.Close()
+            screen.F4()
+
+            Assert.Equal("350.00", view.Label_TOTAL.Text)
+            ' 005 is the sixth number of the first pair of columns, 123 the 24th of the third.
+            Assert.Equal({"005", "250", "123", "100"}, {CStr(view.DG(6, 1)), CStr(view.DG(6, 2)), CStr(view.DG(24, 5)), CStr(view.DG(24, 6))})
+            ' With Frm3UP's keep of 0, each number with a total is over it, largest first.
+            Assert.Equal(New String() {"005=250", "123=100"}, Enumerable.Range(1, 50).Select(Function(r) CStr(view.DG(r, 41)) & "=" & CStr(view.DG(r, 42))).Where(Function(x) x <> "=").ToArray())
+        End Using
     End Sub
 
 End Class
@@ -277,6 +245,82 @@ Public Class Frm10000X10000Tests
         Assert.Equal("250", CStr(f.DG(235, 6)))
         Assert.Equal(New String() {"9999=1400", "1234=250"}, Enumerable.Range(1, 500).Select(Function(r) CStr(f.DG(r, 41)) & "=" & CStr(f.DG(r, 42))).Where(Function(x) x <> "=").ToArray())
         f.Close()
+    End Sub
+
+End Class
+
+''' <summary>
+''' The keep limits of the top-numbers screen (FrmTOP, which FrmLottoSP4_server opens from its
+''' menu): a limit typed in and left is saved, and the screen shows it again the next time it opens.
+''' </summary>
+Public Class FrmTOPTests
+
+    <Fact>
+    Public Sub AKeepLimitLeftIsSavedAndShownAgain()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "tests-top-" & Guid.NewGuid().ToString("N")) & "/"
+        IO.Directory.CreateDirectory(folder)
+        Dim oldPath = LottoModule.Path
+        ' The screen keeps its deduction choice in a file in the program's folder.
+        LottoModule.Path = folder
+        Try
+            Using db As New TestDatabase(), closer As New DialogCloser()
+                Using first As New FrmTOP()
+                    first.Show()
+                    ' Its counting starts on a timer, over the bets of the period; only the limits are looked at here.
+                    first.Timer1.Enabled = False
+                    Assert.Equal("0", first.Keep2Up.Text)
+                    first.Keep2Up.Text = "500"
+                    first.KeepRunDown.Text = "2.5"
+                    GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(first.KeepRunDown, New Object() {EventArgs.Empty})
+                    first.Close()
+                End Using
+                Using again As New FrmTOP()
+                    again.Show()
+                    again.Timer1.Enabled = False
+                    Assert.Equal({"500", "0", "2.5"}, {again.Keep2Up.Text, again.Keep3Up.Text, again.KeepRunDown.Text})
+                    again.Close()
+                End Using
+            End Using
+        Finally
+            LottoModule.Path = oldPath
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+End Class
+
+''' <summary>
+''' The LINE text import (frmImportExcelDataline, which FrmLottoSP4 opens): in code mode a pasted
+''' line "sheet|number/amount/kind,...=count" lists its bets, and saving puts them in LOTTO_SELL under
+''' the chosen dealer and page.
+''' </summary>
+Public Class FrmImportExcelDatalineTests
+
+    <Fact>
+    Public Sub CodeLinesOfTheSignedInDealerLandInLottoSell()
+        Dim shown = LottoModule.รหัสบุคคลแสดง
+        ' A user sees only their own dealers.
+        LottoModule.รหัสบุคคลแสดง = "C1"
+        Try
+            Using db As New TestDatabase(), closer As New DialogCloser(), f As New frmImportExcelDataline()
+                LottoModule.connect("INSERT INTO CUST (CUST_CODE, CUST_NAME, cust_id) VALUES ('C1', 'สมชาย', 'c1'), ('C2', 'มานะ', 'c2')")
+                f.Show()
+                Assert.Equal(New String() {"C1  สมชาย"}, f.ComboBoxcust.Items.Cast(Of Object).Select(Function(i) CStr(i)).ToArray())
+                f.ComboBoxcust.SelectedIndex = 0
+                f.CheckBox1.Checked = False
+                f.RichTextBox1.Text = "5|12/50/2t,345/20/3T,7/10/2B=3"
+
+                f.ButtonX1.PerformClick()
+                Assert.Equal(New String() {"12", "345", "7"}, f.ListView1.Items.Cast(Of ListViewItem).Where(Function(i) i.ForeColor <> Drawing.Color.Red).Select(Function(i) i.Text).ToArray())
+
+                f.ButtonX4.PerformClick()
+                Assert.True(f.ISOK)
+                Assert.Equal(New String() {"12|50|บน|C1|1", "345|20|โต๊ด|C1|1", "7|10|ล่าง|C1|1"},
+                             LottoModule.connect("SELECT * FROM LOTTO_SELL ORDER BY Id").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("NUMBER") & "|" & r("PRICE") & "|" & r("BET_TYPE") & "|" & r("COMPUTER_NAME_CUSTOMER") & "|" & r("PAGE")).ToArray())
+            End Using
+        Finally
+            LottoModule.รหัสบุคคลแสดง = shown
+        End Try
     End Sub
 
 End Class
