@@ -44,7 +44,7 @@ Partial Public Class FrmLottoMainF5
 
 
 
-        ID = get_id("Select id From tb_print_detail", "id")
+        ID = get_id("tb_print_detail", "id")
         EditID = ID
 
         Dim sql As String
