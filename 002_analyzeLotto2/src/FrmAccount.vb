@@ -32,7 +32,7 @@ Public Class FrmAccount
         For y As Integer = 0 To ds.Tables(0).Rows.Count - 1
             ' The grid starts empty, so the row just added is always at index y.
             Me.DataGridView1.Rows.Add()
-            Me.DataGridView1.Rows(y).Cells(0).Value = ds.Tables(0).Rows(y)("id")
+            Me.DataGridView1.Rows(y).Cells(0).Value = ds.Tables(0).Rows(y)("ชื้อบัญชี")
             Me.DataGridView1.Rows(y).Cells(1).Value = ds.Tables(0).Rows(y)("ธนาคาร")
             Me.DataGridView1.Rows(y).Cells(2).Value = ds.Tables(0).Rows(y)("สาขา")
             Me.DataGridView1.Rows(y).Cells(3).Value = ds.Tables(0).Rows(y)("จังหวัด")
@@ -43,7 +43,7 @@ Public Class FrmAccount
     End Sub
 
     Sub save()
-        connect("SELECT * FROM BANK_ACCOUNT WHERE BA_Branch2=" & LottoModule.Branch_ID)
+        connect("DELETE FROM BANK_ACCOUNT WHERE BA_Branch2=" & LottoModule.Branch_ID)
         ' One INSERT per grid row, blank rows included, with cells 0 to 5 in column order.
         For y As Integer = 0 To Me.DataGridView1.Rows.Count - 1
             Dim q As String = "INSERT INTO BANK_ACCOUNT ( "
