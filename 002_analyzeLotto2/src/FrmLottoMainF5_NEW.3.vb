@@ -38,7 +38,7 @@ Partial Public Class FrmLottoMainF5_NEW
         ' These deletes must run while EditID still holds the previous id. EditID is overwritten
         ' with the new id further down.
         connect("delete from F5_Lotto_DETAIL where F5_Lotto_DETAIL_ref= " & EditID)
-        connect("delete from F5_Lotto_DETAIL_A where F5_Lotto_DETAIL_A_ref= " & EditID)
+        connect("delete from F5_Lotto_DETAIL_A where F5_Lotto_DETAIL_ref= " & EditID)
         ' The second loop steps the bar once for every row, skipped or not, so Value ends exactly
         ' at Maximum. With zero rows, Maximum is 0 and the loop never runs.
         ProgressBarX1.Maximum = DataGridView1.Rows.Count

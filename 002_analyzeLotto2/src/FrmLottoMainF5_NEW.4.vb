@@ -64,7 +64,7 @@ Partial Public Class FrmLottoMainF5_NEW
                 debt_old = ค้างเก่า.Text
             End If
 
-            connect("insert into f5(F5_pay1,F5_debt_old,F5_F3_ID) values('" & pay1 & "','" & debt_old & "','" & F5_ID)
+            connect("insert into f5(F5_pay1,F5_debt_old,F5_F3_ID) values('" & pay1 & "','" & debt_old & "','" & F5_ID & "')")
             ' The detail update's where clause uses this copy of the id.
             _F5_ID = F5_ID
 
