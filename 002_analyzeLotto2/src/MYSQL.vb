@@ -918,8 +918,9 @@ Module MYSQL
         Sql.Append("`gat_up_down_rate` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("`link` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("`id_code` varchar(255) collate utf8_unicode_ci default NULL,")
-        ' frmImportExcelData inserts its members by position, nine values: MEMBER shows only its
-        ' nine columns, the ones above are INVISIBLE, which such an insert leaves to their default.
+        ' frmImportExcelData inserts its members by position, nine values: MEMBER shows only the
+        ' nine columns below; the ones above are INVISIBLE, which such an insert leaves to their
+        ' default.
         Sql.Replace(" default NULL,", " default NULL INVISIBLE,", memberStart, Sql.Length - memberStart)
         Sql.Replace("auto_increment,", "auto_increment INVISIBLE,", memberStart, Sql.Length - memberStart)
         Sql.Append("`tableid` varchar(255) default NULL,")
