@@ -53,6 +53,7 @@ Namespace DevComponents.DotNetBar
         Friend Host As ItemControl
 
         Public Event Click As EventHandler
+        Public Event DoubleClick As EventHandler
 
         Public Sub New()
             SubItems = New SubItemsCollection(AddressOf OnSubItemsChanged)
@@ -149,6 +150,10 @@ Namespace DevComponents.DotNetBar
             If Host IsNot Nothing Then Host.OnItemClick(Me, e)
         End Sub
 
+        Friend Sub RaiseDoubleClick()
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
+        End Sub
+
         Private Sub OnSubItemsChanged()
             If Host IsNot Nothing Then Host.RebuildItems()
         End Sub
@@ -169,7 +174,11 @@ Namespace DevComponents.DotNetBar
                     Continue For
                 End If
                 Dim view = item.CreateView(inMenu)
-                If view IsNot Nothing AndAlso view IsNot item.View Then AddHandler view.Click, Sub() item.RaiseClick()
+                If view IsNot Nothing AndAlso view IsNot item.View Then
+                    AddHandler view.Click, Sub() item.RaiseClick()
+                    view.DoubleClickEnabled = True
+                    AddHandler view.DoubleClick, Sub() item.RaiseDoubleClick()
+                End If
                 item.View = view
                 If view Is Nothing Then Continue For
                 If item.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator())
