@@ -224,13 +224,13 @@ Partial Public Class frmMain1
         FrmDelete2.ShowDialog()
     End Sub
 
-    Private Sub เริ่มงวดใหม่2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub เริ่มงวดใหม่2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles เริ่มงวดใหม่2.Click
         Dim FrmDelete2 As New FrmDelete2
         FrmDelete2.ShowDialog()
         CHK_SERVER_STATUS()
     End Sub
 
-    Private Sub ลบตัวเลขเครื่องนี้2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ลบตัวเลขเครื่องนี้2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ลบตัวเลขเครื่องนี้2.Click
 
         ' Non-admin users cannot delete while the system is OFF.
         If Server_STATUS = "OFF" And program_login_mode <> "Admin" Then
@@ -264,7 +264,7 @@ Partial Public Class frmMain1
 
     End Sub
 
-    Private Sub ลบทุกคน2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ลบทุกคน2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ลบทุกคน2.Click
         Dim msg As Object
         msg = InputBox("Input Before_day To Delete Customer ALL", "ยืนยันลบไฟล์ใบย่อยทุกคน เครื่อง ผมถูกซื้อ วันที่ของวันนี้", "")
 
@@ -290,7 +290,7 @@ Partial Public Class frmMain1
         End If
     End Sub
 
-    Private Sub ลบข้อมูลเก่า2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ลบข้อมูลเก่า2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ลบข้อมูลเก่า2.Click
         ลบข้อมูลเก่า2.Expanded = True
     End Sub
 
@@ -318,7 +318,7 @@ Partial Public Class frmMain1
 
     End Sub
 
-    Private Sub เริ่มงวดใหม่1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub เริ่มงวดใหม่1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles เริ่มงวดใหม่1.Click
 
 
         Dim FrmDelete As New FrmDelete2
@@ -345,7 +345,7 @@ Partial Public Class frmMain1
         FrmSettingsLaos.ShowDialog()
     End Sub
 
-    Private Sub ตั้งค่ายอดเก็บ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ตั้งค่ายอดเก็บ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ตั้งค่ายอดเก็บ2.Click
         FrmSettingsKeepLaos.ShowDialog()
     End Sub
 

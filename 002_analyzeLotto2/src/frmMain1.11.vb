@@ -311,7 +311,7 @@ Partial Public Class frmMain1
         FRM.ShowDialog()
     End Sub
 
-    Private Sub Labelแม่_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Labelแม่_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Labelแม่.DoubleClick
         UDP_REC.Show()
         ' This restores the window if it was minimized.
         UDP_REC.WindowState = FormWindowState.Normal
