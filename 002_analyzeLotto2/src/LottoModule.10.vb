@@ -375,8 +375,8 @@ Partial Module LottoModule
     Public Sub save_login(user As String, pwd As String)
         Try
 
-            Dim strwr As New IO.StreamWriter(Path & "login.ini")
-            strwr.Write(Form_เข้ารหัส.Encrypt1(user & ";" & pwd, "ENCRYPTION_KEY_PLACEHOLDER"))
+            Dim strwr As New IO.StreamWriter(Path & "\PASS_LOG.txt")
+            strwr.Write(Form_เข้ารหัส.Encrypt1(user & "|" & pwd, "pass123456"))
 
             strwr.Close()
         Catch ex As Exception
