@@ -194,10 +194,10 @@ Public Class FrmSettings3
         Me.CheckBoxX11.Checked = db.Tables(0).Rows(0).Item("Column78")
         ' A missing or unconvertible convert column leaves the box unchanged instead of aborting
         ' the whole load.
-        Try : Me.convert1.Checked = db.Tables(0).Rows(0).Item("convert1") : Catch ex As Exception : End Try
-        Try : Me.convert2.Checked = db.Tables(0).Rows(0).Item("convert2") : Catch ex As Exception : End Try
-        Try : Me.convert3.Checked = db.Tables(0).Rows(0).Item("convert3") : Catch ex As Exception : End Try
-        Try : Me.convert4.Checked = db.Tables(0).Rows(0).Item("convert4") : Catch ex As Exception : End Try
+        Try : Me.convert1.Checked = db.Tables(0).Rows(0).Item("Column81") : Catch ex As Exception : End Try
+        Try : Me.convert2.Checked = db.Tables(0).Rows(0).Item("Column82") : Catch ex As Exception : End Try
+        Try : Me.convert3.Checked = db.Tables(0).Rows(0).Item("Column83") : Catch ex As Exception : End Try
+        Try : Me.convert4.Checked = db.Tables(0).Rows(0).Item("Column84") : Catch ex As Exception : End Try
 
         Me.CheckBoxChangeAuto.Checked = db.Tables(0).Rows(0).Item("Column91")
         ปิดระบบดูเลขในหน้ากรอกตัวเลข = Me.CheckBoxChangeAuto.Checked
