@@ -497,6 +497,7 @@ Public Class FrmSettingsLaos
         Q = Q & ",'" & PRICE_2_KAB_B_SEND.Text & "'"
         Q = Q & ")"
         connect(Q)
+        connect("COMMIT;")
 
         MessageBox.Show("แก้ไขข้อมูลแล้ว", "แก้ไขข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
