@@ -105,11 +105,11 @@ Partial Public Class frmMain1
                         If Database_Mode = "sqlite" Then
                             ' Single quotes are doubled so text values stay inside their SQL
                             ' literals.
-                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(2).Text, "'", "''") & "'" & ")")
+                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).Text, "'", "''") & "'" & "," & "'" & Replace(login_username, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(Label_IP.Text, "'", "''") & "'" & ")")
                         ElseIf Database_Mode = "Access" Then
-                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(2).Text, "'", "''") & "'" & ")")
+                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).Text, "'", "''") & "'" & "," & "'" & Replace(login_username, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(Label_IP.Text, "'", "''") & "'" & ")")
                         Else
-                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(2).Text, "'", "''") & "'" & ")")
+                            Connect("INSERT INTO Login (Log_Date,UserName,PcName,IP) VALUES (" & "'" & Replace(ListView1.Items(0).Text, "'", "''") & "'" & "," & "'" & Replace(login_username, "'", "''") & "'" & "," & "'" & Replace(ListView1.Items(0).SubItems(1).Text, "'", "''") & "'" & "," & "'" & Replace(Label_IP.Text, "'", "''") & "'" & ")")
                         End If
                         ListView1.Items(0).Remove()
                     Catch
