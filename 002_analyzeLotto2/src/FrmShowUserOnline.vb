@@ -128,7 +128,7 @@ Public Class FrmShowUserOnline
         End If
         Dim name As String = ListView1.SelectedItems(0).SubItems(0).Text
         If name.IndexOf("-") <> -1 Then
-            name = name.Substring(name.IndexOf("-") + 2)
+            name = name.Substring(name.IndexOf("-") + 1)
         End If
         Dim com As String = ListView1.SelectedItems(0).SubItems(3).Text
         Dim id As String = ListView1.SelectedItems(0).SubItems(5).Text
@@ -177,8 +177,8 @@ Public Class FrmShowUserOnline
         Dim name As String = ListView2.SelectedItems(0).SubItems(1).Text
 
         If MessageBox.Show("ยืนยันการลบรายการ '" & name & "' ใช่หรือไม่است?", "ลบรายการ", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
-            ' This deletes every USERONLINE_CLIENT row whose ComputerName matches, not just one.
-            connect("DELETE FROM USERONLINE_CLIENT where ComputerName='" & name.Replace("'", "''") & "'")
+            ' This deletes every USERONLINE_CLIENT row of the machine id shown, not just one.
+            connect("DELETE FROM USERONLINE_CLIENT where COM_ID='" & name.Replace("'", "''") & "'")
             Timer1.Enabled = False
             LOAD_C()
             Timer1.Enabled = True
@@ -192,7 +192,7 @@ Public Class FrmShowUserOnline
         End If
         Dim name As String = ListView1.SelectedItems(0).SubItems(0).Text
         If name.IndexOf("-") <> -1 Then
-            name = name.Substring(name.IndexOf("-") + 2)
+            name = name.Substring(name.IndexOf("-") + 1)
         End If
         Dim com As String = ListView1.SelectedItems(0).SubItems(3).Text
         Dim id As String = ListView1.SelectedItems(0).SubItems(5).Text
