@@ -8,14 +8,15 @@ Imports MySql.Data.MySqlClient
 Public Class FormSQLBackup
 
     ''' <summary>
-    ''' Writes a backup of every table of the connected database. mode ("0", "1" or "2", the
-    ''' database mode of the caller) goes into the file name; showMessage reports the file.
+    ''' Writes a backup of every table of the connected database; the views (VIEW_BUY, VIEW_BUY_BACK)
+    ''' hold no rows of their own and stay as Create_MysqlDatabase made them. mode ("0", "1" or "2",
+    ''' the database mode of the caller) goes into the file name; showMessage reports the file.
     ''' </summary>
     Public Sub blank(ByVal mode As String, ByVal showMessage As Boolean)
         Directory.CreateDirectory(Path & "Backup")
         Dim file As String = Path & "Backup\SQLBackup" & mode & "_" & Format(Date.Now, "yyyyMMdd_HHmmss") & ".sql"
         Using w As New StreamWriter(file, False, System.Text.Encoding.UTF8)
-            For Each t As DataRow In connect("SHOW TABLES").Tables(0).Rows
+            For Each t As DataRow In connect("SHOW FULL TABLES WHERE Table_type = 'BASE TABLE'").Tables(0).Rows
                 Dim name As String = t(0).ToString
                 w.WriteLine("DROP TABLE IF EXISTS `" & name & "`;")
                 w.WriteLine(connect("SHOW CREATE TABLE `" & name & "`").Tables(0).Rows(0)(1).ToString & ";")
