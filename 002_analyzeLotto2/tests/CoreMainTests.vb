@@ -119,39 +119,23 @@ End Class
 ''' <summary>
 ''' Backup and restore of the MySQL database from the main window: the backup item of frmMain1
 ''' writes a script through FormSQLBackup.blank, and FormSQLBackup restores a listed script after
-''' the user confirms. The database is a throwaway one on the MariaDB server at 127.0.0.1 (the
-''' program's own MYSQL.Create_MysqlDatabase can't make one: MySQL refuses its LIMIT_RUM table).
+''' the user confirms. The database is a throwaway one made by the program's own
+''' MYSQL.Create_MysqlDatabase, with one member.
 ''' </summary>
 Public Class SqlBackupTests
     Implements IDisposable
 
-    Private ReadOnly database As String = "lotto_test_tests_core_main_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly db As New TestDatabase()
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
         LottoModule.Path = folder
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = database
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
-        End Using
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
-        Assert.Equal("", analyze_Lotto2.MYSQL.MYSQL_CONNECT_ERROR)
-        LottoModule.connect("CREATE TABLE `MEMBER` (`Id` int NOT NULL, `name` varchar(20), `DateInput` date, PRIMARY KEY (`Id`))")
-        LottoModule.connect("INSERT INTO `MEMBER` VALUES (7, 'ก''7', '2026-12-01')")
+        LottoModule.connect("INSERT INTO `MEMBER` (`Id`, `name`) VALUES (7, 'ก''7')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
-        End Using
+        db.Dispose()
         IO.Directory.Delete(folder, True)
     End Sub
 
@@ -188,9 +172,9 @@ Public Class SqlBackupTests
 
         RestoreTheListedBackup(DialogResult.Yes)
 
-        Dim rows = LottoModule.connect("SELECT * FROM `MEMBER`").Tables(0).Rows
+        Dim rows = LottoModule.connect("SELECT `Id`, `name` FROM `MEMBER`").Tables(0).Rows
         Assert.Equal(1, rows.Count)
-        Assert.Equal(New Object() {7, "ก'7", New Date(2026, 12, 1)}, rows(0).ItemArray)
+        Assert.Equal(New Object() {7, "ก'7"}, rows(0).ItemArray)
     End Sub
 
     <Fact>

@@ -1,39 +1,19 @@
-Imports MySql.Data.MySqlClient
 Imports analyze_Lotto2
 
 ''' <summary>
-''' The winning-number entry (FrmWin) on a throwaway database at 127.0.0.1 that holds no draw yet:
-''' the form loads empty, the two-digit top number follows the three-digit one, and Down or Enter
-''' moves from each number box to the next.
+''' The winning-number entry (FrmWin) on a throwaway database made by the program's own
+''' MYSQL.Create_MysqlDatabase, which holds no draw yet: the form loads empty, the two-digit top
+''' number follows the three-digit one, and Down or Enter moves from each number box to the next.
 ''' </summary>
 Public Class FrmWinTests
     Implements IDisposable
 
-    Private ReadOnly database As String = "balance_test_" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    Private ReadOnly db As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
-
-    Public Sub New()
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = database
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
-        End Using
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
-        LottoModule.connect("CREATE TABLE data_win_lotto (date varchar(20), lotto_no varchar(20))")
-        LottoModule.connect("CREATE TABLE option1 (ID int)")
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
-        End Using
+        db.Dispose()
     End Sub
 
     <Fact>

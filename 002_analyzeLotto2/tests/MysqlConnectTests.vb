@@ -1,47 +1,27 @@
-Imports MySql.Data.MySqlClient
 Imports analyze_Lotto2
 
 ''' <summary>
 ''' LottoModule.connect on the MySQL path (MYSQL.connectmysql, connectMy, ExCommandMysql), against
-''' a throwaway database on the MariaDB server at 127.0.0.1 (user lotto, password lotto). The module
-''' is named in full, as MYSQL alone is the MySql namespace here.
+''' a throwaway database made by the program's own MYSQL.Create_MysqlDatabase. The module is named
+''' in full, as MYSQL alone is the MySql namespace here.
 ''' </summary>
 Public Class MysqlConnectTests
     Implements IDisposable
 
-    Private ReadOnly database As String = "core_test_" & Guid.NewGuid().ToString("N").Substring(0, 12)
+    Private ReadOnly db As New TestDatabase()
     ' A failing statement shows a message box; it is closed so that the test goes on.
     Private ReadOnly closer As New DialogCloser()
 
-    Public Sub New()
-        MSSQL.MysqlServer = "127.0.0.1"
-        MSSQL.MysqlUsername = "lotto"
-        MSSQL.MysqlPassword = "lotto"
-        MSSQL.MysqlDatabase = database
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("CREATE DATABASE `" & database & "`", c).ExecuteNonQuery()
-        End Using
-        LottoModule.Database_Mode = "MYSQL"
-        analyze_Lotto2.MYSQL.connectmysql()
-        Assert.Equal("", analyze_Lotto2.MYSQL.MYSQL_CONNECT_ERROR)
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
-        analyze_Lotto2.MYSQL.conn_MYSQL.Close()
-        Using c As New MySqlConnection("Data Source=127.0.0.1;UID=lotto;Password=lotto;Port=3306")
-            c.Open()
-            Call New MySqlCommand("DROP DATABASE IF EXISTS `" & database & "`", c).ExecuteNonQuery()
-        End Using
+        db.Dispose()
     End Sub
 
     <Fact>
     Public Sub ConnectRunsStatementsAndReturnsTheRowsOfASelect()
-        LottoModule.connect("CREATE TABLE t_core (id int, name varchar(20))")
-        LottoModule.connect("INSERT INTO t_core VALUES (2, 'two'), (1, 'one')")
+        LottoModule.connect("INSERT INTO type_group VALUES (2, 'two'), (1, 'one')")
 
-        Dim ds As DataSet = LottoModule.connect("SELECT name FROM t_core ORDER BY id")
+        Dim ds As DataSet = LottoModule.connect("SELECT name FROM type_group ORDER BY id")
 
         Assert.Equal(New String() {"one", "two"}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("name"))).ToArray())
         Assert.False(analyze_Lotto2.MYSQL.CodeErr)
