@@ -11,9 +11,10 @@ Public Class FormRound
         ' Only the first row is read, and an empty table throws here. The status text must match
         ' the strings written by the UPDATE statements.
         If ds.Tables(0).Rows(0).Item("STATUS") = "ปิดงวด" Then
-            ' Reopens once now reaches CLOSE_ROUND, which is stored as an OLE Automation date
-            ' (36526.5 is 1 Jan 2000 12:00). This check runs on every one-second tick.
-            If Date.Compare(Date.Now, Date.FromOADate(ds.Tables(0).Rows(0).Item("CLOSE_ROUND"))) >= 0 Then
+            ' Reopens once now reaches OPEN_ROUND, the next period's date that closing the period
+            ' stores as an OLE Automation date (36526.5 is 1 Jan 2000 12:00). This check runs on
+            ' every one-second tick.
+            If Date.Compare(Date.Now, Date.FromOADate(ds.Tables(0).Rows(0).Item("OPEN_ROUND"))) >= 0 Then
                 ' There is no WHERE clause, so every row in open_round is updated.
                 connect("UPDATE open_round SET STATUS='เปิดงวด' ,CLOSE_DATE='" & Date.Now.ToOADate & "' ")
             End If
