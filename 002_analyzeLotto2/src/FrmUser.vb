@@ -19,6 +19,8 @@ Public Class FrmUser
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         DataGridView1.EndEdit()
+        ' The row being edited keeps its new values pending until its edit ends.
+        BindingContext(users).EndCurrentEdit()
         adapter.Update(users)
         LOG(login_username & " แก้ไขผู้ใช้ระบบ", True)
         Me.Close()
