@@ -20,12 +20,14 @@ Public Class FormSQLBackup
                 Dim name As String = t(0).ToString
                 w.WriteLine("DROP TABLE IF EXISTS `" & name & "`;")
                 w.WriteLine(connect("SHOW CREATE TABLE `" & name & "`").Tables(0).Rows(0)(1).ToString & ";")
-                For Each r As DataRow In connect("SELECT * FROM `" & name & "`").Tables(0).Rows
+                ' The columns are named, so that INVISIBLE ones (MEMBER's, lotto's) are kept too.
+                Dim columns As String = String.Join(",", connect("SHOW COLUMNS FROM `" & name & "`").Tables(0).Rows.Cast(Of DataRow).Select(Function(c) "`" & c(0).ToString & "`"))
+                For Each r As DataRow In connect("SELECT " & columns & " FROM `" & name & "`").Tables(0).Rows
                     Dim values As New List(Of String)
                     For Each v As Object In r.ItemArray
                         values.Add(SqlValue(v))
                     Next
-                    w.WriteLine("INSERT INTO `" & name & "` VALUES (" & String.Join(",", values) & ");")
+                    w.WriteLine("INSERT INTO `" & name & "` (" & columns & ") VALUES (" & String.Join(",", values) & ");")
                 Next
             Next
         End Using
