@@ -17,6 +17,33 @@ Public Class MysqlConnectTests
         db.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The tables of every job of ../shared/SCHEMA-JOBS.md, whatever the case its code writes them in
+    ''' (my_buy_number, sub_cutcom2 and running_number, which the entry and keep-limit mends left
+    ''' unused, aside); those read as Rows(0) with no screen filling them first hold one row.
+    ''' </summary>
+    <Fact>
+    Public Sub CreateMysqlDatabaseMakesTheTablesOfEveryJob()
+        Dim jobs As String() = {
+            "tbl_analyze_version", "sysinfo", "settings", "Login", "user_online_1", "comlock", "log_file", "Username", "Person",
+            "USERONLINE_INFO", "USERONLINE_CLIENT",
+            "my_customer", "setg_user", "shops", "Cdec0_Limit", "customer_member", "count_subcom", "Po", "customer", "cust",
+            "lotto_buy", "data_in_db", "data_main", "lotto_data",
+            "limitcountnumber1", "setrate3", "coms", "ลูกค้า", "orderusetype", "dataorderlao14", "data", "LOTTO_NUMBER_TEMP",
+            "member", "lotto", "member_laos", "lotto_laos", "t1", "tblcustomer", "TBLDATA", "CUST", "LOTTO_SELL", "tbl_cust", "tbl_imexpot",
+            "tb_COM", "uncle", "number_set", "Settings", "configs", "lotto_Expire_math", "lotto_send_server_keep",
+            "lotto_send_server_before_distribute", "lotto_send_server_after_distribute", "Head_tob", "lotto_runningnumber", "listrunning_now",
+            "setting", "data_setting2", "type_group", "settings_report", "lotto_rate_laos",
+            "open_round", "tb_action", "tb_Lottonumbers", "tb_useredited", "Lottonumbers", "Tb_alert", "Tb_pc", "lotto1",
+            "F5_Lotto", "F5_Lotto_DETAIL", "F5_Lotto_DETAIL_A", "BRANCH", "BANK_ACCOUNT"}
+        Dim made = LottoModule.connect("SHOW TABLES").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).ToLowerInvariant()).ToList()
+
+        Assert.Empty(jobs.Where(Function(t) Not made.Contains(t.ToLowerInvariant())))
+        For Each firstRow As String In {"tbl_analyze_version", "sysinfo", "settings", "setting"}
+            Assert.Equal(1, LottoModule.connect("SELECT * FROM " & firstRow).Tables(0).Rows.Count)
+        Next
+    End Sub
+
     <Fact>
     Public Sub ConnectRunsStatementsAndReturnsTheRowsOfASelect()
         LottoModule.connect("INSERT INTO type_group VALUES (2, 'two'), (1, 'one')")
