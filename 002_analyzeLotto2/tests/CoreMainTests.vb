@@ -51,6 +51,7 @@ Public Class FrmSettingsServerTests
     Implements IDisposable
 
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly programPath As String = LottoModule.Path
     Private ReadOnly closer As New DialogCloser()
 
     Public Sub New()
@@ -60,6 +61,7 @@ Public Class FrmSettingsServerTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 
@@ -127,6 +129,7 @@ Public Class SqlBackupTests
 
     Private ReadOnly db As New TestDatabase()
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly programPath As String = LottoModule.Path
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
@@ -136,6 +139,7 @@ Public Class SqlBackupTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         db.Dispose()
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 
@@ -197,6 +201,7 @@ Public Class MainWindowThemeTests
     Implements IDisposable
 
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly programPath As String = LottoModule.Path
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
@@ -204,6 +209,7 @@ Public Class MainWindowThemeTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 
@@ -229,6 +235,7 @@ Public Class SettingsFilesTests
     Implements IDisposable
 
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly programPath As String = LottoModule.Path
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
@@ -236,6 +243,7 @@ Public Class SettingsFilesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 

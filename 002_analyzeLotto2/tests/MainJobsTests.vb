@@ -41,6 +41,7 @@ Public Class MainJobsTests
 
     Private ReadOnly db As New TestDatabase()
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-main-jobs-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly programPath As String = LottoModule.Path
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
@@ -49,6 +50,7 @@ Public Class MainJobsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         db.Dispose()
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 

@@ -11,6 +11,7 @@ Public Class StartTests
     Public Sub TheRegistrationPageRefusesAWrongCodeAndClosingItEndsTheProgram()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-start-" & Guid.NewGuid().ToString("N")) & "/"
         IO.Directory.CreateDirectory(folder)
+        Dim programPath As String = LottoModule.Path
         LottoModule.Path = folder
         LottoModule.close_program = 0
         Dim regCode As String = LottoModule.RegCode
@@ -44,6 +45,7 @@ Public Class StartTests
         Assert.Equal(regCode, LottoModule.RegCode)
         Assert.False(IO.File.Exists(folder & "52.png"))
         Assert.Equal(1, LottoModule.close_program)
+        LottoModule.Path = programPath
         IO.Directory.Delete(folder, True)
     End Sub
 
