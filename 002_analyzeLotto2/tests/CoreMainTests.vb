@@ -50,19 +50,12 @@ End Class
 Public Class FrmSettingsServerTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly programPath As String = LottoModule.Path
+    Private ReadOnly folder As New ProgramFolder()
     Private ReadOnly closer As New DialogCloser()
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         closer.Dispose()
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     Private Shared Function Opened() As FrmSettingsServer
@@ -98,7 +91,7 @@ Public Class FrmSettingsServerTests
         f.ButtonX3.PerformClick()
         f.Close()
 
-        Assert.Equal("", IO.File.ReadAllText(folder & "server.ini").Trim())
+        Assert.Equal("", IO.File.ReadAllText(folder.Name & "server.ini").Trim())
     End Sub
 
     <Fact>
@@ -112,8 +105,8 @@ Public Class FrmSettingsServerTests
         f.ButtonX3.PerformClick()
         f.Close()
 
-        Assert.Equal("first", IO.File.ReadAllText(folder & "server.ini").Trim())
-        IO.File.SetAttributes(folder & "server.ini", IO.FileAttributes.Normal)
+        Assert.Equal("first", IO.File.ReadAllText(folder.Name & "server.ini").Trim())
+        IO.File.SetAttributes(folder.Name & "server.ini", IO.FileAttributes.Normal)
     End Sub
 
 End Class
@@ -128,19 +121,15 @@ Public Class SqlBackupTests
     Implements IDisposable
 
     Private ReadOnly db As New TestDatabase()
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly programPath As String = LottoModule.Path
+    Private ReadOnly folder As New ProgramFolder()
 
     Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
         LottoModule.connect("INSERT INTO `MEMBER` (`Id`, `name`) VALUES (7, 'ก''7')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         db.Dispose()
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     Private Shared Function MemberIds() As Integer()
@@ -200,17 +189,10 @@ End Class
 Public Class MainWindowThemeTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly programPath As String = LottoModule.Path
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
-    End Sub
+    Private ReadOnly folder As New ProgramFolder()
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     <Fact>
@@ -234,17 +216,10 @@ End Class
 Public Class SettingsFilesTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-core-main-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly programPath As String = LottoModule.Path
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
-    End Sub
+    Private ReadOnly folder As New ProgramFolder()
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     <Fact>

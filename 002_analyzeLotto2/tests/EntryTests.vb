@@ -199,13 +199,11 @@ Public Class FrmLottoSP4_LAOSTests
 
     <Fact>
     Public Sub TheScreenOpensAndListsTheLoggedInCustomer()
-        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก, programPath As String = LottoModule.Path
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
         ' The screen's own query of the table named after the workstation shows a message box.
-        Using database As New TestDatabase(), closer As New DialogCloser()
+        ' The screen's state files go where the program runs.
+        Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
             LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1'), ('L2', 'Somsak', '1', 'L2')")
-            ' The screen's state files go where the program runs.
-            LottoModule.Path = IO.Path.Combine(IO.Path.GetTempPath(), "tests-entry-" & Guid.NewGuid().ToString("N")) & "/"
-            IO.Directory.CreateDirectory(LottoModule.Path)
             LottoModule.ชื่อเครื่องหลัก = "PC1"
             LottoModule.รหัสบุคคลแสดง = "L1"
             Try
@@ -220,8 +218,6 @@ Public Class FrmLottoSP4_LAOSTests
             Finally
                 LottoModule.รหัสบุคคลแสดง = shownCustomers
                 LottoModule.ชื่อเครื่องหลัก = mainName
-                IO.Directory.Delete(LottoModule.Path, True)
-                LottoModule.Path = programPath
             End Try
         End Using
     End Sub
@@ -271,19 +267,16 @@ Public Class FrmLottoSP4BetTests
 
     Private ReadOnly database As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-entry-" & Guid.NewGuid().ToString("N")) & "/"
+    ' The backup and the screen's state files go where the program runs.
+    Private ReadOnly folder As New ProgramFolder()
     Private ReadOnly shownCustomers As String = LottoModule.รหัสบุคคลแสดง
     Private ReadOnly mainName As String = LottoModule.ชื่อเครื่องหลัก
-    Private ReadOnly programPath As String = LottoModule.Path
     Private ReadOnly upWithoutDown As Boolean = LottoModule.ระบบบนไม่เอาตัวล่าง
     Private ReadOnly f As FrmLottoSP4
 
     Public Sub New()
         LottoModule.connect("INSERT INTO my_customer (CUS_ID, CUS_Name_Sname, CUS_Code, CUS_Bank) VALUES ('A1', 'A1', 'Somchai', '5000')")
         LottoModule.connect("INSERT INTO Cdec0_Limit (CUSTNO, Xlimit1) VALUES ('A1', '5000')")
-        ' The backup and the screen's state files go where the program runs.
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
         LottoModule.ชื่อเครื่องหลัก = "PC1"
         LottoModule.รหัสบุคคลแสดง = "A1"
         ' The headings are บน, ล่าง...: FrmSettings3's option that heads up bets ตัวบน is off.
@@ -295,9 +288,8 @@ Public Class FrmLottoSP4BetTests
         f.Dispose()
         LottoModule.รหัสบุคคลแสดง = shownCustomers
         LottoModule.ชื่อเครื่องหลัก = mainName
-        LottoModule.Path = programPath
         LottoModule.ระบบบนไม่เอาตัวล่าง = upWithoutDown
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
         closer.Dispose()
         database.Dispose()
     End Sub

@@ -10,27 +10,23 @@ Public Class EventsTests
 
     <Fact>
     Public Sub TheDebugItemTurnsDebugModeOnAndOffAndKeepsItInDebugIni()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "events-debug-" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
-        IO.Directory.CreateDirectory(folder)
-        Dim oldPath = analyze_Lotto2.LottoModule.Path
-        analyze_Lotto2.LottoModule.Path = folder
+        Dim folder As New ProgramFolder()
         analyze_Lotto2.LottoModule.isdebug = False
         Dim main = analyze_Lotto2.My.MyProject.Forms.frmMain1
         Try
             Click(main.LabelItem3)
             Assert.True(analyze_Lotto2.LottoModule.isdebug)
-            Assert.Equal("True", IO.File.ReadAllText(folder & "debug.ini"))
+            Assert.Equal("True", IO.File.ReadAllText(folder.Name & "debug.ini"))
             Assert.Equal("Debug Mode Enable", main.LabelItem3.Text)
 
             Click(main.LabelItem3)
             Assert.False(analyze_Lotto2.LottoModule.isdebug)
-            Assert.Equal("False", IO.File.ReadAllText(folder & "debug.ini"))
+            Assert.Equal("False", IO.File.ReadAllText(folder.Name & "debug.ini"))
             Assert.Equal("", main.LabelItem3.Text)
         Finally
             analyze_Lotto2.LottoModule.isdebug = False
-            analyze_Lotto2.LottoModule.Path = oldPath
             main.Dispose()
-            IO.Directory.Delete(folder, True)
+            folder.Dispose()
         End Try
     End Sub
 

@@ -40,18 +40,11 @@ Public Class MainJobsTests
     Implements IDisposable
 
     Private ReadOnly db As New TestDatabase()
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-main-jobs-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly programPath As String = LottoModule.Path
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        LottoModule.Path = folder
-    End Sub
+    Private ReadOnly folder As New ProgramFolder()
 
     Public Sub Dispose() Implements IDisposable.Dispose
         db.Dispose()
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     Private Shared Function Column(ByVal sql As String) As String()

@@ -9,10 +9,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub TheRegistrationPageRefusesAWrongCodeAndClosingItEndsTheProgram()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-start-" & Guid.NewGuid().ToString("N")) & "/"
-        IO.Directory.CreateDirectory(folder)
-        Dim programPath As String = LottoModule.Path
-        LottoModule.Path = folder
+        Dim folder As New ProgramFolder()
         LottoModule.close_program = 0
         Dim regCode As String = LottoModule.RegCode
         Dim shown As Boolean = False
@@ -43,10 +40,9 @@ Public Class StartTests
         Assert.True(shown, "the registration page did not show")
         Assert.True(stayedOpen, "the registration page closed on a wrong code")
         Assert.Equal(regCode, LottoModule.RegCode)
-        Assert.False(IO.File.Exists(folder & "52.png"))
+        Assert.False(IO.File.Exists(folder.Name & "52.png"))
         Assert.Equal(1, LottoModule.close_program)
-        LottoModule.Path = programPath
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
 End Class

@@ -10,22 +10,15 @@ Public Class ImportExcelDataTests
 
     Private ReadOnly db As New TestDatabase()
     Private ReadOnly closer As New DialogCloser()
-    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "tests-top-numbers-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly oldPath As String = LottoModule.Path
+    ' The program keeps its history.txt in its own folder, Path.
+    Private ReadOnly folder As New ProgramFolder()
     Private ReadOnly oldPerson As String = LottoModule.รหัสบุคคลแสดง
 
-    Public Sub New()
-        IO.Directory.CreateDirectory(folder)
-        ' The program keeps its history.txt in its own folder, Path.
-        LottoModule.Path = folder & "/"
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        LottoModule.Path = oldPath
         LottoModule.รหัสบุคคลแสดง = oldPerson
         closer.Dispose()
         db.Dispose()
-        IO.Directory.Delete(folder, True)
+        folder.Dispose()
     End Sub
 
     Private Shared Function Rows(ByVal sql As String) As DataRow()
@@ -33,7 +26,7 @@ Public Class ImportExcelDataTests
     End Function
 
     Private Function Imported(ByVal ParamArray lines As String()) As frmImportExcelData
-        Dim file As String = IO.Path.Combine(folder, "bets.txt")
+        Dim file As String = IO.Path.Combine(folder.Name, "bets.txt")
         IO.File.WriteAllLines(file, lines)
         Dim f As New frmImportExcelData()
         f.Show()
@@ -257,34 +250,25 @@ Public Class FrmTOPTests
 
     <Fact>
     Public Sub AKeepLimitLeftIsSavedAndShownAgain()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "tests-top-" & Guid.NewGuid().ToString("N")) & "/"
-        IO.Directory.CreateDirectory(folder)
-        Dim oldPath = LottoModule.Path
         ' The screen keeps its deduction choice in a file in the program's folder.
-        LottoModule.Path = folder
-        Try
-            Using db As New TestDatabase(), closer As New DialogCloser()
-                Using first As New FrmTOP()
-                    first.Show()
-                    ' Its counting starts on a timer, over the bets of the period; only the limits are looked at here.
-                    first.Timer1.Enabled = False
-                    Assert.Equal("0", first.Keep2Up.Text)
-                    first.Keep2Up.Text = "500"
-                    first.KeepRunDown.Text = "2.5"
-                    GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(first.KeepRunDown, New Object() {EventArgs.Empty})
-                    first.Close()
-                End Using
-                Using again As New FrmTOP()
-                    again.Show()
-                    again.Timer1.Enabled = False
-                    Assert.Equal({"500", "0", "2.5"}, {again.Keep2Up.Text, again.Keep3Up.Text, again.KeepRunDown.Text})
-                    again.Close()
-                End Using
+        Using folder As New ProgramFolder(), db As New TestDatabase(), closer As New DialogCloser()
+            Using first As New FrmTOP()
+                first.Show()
+                ' Its counting starts on a timer, over the bets of the period; only the limits are looked at here.
+                first.Timer1.Enabled = False
+                Assert.Equal("0", first.Keep2Up.Text)
+                first.Keep2Up.Text = "500"
+                first.KeepRunDown.Text = "2.5"
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(first.KeepRunDown, New Object() {EventArgs.Empty})
+                first.Close()
             End Using
-        Finally
-            LottoModule.Path = oldPath
-            IO.Directory.Delete(folder, True)
-        End Try
+            Using again As New FrmTOP()
+                again.Show()
+                again.Timer1.Enabled = False
+                Assert.Equal({"500", "0", "2.5"}, {again.Keep2Up.Text, again.Keep3Up.Text, again.KeepRunDown.Text})
+                again.Close()
+            End Using
+        End Using
     End Sub
 
 End Class
