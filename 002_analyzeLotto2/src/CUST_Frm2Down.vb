@@ -39,8 +39,8 @@ Public Class CUST_Frm2Down
         Dim dsOdd As DataSet = connect("select * from list_member order by rate;")
         Dim width As Integer = 700
         ' Up to 8 members share 700 pixels, so 5 members get 140 each; more members get a fixed
-        ' 80. With no members, 700 / 0 is infinity and CInt throws OverflowException.
-        If dsOdd.Tables(0).Rows.Count <= 8 Then
+        ' 80. With no members the fixed 80 is also used.
+        If dsOdd.Tables(0).Rows.Count > 0 AndAlso dsOdd.Tables(0).Rows.Count <= 8 Then
             width = CInt(width / dsOdd.Tables(0).Rows.Count)
         Else
             width = 80
@@ -216,25 +216,24 @@ Public Class CUST_Frm2Down
         ' grand total. For example, member totals of 300 and 450 give 750 in the bottom-right
         ' cell.
         For i As Integer = 1 To ListViewEx1.Columns.Count - 1
-            Dim sum As Integer = 0
+            Dim sum As Decimal = 0
             For j As Integer = 0 To ListViewEx1.Items.Count - 2
 
-                ' CInt rounds each cell to a whole number with halves going to even, so 2.5 counts
-                ' as 2. A sum beyond the Integer range throws OverflowException.
-                sum += CInt(ListViewEx1.Items(j).SubItems(i).Text)
+                ' Each cell is read as Decimal, so an amount such as 2.5 counts in full.
+                sum += CDec(ListViewEx1.Items(j).SubItems(i).Text)
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(i).Text = sum
         Next
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim sum As Integer = 0
+            Dim sum As Decimal = 0
             For j As Integer = 1 To ListViewEx1.Columns.Count - 2
 
-                sum += CInt(ListViewEx1.Items(i).SubItems(j).Text)
+                sum += CDec(ListViewEx1.Items(i).SubItems(j).Text)
             Next
             ListViewEx1.Items(i).SubItems(ListViewEx1.Columns.Count - 1).Text = sum
 
         Next
-        ' Zeros are blanked only after both sums, because CInt("") would throw. Button1_Click_1
+        ' Zeros are blanked only after both sums, because CDec("") would throw. Button1_Click_1
         ' uses the blank text to find empty rows and columns.
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
             For ii As Integer = 1 To ListViewEx1.Columns.Count - 1
@@ -288,12 +287,13 @@ Public Class CUST_Frm2Down
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
         ยอดรวม()
-        ' In print-only mode the form closes once the totals are built. sumGrid below then does
+        ' In print-only mode the totals are printed and the form closes. sumGrid below then does
         ' nothing because PrintOnly is True.
         If PrintOnly Then
             Dim t As String = Label1.Text
             t = "w"
 
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
 
@@ -311,8 +311,9 @@ Public Class CUST_Frm2Down
             DataGridView1.Columns.Clear()
             For ic As Integer = 0 To ListViewEx1.Columns.Count - 1
                 DataGridView1.Columns.Add(ic, ListViewEx1.Columns(ic).Text)
-                ' Copying the widths carries over any columns hidden with a width of 0.
-                DataGridView1.Columns(ic).Width = ListViewEx1.Columns(ic).Width
+                ' Columns hidden with a width of 0 are hidden in the grid too.
+                DataGridView1.Columns(ic).Width = Math.Max(ListViewEx1.Columns(ic).Width, DataGridView1.Columns(ic).MinimumWidth)
+                DataGridView1.Columns(ic).Visible = ListViewEx1.Columns(ic).Width > 0
                 DataGridView1.Columns(ic).ReadOnly = True
                 DataGridView1.Columns(ic).SortMode = DataGridViewColumnSortMode.NotSortable
                 If ic = 0 Then
@@ -351,7 +352,7 @@ Public Class CUST_Frm2Down
     End Sub
 
     ''' <summary>
-    ''' Removes rows whose total cell is blank, which happens only when the row summed to zero. Each
+    ''' Removes data rows whose total cell is blank, which happens only when the row summed to zero. Each
     ''' removal moves later rows up one place, so xx - blank points at the next unchecked row. For
     ''' example, after row 3 is removed, old row 4 is read at index 3. The loop bound stays at the
     ''' starting count, and xx - blank never passes the shrinking end.
@@ -359,7 +360,7 @@ Public Class CUST_Frm2Down
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim blank As Integer = 0
         ListViewEx1.BeginUpdate()
-        For xx As Integer = 0 To ListViewEx1.Items.Count - 1
+        For xx As Integer = 0 To ListViewEx1.Items.Count - 2
             If ListViewEx1.Items(xx - blank).SubItems(ListViewEx1.Columns.Count - 1).Text = "" Then
                 ListViewEx1.Items(xx - blank).Remove()
                 blank += 1
