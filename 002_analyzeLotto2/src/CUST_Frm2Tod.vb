@@ -48,7 +48,7 @@ Public Class CUST_Frm2Tod
 
         ' Up to 8 periods share 700 px between them (5 periods give 140 px each). With more than
         ' 8, each column is 80 px and the view scrolls.
-        If ds.Tables(0).Rows.Count <= 8 Then
+        If ds.Tables(0).Rows.Count > 0 AndAlso ds.Tables(0).Rows.Count <= 8 Then
             size = size / ds.Tables(0).Rows.Count
         Else
             size = 80
@@ -71,7 +71,7 @@ Public Class CUST_Frm2Tod
 
             Else
                 Dim index As Integer = ListViewEx1.Items.Count
-                ListViewEx1.Items.Add(Format(i, "เลขสองตัว"))
+                ListViewEx1.Items.Add(Format(i, "00"))
                 For j As Integer = 0 To ListViewEx1.Columns.Count - 1
                     ListViewEx1.Items.Item(index).SubItems.Add(0)
                 Next j
@@ -124,18 +124,17 @@ Public Class CUST_Frm2Tod
         ' then sums the totals row too, which puts the grand total in the bottom-right cell.
         Dim csum As Decimal = 0
         For j As Integer = 1 To ListViewEx1.Columns.Count - 1
-            Dim Sum As Integer = 0
+            Dim Sum As Decimal = 0
             For i As Integer = 0 To ListViewEx1.Items.Count - 2
-                ' Sums are Integer, so CInt rounds each cell before it is added.
-                Sum += CInt(ListViewEx1.Items(i).SubItems(j).Text)
+                Sum += CDec(ListViewEx1.Items(i).SubItems(j).Text)
             Next i
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = Sum
         Next j
 
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim Sum As Integer = 0
+            Dim Sum As Decimal = 0
             For j As Integer = 1 To ListViewEx1.Columns.Count - 2
-                Sum += CInt(ListViewEx1.Items(i).SubItems(j).Text)
+                Sum += CDec(ListViewEx1.Items(i).SubItems(j).Text)
             Next j
             ListViewEx1.Items(i).SubItems(ListViewEx1.Columns.Count - 1).Text = Sum
         Next i
@@ -187,12 +186,13 @@ Public Class CUST_Frm2Tod
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
         ยอดรวม()
-        ' In print-only mode the form closes once the list is built, and sumGrid then leaves the
+        ' In print-only mode the list is printed and the form closes, and sumGrid then leaves the
         ' grid alone.
         If PrintOnly Then
             Dim sqlc As String = Label1.Text
             sqlc = "รายงานสรุปยอดเลข 2 ตัว บน"
 
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
         sumGrid()
@@ -211,7 +211,8 @@ Public Class CUST_Frm2Tod
             For i As Integer = 0 To ListViewEx1.Columns.Count - 1
                 DataGridView1.Columns.Add(i, ListViewEx1.Columns(i).Text)
                 ' Width is copied too, so columns hidden at width 0 stay hidden in the grid.
-                DataGridView1.Columns(i).Width = ListViewEx1.Columns(i).Width
+                DataGridView1.Columns(i).Width = Math.Max(ListViewEx1.Columns(i).Width, DataGridView1.Columns(i).MinimumWidth)
+                DataGridView1.Columns(i).Visible = ListViewEx1.Columns(i).Width > 0
                 DataGridView1.Columns(i).ReadOnly = True
                 DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 If i = 0 Then
@@ -262,7 +263,7 @@ Public Class CUST_Frm2Tod
         Next i
         'กรองคอลัมป์ ให้โชว์แค่เลขอย่างเดียว ต่อ
         For j As Integer = 1 To ListViewEx1.Columns.Count - 1
-            If ListViewEx1.Items.Item(ListViewEx1.Items.Count - 1).SubItems(j).Text = "" Then
+            If ListViewEx1.Items.Count > 0 AndAlso ListViewEx1.Items.Item(ListViewEx1.Items.Count - 1).SubItems(j).Text = "" Then
                 ' Columns are hidden by width instead of removed, so sub-item indexes still line
                 ' up with columns.
                 ListViewEx1.Columns.Item(j).Width = 0
