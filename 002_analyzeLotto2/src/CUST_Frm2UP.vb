@@ -48,7 +48,7 @@ Public Class CUST_Frm2UP
 
         Dim column_width As Integer = 700
         ds = connect(G_ER_ID_SELECT)
-        If ds.Tables(0).Rows.Count <= 8 Then
+        If ds.Tables(0).Rows.Count > 0 AndAlso ds.Tables(0).Rows.Count <= 8 Then
             ' With 8 or fewer groups, the groups share 700 pixels; 4 groups give 175 each. More
             ' than 8 groups get 80 each.
             column_width = column_width / ds.Tables(0).Rows.Count
@@ -219,18 +219,18 @@ Public Class CUST_Frm2UP
         ' gets the sum of the column totals, which is the grand total.
         Dim SUM As Decimal = 0
         For x = 1 To ListViewEx1.Columns.Count - 1
-            Dim COL_SUM As Integer = 0
+            Dim COL_SUM As Decimal = 0
             For i = 0 To ListViewEx1.Items.Count - 2
-                COL_SUM = COL_SUM + CInt(ListViewEx1.Items(i).SubItems(x).Text)
+                COL_SUM = COL_SUM + CDec(ListViewEx1.Items(i).SubItems(x).Text)
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(x).Text = COL_SUM
         Next
 
         For i = 0 To ListViewEx1.Items.Count - 1
-            Dim ROW_SUM As Integer = 0
+            Dim ROW_SUM As Decimal = 0
             ' The last column is left out so a row total never counts itself.
             For x = 1 To ListViewEx1.Columns.Count - 2
-                ROW_SUM = ROW_SUM + CInt(ListViewEx1.Items(i).SubItems(x).Text)
+                ROW_SUM = ROW_SUM + CDec(ListViewEx1.Items(i).SubItems(x).Text)
             Next
             ListViewEx1.Items(i).SubItems(ListViewEx1.Columns.Count - 1).Text = ROW_SUM
         Next
@@ -294,10 +294,11 @@ Public Class CUST_Frm2UP
         Timer1.Enabled = False
         ยอดรวม("ยอดรวมแต่ละตัวของเลข 2 ตัวบน")
 
-        ' In print-only mode the form closes right after the tally, and sumGrid does nothing.
+        ' In print-only mode the tally is printed and the form closes, and sumGrid does nothing.
         If PrintOnly Then
             Dim title As String = Me.Label1.Text
             title = "ยอดรวมแต่ละตัวของเลข 2 ตัวบน"
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
 
@@ -310,7 +311,8 @@ Public Class CUST_Frm2UP
             DataGridView1.Columns.Clear()
             For i = 0 To ListViewEx1.Columns.Count - 1
                 DataGridView1.Columns.Add(i, ListViewEx1.Columns(i).Text)
-                DataGridView1.Columns(i).Width = ListViewEx1.Columns(i).Width
+                DataGridView1.Columns(i).Width = Math.Max(ListViewEx1.Columns(i).Width, DataGridView1.Columns(i).MinimumWidth)
+                DataGridView1.Columns(i).Visible = ListViewEx1.Columns(i).Width > 0
                 DataGridView1.Columns(i).ReadOnly = True
                 DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 If i = 0 Then
@@ -364,8 +366,8 @@ Public Class CUST_Frm2UP
         End If
         ListViewEx1.EndUpdate()
 
-        ' The grid is rebuilt from the list, so it shows only the remaining rows, and the copied
-        ' width 0 hides the same columns.
+        ' The grid is rebuilt from the list, so it shows only the remaining rows, and hides the
+        ' columns of width 0.
         sumGrid()
 
     End Sub
