@@ -65,7 +65,7 @@ Public Class CUST_Frm2UP_NEW
         Dim data_from_db As DataSet
         Dim w As Integer = 50
         Dim max As Integer = 100
-        data_from_db = connect("select MIN(member.Level) as minLv from member")
+        data_from_db = connect("select member.Level, member.name from member")
         ' Builds 102 columns: 0 is the member label, 1 to 100 are numbers 00 to 99, and 101 is
         ' "รวม". Number n always lives in subitem n + 1, so "37" goes to subitem 38.
         For i As Integer = 0 To max + 1
@@ -299,10 +299,11 @@ hod:
         ' form show before the table is filled.
         Timer1.Enabled = False
         ยอดรวม()
-        ' In print-only mode the form closes as soon as the table is built.
+        ' In print-only mode the table is sent to print preview and the form then closes.
         If (PrintOnly = True) Then 'ดักกรณี พิมพ์ใบเสร็จ 
             Dim t As String = Label1.Text
             t = "ยอดรวมแต่ละตัวของเลข 2 ตัวบน"
+            Button3_Click(Nothing, Nothing)
             Me.Close() 'ปิดฟอร์ม
         End If
     End Sub
@@ -331,19 +332,23 @@ hod:
         ListViewEx1.BeginUpdate()
 
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
-            ' A row is dropped when its last column, "รวม", is empty.
-            If ListViewEx1.Items.Item(i - a).SubItems.Item(ListViewEx1.Columns.Count - 1).Text = "" Then
+            ' A row is dropped when all of its value columns are empty.
+            If RowIsEmpty(ListViewEx1.Items.Item(i - a)) Then
                 ListViewEx1.Items.Item(i - a).Remove()
 
                 a += 1
             End If
         Next
 
-        ' Columns are hidden by width 0 only when the last remaining row is empty in that column.
-        ' Other rows are not checked. Starting at 1 keeps the label column visible.
+        ' Columns are hidden by width 0 only when every remaining row is empty in that column.
+        ' Starting at 1 keeps the label column visible.
         If ListViewEx1.Items.Count > 0 Then
             For i As Integer = 1 To ListViewEx1.Columns.Count - 1
-                If ListViewEx1.Items.Item(ListViewEx1.Items.Count - 1).SubItems.Item(i).Text = "" Then
+                Dim colEmpty As Boolean = True
+                For Each it As ListViewItem In ListViewEx1.Items
+                    If it.SubItems.Item(i).Text <> "" Then colEmpty = False
+                Next
+                If colEmpty Then
                     ListViewEx1.Columns.Item(i).Width = 0
 
 
@@ -354,4 +359,11 @@ hod:
 
         ListViewEx1.EndUpdate()
     End Sub
+
+    Private Function RowIsEmpty(ByVal item As ListViewItem) As Boolean
+        For k As Integer = 1 To item.SubItems.Count - 1
+            If item.SubItems.Item(k).Text <> "" Then Return False
+        Next
+        Return True
+    End Function
 End Class
