@@ -37,7 +37,7 @@ Public Class CUST_Frm3Down
         Dim data_forcheck As DataSet = LottoModule.connect("SELECT * from setnumber")
         ' Up to 8 agents share 700 pixels, e.g. 5 agents give 140 each. More than 8 agents get a
         ' fixed 80.
-        If data_forcheck.Tables(0).Rows.Count <= 8 Then
+        If data_forcheck.Tables(0).Rows.Count > 0 AndAlso data_forcheck.Tables(0).Rows.Count <= 8 Then
             w = w / data_forcheck.Tables(0).Rows.Count
         Else
             w = 80
@@ -67,7 +67,7 @@ Public Class CUST_Frm3Down
                 Else
                     Dim newidx As Integer = .Items.Count
                     .Items.Add(Format(i, "000"))
-                    ' Every cell starts as "0" so the CDec and CInt parses below never see an
+                    ' Every cell starts as "0" so the CDec parses below never see an
                     ' empty string.
                     For t As Integer = 0 To ListViewEx1.Columns.Count - 1
                         .Items(newidx).SubItems.Add(0)
@@ -145,20 +145,20 @@ Public Class CUST_Frm3Down
 
         ' Column sums run before row sums. The total row then sums the agent columns of the total
         ' row, which gives the grand total in the bottom-right cell. Blanking zeros must come
-        ' after both steps, because CInt cannot parse "".
+        ' after both steps, because CDec cannot parse "".
         Dim total As Decimal = 0
         For j As Integer = 1 To ListViewEx1.Columns.Count - 1
-            Dim sum As Integer = 0
+            Dim sum As Decimal = 0
             For i As Integer = 0 To ListViewEx1.Items.Count - 2
-                sum += CInt(ListViewEx1.Items(i).SubItems(j).Text)
+                sum += CDec(ListViewEx1.Items(i).SubItems(j).Text)
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = sum
         Next
 
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim iAnotherSint As Integer = 0
+            Dim iAnotherSint As Decimal = 0
             For j As Integer = 1 To ListViewEx1.Columns.Count - 2
-                iAnotherSint += CInt(ListViewEx1.Items(i).SubItems(j).Text)
+                iAnotherSint += CDec(ListViewEx1.Items(i).SubItems(j).Text)
             Next
             ListViewEx1.Items(i).SubItems(ListViewEx1.Columns.Count - 1).Text = iAnotherSint
         Next
@@ -212,6 +212,7 @@ Public Class CUST_Frm3Down
         If PrintOnly = True Then
             Dim aa As String = Label1.Text
             aa = "สรุปยอดรวมการส่งรวม"
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
         sumGrid()
@@ -227,7 +228,8 @@ Public Class CUST_Frm3Down
             DataGridView1.Columns.Clear()
             For i As Integer = 0 To ListViewEx1.Columns.Count - 1
                 DataGridView1.Columns.Add(i, ListViewEx1.Columns(i).Text)
-                DataGridView1.Columns(i).Width = ListViewEx1.Columns(i).Width
+                DataGridView1.Columns(i).Width = Math.Max(ListViewEx1.Columns(i).Width, DataGridView1.Columns(i).MinimumWidth)
+                DataGridView1.Columns(i).Visible = ListViewEx1.Columns(i).Width > 0
                 DataGridView1.Columns(i).ReadOnly = True
                 DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 If i = 0 Then
@@ -278,7 +280,7 @@ Public Class CUST_Frm3Down
         ' Runs after row removal and reads the last row as the total row. A column whose total
         ' cell is blank is hidden by setting its width to 0.
         For j As Integer = 1 To ListViewEx1.Columns.Count - 1
-            If ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = "" Then
+            If ListViewEx1.Items.Count > 0 AndAlso ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = "" Then
                 ListViewEx1.Columns(j).Width = 0
             End If
         Next
