@@ -10,19 +10,22 @@ Public Class CUST_Frm3Tod
     Public MODE = ""
     Public PrintOnly As Boolean = False
     ''' <summary>
-    ''' There is no Return, so this returns False on every path, and MyBase.ProcessCmdKey is never
-    ''' called.
+    ''' F1, F2 and Escape are handled here and return True; every other key goes to
+    ''' MyBase.ProcessCmdKey.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If keyData = Keys.F1 Then
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             F4()
+            Return True
         End If
 
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -50,7 +53,7 @@ Public Class CUST_Frm3Tod
         Dim ds = connect("select * from user_pay_ticket where groupTicket='3บน'")
         ' With 8 or fewer sellers, 700 px is shared among them; for example, 4 sellers get 175 px
         ' each. With more than 8, each seller column is a fixed 80 px.
-        If ds.Tables(0).Rows.Count <= 8 Then
+        If ds.Tables(0).Rows.Count > 0 AndAlso ds.Tables(0).Rows.Count <= 8 Then
             width = width / ds.Tables(0).Rows.Count
         Else
             width = 80
@@ -112,19 +115,19 @@ Public Class CUST_Frm3Tod
 
             If data_local.Tables("user_pay_ticket").Rows(i)("number").ToString.Length < 3 Then Continue For
 
-            ' Only rows in groups 2บน and 2ล่าง are counted. Numbers shorter than 3 digits were
+            ' Only rows in groups 3บน and 3ล่าง are counted. Numbers shorter than 3 digits were
             ' already skipped.
-            If data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString <> "2บน" And data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString <> "2ล่าง" Then Continue For
-            ' For exactly 3 digits, a 2ล่าง row adds amount_kamra only when type is ตรง, and a 2บน
+            If data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString <> "3บน" And data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString <> "3ล่าง" Then Continue For
+            ' For exactly 3 digits, a 3ล่าง row adds amount_kamra only when type is ตรง, and a 3บน
             ' row adds amount. Both add to the row chosen by SortString(bill).
             If data_local.Tables("user_pay_ticket").Rows(i)("number").ToString.Length = 3 Then
-                If data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString = "2ล่าง" And data_local.Tables("user_pay_ticket").Rows(i)("type").ToString = "ตรง" Then
+                If data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString = "3ล่าง" And data_local.Tables("user_pay_ticket").Rows(i)("type").ToString = "ตรง" Then
                     If IsNumeric(bill) Then
                         Dim x As String
                         x = SortString(bill)
                         ListViewEx1.Items(CInt(x)).SubItems(dx).Text = CDec(ListViewEx1.Items(CInt(x)).SubItems(dx).Text) + kamra
                     End If
-                ElseIf data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString = "2บน" Then
+                ElseIf data_local.Tables("user_pay_ticket").Rows(i)("groupTicket").ToString = "3บน" Then
                     If IsNumeric(bill) Then
                         Dim x = SortString(bill)
                         ListViewEx1.Items(CInt(x)).SubItems(dx).Text = CDec(ListViewEx1.Items(CInt(x)).SubItems(dx).Text) + amount
@@ -191,24 +194,24 @@ Public Class CUST_Frm3Tod
         Dim g As Decimal = 0D
         'ยอดรวมตัง
         For z1 As Integer = 1 To ListViewEx1.Columns.Count - 1
-            Dim s1 As Integer = 0
+            Dim s1 As Decimal = 0
             For s2 As Integer = 0 To ListViewEx1.Items.Count - 2
-                s1 += CInt(ListViewEx1.Items(s2).SubItems(z1).Text)
+                s1 += CDec(ListViewEx1.Items(s2).SubItems(z1).Text)
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(z1).Text = CStr(s1)
         Next
 
         'ยอดรวมแนวนอน
         For c1 As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim s1 As Integer = 0
+            Dim s1 As Decimal = 0
             For c2 As Integer = 1 To ListViewEx1.Columns.Count - 2
-                s1 += CInt(ListViewEx1.Items(c1).SubItems(c2).Text)
+                s1 += CDec(ListViewEx1.Items(c1).SubItems(c2).Text)
             Next
             ListViewEx1.Items(c1).SubItems(ListViewEx1.Columns.Count - 1).Text = CStr(s1)
         Next
 
 
-        ' Blanking has to come last because the totals above parse every cell with CInt.
+        ' Blanking has to come last because the totals above parse every cell with CDec.
         ' Button1_Click_1 also treats a blank cell as a zero total.
         For ixss As Integer = 0 To ListViewEx1.Items.Count - 1
             For colss As Integer = 1 To ListViewEx1.Columns.Count - 1
@@ -266,6 +269,7 @@ Public Class CUST_Frm3Tod
             Dim t As String = Label1.Text
 
             t = "ยอดรวมแต่ละตัวของเลข 3 ตัว"
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
 
@@ -283,7 +287,8 @@ Public Class CUST_Frm3Tod
             For i As Integer = 0 To ListViewEx1.Columns.Count - 1
                 DataGridView1.Columns.Add(i, ListViewEx1.Columns(i).Text)
                 '(คอลัมน์ที่แสดง เลข ยอดเงิน รวม แนวนอน)
-                DataGridView1.Columns(i).Width = ListViewEx1.Columns(i).Width
+                DataGridView1.Columns(i).Width = Math.Max(ListViewEx1.Columns(i).Width, DataGridView1.Columns(i).MinimumWidth)
+                DataGridView1.Columns(i).Visible = ListViewEx1.Columns(i).Width > 0
                 DataGridView1.Columns(i).ReadOnly = True
                 DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 If i = 0 Then
@@ -331,7 +336,7 @@ Public Class CUST_Frm3Tod
 
         ListViewEx1.BeginUpdate()
 
-        For i_ As Integer = 0 To ListViewEx1.Items.Count - 1
+        For i_ As Integer = 0 To ListViewEx1.Items.Count - 2
             ' Each removal shifts later rows up, so the index is offset by the count already
             ' removed. The loop bound is fixed at the starting count.
             If ListViewEx1.Items(i_ - remove).SubItems(ListViewEx1.Columns.Count - 1).Text = "" Then
