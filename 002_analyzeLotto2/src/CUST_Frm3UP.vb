@@ -50,7 +50,7 @@ Public Class CUST_Frm3UP
         ' Up to 8 types share 700 pixels, so 3 types get 233 each. With more types, each column
         ' gets 80.
         Dim width As Integer = 700
-        If sd.Tables(0).Rows.Count <= 8 Then
+        If sd.Tables(0).Rows.Count > 0 AndAlso sd.Tables(0).Rows.Count <= 8 Then
             width = width / sd.Tables(0).Rows.Count
         Else
             width = 80
@@ -73,7 +73,7 @@ Public Class CUST_Frm3UP
 
                     For sumd_d As Integer = 0 To ListViewEx1.Columns.Count - 1
 
-                        ' Every cell starts as "0", so the CDec and CInt reads of cell text below
+                        ' Every cell starts as "0", so the CDec reads of cell text below
                         ' never see an empty string.
                         .Items(row_index).SubItems.Add(0)
                     Next
@@ -441,27 +441,27 @@ Public Class CUST_Frm3UP
         ' this point.
         For il As Integer = 1 To ListViewEx1.Columns.Count - 1
 
-            Dim total As Integer = 0
+            Dim total As Decimal = 0
             ' Stops before the totals row so that row is not added into itself.
             For i As Integer = 0 To ListViewEx1.Items.Count - 2
-                total += CInt(ListViewEx1.Items(i).SubItems(il).Text)
+                total += CDec(ListViewEx1.Items(i).SubItems(il).Text)
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(il).Text = CStr(total)
         Next
 
 
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim total As Integer = 0
+            Dim total As Decimal = 0
             ' Skips the number column and the รวม column.
             For il As Integer = 1 To ListViewEx1.Columns.Count - 2
-                total += CInt(ListViewEx1.Items(i).SubItems(il).Text)
+                total += CDec(ListViewEx1.Items(i).SubItems(il).Text)
 
             Next
 
             ListViewEx1.Items(i).SubItems(ListViewEx1.Columns.Count - 1).Text = CStr(total)
         Next
 
-        ' Zeros are blanked only after all totals are done, because CInt of an empty cell would
+        ' Zeros are blanked only after all totals are done, because CDec of an empty cell would
         ' fail. Button1 finds empty rows and columns by these blanks.
         For i As Integer = 0 To ListViewEx1.Items.Count - 1
             For il As Integer = 1 To ListViewEx1.Columns.Count - 1
@@ -524,16 +524,17 @@ Public Class CUST_Frm3UP
         ' Disabled first so the build runs only once.
         Timer1.Enabled = False
         ยอดรวม()
-        ' In PrintOnly mode the form closes after the totals, and sumGrid leaves the grid empty.
+        ' In PrintOnly mode the totals are printed and the form closes, and sumGrid leaves the grid empty.
         If PrintOnly = True Then
             Dim s As String = Me.Label1.Text
             s = "ยอดรวมแต่ละตัวของเลข 3 ตัวบน"
+            Call Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
         sumGrid()
     End Sub
     ''' <summary>
-    ''' Copies the list as it stands, including any widths set to 0 by Button1, into the grid. The
+    ''' Copies the list as it stands, hiding any columns set to width 0 by Button1, into the grid. The
     ''' last row, the totals row, is coloured pink.
     ''' </summary>
     Sub sumGrid()
@@ -542,7 +543,8 @@ Public Class CUST_Frm3UP
             Me.DataGridView1.Columns.Clear()
             For i As Integer = 0 To Me.ListViewEx1.Columns.Count - 1
                 Me.DataGridView1.Columns.Add(i, Me.ListViewEx1.Columns(i).Text)
-                Me.DataGridView1.Columns(i).Width = Me.ListViewEx1.Columns(i).Width
+                Me.DataGridView1.Columns(i).Width = Math.Max(Me.ListViewEx1.Columns(i).Width, Me.DataGridView1.Columns(i).MinimumWidth)
+                Me.DataGridView1.Columns(i).Visible = Me.ListViewEx1.Columns(i).Width > 0
                 Me.DataGridView1.Columns(i).ReadOnly = True
                 Me.DataGridView1.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 If (i = 0) Then
@@ -582,7 +584,7 @@ Public Class CUST_Frm3UP
         ListViewEx1.BeginUpdate()
         ' The For bound is read once, at the start. check counts the rows already removed, because
         ' each Remove shifts later rows up, so i - check points at the row that was row i.
-        For i As Integer = 0 To ListViewEx1.Items.Count - 1
+        For i As Integer = 0 To ListViewEx1.Items.Count - 2
             ' A blank รวม cell means the row total was 0.
             If ListViewEx1.Items.Item(i - check).SubItems(ListViewEx1.Columns.Count - 1).Text = "" Then
 
