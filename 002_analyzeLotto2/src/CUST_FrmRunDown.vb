@@ -41,7 +41,7 @@ ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Dim Read As DataSet = connect("  select * from type_number where   group_number ='2U'  ")
         ' Up to eight bet types share 700 pixels. With three types, 700 / 3 = 233.33, which is
         ' stored as 233. More than eight types get 80 each.
-        If Read.Tables(0).Rows.Count <= 8 Then
+        If Read.Tables(0).Rows.Count > 0 AndAlso Read.Tables(0).Rows.Count <= 8 Then
             i = i / Read.Tables(0).Rows.Count
         Else
             i = 80
@@ -120,12 +120,11 @@ NEXT_A:
 
         Dim sumrow As Decimal = 0
         For j As Integer = 1 To ListViewEx1.Columns.Count - 1
-            Dim sumcol As Integer = 0
+            Dim sumcol As Decimal = 0
             For k As Integer = 0 To ListViewEx1.Items.Count - 2
 
-                ' CInt rounds each cell to a whole number before adding, using banker's rounding,
-                ' so 2.5 adds 2.
-                sumcol = sumcol + (CInt(ListViewEx1.Items(k).SubItems(j).Text))
+                ' CDec keeps each cell's fractional part when adding.
+                sumcol = sumcol + (CDec(ListViewEx1.Items(k).SubItems(j).Text))
 
             Next
             ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = CStr(sumcol)
@@ -133,10 +132,10 @@ NEXT_A:
         ' Row totals run after column totals and include the totals row, so its last cell becomes
         ' the grand total of all bet-type columns.
         For k As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim sumrol As Integer = 0
+            Dim sumrol As Decimal = 0
 
             For j As Integer = 1 To ListViewEx1.Columns.Count - 2
-                sumrol = sumrol + (CInt(ListViewEx1.Items(k).SubItems(j).Text))
+                sumrol = sumrol + (CDec(ListViewEx1.Items(k).SubItems(j).Text))
 
             Next
             ListViewEx1.Items(k).SubItems(ListViewEx1.Columns.Count - 1).Text = CStr(sumrol)
@@ -144,7 +143,7 @@ NEXT_A:
         Next
 
         ' Zeros are blanked only after both totals passes, because those passes read every cell
-        ' with CInt and would fail on an empty string.
+        ' with CDec and would fail on an empty string.
         For j As Integer = 0 To ListViewEx1.Items.Count - 1
             For i2 As Integer = 1 To ListViewEx1.Columns.Count - 1
                 If ListViewEx1.Items(j).SubItems(i2).Text = 0 Then
@@ -194,6 +193,9 @@ NEXT_A:
         If PrintOnly = True Then
             Dim head As String = Me.Label1.Text
             head = "พิมพ์รายเข้าล่าง"
+            ListViewEx1.Title = head
+            ListViewEx1.Atto_กระดาษแนวนอน = ListViewEx1.Columns.Count > 8
+            ListViewEx1.PrintPreview()
             Me.Close()
 
         End If
