@@ -41,7 +41,7 @@ Public Class CUST_FrmRunUP
         ' Up to 8 tables share 700 px; with 4 tables each column is 175 px wide. With more than 8,
         ' each is 80 px.
         Dim Width As Integer = 700
-        If dsList.Tables(0).Rows.Count <= 8 Then
+        If dsList.Tables(0).Rows.Count > 0 AndAlso dsList.Tables(0).Rows.Count <= 8 Then
             Width = Width / dsList.Tables(0).Rows.Count
         Else
             Width = 80
@@ -104,23 +104,23 @@ Public Class CUST_FrmRunUP
         ' Column totals cover rows 0–9 only. The totals row's "#" cell gets 0 here and is
         ' overwritten with the grand total by the row-total loop, so this order must stay.
         For j = 1 To ListViewEx1.Columns.Count - 1
-            Dim sumCol As Integer = 0
+            Dim sumCol As Decimal = 0
             For xItem As Integer = 0 To ListViewEx1.Items.Count - 2
-                ' CInt turns the totals into whole numbers, rounding halves to even.
-                sumCol += CInt(ListViewEx1.Items.Item(xItem).SubItems(j).Text)
+                ' CDec keeps fractional stakes in the totals.
+                sumCol += CDec(ListViewEx1.Items.Item(xItem).SubItems(j).Text)
             Next
-            ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = CInt(sumCol)
+            ListViewEx1.Items(ListViewEx1.Items.Count - 1).SubItems(j).Text = sumCol
 
         Next
         'ยอดรวมแนวตั้ง
         For xItem As Integer = 0 To ListViewEx1.Items.Count - 1
-            Dim sumRow As Integer = 0
+            Dim sumRow As Decimal = 0
             For j = 1 To ListViewEx1.Columns.Count - 2
-                sumRow += CInt(ListViewEx1.Items.Item(xItem).SubItems(j).Text)
+                sumRow += CDec(ListViewEx1.Items.Item(xItem).SubItems(j).Text)
             Next
-            ListViewEx1.Items(xItem).SubItems(ListViewEx1.Columns.Count - 1).Text = CInt(sumRow)
+            ListViewEx1.Items(xItem).SubItems(ListViewEx1.Columns.Count - 1).Text = sumRow
         Next
-        ' Zeros are blanked only after all totals, because the sums parse every cell with CInt.
+        ' Zeros are blanked only after all totals, because the sums parse every cell with CDec.
         For xItem As Integer = 0 To ListViewEx1.Items.Count - 1
             For j = 1 To ListViewEx1.Columns.Count - 1
                 If CDbl(ListViewEx1.Items(xItem).SubItems(j).Text) = 0 Then ListViewEx1.Items(xItem).SubItems(j).Text = ""
@@ -164,6 +164,7 @@ Public Class CUST_FrmRunUP
         If PrintOnly = True Then
             Dim txt As String = Label1.Text
             txt = "เลขประจำตัว"
+            Button3_Click(Nothing, Nothing)
             Me.Close()
         End If
         sumGrid()
