@@ -5,9 +5,11 @@ Partial Public Class FormFindNumber
 
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
         If keyData = Keys.F1 Then
             ButtonX2_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = Keys.F3 Then
             ' F3 runs the search only while ButtonX1 is enabled, so a search already running
@@ -16,11 +18,14 @@ Partial Public Class FormFindNumber
 
                 ButtonX1_Click(Nothing, Nothing)
             End If
+            Return True
         End If
         If keyData = Keys.F2 Then
 
             SortNum(ListView1)
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
