@@ -170,8 +170,8 @@ Partial Public Class FormFindNumber
     Sub AddNumBer(ByVal NUM As String, ByVal Price As Decimal, ByVal mode As String, ByVal CUST As String, ByVal PAGE As String, ByVal comm As String, ByVal IDDD As String, ByVal table_ID As String, ByVal เวววลาา As String, ByVal ตัวเลขที่กรอก As String)
         ' Blanking sheet or machine makes rows that differ only in that field share one key, so
         ' their amounts merge.
-        If CheckBoxแผ่น.Checked = False Then PAGE = ""
-        If CheckBoxเครื่อง.Checked = False Then comm = ""
+        If CheckBoxแผ่น.Checked = False AndAlso CheckBoxแถว.Checked = False Then PAGE = ""
+        If CheckBoxเครื่อง.Checked = False AndAlso CheckBoxแถว.Checked = False Then comm = ""
         If CheckBoxแถว.Checked = True Then
             ' table_ID is passed in the IDDD position, so it is the value Findrows matches.
             AddNumBerWithid(NUM, Price, mode, CUST, PAGE, comm, table_ID, เวววลาา, ตัวเลขที่กรอก)
