@@ -30,7 +30,7 @@ Partial Public Class FormFindNumber
             ' toward progress. The value stays between 0 and Count - 1, which is within the range
             ' set above.
             ProgressBarX1.Value = i
-            Dim strPrize As String = data.Tables("HILO").Rows.Item(i).Item("NUM2DIGIT")
+            Dim strPrize As String = data.Tables("HILO").Rows.Item(i).Item("NUM2DIGIT").ToString
             Dim strPrize_2End As String = ""
             ' Both rates default to 0 when the column is empty. A DBNull also gives "" from
             ' ToString, so it becomes 0 as well. A non-empty value is converted implicitly to
