@@ -34,7 +34,7 @@ Partial Public Class FormFindNumber
             ' the cost on every row.
             If i Mod 1000 = 0 Then Application.DoEvents()
             ProgressBarX1.Value = i
-            Dim strData1 As String = data.Tables("lotto").Rows(i)(RESULTCOL)
+            Dim strData1 As String = data.Tables("lotto").Rows(i)(RESULTCOL).ToString
             Dim strData2 As String = ""
             Dim b As Decimal = 0
             Dim thuang As Decimal = 0
@@ -56,7 +56,7 @@ Partial Public Class FormFindNumber
                 ' and the reverse amount is zeroed. A reverse number from such a row is still
                 ' passed to AddNumBer, but with zero.
                 If data.Tables("lotto").Rows(i)(pay_name).ToString = LOTTO_15D And data.Tables("lotto").Rows(i)(lotto_type_COL).ToString = LOTTO_16D Then
-                    b = data.Tables("lotto").Rows(i)(GAIN_ACTUAL_TOD_COL)
+                    b = thuang
                     thuang = 0
                 End If
                 ' The reverse is computed before the form branches below. It applies only when a
