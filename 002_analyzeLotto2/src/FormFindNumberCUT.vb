@@ -9,17 +9,20 @@ Public Class FormFindNumberCUT
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then ' ESC
             Me.Close()
+            Return True
         End If
 
         If keyData = Keys.F1 Then ' F1
             Call ButtonX2_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = Keys.F3 Then ' F3
             If ButtonX1.Enabled = True Then
                 Call ButtonX1_Click(Nothing, Nothing)
             End If
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub FormFindNumber_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
@@ -34,7 +37,7 @@ Public Class FormFindNumberCUT
             R = connect("SELECT DISTINCT ORDER_ID,date,CUST_ID from cut_tmp ORDER by ID DESC")
         Else
             ' Single quotes are doubled so the customer id stays inside the SQL string literal.
-            R = connect("SELECT ORDER_ID,date,CUST_ID from cut_tmp where CUST_ID = '" & GET_CUST_ID.Replace("'", "''") & "' ORDER by ID DESC")
+            R = connect("SELECT DISTINCT ORDER_ID,date,CUST_ID from cut_tmp where CUST_ID = '" & GET_CUST_ID.Replace("'", "''") & "' ORDER by ID DESC")
         End If
 
         ' The first item is always "ทั้งหมด", so Count - 1 is the number of round entries.
@@ -79,12 +82,12 @@ Public Class FormFindNumberCUT
             Me.Text &= " ลูกค้า CUST-ID : " & GET_CUST_ID
         End If
 
-        Dim SQL_F As String = "SELECT * from cut_tmp "
+        Dim SQL_F As String = "SELECT * from cut_tmp where 1=1 "
         If GET_CUST_ID <> "" Then
             SQL_F = "SELECT * from cut_tmp  where CUST_ID = '" & GET_CUST_ID.Replace("'", "''") & "' "
         End If
         If ComboBox2.Text <> "ทั้งหมด" Then
-            SQL_F &= " and order_id = '" + Me.ComboBox2.Text.Substring(0, Me.ComboBox2.Text.IndexOf(":"))
+            SQL_F &= " and order_id = '" + Me.ComboBox2.Text.Substring(0, Me.ComboBox2.Text.IndexOf(":")).Trim() + "'"
         End If
         ' Rows come out ordered by date, then by times, and the list keeps that order.
         SQL_F &= " order by date,times"
