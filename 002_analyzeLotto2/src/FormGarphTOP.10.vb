@@ -14,7 +14,7 @@ Partial Public Class FormGarphTOP
         For k As Integer = 0 To data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows.Count - 1
             ' The pattern from column RKjsGMCY9(4792) is kept as text. Numeric patterns are later
             ' turned into control indexes with CInt, so "07" selects control 7.
-            Dim avg1 As String = CStr(data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows(k).Item(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(4792)))
+            Dim avg1 As String = data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows(k).Item(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(4792)).ToString
             Dim avg2 As String = ""
             Dim avgs As Decimal = 0
             Dim avgs1 As Decimal = 0
@@ -35,7 +35,7 @@ Partial Public Class FormGarphTOP
                 ' For a row that passes both checks, the amount in column RKjsGMCY9(4828) becomes
                 ' the main amount. avgs1 is zeroed, so any reversed credit from this row adds 0.
                 If data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows(k).Item(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(311168)).ToString = tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(158676) And data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows(k).Item(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(345980)).ToString = tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(345992) Then
-                    avgs = CDec(data1.Tables(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(2554)).Rows(k).Item(tEmJcLITC8aeWAqhPA.GOZuFrNRq1XKEntOOO.RKjsGMCY9(4828)))
+                    avgs = avgs1
                     avgs1 = 0
                 End If
                 ' The reversed pattern is built only when the second amount is present and the
