@@ -24,7 +24,7 @@ Partial Public Class FormGarphTOP
         Dim LABEL_MAX, MYNUM, NAMTXT As String
         Dim P, S As Decimal
         For ii As Integer = 0 To data_local.Tables("sanrang").Rows.Count - 1
-            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN")
+            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN").ToString
             NAMTXT = ""
             P = 0 : S = 0
             ' Blank PANG counts as 0 instead of failing the conversion.
@@ -50,7 +50,7 @@ Partial Public Class FormGarphTOP
         Dim LABEL_MAX, MYNUM, NAMTXT As String
         Dim P, S As Decimal
         For ii As Integer = 0 To data_local.Tables("sanrang").Rows.Count - 1
-            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN")
+            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN").ToString
             NAMTXT = ""
             P = 0 : S = 0
             If data_local.Tables("sanrang").Rows(ii).Item("PANG").ToString <> "" Then P = data_local.Tables("sanrang").Rows(ii).Item("PANG")
@@ -73,7 +73,7 @@ Partial Public Class FormGarphTOP
         Dim LABEL_MAX, MYNUM, NAMTXT As String
         Dim P, S As Decimal
         For ii As Integer = 0 To data_local.Tables("sanrang").Rows.Count - 1
-            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN")
+            LABEL_MAX = data_local.Tables("sanrang").Rows(ii).Item("TYPEN").ToString
             NAMTXT = ""
             P = 0 : S = 0
             If data_local.Tables("sanrang").Rows(ii).Item("PANG").ToString <> "" Then P = data_local.Tables("sanrang").Rows(ii).Item("PANG")
@@ -311,9 +311,10 @@ Partial Public Class FormGarphTOP
         RUN_CHK()
     End Sub
     Sub RUN_CHK()
-        ' Target percentage is typed by the user. It is compared as an Object, so non-numeric
-        ' input fails at the comparison.
+        ' Target percentage is typed by the user. Empty or non-numeric input ends the search
+        ' before it starts.
         Dim st As Object = InputBox("", "", "", -1, -1)
+        If Not IsNumeric(st) Then Exit Sub
         Dim JJJJ, kkkkk
         ' Tries keep amounts at 1%..99% of L_สูง in order and stops at the first that reaches the
         ' target. If none does, the 99% amount stays.
@@ -325,7 +326,7 @@ Partial Public Class FormGarphTOP
             'เอาผลขอเสียหลังหักไปเทียบบ
             kkkkk = CDec(LTotal_notPer.Text) : JJJJ = CDec(L_LOST_TOP.Text)
             '(100) - (เสียหลังหัก 100 / ที่สูงเสีย)
-            If (100 - ((kkkkk * 100) / JJJJ)) >= st Then Exit For
+            If JJJJ <> 0 AndAlso (100 - ((kkkkk * 100) / JJJJ)) >= st Then Exit For
         Next
     End Sub
     Private Sub Ltotal_dis_keep_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ltotal_dis_keep.Click
