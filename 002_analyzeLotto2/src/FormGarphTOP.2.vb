@@ -47,6 +47,7 @@ Partial Public Class FormGarphTOP
                 L_KEEP.BackColor = Color.White
             End If
 
+            Return True
         End If
 
         If keyData = Keys.Down Then
@@ -82,7 +83,9 @@ Partial Public Class FormGarphTOP
                 L_KEEP.BackColor = Color.White
             End If
 
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     ''' <summary>
     ''' This runs once, because the timer disables itself.
