@@ -17,9 +17,9 @@ Partial Public Class FormGarphTOP
         ElseIf STTR = "หวย ฮานอย Asean" Then
             LTYPE = "hanoyasean"
         ElseIf STTR = "หวย GSB" Then
-            LTYPE = "หวย GSB"
+            LTYPE = "gsb"
         ElseIf STTR = "หวย BAAC" Then
-            LTYPE = "หวย BAAC"
+            LTYPE = "baac"
 
         End If
 
@@ -59,9 +59,9 @@ Partial Public Class FormGarphTOP
         ElseIf STTR = "หวย ฮานอย Asean" Then
             LTYPE = "hanoyasean"
         ElseIf STTR = "หวย GSB" Then
-            LTYPE = "หวย GSB"
+            LTYPE = "gsb"
         ElseIf STTR = "หวย BAAC" Then
-            LTYPE = "หวย BAAC"
+            LTYPE = "baac"
         End If
 
         ' This uses the same STTR-to-view mapping as LoadKEEP_AFTER, so both must change together.
