@@ -8,7 +8,7 @@ Partial Public Class FormGarphTOP
         N_OVER = 0
         KEEP_ARR.Clear()
 
-        If STTR.IndexOf("3ตัวบน") <> -1 Then
+        If STTR.IndexOf("3ตัว") <> -1 Then
             N_RUN = 999
             N_WIDTH = 1
             N_FORMAT = "000"
@@ -20,7 +20,7 @@ Partial Public Class FormGarphTOP
             End If
         End If
 
-        If STTR.IndexOf("2ตัวบน") <> -1 Then
+        If STTR.IndexOf("2ตัว") <> -1 Then
             N_RUN = 99
             N_WIDTH = 10
             N_FORMAT = "00"
