@@ -41,7 +41,7 @@ Partial Public Class FormGarphTOP
 
                     ' The second price goes to every other arrangement of the same digits; the
                     ' number itself already got the first price above.
-                    If (.Tables(tablenamedata).Rows(iddtcount).Item(19).ToString = "Abc จุกหลัง + จุกหน้า~") And Not pricec2 = 0 Then
+                    If (.Tables(tablenamedata).Rows(iddtcount).Item(19).ToString = "Abc จุกหลัง + จุกหน้า~") And Not pricec2 = 0 And IsNumeric(idnum) Then
                         Dim pricec2count As Decimal = 0
                         Dim find_special1 As Boolean = False
                         Dim part1 As String = idnum(0)
