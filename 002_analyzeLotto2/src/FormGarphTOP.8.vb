@@ -12,7 +12,7 @@ Partial Public Class FormGarphTOP
         Dim ij As Integer
         'รอบเพื่อ
         For i = 0 To data_aaa.Tables("aaj").Rows.Count - 1
-            iii = data_aaa.Tables("aaj").Rows(i).Item("nnn")
+            iii = data_aaa.Tables("aaj").Rows(i).Item("nnn").ToString
             ddd = ""
             rad = 0
             bet = 0
@@ -98,7 +98,7 @@ Partial Public Class FormGarphTOP
         Dim a As String
         'รอบเพื่อ
         For i = 0 To data_aaa.Tables("aaj").Rows.Count - 1
-            iii = data_aaa.Tables("aaj").Rows(i).Item("nnn")
+            iii = data_aaa.Tables("aaj").Rows(i).Item("nnn").ToString
             ddd = ""
             rad = 0
             bet = 0
@@ -190,20 +190,18 @@ Partial Public Class FormGarphTOP
                             Next
                         Next
 
-                        ' RADIO is split evenly and CInt rounds each share. 100 over 3 entries
-                        ' gives 33 each, so only 99 is placed. 10 over 4 gives 2.5, which rounds
-                        ' to 2.
+                        ' RADIO is split evenly across the entries.
                         If SUMTOD = 1 Then
                             For N3e = 0 To strArray.Count - 1
                                 Dim iN3e As String = strArray.Item(N3e)
                                 Dim isort3tod = SET_INDEX_TOD(iN3e)
-                                Me.Panel2.Controls.Item(isort3tod).Name = CDec(Me.Panel2.Controls.Item(isort3tod).Name) + CInt(rad / strArray.Count)
+                                Me.Panel2.Controls.Item(isort3tod).Name = CDec(Me.Panel2.Controls.Item(isort3tod).Name) + rad / strArray.Count
                             Next
 
                         Else
                             For N3e = 0 To strArray.Count - 1
                                 Dim iN3e As String = strArray.Item(N3e)
-                                Me.Panel2.Controls.Item(CInt(iN3e)).Name = CDec(Me.Panel2.Controls.Item(CInt(iN3e)).Name) + CInt(rad / strArray.Count)
+                                Me.Panel2.Controls.Item(CInt(iN3e)).Name = CDec(Me.Panel2.Controls.Item(CInt(iN3e)).Name) + rad / strArray.Count
                             Next
                         End If
                     End If
