@@ -43,6 +43,7 @@ Public Class FormReportใบ
                 FrmTOPwin_CUSTpct.WindowState = FormWindowState.Minimized
                 ' The totals below are read only after this minimized modal dialog returns.
                 FrmTOPwin_CUSTpct.ShowDialog()
+                FrmTOPwin_CUSTpct.Dispose()
                 ' With the "#,###,###" format, 1234567 shows as "1,234,567" and a zero total shows
                 ' as an empty cell.
                 ListView1.Items(i).SubItems(2).Text = Format(Cdec0(ดึง_เงินรวม_ตรง), "#,###,###")
@@ -222,7 +223,7 @@ Public Class FormReportใบ
     End Sub
     Public Sub loadPage()
         Dim listContentCUST As DataSet
-        listContentCUST = connect("select * from winnames where (w>0 or t>0) group by page order by page ASC")
+        listContentCUST = connect("select * from winnames where (w>0 or t>0) group by cust_id, page order by page ASC")
         For i As Integer = 0 To listContentCUST.Tables(0).Rows.Count - 1 Step 1 'ดึงจำนวนกลุ่ม
 
             AddPage(listContentCUST.Tables(0).Rows(i)("cust_id"), listContentCUST.Tables(0).Rows(i)("page"))
