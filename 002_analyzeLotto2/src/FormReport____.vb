@@ -63,6 +63,7 @@ Public Class FormReportแผ่น
             ' The totals are read only after this modal dialog returns. The window is minimized so
             ' the per-page run shows no visible form.
             frm2.ShowDialog()
+            frm2.Dispose()
 
             ' Whole numbers with grouping, e.g. 1234567 becomes "1,234,567". sumall parses this
             ' text back with CDec under the current culture.
@@ -129,7 +130,7 @@ Public Class FormReportแผ่น
         End If
 
         Const W As String = "รายได้"
-        mySql = "select mm_id , mm_name , status1 from temp_report where mm_id =  '" & Replace(cust_no, "'", "''") & "' " & whe & " and status2 in (" & W & ") group by mm_id order by status1 ," & orderBy
+        mySql = "select mm_id , mm_name , status1 from temp_report where mm_id =  '" & Replace(cust_no, "'", "''") & "' " & whe & " and status2 in ('" & W & "') group by mm_id , status1 order by status1 ," & orderBy
         Dim ds As DataSet = connect(mySql)
         Dim n As String = ""
         Dim dsCust As DataSet = connect("SELECT * FROM mm  where mm_id = " & MmIdLiteral(cust_no) & " ")
