@@ -25,7 +25,7 @@ Public Class FormSet_3tod
 
     Private Sub TextBox_over_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_over.KeyUp
         If e.KeyData = Keys.Enter Then
-            TextBox_over.Focus()
+            TextBox_add.Focus()
         End If
     End Sub
 
