@@ -30,7 +30,7 @@ Public Class FormSet_runUp
 
     Private Sub TextBox_over_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_over.KeyUp
         If (e.KeyData = Keys.Enter) Then
-            TextBox_over.Focus()
+            TextBox_up.Focus()
         End If
     End Sub
 
