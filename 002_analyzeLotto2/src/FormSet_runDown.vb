@@ -24,7 +24,7 @@ Public Class FormSet_runDown
     End Sub
     Private Sub TextBox_over_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox_over.KeyUp
         If e.KeyData = Keys.Enter Then
-            TextBox_over.Focus()
+            TextBox_down.Focus()
         End If
     End Sub
     Private Sub TextBox_over_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_over.LostFocus
