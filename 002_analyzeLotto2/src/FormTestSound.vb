@@ -177,11 +177,12 @@ Public Class FormTestSound
                 t.WriteLine(SoundDelay)
                 t.WriteLine(USE_SOUND_NO)
                 t.WriteLine(CheckBoxX6.Checked)
-                ' If the write throws, the exception is dropped and the form still closes.
+                ' If the write throws, the error is shown and the form stays open.
                 t.Close()
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
             Me.Close()
         End If
