@@ -4,8 +4,9 @@ Public Class FormTranFer
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If (keyData = Keys.Escape) Then
             Me.Close()
-
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub FormTranFer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
