@@ -12,9 +12,9 @@ Public Class FormWinALl
         ' The loop bound is taken before sumall appends the totals row, so that row is never sent
         ' to BeforeReport.
         For i1 As Integer = 0 To Me.ListView1.Items.Count - 1
-            ' The page number from column 0 is passed as the cust_id filter, so only stored rows
-            ' whose cust_id equals that page number are kept.
-            BeforeReport("", Me.ListView1.Items(i1).SubItems(0).Text, "")
+            ' The page number from column 0 is passed as the page filter, so only stored rows
+            ' whose page_no equals that page number are kept.
+            BeforeReport("", "", Me.ListView1.Items(i1).SubItems(0).Text)
             ' ShowDialog blocks until that form closes, so the values copied into columns 2 to 9
             ' below are read only after it has returned.
             Me.PanelEx3.Text = "คำนวณ " & i1 + 1 & "/" & Me.ListView1.Items.Count & " " & Me.ListView1.Items(i1).SubItems(0).Text & " " & Me.ListView1.Items(i1).SubItems(1).Text
@@ -29,6 +29,7 @@ Public Class FormWinALl
 
                 ff.WindowState = FormWindowState.Minimized
                 ff.ShowDialog()
+                ff.Dispose()
                 Me.ListView1.Items(i1).SubItems(2).Text = ดึง_สองตัวบน
                 Me.ListView1.Items(i1).SubItems(3).Text = ดึง_สามตัวบน
                 Me.ListView1.Items(i1).SubItems(4).Text = ดึง_สองตัวล่าง
