@@ -66,7 +66,7 @@ Public Class Formถามปะหน้า
         End If
         ' This runs after the check above. When both checks find unfinished rows, this text and
         ' selection are what the dialog shows.
-        Dim ds2_sender As DataSet = connect("select count(*) from ดึงยอดแบบส่งพร้อมกัน_" & Branch_ID & " where เสร็จเรียบร้อย=false")
+        Dim ds2_sender As DataSet = connect("select count(*) from ดึงยอดแบบดึงแบบมัดรวม_" & Branch_ID & " where เสร็จเรียบร้อย=false")
         If ds2_sender.Tables(0).Rows(0)(0) <> 0 Then
             Label1.Visible = True
             Label1.Text = ss & " ดึงยอดแบบมัดรวม ไม่ได้เพราะยังดึงไม่เสร็จ"
