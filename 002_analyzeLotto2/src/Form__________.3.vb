@@ -46,6 +46,7 @@ Partial Class Formความเสี่ยง
         Me.L3UP_in.Text = Format(CDec(ft.Ltotal2.Text), "#,##0")
         ' Removes every occurrence of "เลข" so only the riskiest number is shown.
         Me.L3UP_เลข.Text = ft.Labelnumover.Text.Replace("เลข", "")
+        ft.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน 3 ตัว บ"
 
@@ -65,6 +66,7 @@ Partial Class Formความเสี่ยง
         Me.L3DOWN_per.Text = Format(CDec(fd.Ltotal1.Text), "#,##0")
         Me.L3DOWN_in.Text = Format(CDec(fd.Ltotal2.Text), "#,##0")
         Me.L3DOWN_เลข.Text = fd.Labelnumover.Text.Replace("เลข", "")
+        fd.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน 3 ตัว หน้ / โต๊ด"
 
@@ -84,6 +86,7 @@ Partial Class Formความเสี่ยง
         Me.L3TOD_per.Text = Format(CDec(fh.Ltotal1.Text), "#,##0")
         Me.L3TOD_in.Text = Format(CDec(fh.Ltotal2.Text), "#,##0")
         Me.L3TOD_เลข.Text = fh.Labelnumover.Text.Replace("เลข", "")
+        fh.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน 2 ตัวบน"
 
@@ -103,6 +106,7 @@ Partial Class Formความเสี่ยง
         Me.L2UP_per.Text = Format(CDec(fe.Ltotal1.Text), "#,##0")
         Me.L2UP_in.Text = Format(CDec(fe.Ltotal2.Text), "#,##0")
         Me.L2UP_เลข.Text = fe.Labelnumover.Text.Replace("เลข", "")
+        fe.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน เลขวิ่ง 2 ตัวบน "
 
@@ -122,6 +126,7 @@ Partial Class Formความเสี่ยง
         Me.LrunUP_per.Text = Format(CDec(fr.Ltotal1.Text), "#,##0")
         Me.LrunUP_in.Text = Format(CDec(fr.Ltotal2.Text), "#,##0")
         Me.LrunUP_เลข.Text = fr.Labelnumover.Text.Replace("เลข", "")
+        fr.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน 2 ตัว บ"
 
@@ -143,6 +148,7 @@ Partial Class Formความเสี่ยง
         Me.L2DOWN_per.Text = Format(CDec(ff.Ltotal1.Text), "#,##0")
         Me.L2DOWN_in.Text = Format(CDec(ff.Ltotal2.Text), "#,##0")
         Me.L2DOWN_เลข.Text = ff.Labelnumover.Text.Replace("เลข", "")
+        ff.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน เลขวิ่ง 2 ตัวล่าง "
 
@@ -161,6 +167,7 @@ Partial Class Formความเสี่ยง
         Me.LrunDown_per.Text = Format(CDec(fy.Ltotal1.Text), "#,##0")
         Me.LrunDown_in.Text = Format(CDec(fy.Ltotal2.Text), "#,##0")
         Me.LrunDown_เลข.Text = fy.Labelnumover.Text.Replace("เลข", "")
+        fy.Dispose()
 
         Me.PanelEx2.Text = "คำนวนบน 2 ตัว หน้า/โต๊ด"
 
@@ -181,6 +188,7 @@ Partial Class Formความเสี่ยง
         Me.L2TOD_per.Text = Format(CDec(fj.Ltotal1.Text), "#,##0")
         Me.L2TOD_in.Text = Format(CDec(fj.Ltotal2.Text), "#,##0")
         Me.L2TOD_เลข.Text = fj.Labelnumover.Text.Replace("เลข", "")
+        fj.Dispose()
 
         ' Called only after all eight blocks have filled their labels, so the totals include every
         ' category.
