@@ -152,6 +152,7 @@ Partial Public Class Formความเสี่ยง : Inherits DevComponents
         L2UP_เสี่ยงเสีย.Text = Format(CDec(f.L_LOST_TOP.Text), "#,###,##0")
         L2UP_per.Text = Format(CDec(f.Ltotal1.Text), "#,###,##0")
         L2UP_in.Text = Format(CDec(f.Ltotal2.Text), "#,###,##0")
+        f.Dispose()
 
         ' Totals are recomputed so they include the updated two-digit upper row.
         sumควมเสี่ยง()
