@@ -11,7 +11,7 @@ Partial Public Class Formความเสี่ยง
         Dim textold As String = ""
         If sender.name = L2UP_เสี่ยงเสีย.Name Then
             textold = LrunUP_เก็บ.Text
-        ElseIf sender.name = L2DOWN_ได้.Name Then
+        ElseIf sender.name = L2DOWN_เสีย.Name Then
             textold = LrunDown_เก็บ.Text
         ElseIf sender.name = L3UP_ได้.Name Then
             textold = L3UP_เก็บ.Text
@@ -28,9 +28,9 @@ Partial Public Class Formความเสี่ยง
         End If
 
 
-        ' CDec throws on empty or non-numeric text, so the matching keep label must already
-        ' hold a number. A zero written with "##" shows as blank and would fail here.
-        Dim kkk As String = InputBox("เงินที่จะเสี่ยง", "เงินที่จะเสี่ยง", CStr(CDec(textold)))
+        ' Empty or non-numeric text is offered as 0. A zero written with "##" shows as blank,
+        ' so it is read as 0 here.
+        Dim kkk As String = InputBox("เงินที่จะเสี่ยง", "เงินที่จะเสี่ยง", If(IsNumeric(textold), CStr(CDec(textold)), "0"))
         ' InputBox returns an empty string on Cancel, so cancelling leaves the keep value and
         ' totals untouched.
         If kkk = "" Then Exit Sub
@@ -46,7 +46,7 @@ Partial Public Class Formความเสี่ยง
         If sender.name = L2UP_เสี่ยงเสีย.Name Then
             LrunUP_เก็บ.Text = kkk
             คำนวนวิ่งบน()
-        ElseIf sender.name = L2DOWN_ได้.Name Then
+        ElseIf sender.name = L2DOWN_เสีย.Name Then
             LrunDown_เก็บ.Text = kkk
             คำนวนวิ่งล่าง()
 
@@ -120,6 +120,7 @@ Partial Public Class Formความเสี่ยง
         L2UP_in.Text = Format(CDec(moduel2.Ltotal2.Text), "##")
         ' Drops the "เกินเสี่ยง" label text, leaving only the numbers over the limit.
         L2UP_เลข.Text = moduel2.Labelnumover.Text.Replace("เกินเสี่ยง", "")
+        moduel2.Dispose()
         ' Runs only after every label for this bet type has been rewritten.
         sumควมเสี่ยง()
 
@@ -144,6 +145,7 @@ Partial Public Class Formความเสี่ยง
         L2DOWN_per.Text = Format(CDec(moduel2.Ltotal1.Text), "##")
         L2DOWN_in.Text = Format(CDec(moduel2.Ltotal2.Text), "##")
         L2DOWN_เลข.Text = moduel2.Labelnumover.Text.Replace("เกินเสี่ยง", "")
+        moduel2.Dispose()
         sumควมเสี่ยง()
 
     End Sub
@@ -167,6 +169,7 @@ Partial Public Class Formความเสี่ยง
         L3UP_per.Text = Format(CDec(moduel2.Ltotal1.Text), "##")
         L3UP_in.Text = Format(CDec(moduel2.Ltotal2.Text), "##")
         L3UP_เลข.Text = moduel2.Labelnumover.Text.Replace("เกินเสี่ยง", "")
+        moduel2.Dispose()
         sumควมเสี่ยง()
 
     End Sub
@@ -191,6 +194,7 @@ Partial Public Class Formความเสี่ยง
         L3DOWN_per.Text = Format(CDec(moduel2.Ltotal1.Text), "##")
         L3DOWN_in.Text = Format(CDec(moduel2.Ltotal2.Text), "##")
         L3DOWN_เลข.Text = moduel2.Labelnumover.Text.Replace("เกินเสี่ยง", "")
+        moduel2.Dispose()
         sumควมเสี่ยง()
 
     End Sub
