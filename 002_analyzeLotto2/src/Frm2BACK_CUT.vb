@@ -217,8 +217,8 @@ Public Class Frm2BACK_CUT
         End If
 
 
-        ' Stops when the shown net total is exactly "0".
-        If Tnet.Text = "0" Then
+        ' Stops when the shown net total is exactly "0" or empty.
+        If Tnet.Text = "0" OrElse Tnet.Text = "" Then
             MessageBox.Show("ยอดุึรวมเป็น 0 ไม่สามารถทำรายได้", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Exit Sub
