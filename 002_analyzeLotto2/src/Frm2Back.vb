@@ -171,6 +171,9 @@ Public Class Frm2Back
         PanelEx1.Visible = True
         Label1.Text = "ยอดที่ส่งออกหลังจากหักเก็บแล้ว " & Format(keep, "#,##0.00") & " บาท"
         ListViewEx1.BeginUpdate()
+        ' The sorter is removed while rows are added and totalled by index, and set again at the end.
+        Dim savedSorter As System.Collections.IComparer = ListViewEx1.ListViewItemSorter
+        ListViewEx1.ListViewItemSorter = Nothing
         ListViewEx1.Items.Clear()
         Application.DoEvents()
         For i = 0 To 99
@@ -382,6 +385,7 @@ Public Class Frm2Back
 
         End With
         PanelEx1.Visible = False
+        ListViewEx1.ListViewItemSorter = savedSorter
         ListViewEx1.EndUpdate()
     End Sub
     Dim pay, per, keep As Decimal
