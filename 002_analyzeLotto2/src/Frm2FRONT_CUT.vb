@@ -247,7 +247,7 @@ ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
             Exit Sub
         End If
 
-        If Tnet.Text = "0" Then
+        If Tnet.Text = "0" OrElse Tnet.Text = "" Then
             MessageBox.Show("เลือกจ่ายสดเกิน เรียกดูยอดใหม่ แน่ใจไม่?", "ผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End If
