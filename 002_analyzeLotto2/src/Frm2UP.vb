@@ -120,12 +120,12 @@ Public Class Frm2UP
                 If .Tables("data_local").Rows(i).Item("โต๊ด").ToString <> "" Then y1 = CType(.Tables("data_local").Rows(i).Item("โต๊ด"), Decimal)
                 '=======================
 
-                If .Tables("data_local").Rows(i).Item("เลข").ToString.Length <> 2 Then
+                If .Tables("data_local").Rows(i).Item("เลข").ToString.Length <> 2 AndAlso .Tables("data_local").Rows(i).Item("เลข").ToString <> "เหมาบน" Then
                     '....................................................
                     'ตัดไม่เอาเลข 3 ตัว
 
                 ElseIf .Tables("data_local").Rows(i).Item("แทง").ToString <> "เหมา" Then
-                ' Reached only when เลข has two characters and แทง is "เหมา". Every other row adds
+                ' Reached only when เลข has two characters or is "เหมาบน", and แทง is "เหมา". Every other row adds
                 ' nothing. A "รูด" row adds บน to its own number only and is never reversed.
                 ElseIf .Tables("data_local").Rows(i).Item("ประเภท").ToString = "รูด" Then
                     If IsNumeric(pos) Then
@@ -348,7 +348,7 @@ Public Class Frm2UP
                 If .Tables("data_local").Rows(i).Item("โต๊ด").ToString <> "" Then y1 = CType(.Tables("data_local").Rows(i).Item("โต๊ด"), Decimal)
                 '=======================
 
-                If .Tables("data_local").Rows(i).Item("เลข").ToString.Length <> 2 Then
+                If .Tables("data_local").Rows(i).Item("เลข").ToString.Length <> 2 AndAlso .Tables("data_local").Rows(i).Item("เลข").ToString <> "เหมาบน" Then
                     '....................................................
                     'ตัดไม่เอาเลข 3 ตัว
 
