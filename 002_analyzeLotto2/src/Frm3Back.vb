@@ -139,7 +139,7 @@ Public Class Frm3Back
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 4) Then
                 ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 5) Then
-                ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม " & CDec(ListViewEx1.Items(i).SubItems(2).Text)
+                ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 6) Then
                 ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 7) Then
@@ -307,7 +307,7 @@ Public Class Frm3Back
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 4) Then
                 ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 5) Then
-                ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม " & CDec(ListViewEx1.Items(i).SubItems(2).Text)
+                ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 6) Then
                 ListViewEx1.Items(i).SubItems(0).Text = ListViewEx1.Items(i).SubItems(3).Text & " แต้ม" & CDec(ListViewEx1.Items(i).SubItems(2).Text)
             ElseIf (ListViewEx1.Items(i).SubItems(2).Text.Length = 7) Then
