@@ -165,7 +165,7 @@ MY:             'ต่อท้าย
                 End If
             Next
             ' Example: a net of 12345 formats as "12,345.00" and is shown as "12345".
-            Tnet.Text = Format(net, "##,###,###.00").Replace(",", "").Replace(".00", "")
+            Tnet.Text = Format(net, "##,###,##0.00").Replace(",", "").Replace(".00", "")
         End With
 
 
@@ -383,7 +383,7 @@ MY:             'ต่อท้าย
                 End If
                 net += CDec(ListViewEx1.Items(x).SubItems(2).Text)
             Next
-            Tnet.Text = Format(net, "##,###,###.00")
+            Tnet.Text = Format(net, "##,###,##0.00")
 
         End With
 
