@@ -116,9 +116,9 @@ Public Class Frm3Down
                         If .Tables("ตอบ3ตัวล่าง").Rows(Idx)("type").ToString <> "คละ" Then Continue For
                     End If
 
-                    ' ss_bak is added only for เลขตรง rows. คละ rows add ss_lao to the same number
-                    ' further down.
-                    If IsNumeric(.Tables("ตอบ3ตัวล่าง").Rows(Idx)("num")) And .Tables("ตอบ3ตัวล่าง").Rows(Idx)("type").ToString <> "คละ" Then
+                    ' ss_bak is added for เลขตรง and คละ rows. คละ rows also add ss_lao to the same
+                    ' number further down.
+                    If IsNumeric(.Tables("ตอบ3ตัวล่าง").Rows(Idx)("num")) Then
 
                         ' The amount lives as text, so each addition parses it and writes it back.
                         ' That is why every row starts at "0".
@@ -287,7 +287,7 @@ Public Class Frm3Down
                         If .Tables("ตอบ3ตัวล่าง").Rows(Idx)("type").ToString <> "คละ" Then Continue For
                     End If
 
-                    ' Unlike ยอดรวม, ss_bak is added here for คละ rows as well as เลขตรง rows.
+                    ' As in ยอดรวม, ss_bak is added here for คละ rows as well as เลขตรง rows.
                     If IsNumeric(.Tables("ตอบ3ตัวล่าง").Rows(Idx)("num")) Then
                         ListViewEx1.Items(CInt(str)).SubItems(2).Text = CDec(ListViewEx1.Items(CInt(str)).SubItems(2).Text) + brarovan
                         ListViewEx1.Items(CInt(str)).SubItems(0).Text = str & "" & ListViewEx1.Items(CInt(str)).SubItems(2).Text
