@@ -108,9 +108,9 @@ Public Class Frm3Front
                 If .Tables("H1").Rows(i)("pay_10334").ToString <> "" Then Text_pay_10334 = .Tables("H1").Rows(i)("pay_10334")
 
 
-                ' Four-character numbers are skipped here and in the detail list alike, which
-                ' keeps tile totals and detail sums equal.
-                If .Tables("H1").Rows(i)("num").ToString.Length = 4 Then
+                ' Four-character numbers and those shorter than three are skipped here and in the
+                ' detail list alike, which keeps tile totals and detail sums equal.
+                If .Tables("H1").Rows(i)("num").ToString.Length = 4 OrElse .Tables("H1").Rows(i)("num").ToString.Length < 3 Then
 
 
                 ElseIf IsNumeric(Num_Mode) Then   'ถ้าเป็นระบบ  keep2
@@ -119,8 +119,8 @@ Public Class Frm3Front
 
                     ' The first three characters are joined and converted to Integer, so "12345"
                     ' gives row 123 and "012…" gives row 12. The number must be numeric with at
-                    ' least three characters here, since four-character numbers were skipped
-                    ' above.
+                    ' least three characters here, since four-character and shorter numbers were
+                    ' skipped above.
                     Dim Trun_Index As Integer = Num_Mode(0) & Num_Mode(1) & Num_Mode(2)
 
                     ' Items(n) is the row for number n only while rows are in insertion order, so
@@ -247,8 +247,8 @@ Public Class Frm3Front
             If .Tables("H1").Rows(i)("pay").ToString <> "" Then Text_pay = .Tables("H1").Rows(i)("pay")
             If .Tables("H1").Rows(i)("pay_10334").ToString <> "" Then Text_pay_10334 = .Tables("H1").Rows(i)("pay_10334")
 
-            ' Two-character numbers are skipped; only the "F" rate rows below are counted.
-            If .Tables("H1").Rows(i)("num").ToString.Length = 2 Then
+            ' Three-character numbers are skipped; only the "F" rate rows below are counted.
+            If .Tables("H1").Rows(i)("num").ToString.Length = 3 Then
 
                 '-------------
 
@@ -553,7 +553,7 @@ End Sub
                     If .Tables("H1").Rows(i)("pay_10334").ToString <> "" Then Text_pay_10334 = .Tables("H1").Rows(i)("pay_10334")
 
 
-                    If .Tables("H1").Rows(i)("num").ToString.Length = 4 Then
+                    If .Tables("H1").Rows(i)("num").ToString.Length = 4 OrElse .Tables("H1").Rows(i)("num").ToString.Length < 3 Then
 
 
                     ElseIf IsNumeric(Num_Mode) Then 'ถ้าเป็นระบบ  keep2
