@@ -108,7 +108,7 @@ Public Class Frm3TOD_CUT
 
                 ' Only the last three of the four characters form the key, so tickets that share
                 ' them add into one row.
-                numm = SortStringLaos(numm(1) & numm(2) & numm(3))
+                If numm.Length = 4 Then numm = SortStringLaos(numm(1) & numm(2) & numm(3))
 
                 If .Tables("DataAll").Rows(i)("PAY").ToString <> "" Then pay = .Tables("DataAll").Rows(i)("PAY")
                 If .Tables("DataAll").Rows(i)("PER").ToString <> "" Then per = .Tables("DataAll").Rows(i)("PER")
@@ -348,7 +348,7 @@ Public Class Frm3TOD_CUT
         If Sprice = "" Then
         ElseIf CDec(Sprice) > 0 Then
             ' Single quotes in each value are doubled to keep each literal intact.
-            Dim strsq1 = "INSERT INTO `KEEP` ("") VALUES " & _
+            Dim strsq1 = "INSERT INTO `KEEP` VALUES " & _
                         "('" & Replace(SID, "'", "''") & "','" & Replace(Smode, "'", "''") & "','" & Replace(SNUM, "'", "''") & "','" & Replace(Sprice, "'", "''") & "','" & Replace(ccount, "'", "''") & "','" & Replace(ddate, "'", "''") & "')"
             connect(strsq1)
 
