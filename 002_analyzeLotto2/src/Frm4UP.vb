@@ -216,8 +216,8 @@ Public Class Frm4UP
     End Sub
 
     ''' <summary>
-    ''' Builds rows 00 to 99 from two-character records whose NOTE is "บน". Each row then keeps only
-    ''' the part above keep, which is the amount to pass on.
+    ''' Builds rows 00 to 99 from two-character and "กลับ" records whose NOTE is "บน". Each row
+    ''' then keeps only the part above keep, which is the amount to pass on.
     ''' </summary>
     Public Sub ยอดส่งออก()
 
@@ -261,7 +261,7 @@ Public Class Frm4UP
             End If
 
 
-            If ds.Tables(TABLE).Rows(i)("NUMBER").ToString.Length <> 2 Then
+            If ds.Tables(TABLE).Rows(i)("NUMBER").ToString.Length <> 2 AndAlso ds.Tables(TABLE).Rows(i)("NUMBER").ToString <> "กลับ" Then
 
 
             Else
