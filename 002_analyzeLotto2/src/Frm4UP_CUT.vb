@@ -223,8 +223,8 @@ Public Class Frm4UP_CUT
 
     ''' <summary>
     ''' Two-digit version, rows 00 to 99 with index = number. Only "2top" rows with two-character
-    ''' num are counted. Unlike ยอดรวม, there is no group_only override and no keepname deduction:
-    ''' one keep applies to every number.
+    ''' num or the all-doubles code "*1*" are counted. Unlike ยอดรวม, there is no group_only
+    ''' override and no keepname deduction: one keep applies to every number.
     ''' </summary>
     Sub ยอดส่งออก()
         PanelEx1.Text = ("กำลังคำนวณ")
@@ -262,7 +262,7 @@ Public Class Frm4UP_CUT
                 price_right = DBtotal.Tables("lotto").Rows(i)("re_amount")
             End If
 
-            If DBtotal.Tables("lotto").Rows(i)("num").ToString.Length <> 2 Then
+            If DBtotal.Tables("lotto").Rows(i)("num").ToString.Length <> 2 AndAlso DBtotal.Tables("lotto").Rows(i)("num").ToString <> "*1*" Then
             Else
                 If DBtotal.Tables("lotto").Rows(i)("type_lotto").ToString = "2top" Then
 
@@ -427,7 +427,7 @@ Public Class Frm4UP_CUT
     End Sub
 
     ''' <summary>
-    ''' Confirms first, then stops when Tnet reads exactly "0". Otherwise it saves every row with a
+    ''' Confirms first, then stops when Tnet shows a zero total. Otherwise it saves every row with a
     ''' positive amount under one sheet ID as modey "22", count "1" and today's date.
     ''' </summary>
     Sub CUT()
@@ -436,7 +436,7 @@ Public Class Frm4UP_CUT
                          MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
-        If Tnet.Text = "0" Then
+        If Tnet.Text.Replace("ต", "").Trim() = "0" Then
             MessageBox.Show("ไม่มียอดให้ keep", "แสดงยอด", _
                          MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
