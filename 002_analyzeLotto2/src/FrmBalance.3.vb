@@ -90,6 +90,7 @@ Partial Public Class FrmBalance
         ' load_WIN must run before them because their queries filter on DAteWin.
         Clear()
         load_WIN()
+        If winNumMissing Then Exit Sub
         setArry()
         setArry2()
         runall()
@@ -103,7 +104,9 @@ Partial Public Class FrmBalance
 
 
 #Region "load_WIN & create range"
+    Private winNumMissing As Boolean
     Public Sub load_WIN()
+        winNumMissing = False
         ' Dates are stored 543 years ahead of the Gregorian year, so they are shifted back before
         ' use. Only the newest row (highest id) is used.
         Dim ds As DataSet = connect("select WIN_NUM,ประกาศครั้งที่,date_add(`วันที่ประกาศ`,Interval -543 year) as `วันที่ประกาศ` from t_pattern order by id desc")
@@ -112,7 +115,7 @@ Partial Public Class FrmBalance
             ' The culture is switched to en-US so "yyyy" prints a Gregorian year; it is switched
             ' back to th-TH afterwards. If the conversion throws, the culture stays en-US.
             My.Application.ChangeCulture("en-US")
-            DAteWin = Format(DateTime.FromOADate(ds.Tables(0).Rows(0).Item("วันที่ประกาศ")), "yyyy-MM-dd")
+            DAteWin = Format(CDate(ds.Tables(0).Rows(0).Item("วันที่ประกาศ")), "yyyy-MM-dd")
             My.Application.ChangeCulture("th-TH")
             ' A number set on the form replaces the loaded one, but the date still comes from the
             ' newest t_pattern row.
@@ -121,7 +124,8 @@ Partial Public Class FrmBalance
             End If
         Else
             MessageBox.Show("ไม่พบเลขออก..", "แจ้งข่าว", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ' StartAll still runs the remaining steps after this returns.
+            ' StartAll stops after this returns.
+            winNumMissing = True
             Me.Close()
             Exit Sub
         End If
@@ -183,7 +187,7 @@ Partial Public Class FrmBalance
             End If
 
 
-            รวมยอด.Text = Format(CType(รวมยอด.Text, Decimal) + total_price, "N").Replace(".00", "").Replace(".50", "½")
+            รวมยอด.Text = Format(CType(รวมยอด.Text.Replace("½", ".50"), Decimal) + total_price, "N").Replace(".00", "").Replace(".50", "½")
 
             con = ds.Tables(0).Rows(row).Item("ชื่อเซียน") & "" & ds.Tables(0).Rows(row).Item("user_id")
             count += 1
@@ -220,17 +224,17 @@ Partial Public Class FrmBalance
                 ListView2.Items(row - num_row).SubItems.Add(Format(WIN, "N").Replace(".00", "").Replace(".50", "½"))
                 ListView2.ForeColor = Color.DarkGreen
 
-                SEND_WIN.Text = Format(CType(SEND_WIN.Text, Decimal) + (WIN * ds.Tables(0).Rows(row).Item(6)), "N").Replace(".00", "").Replace(".50", "½")
+                SEND_WIN.Text = Format(CType(SEND_WIN.Text.Replace("½", ".50"), Decimal) + (WIN * ds.Tables(0).Rows(row).Item(6)), "N").Replace(".00", "").Replace(".50", "½")
             Else
                 num_row = num_row + 1
             End If
 
-            SEND_ชุด.Text = Format(CType(SEND_ชุด.Text, Decimal) + ds.Tables(0).Rows(row).Item(6), "N").Replace(".00", "").Replace(".50", "½")
+            SEND_ชุด.Text = Format(CType(SEND_ชุด.Text.Replace("½", ".50"), Decimal) + ds.Tables(0).Rows(row).Item(6), "N").Replace(".00", "").Replace(".50", "½")
             ' These are recalculated on every row, so only the values after the last row are
             ' final. For example, 10 sets × 80 gives 800, and with a 25 share the net is 800 − 200
             ' = 600.
-            SEND_PRICE_TOTAL.Text = Format(CType(SEND_ชุด.Text, Decimal) * CType(SEND_PRICE.Text, Decimal), "N").Replace(".00", "").Replace(".50", "½")
-            SEND_DIS_PRICE.Text = Format(CType(SEND_PRICE_TOTAL.Text, Decimal) - (CType(SEND_PRICE_TOTAL.Text, Decimal) * CType(SEND_PER.Text, Decimal)) / 100, "N").Replace(".00", "").Replace(".50", "½")
+            SEND_PRICE_TOTAL.Text = Format(CType(SEND_ชุด.Text.Replace("½", ".50"), Decimal) * CType(SEND_PRICE.Text.Replace("½", ".50"), Decimal), "N").Replace(".00", "").Replace(".50", "½")
+            SEND_DIS_PRICE.Text = Format(CType(SEND_PRICE_TOTAL.Text.Replace("½", ".50"), Decimal) - (CType(SEND_PRICE_TOTAL.Text.Replace("½", ".50"), Decimal) * CType(SEND_PER.Text.Replace("½", ".50"), Decimal)) / 100, "N").Replace(".00", "").Replace(".50", "½")
 
         Next
     End Sub
