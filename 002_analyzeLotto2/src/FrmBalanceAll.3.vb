@@ -77,6 +77,7 @@ Partial Public Class FrmBalanceAll
             NR1 = Math.Floor(CInt(WIN_NUM_T1) / 100)
             NR2 = CInt(WIN_NUM_T1) - (NR1 * 100)
 
+            SyncLock DG
             If (กำไร < 0) Then
                 DG.SetCellStyle(NR1, NR2, "RedColumn")
                 DG(NR1, NR2) = WIN_NUM_T1 + " : " + Format(กำไร, "#,##0")
@@ -114,6 +115,7 @@ Partial Public Class FrmBalanceAll
                 WIN_Min = Math.Min(WIN_Min, กำไร)
 
             End If
+            End SyncLock
         Next
     End Sub
 
@@ -167,6 +169,7 @@ Partial Public Class FrmBalanceAll
             NR1 = Math.Floor(CInt(WIN_NUM_T2) / 100)
             NR2 = CInt(WIN_NUM_T2) - (NR1 * 100)
 
+            SyncLock DG
             If (กำไร < 0) Then
                 DG.SetCellStyle(NR1, NR2, "RedColumn")
                 DG(NR1, NR2) = WIN_NUM_T2 + " : " + Format(กำไร, "#,##0")
@@ -198,6 +201,7 @@ Partial Public Class FrmBalanceAll
                 DG2.SetCellStyle(CInt(WIN_NUM_T2) + 1, 2, "SellColumn_On")
 
             End If
+            End SyncLock
         Next
     End Sub
 
