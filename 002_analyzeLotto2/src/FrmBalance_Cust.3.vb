@@ -61,7 +61,8 @@ Partial Public Class FrmBalance_Cust
         ' Insert when no row has this cust_id, otherwise update it.
         If dataset1.Tables(0).Rows.Count = 0 Then
             strQuery = "INSERT INTO customers ("
-            strQuery &= "cust_name"
+            strQuery &= "cust_id"
+            strQuery &= ",cust_name"
             strQuery &= ",balance"
             strQuery &= ",cust_price"
             strQuery &= ",cust_discount"
@@ -77,6 +78,7 @@ Partial Public Class FrmBalance_Cust
             strQuery &= ",PRICE_2หลังกลับ"
             strQuery &= ") VALUES ("
             strQuery &= "'" & EscapeSql(CUST_ID) & "'"
+            strQuery &= ",'" & EscapeSql(CUST_ID) & "'"
             strQuery &= ",'" & EscapeSql(strBalance) & "'"
             strQuery &= ",'" & EscapeSql(ราคา.Text) & "'"
             ' This keeps only the text after the first ")", so "(x) 20" becomes "20". With no ")",
@@ -215,6 +217,8 @@ Partial Public Class FrmBalance_Cust
         ' Clear must run first so every total starts from zero.
         Call Clear()
         Call load_WIN()
+        ' load_WIN closes the form when there is no result, so stop here in that case.
+        If winNumMissing Then Exit Sub
         Call setArry()
         Call runall()
 
@@ -222,7 +226,9 @@ Partial Public Class FrmBalance_Cust
 
         PanelEx3.Visible = False
     End Sub
+    Private winNumMissing As Boolean
     Sub load_WIN()
+        winNumMissing = False
         Dim dataset1 As DataSet
         dataset1 = connect("select * from win order by win_date desc")
         If dataset1.Tables(0).Rows.Count <> 0 Then
@@ -238,6 +244,7 @@ Partial Public Class FrmBalance_Cust
         Else
             MessageBox.Show("ไม่มีผลรางวัล..." & vbCrLf & "กรุณาใส่ผลรางวัลก่อน", "ไม่พบผลรางวัล", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Exit Sub keeps LabelWin from being set when there is no result.
+            winNumMissing = True
             Me.Close()
             Exit Sub
         End If
