@@ -30,9 +30,9 @@ Partial Public Class FrmBalance_Cust
             If nw <> 0 Then
                 DataGridView1.Rows.Add(1)
                 DataGridView1.Item(0, DataGridView1.Rows.Count - 1).Value = sumx
-                DataGridView1.Item(1, DataGridView1.Rows.Count - 1).Value = Format(nw, "#,###.0").Replace(".00", "").Replace("00", "")
+                DataGridView1.Item(1, DataGridView1.Rows.Count - 1).Value = Format(nw, "#,###.0").Replace(".00", "")
                 ' The group total times the rate, e.g. 150 × 0.8 = 120.
-                DataGridView1.Item(2, DataGridView1.Rows.Count - 1).Value = Format(nw * CDec(ราคา.Text), "#,##0").Replace(".00", "").Replace("00", "")
+                DataGridView1.Item(2, DataGridView1.Rows.Count - 1).Value = Format(nw * CDec(ราคา.Text), "#,##0").Replace(".00", "")
             End If
         Next
         For index As Integer = 0 To ds.Tables(0).Rows.Count - 1
@@ -63,9 +63,9 @@ Partial Public Class FrmBalance_Cust
                         Exit For
                     End If
                 Next
-                Me.ListView1.Items(index - sameid).SubItems.Add(Format(b1 * a, "#,##0").Replace(".00", "").Replace("00", ""))
+                Me.ListView1.Items(index - sameid).SubItems.Add(Format(b1 * a, "#,##0").Replace(".00", ""))
                 Me.ListView1.Items(index - sameid).SubItems.Add(s)
-                Me.ListView1.Items(index - sameid).SubItems.Add(Format(b1, "#,##0").Replace(".00", "").Replace("00", ""))
+                Me.ListView1.Items(index - sameid).SubItems.Add(Format(b1, "#,##0").Replace(".00", ""))
                 Me.ListView1.ForeColor = Color.Red
 
                 For index2 As Integer = 0 To DataGridView1.Rows.Count - 1
@@ -95,7 +95,7 @@ Partial Public Class FrmBalance_Cust
                             tu = 12
                         End If
                         If tu <> -1 Then
-                            DataGridView1.Item(tu, index2).Value = Format(Cdec0(CStr(DataGridView1.Item(tu, index2).Value)) + Cdec0(CStr(a)), "#,##0").Replace(".00", "").Replace("00", "")
+                            DataGridView1.Item(tu, index2).Value = Format(Cdec0(CStr(DataGridView1.Item(tu, index2).Value)) + Cdec0(CStr(a)), "#,##0").Replace(".00", "")
                         End If
                         Exit For
                     End If
@@ -103,7 +103,7 @@ Partial Public Class FrmBalance_Cust
             Else
                 sameid += 1
             End If
-            รวมยอด.Text = Format(CDec(รวมยอด.Text) + a, "#,##0").Replace(".00", "").Replace("00", "")
+            รวมยอด.Text = Format(CDec(รวมยอด.Text) + a, "#,##0").Replace(".00", "")
             i = ds.Tables(0).Rows(index)("PAID1") & "-" & ds.Tables(0).Rows(index)("EXP1_NUM")
             j += 1
 
