@@ -79,12 +79,12 @@ Partial Public Class FrmBalance_Cust
         ' Red marks a negative balance, meaning the dealer is owed.
         If CDec(balance.Text) < 0 Then
             balance.BackColor = Color.Red
-            balance.Text = balance.Text.Replace("", "")
+            balance.Text = balance.Text.Replace("-", "")
             Labelสรุป.Text = "เหลือยอดให้เจ้ามือ"
             ' If nothing is selected in ListView2, the error is swallowed and the summary row is
             ' left unchanged.
             Try
-                ListView2.SelectedItems(0).SubItems(2).Text = "" & balance.Text
+                ListView2.SelectedItems(0).SubItems(2).Text = "-" & balance.Text
                 ListView2.SelectedItems(0).ForeColor = Color.Red
             Catch ex As Exception
 

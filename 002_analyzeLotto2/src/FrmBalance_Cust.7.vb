@@ -328,8 +328,8 @@ Partial Public Class FrmBalance_Cust
 
         Dim TatolBalance As String = ""
 
-        ' Zero counts as money to receive. CDec throws if balance holds no number.
-        If CDec(balance.Text) < 0 Then
+        ' SUM_WON shows a negative balance without its sign, in red. Zero counts as money to receive.
+        If balance.BackColor = Color.Red Then
             TatolBalance = "จ่ายลูกค้า"
         Else
             TatolBalance = "รับยอดลูกค้า"
