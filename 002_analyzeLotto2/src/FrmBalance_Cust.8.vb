@@ -46,8 +46,12 @@ Partial Public Class FrmBalance_Cust
             ListView2.SelectedItems(0).BackColor = Color.LightGreen
 
             ' These calls are reached only after the selected item was read without error.
-            Clear()
-            StartAll()
+            Try
+                Clear()
+                StartAll()
+            Catch ex2 As Exception
+                MessageBox.Show(ex2.Message)
+            End Try
         Catch ex As Exception
         End Try
 
