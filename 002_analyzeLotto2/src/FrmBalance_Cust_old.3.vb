@@ -39,7 +39,7 @@ Partial Public Class FrmBalance_Cust_old
                 & "'" & MySqlHelper.EscapeString(CUST_ID) & "'" _
                 & ",'" & blan & "'" _
                 & ",'" & ราคา.Text & "'" _
-                & ",'" & Trim(ส่วนลด.Text.Substring(ส่วนลด.Text.IndexOf("ส.") + 1)) & "'" _
+                & ",'" & Trim(If(ส่วนลด.Text.Contains("ส."), ส่วนลด.Text.Substring(ส่วนลด.Text.IndexOf("ส.") + 2), ส่วนลด.Text)) & "'" _
                 & ",'" & PRICE_4ตรง.Text & "'" _
                 & ",'" & PRICE_4โต๊ด.Text & "'" _
                 & ",'" & PRICE_3หน้า.Text & "'" _
@@ -60,7 +60,7 @@ Partial Public Class FrmBalance_Cust_old
             Dim str As String = "UPDATE custdiy SET " _
                 & "BALANCE = '" & blan & "'" _
                 & ",PRICE = '" & ราคา.Text & "'" _
-                & ",DISCOUNT = '" & Trim(ส่วนลด.Text.Substring(ส่วนลด.Text.IndexOf("ส.") + 1)) & "'" _
+                & ",DISCOUNT = '" & Trim(If(ส่วนลด.Text.Contains("ส."), ส่วนลด.Text.Substring(ส่วนลด.Text.IndexOf("ส.") + 2), ส่วนลด.Text)) & "'" _
                 & ",P_4ตรง = '" & PRICE_4ตรง.Text & "'" _
                 & ",P_4โต๊ด = '" & PRICE_4โต๊ด.Text & "'" _
                 & ",P_3บน = '" & PRICE_3หน้า.Text & "'" _
@@ -198,6 +198,7 @@ Partial Public Class FrmBalance_Cust_old
         ' before the winning number is read and the figures are rebuilt.
         Clear()
         load_WIN()
+        If winNumMissing Then Exit Sub
         setArry()
         runall()
         SUM_WON()
@@ -207,13 +208,18 @@ Partial Public Class FrmBalance_Cust_old
 
     End Sub
 
+    Private winNumMissing As Boolean
+
     Sub load_WIN()
+
+        winNumMissing = False
 
         ' Newest draw first. Only row 0 is used.
         Dim ds As DataSet = connect("SELECT * FROM win order by WIN_DATE DESC")
 
         If ds.Tables(0).Rows.Count = 0 Then
             MessageBox.Show("---- ยังไม่กำหนดผลรางวัล ----", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            winNumMissing = True
             Me.Close()
             Exit Sub
         End If
