@@ -82,9 +82,10 @@ Partial Public Class FrmBalance_Cust_old
                 Dim k As Integer = 0
                 For k = 0 To WIN_ALL.Count - 1
                     ' The first WIN_ALL entry that contains str12 supplies the payout rate from
-                    ' its first seven characters. If no entry matches, pay1 stays 0.
+                    ' up to seven characters before str12. If no entry matches, pay1 stays 0.
                     If WIN_ALL(k).ToString.IndexOf(str12) <> -1 Then
-                        pay1 = WIN_ALL(k).ToString.Substring(0, 7)
+                        Dim rate As String = WIN_ALL(k).ToString
+                        Decimal.TryParse(rate.Substring(0, Math.Min(7, rate.IndexOf(str12))), pay1)
                         Exit For
                     End If
                 Next
