@@ -42,7 +42,7 @@ Partial Public Class FrmBalance_Cust_old
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
         FrmWinLaos.ShowDialog()
-        connect("SELECT * FROM data_tod_laos;< WHERE WIN_NUM <> '' ")
+        connect("SELECT * FROM data_tod_laos WHERE WIN_NUM <> '' ")
         ' Column 2 text and the row colours are cleared so StartAll redraws the marks from a blank
         ' state.
         For i As Integer = 0 To ListView2.Items.Count - 1
@@ -153,6 +153,9 @@ Partial Public Class FrmBalance_Cust_old
         FrmPrint.CrystalReportViewer1.ReportSource = s
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        s.Close()
+        s.Dispose()
     End Sub
 
     Private Sub ListView2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.SelectedIndexChanged
@@ -176,7 +179,7 @@ Partial Public Class FrmBalance_Cust_old
             StartAll()
 
         Catch ex As Exception
-
+            If ListView2.SelectedItems.Count > 0 Then MessageBox.Show(ex.Message)
         End Try
 
     End Sub
