@@ -28,6 +28,7 @@ Public Class FrmDelete2
             ' kept.
             objWriter1.AutoFlush = True
             Dim sText As String = ""
+            Try
 
             Dim ds As DataSet = connect("select * from tb_Lottonumbers order by DateTime ASC")
             Dim UserDeleted As DataSet = connect("select * from tb_useredited")
@@ -45,21 +46,26 @@ Public Class FrmDelete2
                         Exit For
                     End If
                 Next
-                objWriter1.WriteLine("insert into tb_Lottonumbers values(null," & ds.Tables(0).Rows(i)("Day") & "," & _
-                                ds.Tables(0).Rows(i)("Month").ToString() & "," & _
-                                                      ds.Tables(0).Rows(i)("Years") & "," & _
-                                                      ds.Tables(0).Rows(i)("Time").ToString() & "," & _
-                                                      ds.Tables(0).Rows(i)("Weeks") & "," & _
-                                                      ds.Tables(0).Rows(i)("numbers") & "," & _
-                                                      ds.Tables(0).Rows(i)("Money") & "," & _
-                                                      ds.Tables(0).Rows(i)("Number") & "," & _
-                                                      ds.Tables(0).Rows(i)("DateTime") & "," & _
-                                                                           Name & "," & _
-                                                      Number & "," & _
-                                                      Money & "','',0)")
+                objWriter1.WriteLine("insert into tb_Lottonumbers values(null," & SqlText(ds.Tables(0).Rows(i)("Day")) & "," & _
+                                SqlText(ds.Tables(0).Rows(i)("Month")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("Years")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("Time")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("Weeks")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("numbers")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("Money")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("Number")) & "," & _
+                                                      SqlText(ds.Tables(0).Rows(i)("DateTime")) & "," & _
+                                                                           SqlText(Name) & "," & _
+                                                      SqlText(Number) & "," & _
+                                                      SqlText(Money) & ",'',0)")
 
             Next
-            objWriter1.Close()
+            Catch
+                Me.Cursor = Cursors.Default
+                Throw
+            Finally
+                objWriter1.Close()
+            End Try
             CheckBox5.ForeColor = Color.Red
             PictureBox5.Visible = True
             ' The handler blocks the UI thread, so DoEvents is needed to paint the red text and
@@ -73,7 +79,7 @@ Public Class FrmDelete2
         ' Each step depends only on its own checkbox; any mix can run.
         If CheckBox2.Checked = True Then
             LOG("ฐานข้อมูลโปรแกรม LottoAnalyze", True)
-            connect("Delete FROM Lottonumbers")
+            connect("Delete FROM tb_Lottonumbers")
             CheckBox2.ForeColor = Color.Red
             Dim รหัสเครื่องหลัก As String = ชื่อเครื่องหลัก
             If รหัสเครื่องหลัก.Length > 20 Then
@@ -136,6 +142,13 @@ Public Class FrmDelete2
         Me.Close()
     End Sub
 #End Region
+
+    Private Function SqlText(ByVal value As Object) As String
+        If TypeOf value Is Date Then
+            value = CDate(value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        End If
+        Return "'" & Convert.ToString(value).Replace("'", "''") & "'"
+    End Function
 
 
 End Class
