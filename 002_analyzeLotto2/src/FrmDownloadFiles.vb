@@ -28,7 +28,7 @@ Public Class FrmDownloadFiles
     Private Sub client_ProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim percentage As Double = bytesIn / totalBytes * 100
+        Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
 
 
         ProgressBarX1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
@@ -38,6 +38,14 @@ Public Class FrmDownloadFiles
     End Sub
 
     Private Sub client_DownloadCompleted(ByVal sender As Object, ByVal e As AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            ISLoading = False
+            Label1.Text = "Download Failed"
+            PanelDownload.Visible = False
+            If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message)
+            CheckFilesdownloads()
+            Return
+        End If
         Try
             System.IO.File.Move(Path + F_NAME, Path + "\HTML\" + F_NAME)
         Catch ex As Exception
@@ -218,7 +226,7 @@ Public Class FrmDownloadFiles
     End Sub
 
     Private Sub ButtonX8_Click(sender As Object, e As EventArgs) Handles ButtonX8.Click
-        DL("http://css.files.example/lotto_cpl.min.css", sender.Location.X, sender.Location.Y)
+        DL("http://css.files.example/jquery.mobile-1.1.0.min.css", sender.Location.X, sender.Location.Y)
     End Sub
 
     Private Sub ButtonX6_Click(sender As Object, e As EventArgs) Handles ButtonX6.Click
