@@ -44,7 +44,7 @@ Public Class FrmFindCust
 
             ' SubItems(1) holds CUST_NAME, the value copied into LabelX2 and returned as CUST_ID.
             Call ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(dt.Tables(0).Rows(nu).Item("CUST_NAME"))
-            Call ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(dt.Tables(0).Rows(nu).Item("memo"))
+            Call ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("" & dt.Tables(0).Rows(nu).Item("memo"))
             ListView1.Items(ListView1.Items.Count - 1).ImageIndex = 0
         Next
 
