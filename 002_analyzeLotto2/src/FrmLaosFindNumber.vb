@@ -10,7 +10,7 @@ Public Class FrmLaosFindNumber
         If keyData = Keys.Escape Then
             Me.Close()
         ElseIf keyData = Keys.F1 Then
-            ButtonX2_Click(Nothing, Nothing)
+            ButtonX2_Click_1(Nothing, Nothing)
         ElseIf keyData = Keys.F2 Then
             SortNum(ListView1)
         End If
