@@ -48,8 +48,8 @@ Public Class FrmLog
         ListView1.Items.AddRange(listi.ToArray())
         ListView1.ResumeLayout()
         Try
-            ' With no rows the index is -1, so the exception is ignored.
-            ListView1.EnsureVisible(ListView1.Items.Count - 1)
+            ' The newest row is the first; with no rows the exception is ignored.
+            ListView1.EnsureVisible(0)
         Catch ex As Exception
         End Try
     End Sub
@@ -62,8 +62,8 @@ Public Class FrmLog
 
             ' The first column is zero-width and holds lastid; the visible number comes from the
             ' next line.
-            ListView1.Items.Add(lastid)
-            Dim i = ListView1.Items.Count - 1
+            ListView1.Items.Insert(0, CStr(lastid))
+            Dim i = 0
             ListView1.Items(i).SubItems.Add(dtset1.Tables(0).Rows(i2)("id"))
             ListView1.Items(i).SubItems.Add(dtset1.Tables(0).Rows(i2)("dddd"))
             ListView1.Items(i).SubItems.Add(dtset1.Tables(0).Rows(i2)("spc"))
