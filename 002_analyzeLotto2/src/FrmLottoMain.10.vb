@@ -29,9 +29,10 @@ Partial Public Class FrmLottoMain
         ' Value rises by one per row before that row's work, so it ends exactly at Maximum. With
         ' zero rows the loop never runs and the panel is hidden again at once.
         ProgressBarX1.Maximum = ds.Tables(0).Rows.Count
+        Dim failedRows As String = ""
         For I = 0 To ds.Tables(0).Rows.Count - 1
-            ' A row that throws is skipped silently and the loop moves on, so a partly failed run
-            ' still finishes and gives no per-row report.
+            ' A row that throws is skipped and the loop moves on, so a partly failed run still
+            ' finishes. The failed rows are listed once the run ends.
             Try
                 ProgressBarX1.Value += 1
                 LabelX16.Text = "กำลังแก้ไข" & ds.Tables(0).Rows(I)("id") & " " & ds.Tables(0).Rows(I)("NAME")
@@ -51,11 +52,14 @@ Partial Public Class FrmLottoMain
                 Frm.Show()
                 Frm.Close()
             Catch ex As Exception
-
+                failedRows &= ds.Tables(0).Rows(I)("id") & " " & ds.Tables(0).Rows(I)("NAME") & " : " & ex.Message & vbCrLf
             End Try
         Next
         frmMain1.TopMost = False
         PanelEx7.Visible = False
+        If failedRows <> "" Then
+            MessageBox.Show(failedRows, "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         set_cust_doIT()
     End Sub
 
