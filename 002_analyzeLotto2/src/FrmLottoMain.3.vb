@@ -72,9 +72,9 @@ Partial Public Class FrmLottoMain
                 Do
                     cc = connect("select max(round) from round_time")
                     ' "max(round)" is the column name MySQL gives the unaliased expression. If
-                    ' round_time is empty, the value is NULL and CInt throws. The empty Catch then
-                    ' leaves the loop and loading carries on.
-                    If CInt(cc.Tables(0).Rows(0)("max(round)")) <= 3 Then
+                    ' round_time is empty, the value is NULL, which counts as no rounds. A
+                    ' failing query shows its error in the Catch and loading stops.
+                    If IsDBNull(cc.Tables(0).Rows(0)("max(round)")) OrElse CInt(cc.Tables(0).Rows(0)("max(round)")) <= 3 Then
                         MessageBox.Show("โปรดตรวจสอบรายวันขายในเมนูสมาชิกและพิมพ์รายงาน > ตั้งค่ารอบส่ง credit", "**แจ้งเตือน**", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                         FrmSettingsReport.ShowDialog()
@@ -83,6 +83,8 @@ Partial Public Class FrmLottoMain
                     End If
                 Loop
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
 
         Else
