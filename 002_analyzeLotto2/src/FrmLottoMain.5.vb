@@ -29,7 +29,7 @@ Partial Public Class FrmLottoMain
 
         ' Values are matched to columns by position only. Both lists hold 49 entries, so adding,
         ' removing or moving a column needs the same change at the same place in the value list.
-        Dim strSQL As String = "insert into lotto(lotto_open,lotto_open_END,lotto_direction_spSTATUS,lotto_direction_debtSTATUS"
+        Dim strSQL As String = "insert into lotto(id,lotto_name,lotto_house,lotto_tambon"
         strSQL += ",lotto_amper"
         strSQL += ",lotto_province"
         strSQL += ",lotto_tel"
@@ -81,7 +81,7 @@ Partial Public Class FrmLottoMain
         strSQL += " value"
         strSQL += "("
         ' This value is added without quotes or escaping, so get_id must return text that is
-        ' already a valid SQL literal. It lands in the first column, lotto_open.
+        ' already a valid SQL literal. It lands in the first column, id.
         strSQL &= get_id("lotto", "id")
         ' Every text box value is escaped and wrapped in single quotes, so numeric rates are sent
         ' as strings and converted by the column type.
