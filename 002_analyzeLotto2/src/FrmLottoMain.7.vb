@@ -164,7 +164,7 @@ Partial Public Class FrmLottoMain
         ButtonX4.Checked = False
         If textsearch = "" Then Exit Sub
         If IsNumeric(textsearch) Then
-            DS = connect("SELECT customer.* FROM customer WHERE Branch_ID = " & Branch_ID & " AND code = " & textsearch)
+            DS = connect("SELECT customer.* FROM customer WHERE Branch_ID = " & Branch_ID & " AND code = '" & MySqlHelper.EscapeString(textsearch) & "'")
             If DS.Tables(0).Rows.Count = 0 Then
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการค้นหา " & textsearch)
                 Exit Sub
@@ -225,6 +225,7 @@ Partial Public Class FrmLottoMain
         If resultyes = DialogResult.Yes Then
             Dim myFrmWin = New FrmWin()
             myFrmWin.ShowDialog()
+            myFrmWin.Dispose()
             Call LOG("ติดต่อเจ้าหน้าที่บริษัทเบอร์โทร:", True)
 
             If RadioButton3.Checked = True Then
@@ -245,6 +246,7 @@ Partial Public Class FrmLottoMain
             DSCUS = connect("SELECT customer.* FROM customer WHERE Branch_ID = " & Branch_ID)
             ProgressBarX1.Maximum = DSCUS.Tables(0).Rows.Count
             Dim I As Integer = 0
+            Dim failedRows As String = ""
             For I = 0 To DSCUS.Tables(0).Rows.Count - 1
                 Try
                     ProgressBarX1.Value += 1
@@ -272,10 +274,14 @@ Partial Public Class FrmLottoMain
                         frmF5New.Dispose()
                     End If
                 Catch ex As Exception
+                    failedRows &= LabelX16.Text & " : " & ex.Message & vbCrLf
                 End Try
             Next
             frmMain1.TopMost = False
             PanelEx7.Visible = False
+            If failedRows <> "" Then
+                MessageBox.Show(failedRows, "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             F6()
         End If
     End Sub
