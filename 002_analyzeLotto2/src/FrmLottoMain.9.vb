@@ -181,47 +181,63 @@ Partial Public Class FrmLottoMain
       End If
     ElseIf T2UP_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      ' The _UN branches have no empty check. The query, the message and the field write run even
-      ' when textsearch is empty, which queries for UN = '' and sets the field to an empty string.
+      ' An empty textsearch (the picker closed without a choice) leaves the grid and the field as
+      ' they were, here and in the other _UN branches.
       ' UN is matched with = rather than LIKE, so only an exact set matches.
-      connect("SELECT * FROM T2UP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      T2UP_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM T2UP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        T2UP_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf T3UP_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM T3UP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      T3UP_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM T3UP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        T3UP_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf T2DOwn_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM T2DOwn_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      T2DOwn_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM T2DOwn_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        T2DOwn_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf T3Down_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM T3Down_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      T3Down_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM T3Down_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        T3Down_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf Ttod_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM Ttod_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      Ttod_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM Ttod_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        Ttod_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf TrunUP_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM TrunUP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      TrunUP_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM TrunUP_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        TrunUP_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf TrunDown_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM TrunDown_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      TrunDown_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM TrunDown_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        TrunDown_UN.Text = FrmSetPercent.textsearch
+      End If
     ElseIf Ttod2_UN.Focused Then
       FrmSetPercent.ShowDialog()
-      connect("SELECT * FROM Ttod2_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
-      MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
-      Ttod2_UN.Text = FrmSetPercent.textsearch
+      If FrmSetPercent.textsearch <> "" Then
+        connect("SELECT * FROM Ttod2_UN WHERE UN = '" & Replace(FrmSetPercent.textsearch, "'", "''") & "' AND Branch_ID = " & Branch_ID)
+        MessageBox.Show("ได้ดึงเลขความน่าจะเป็นที่ต้องการลง Grid เรียบร้อยแล้ว")
+        Ttod2_UN.Text = FrmSetPercent.textsearch
+      End If
     Else
       ' Any other focused control gets this error, and nothing is loaded into the grid or written
       ' to a field.
