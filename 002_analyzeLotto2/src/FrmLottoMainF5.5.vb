@@ -250,22 +250,22 @@ Partial Public Class FrmLottoMainF5
 
     Private Sub DataGridView1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DataGridView1.Paint
 
-        Dim stringFormat As New StringFormat
+        Using stringFormat As New StringFormat, headerFont As New Font("Tahoma", 12, FontStyle.Bold), greenBrush As New SolidBrush(Color.LightGreen), pinkBrush As New SolidBrush(Color.LightPink)
 
         stringFormat.Alignment = StringAlignment.Center
 
 
         ' Row index -1 returns the header cell of column 1.
         Dim r1 As Rectangle = DataGridView1.GetCellDisplayRectangle(1, -1, True)
-        Dim r1_width As Integer = DataGridView1.Columns(1).Width
+        Dim r1_width As Integer = DataGridView1.Columns(2).Width
         r1.X += 1
         r1.Y += 1
         ' The 1-pixel inset on each side keeps the fill inside the header grid lines.
         r1.Width = r1.Width + r1_width - 2
         ' The upper half only, so the lower half stays free for each column's own caption.
         r1.Height = r1.Height / 2 - 2
-        e.Graphics.FillRectangle(New SolidBrush(Color.LightGreen), r1)
-        e.Graphics.DrawString("sumitigia_p_dng", New Font("Tahoma", 12, FontStyle.Bold), Brushes.Black, r1, stringFormat)
+        e.Graphics.FillRectangle(greenBrush, r1)
+        e.Graphics.DrawString("sumitigia_p_dng", headerFont, Brushes.Black, r1, stringFormat)
         ' This rectangle starts at column 3 and is widened by columns 4 through 12. Adding or
         ' moving columns requires changing this sum.
         Dim r As Rectangle = DataGridView1.GetCellDisplayRectangle(3, -1, True)
@@ -277,8 +277,9 @@ Partial Public Class FrmLottoMainF5
         r.Y += 1
         r.Width = r.Width + r2_wid - 2
         r.Height = r.Height / 2 - 2
-        e.Graphics.FillRectangle(New SolidBrush(Color.LightPink), r)
-        e.Graphics.DrawString("phsinhtinchi", New Font("Tahoma", 12, FontStyle.Bold), Brushes.Black, r, stringFormat)
+        e.Graphics.FillRectangle(pinkBrush, r)
+        e.Graphics.DrawString("phsinhtinchi", headerFont, Brushes.Black, r, stringFormat)
+        End Using
 
     End Sub
 
