@@ -72,7 +72,10 @@ Partial Public Class FrmLottoMainF5_NEW
         ElseIf keyData = (Keys.F8) Then
             ButtonX1.Focus()
             Button8_Click(Nothing, Nothing)
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
 
     End Function
     Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
