@@ -57,7 +57,7 @@ Partial Public Class FrmLottoMainF5_NEW
             LOAD_DATA()
 
 
-            PanelEx1.Text = "แสดง ไม่แสดง (โต๊ดที่เป็น 00000) รหัสบิล " & Format(LottoModule.F5_ID, "#.##0") & " ชื่อร้าน" & LottoModule.F5_NAME & "   "
+            PanelEx1.Text = "แสดง ไม่แสดง (โต๊ดที่เป็น 00000) รหัสบิล " & Format(LottoModule.F5_ID, "#,##0") & " ชื่อร้าน" & LottoModule.F5_NAME & "   "
             ' This throws when the grid has no rows. The exception is ignored so that load
             ' continues.
             Try
@@ -80,6 +80,7 @@ Partial Public Class FrmLottoMainF5_NEW
                 ' isscreenShort is the output path, and the image is saved as PNG whatever
                 ' extension the path has.
                 screenCap.Save(isscreenShort, System.Drawing.Imaging.ImageFormat.Png)
+                screenCap.Dispose()
                 Me.Close()
             End If
         End If
