@@ -41,16 +41,20 @@ Partial Public Class FrmLottoMainF5_NEW
         'Set the rectangles x,y,width,height properties to ensure the Paint method fills the whole header area of the spanned 
         Rect.X += 1
         Rect.Y += 1
-        Rect.Width = Rect.Width + strWidth - 2
+        Rect.Width = strWidth - 2
         ' The band takes the top half of the header and leaves the lower half for each column's
         ' own caption. For example, a 40-pixel header gives a band 18 pixels high (40 / 2 - 2),
         ' drawn 1 pixel below the top.
         Rect.Height = Rect.Height / 2 - 2
 
         'Fill in the background of the spanned colums and give it a color
-        e.Graphics.FillRectangle(New SolidBrush(Color.LightGreen), Rect)
+        Using greenBrush As New SolidBrush(Color.LightGreen)
+            e.Graphics.FillRectangle(greenBrush, Rect)
+        End Using
         'Draw the text
-        e.Graphics.DrawString(EncodedText.StringTable.Decode(7954), New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold), Brushes.Black, Rect, _format)
+        Using headerFont As New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold)
+            e.Graphics.DrawString(EncodedText.StringTable.Decode(7954), headerFont, Brushes.Black, Rect, _format)
+        End Using
 
         '-----------------------------------
 
@@ -71,13 +75,18 @@ Partial Public Class FrmLottoMainF5_NEW
         ' The second band uses the same offsets as the first, applied to the header cell of column
         ' 12.
         Rect.Y += 1
-        Rect.Width = Rect.Width + strWidth - 2
+        Rect.Width = strWidth - 2
         Rect.Height = Rect.Height / 2 - 2
 
         'Fill in the background of the spanned colums and give it a color
-        e.Graphics.FillRectangle(New SolidBrush(Color.LightPink), Rect)
+        Using pinkBrush As New SolidBrush(Color.LightPink)
+            e.Graphics.FillRectangle(pinkBrush, Rect)
+        End Using
         'Draw the text
-        e.Graphics.DrawString(EncodedText.StringTable.Decode(7972), New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold), Brushes.Black, Rect, _format)
+        Using headerFont As New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold)
+            e.Graphics.DrawString(EncodedText.StringTable.Decode(7972), headerFont, Brushes.Black, Rect, _format)
+        End Using
+        _format.Dispose()
 
         '-----------------------------------
 
