@@ -132,7 +132,7 @@ Partial Public Class FrmLottoMainF5_NEW
                     Dim a07 As String = ดึง_4โต๊ด
                     Dim a008 As String = ดึง_5โต๊ด
                     If a00 = "" And a002 = "" And a01 = "" And a02 = "" And a03 = "" And a04 = "" _
-                    And a05 = "" And a06 = "" Then
+                    And a05 = "" And a06 = "" And a07 = "" And a008 = "" Then
                         CompareToOpen = True
                     End If
                 End If
