@@ -36,9 +36,10 @@ Partial Public Class FrmLottoMainF5
         End If
     End Sub
     ''' <summary>
-    ''' Each handled key ends with Exit Function, which returns False.
+    ''' Each handled key ends with Exit Function, which returns True.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        ProcessCmdKey = True
         ' Escape inside a PTT box returns to the grid instead of closing the form.
         If keyData = Keys.Escape And (PTT1.Focused Or PTT2.Focused Or PTT3.Focused _
             Or PTT4.Focused Or PTT5.Focused Or PTT6.Focused Or PTT7.Focused _
@@ -93,7 +94,7 @@ Partial Public Class FrmLottoMainF5
             Exit Function
         End If
 
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
