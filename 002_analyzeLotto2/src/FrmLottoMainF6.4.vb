@@ -197,7 +197,7 @@ Partial Public Class FrmLottoMainF6
                 Print_INV(arr, True, True, 0)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class FrmLottoMainF6
                 Print_INV(arr, True, False, 0)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -328,6 +328,10 @@ Partial Public Class FrmLottoMainF6
 
         ' Blocks until the report window is closed.
         FrmPrint.ShowDialog()
+
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        cryRpt.Close()
+        cryRpt.Dispose()
 
     End Sub
 
