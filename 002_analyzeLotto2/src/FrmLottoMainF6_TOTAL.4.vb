@@ -234,5 +234,6 @@ Partial Public Class FrmLottoMainF6_TOTAL
         ' The cursor is restored only when every insert finishes. An exception inside the loop
         ' leaves the wait cursor showing.
         Me.Cursor = Cursors.Default
+        PanelEx3.Visible = False
     End Sub
 End Class
