@@ -50,12 +50,13 @@ Partial Public Class FrmLottoMainF6_TOTAL
         If CheckBox1.Checked = True Then
             d1 = 1 : k = 1
         End If
-        ' Through ElseIf, a grid row is counted on the incoming side only, even if it also has an
-        ' outgoing amount.
+        ' A grid row is counted on each side where it has an amount, so a row with both
+        ' amounts counts on both sides.
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(i).Cells(7).Value <> "" Then
                 d1 = d1 + 1
-            ElseIf DataGridView1.Rows(i).Cells(8).Value <> "" Then
+            End If
+            If DataGridView1.Rows(i).Cells(8).Value <> "" Then
                 k = k + 1
             End If
 
@@ -64,7 +65,8 @@ Partial Public Class FrmLottoMainF6_TOTAL
         For i = 0 To DataGridView2.Rows.Count - 1
             If DataGridView2.Rows(i).Cells(6).Value <> "" Then
                 d1 = d1 + 1
-            ElseIf DataGridView2.Rows(i).Cells(7).Value <> "" Then
+            End If
+            If DataGridView2.Rows(i).Cells(7).Value <> "" Then
                 k = k + 1
             End If
 
@@ -195,6 +197,9 @@ Partial Public Class FrmLottoMainF6_TOTAL
         FrmPrint.CrystalReportViewer1.ReportSource = rptBooking
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        rptBooking.Close()
+        rptBooking.Dispose()
 
 
     End Sub
