@@ -11,6 +11,7 @@ Partial Public Class FrmLottoMainF6_TOTAL
 
         ' False overwrites any existing file rather than appending to it.
         Dim kWriteLine As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+        Try
 
         ' Each line reaches the file as soon as it is written, so rows already exported stay on
         ' disk if a later conversion throws.
@@ -83,7 +84,9 @@ Partial Public Class FrmLottoMainF6_TOTAL
 
         ' The writer is closed before Process.Start so that the file is complete when it is
         ' opened.
-        kWriteLine.Close()
+        Finally
+            kWriteLine.Close()
+        End Try
 
         If MessageBox.Show("STR_166812", "STR_128514", MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
             Process.Start(SaveFileDialog1.FileName)
