@@ -21,6 +21,7 @@ Partial Public Class FrmLottoMainF6_TOTAL
         ' Each line reaches the file as soon as it is written, so rows written before a failing
         ' row stay on disk.
         sw.AutoFlush = True
+        Try
 
         Dim newLine As String = ""
         ' Every field is wrapped in this separator, and each "" adds an empty field. For example,
@@ -180,8 +181,10 @@ Partial Public Class FrmLottoMainF6_TOTAL
                          & Format(sumF4, "####,##0") _
                          & lotto_screen)
 
+        Finally
         ' Closing flushes the file and releases it before the optional open below.
         sw.Close()
+        End Try
 
 
         If MessageBox.Show("ดูรายงาน", "ผลการสุ่มเลข", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = System.Windows.Forms.DialogResult.Yes Then
