@@ -39,13 +39,13 @@ Partial Public Class FrmLottoMainF6_TOTAL
             End Try
 
         Next
-        ' A zero total leaves the box unchanged, so an earlier value stays on screen.
-        If Not sum1amt = 0 Then TextBoxX1.Text = Format(sum1amt, "#0.00")
-        If Not sum2amt = 0 Then TextBoxX2.Text = Format(sum2amt, "#0.00")
-        If Not sum3amt = 0 Then TextBoxX3.Text = Format(sum3amt, "#0.00")
-        If Not sum123amt = 0 Then TextBoxX4.Text = Format(sum123amt, "#0.00")
+        ' Every total is written, so a zero total shows as 0.00.
+        TextBoxX1.Text = Format(sum1amt, "#0.00")
+        TextBoxX2.Text = Format(sum2amt, "#0.00")
+        TextBoxX3.Text = Format(sum3amt, "#0.00")
+        TextBoxX4.Text = Format(sum123amt, "#0.00")
 
-        If Not sumpayout = 0 Then TextBoxX5.Text = Format(sumpayout, "#0.00")
+        TextBoxX5.Text = Format(sumpayout, "#0.00")
 
         ' sum123amt and sumpayout carry on from DataGridView1, so TextBoxX4 and TextBoxX5 show
         ' only DataGridView1 totals while TextBoxX8 also includes DataGridView2 and the status
@@ -163,23 +163,23 @@ Partial Public Class FrmLottoMainF6_TOTAL
 
 
     ''' <summary>
-    ''' This is raised by DataGridView2 but moves and clears the current cell of DataGridView1.
+    ''' This is raised by DataGridView2 and moves and clears its own current cell.
     ''' </summary>
     Private Sub DataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView2.KeyDown
-        If (e.KeyCode = Keys.Enter) Then
-            Dim iTotalColumns As Integer = Me.DataGridView1.ColumnCount
-            Dim iTotalRows As Integer = Me.DataGridView1.RowCount
+        If (e.KeyCode = Keys.Enter) AndAlso DataGridView2.CurrentCell IsNot Nothing Then
+            Dim iTotalColumns As Integer = Me.DataGridView2.ColumnCount
+            Dim iTotalRows As Integer = Me.DataGridView2.RowCount
 
 
-            With DataGridView1.CurrentCell
+            With DataGridView2.CurrentCell
 
                 If .ColumnIndex = iTotalColumns - 1 Then
                     If .RowIndex < iTotalRows - 1 Then
-                        DataGridView1.CurrentCell = DataGridView1(0, .RowIndex + 1)
+                        DataGridView2.CurrentCell = DataGridView2(0, .RowIndex + 1)
 
                     End If
                 Else
-                    DataGridView1.CurrentCell = DataGridView1(.ColumnIndex + 1, .RowIndex)
+                    DataGridView2.CurrentCell = DataGridView2(.ColumnIndex + 1, .RowIndex)
 
                 End If
             End With
@@ -189,9 +189,9 @@ Partial Public Class FrmLottoMainF6_TOTAL
         End If
 
         ' Column 0 is never cleared.
-        If (e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back) And DataGridView1.CurrentCell.ColumnIndex > 0 Then
+        If (e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back) AndAlso DataGridView2.CurrentCell IsNot Nothing AndAlso DataGridView2.CurrentCell.ColumnIndex > 0 Then
 
-            DataGridView1.CurrentCell.Value = ""
+            DataGridView2.CurrentCell.Value = ""
             SumALL()
         End If
 
