@@ -52,7 +52,7 @@ Partial Public Class FrmLottoSP4
                 NotGOTO = True
                 ' The default button is No, so pressing Enter does not confirm the overage. Any
                 ' answer other than Yes leaves checkAlert False and the loop asks again.
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2UP & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2UP & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     ' Logging happens only after Yes. The entry records the limit, the stake,
                     ' รหัสบุคคล and แผ่นที่, so those fields must be set before any chk_ call.
@@ -75,7 +75,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3UP & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3UP & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & Block3UP & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -93,7 +93,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2down & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2down & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & Block2down & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -111,7 +111,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3down & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3down & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & Block3down & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -129,7 +129,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2tod & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block2tod & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & Block2tod & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -153,7 +153,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3tod & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & Block3tod & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & Block3tod & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -171,7 +171,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & BlockRunUp & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & BlockRunUp & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & BlockRunUp & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
@@ -189,7 +189,7 @@ Partial Public Class FrmLottoSP4
             While (Not checkAlert)
                 Dim result As Boolean 'dialog box here
                 NotGOTO = True
-                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & BlockRunDown & " แทง: ", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                result = MessageBox.Show("เบอร์: " & num & " ราคาแทง: " & BlockRunDown & " แทง: " & price, "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                 If result = True Then
                     LOG("เบอร์: " & num & " สำหรับให้แม่บันทัก ราคาแทง: " & BlockRunDown & " แทง: " & price & " บุคคล: " & รหัสบุคคล & "ชุดที่: " & แผ่นที่, True)
                     checkAlert = True
