@@ -211,10 +211,11 @@ Partial Public Class FrmLottoSP4
 
                     Next
                 Next
-                ' Only one rounded-up share goes to the customer and sheet totals, and overall
-                ' L3tod is left unchanged. For example, "1234" gives 24 strings, so P1 = 100 adds
+                ' Only one rounded-up share goes to the overall L3tod, customer and sheet
+                ' totals. For example, "1234" gives 24 strings, so P1 = 100 adds
                 ' Ceiling(100/24) = 5. "1123" gives 12 strings, so it adds 9. AL always has at
                 ' least one entry, so the division never sees zero.
+                L3tod.Text = CDec(L3tod.Text) + (Math.Ceiling(CDec(P1) / AL.Count))
                 If cust = รหัสบุคคล Then
                     L3tod_c.Text = CDec(L3tod_c.Text) + (Math.Ceiling(CDec(P1) / AL.Count))
                     If page = แผ่นที่ Then
