@@ -238,10 +238,10 @@ Partial Public Class FrmLottoSP4
                 End If
             End If
             ' The row is normalised before moving on. No number clears every field, and a
-            ' number with no first stake gets "0". No mode clears stake 2, and a mode with no
+            ' number with no first stake gets "0" outside column 3. No mode clears stake 2, and a mode with no
             ' stake 2 gets "0".
             If CStr(DG.Item(DG.Row, 1)) = "" Then DG.Item(DG.Row, 2) = "" : DG.Item(DG.Row, 3) = "" : DG.Item(DG.Row, 4) = "" : DG.Item(DG.Row, 5) = ""
-            If CStr(DG.Item(DG.Row, 3)) = "" And CStr(DG.Item(DG.Row, 1)) <> "" Then DG.Item(DG.Row, 3) = "0"
+            If CStr(DG.Item(DG.Row, 3)) = "" And CStr(DG.Item(DG.Row, 1)) <> "" And DG.Col <> 3 Then DG.Item(DG.Row, 3) = "0"
             If CStr(DG.Item(DG.Row, 4)) = "" Then DG.Item(DG.Row, 5) = ""
             If CStr(DG.Item(DG.Row, 4)) <> "" And CStr(DG.Item(DG.Row, 5)) = "" Then DG.Item(DG.Row, 5) = "0"
             ' Committing the number labels the row and moves to stake 1, and LAST_NUM and
@@ -264,9 +264,8 @@ Partial Public Class FrmLottoSP4
                 DG.Select(DG.Row, 3)
             ElseIf DG.Col = 3 Then 'หน้าปิด 1
                 Dim error_k As Boolean = False
-                ' After the normalisation above, column 3 is empty here only when column 1 is
-                ' too. This path copies the previous row's stakes and mode instead of checking
-                ' a new stake.
+                ' When column 3 is empty here, this path copies the previous row's stakes and
+                ' mode instead of checking a new stake.
                 If CStr(DG.Item(DG.Row, 3)) = "" Then
                     ' After a DOWN row, a number of up to two digits copies only the first
                     ' stake; the mode and second stake are cleared.
@@ -376,7 +375,7 @@ Partial Public Class FrmLottoSP4
                 End If
                 ' The cursor moves down only if the next row already has a number. Otherwise a
                 ' row is appended and the cursor lands on its number column.
-                If CStr(DG.Item(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CStr(DG.Item(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
                     DG.Select(DG.Row + 1, DG.Col)
                 Else
                     ' A failed AddItem is retried once.
@@ -401,9 +400,9 @@ Partial Public Class FrmLottoSP4
                         If DG.Item(DG.Row, 4) = BUtuy Then
                             If Label1.Text = UP Then
                                 If CStr(DG.Item(DG.Row, 1)).Length = 2 Then
-                                    chk_2down(DG.Item(DG.Row, 5), DG.Item(DG.Row, 1))
+                                    chk_2up(DG.Item(DG.Row, 5), DG.Item(DG.Row, 1))
                                 ElseIf CStr(DG.Item(DG.Row, 1)).Length = 3 Then
-                                    chk_3tod(DG.Item(DG.Row, 5), DG.Item(DG.Row, 1))
+                                    chk_3up(DG.Item(DG.Row, 5), DG.Item(DG.Row, 1))
                                 End If
                             ElseIf Label1.Text = DOWN Then
 
@@ -431,7 +430,7 @@ Partial Public Class FrmLottoSP4
                         End If
                     End If
                 End If
-                If CStr(DG.Item(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CStr(DG.Item(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
                     DG.Select(DG.Row + 1, DG.Col)
                 Else
                     Try
