@@ -32,6 +32,7 @@ Partial Public Class FrmLottoSP4
         Dim result8 As String
         Dim result9 As String
 
+        If DG(แถว, 1) Is Nothing Then Exit Sub
         If CStr(DG(แถว, 1)).Length = 1 Then ' ตัวเดียว
             If Label1.Text = UP Then
                 ' Skips empty cells and cells already marked "ปิด", so running this again on the
