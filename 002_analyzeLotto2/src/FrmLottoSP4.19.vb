@@ -23,25 +23,32 @@ Partial Public Class FrmLottoSP4
         End If
 
         Dim Loc As Integer = 1
+        Dim emptyFound As Boolean = False
         For i = 1 To DG.Rows.Count - 1
-            ' A header row is recognised by the same text in columns 1 and 2 plus a non-empty
-            ' column 3, since a header writes one label into every column.
-            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" Then
+            ' A header row is recognised by the same mode label in columns 1 and 2 plus a
+            ' non-empty column 3, since a header writes one label into every column.
+            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" And (DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP) Then
                 CurGroup = DG(i, 1)
                 Loc = i
             End If
 
-            ' The first row with columns 1 to 6 empty ends the scan. If there is no such row, Loc
-            ' stays at the last header found, or 1.
+            ' The first row with columns 1 to 6 empty ends the scan. If there is no such row, an
+            ' empty row is added at the end of the grid and Loc points to it.
             If DG(i, 1) = "" And DG(i, 2) = "" _
                         And DG(i, 3) = "" _
                         And DG(i, 4) = "" _
                         And DG(i, 5) = "" _
                         And DG(i, 6) = "" Then
                 Loc = i
+                emptyFound = True
                 Exit For
             End If
         Next
+
+        If Not emptyFound Then
+            DG.Rows.Add()
+            Loc = DG.Rows.Count - 1
+        End If
 
         ' Categories cycle TOD, UP, DOWN, TOD when group numbers are shown, and otherwise GROUP,
         ' UP, DOWN, TOD, GROUP. A value outside the cycle is kept unchanged.
@@ -157,7 +164,7 @@ Partial Public Class FrmLottoSP4
         Dim ROW As Integer = 1
 
         For I = 1 To DG.Rows.Count - 1
-            If DG(I, 1) = DG(I, 2) And DG(I, 3) <> "" Then
+            If DG(I, 1) = DG(I, 2) And DG(I, 3) <> "" And (DG(I, 1) = UP Or DG(I, 1) = DOWN Or DG(I, 1) = TOD Or DG(I, 1) = GROUP) Then
                 MODE = DG(I, 1)
                 ROW = I
             End If
