@@ -27,9 +27,9 @@ Partial Public Class FrmLottoSP4
         End If
         Dim chk_load As Boolean = False
         If FlowLayoutPanel1.Controls.Count <> 0 Then
-            ' The header controls are built only when the panel is empty or its first control is
+            ' The header controls are built only when the panel is empty or its second control is
             ' not named btlo.
-            If FlowLayoutPanel1.Controls(0).Name = "btlo" Then
+            If FlowLayoutPanel1.Controls.Count > 1 AndAlso FlowLayoutPanel1.Controls(1).Name = "btlo" Then
                 chk_load = True
             End If
         End If
