@@ -250,8 +250,8 @@ Partial Public Class FrmLottoSP4
         PrintReport.PrintSumStart()
 
 
-        ' Each form has its own Try. A failure is swallowed and skips only that form's progress
-        ' step, so the batch still continues to the next type.
+        ' Each form has its own Try. A failure skips only that form's progress step, so the batch
+        ' still continues to the next type, and the warning at the end tells of it.
         Try
             ' This sequence (2UP, 2Down, 3UP, 3Down, 2tod, 3tod, RunUP, RunDown) sets the print
             ' order. It differs from the F1 to F8 order.
@@ -347,8 +347,12 @@ Partial Public Class FrmLottoSP4
 
         ' The wait form is closed before PrintSumEnd, so it is gone by the time the summary is
         ' finished. Radio1 decides how PrintSumEnd is called.
+        Dim allPrinted As Boolean = FormWait.ProgressBarX1.Value = FormWait.ProgressBarX1.Maximum
         FormWait.Close()
         PrintReport.PrintSumEnd(FormSelectReportType.Radio1.Checked)
+        If Not allPrinted Then
+            MessageBox.Show("พิมพ์รายงานไม่ครบทุกประเภท", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
 
 
     End Sub
