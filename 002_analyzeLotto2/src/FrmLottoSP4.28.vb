@@ -91,10 +91,8 @@ Partial Public Class FrmLottoSP4
         End If
         If sender Is TextBoxX2 Then
             If TextBoxX1.Text <> "" Then
-                If TextBoxX2.Text <> "" Then
-                    If LastPage <> TextBoxX2.Text Then
-                        Enterแผ่น(ssshowErr)
-                    End If
+                If TextBoxX2.Text = "" Or LastPage <> TextBoxX2.Text Then
+                    Enterแผ่น(ssshowErr)
                 End If
                 ssshowErr = False
             End If
@@ -268,7 +266,7 @@ Partial Public Class FrmLottoSP4
         If SELECTMODE = "Del" Then
             Dim A As Integer = SELECTROW
             If System.Windows.Forms.DialogResult.Yes = MessageBox.Show("คุณต้องการลบโต๊ดท่านี้ หรือไม่ ?" & DG.Item(A, 1) & DG.Item(A, 2) & DG.Item(A, 3) & DG.Item(A, 4) & DG.Item(A, 5) & " หรือไม่ ?", "Del", MessageBoxButtons.YesNo) Then
-                connect("delete from Po where CUSTNO='" & Replace(Convert.ToString(DG.Item(A, 6)), "'", "''") & "' and COL_Sell = '" & Replace(com_use.Text, "'", "''") & "'")
+                connect("delete from Po where num_no='" & Replace(Convert.ToString(DG.Item(A, 6)), "'", "''") & "' and CUSTNO='" & Replace(รหัสบุคคล, "'", "''") & "' and COL_Sell = '" & Replace(com_use.Text, "'", "''") & "'")
 
                 Dim Rows() As DataRow = data_local.DataInDB.Select("num_no='" & Replace(Convert.ToString(DG.Item(A, 6)), "'", "''") & "'")
                 If Not Rows Is Nothing AndAlso Rows.Length > 0 Then
