@@ -109,7 +109,8 @@ Partial Public Class FrmLottoSP4
             End If
 
         Catch ex As Exception
-
+            STOP_GO = False
+            MessageBox.Show(ex.Message, "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
