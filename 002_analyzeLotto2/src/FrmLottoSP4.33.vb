@@ -57,7 +57,7 @@ Partial Public Class FrmLottoSP4
 
     Private Sub เปลยนชอเบอรโทรToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles เปลยนชอเบอรโทรToolStripMenuItem.Click
         If ListView1.SelectedItems.Count <> 0 Then
-            Dim BN As DataSet = connect("select * from acc_member where memberid='" & รหัสบุคคล & "'")
+            Dim BN As DataSet = connect("select * from acc_member where memberid='" & SqlText(รหัสบุคคล) & "'")
             If BN.Tables(0).Rows.Count = 0 Then
                 MessageBox.Show("ไม่พบรหัส " & รหัสบุคคล & " ในฐานข้อมูลกรุณาติดต่อ Admin")
                 Exit Sub
@@ -70,10 +70,10 @@ Partial Public Class FrmLottoSP4
 
             FormEditCust.ShowDialog()
             If FormEditCust.ISOK Then
-                connect("update acc_member set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "', limit_='" & Cdec0_Limit(FormEditCust.TextBox2.Text) & "' where memberid='" & รหัสบุคคล & "'")
+                connect("update acc_member set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "', limit_='" & Cdec0_Limit(FormEditCust.TextBox2.Text) & "' where memberid='" & SqlText(รหัสบุคคล) & "'")
 
-                connect("update كه_فايلcontract0 set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "' where ข้อมูลใคร='" & รหัสบุคคล & "'")
-                connect("update كه_فايلcontract set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "' where ข้อมูลใคร='" & รหัสบุคคล & "'")
+                connect("update كه_فايلcontract0 set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "' where ข้อมูลใคร='" & SqlText(รหัสบุคคล) & "'")
+                connect("update كه_فايلcontract set Name='" & MySqlHelper.EscapeString(FormEditCust.TextBox1.Text) & "' where ข้อมูลใคร='" & SqlText(รหัสบุคคล) & "'")
                 custt = connect("select * from acc_member")
                 LOG("เปลี่ยนชื่อ " & รหัสบุคคล & " จาก " & BN.Tables(0).Rows(0)("Name") & " เป็น " & FormEditCust.TextBox1.Text & " Limit =" & Cdec0_Limit(FormEditCust.TextBox2.Text), True)
 
@@ -102,6 +102,8 @@ Partial Public Class FrmLottoSP4
 
                 PanelSHowError.Visible = False
 
+                connect("insert into tha0_work (แผ่นที่,ข้อมูลใคร,ของใคร) values('" & SqlText(zz) & "','" & SqlText(yy) & "','" & SqlText(ppp) & "')")
+
 RESTART_TIMER_SYN:
 
                 PanelEx1.Text = "กำลังตรวจสอบ จำนวนแถว  "
@@ -110,7 +112,6 @@ RESTART_TIMER_SYN:
                 ISbuSy = True
                 Dim FF As String = ""
 
-                connect("insert into tha0_work (แผ่นที่,ข้อมูลใคร,ของใคร) values('" & SqlText(zz) & "','" & SqlText(yy) & "','" & SqlText(ppp) & "')")
                 Dim x As Integer = DG.Rows.Count
                 Dim Z As Integer = 0
                 For aa As Integer = 1 To DG.Rows.Count - 1
@@ -135,7 +136,10 @@ NEXTTIES:
                 Dim l As DataSet = connect("select * from tha0_main" & zz & "_" & yy & " where ของใคร='" & SqlText(ppp) & "'")
 
                 If l.Tables(0).Rows.Count <> Z Then
-                    If MessageBox.Show("จำนวนไม่สอดคล้องตองของ ตัวบางส่วนสูญหาย ต้องการรอโหลดใหม่ไหม", "ตรวจสอบพบความผิดพลาด", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then GoTo RESTART_TIMER_SYN
+                    If MessageBox.Show("จำนวนไม่สอดคล้องตองของ ตัวบางส่วนสูญหาย ต้องการรอโหลดใหม่ไหม", "ตรวจสอบพบความผิดพลาด", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                        connect("delete from `tha0_main" & Convert.ToString(zz).Replace("`", "``") & "_" & SqlText(yy) & "` where ของใคร='" & SqlText(ppp) & "'")
+                        GoTo RESTART_TIMER_SYN
+                    End If
                 End If
 
                 Loaddata_only()
