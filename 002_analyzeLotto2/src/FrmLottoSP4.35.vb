@@ -18,7 +18,7 @@ Partial Public Class FrmLottoSP4
 
             n = InputBox("เลขแผ่นใหม่ ที่จะเปลี่ยน-รวมยอดไป", "เลขแผ่นใหม่ ที่จะเปลี่ยน-รวมยอดไป", "")
 
-            n = n.ToString.Replace("แผ่น", "").Replace("แถว", "").Replace("สาย", "").Replace("เลข", "").Replace("เลขที่", "")
+            n = n.ToString.Replace("แผ่น", "").Replace("แถว", "").Replace("สาย", "").Replace("เลขที่", "").Replace("เลข", "")
 
             If n = "" Then Exit Sub
             Dim newSheet As Decimal
