@@ -98,6 +98,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -127,6 +128,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tdown.Text
@@ -157,6 +159,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -192,6 +195,7 @@ Partial Public Class FrmLottoSP4
                         End If
                     Next
                     DG.Rows.Add()
+                    If row = 0 Then row = DG.Rows.Count - 1
                     DG.Item(row, 1) = Tnum.Text
                     DG.Item(row, 2) = "x"
                     DG.Item(row, 3) = Tdown.Text
@@ -219,6 +223,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Ttod.Text
@@ -247,6 +252,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -264,6 +270,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = "โต๊ด"
@@ -292,6 +299,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -319,6 +327,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -346,6 +355,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = "โต๊ด"
@@ -363,6 +373,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = "โต๊ด"
@@ -390,6 +401,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tup.Text
@@ -415,6 +427,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Tdown.Text
@@ -440,6 +453,7 @@ Partial Public Class FrmLottoSP4
                     End If
                 Next
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Ttod.Text
@@ -470,6 +484,7 @@ Partial Public Class FrmLottoSP4
                 Next
 
                 DG.Rows.Add()
+                If row = 0 Then row = DG.Rows.Count - 1
                 DG.Item(row, 1) = Tnum.Text
                 DG.Item(row, 2) = "x"
                 DG.Item(row, 3) = Ttod.Text
@@ -482,7 +497,7 @@ Partial Public Class FrmLottoSP4
         If CheckBoxกลับ.Checked Then
 
 
-            If Tnum.Text.Length = 2 Then 'สองตัว
+            If Tnum.Text.Length = 2 AndAlso Tnum.Text.Chars(0) <> Tnum.Text.Chars(1) Then 'สองตัว
                 Tnum.Text = CStr(Tnum.Text.Chars(1)) & CStr(Tnum.Text.Chars(0))
                 Dim changetypedown As Boolean = False
                 If Tup.Text <> "" Then
@@ -503,6 +518,7 @@ Partial Public Class FrmLottoSP4
                         End If
                     Next
                     DG.Rows.Add()
+                    If row = 0 Then row = DG.Rows.Count - 1
                     DG.Item(row, 1) = Tnum.Text
                     DG.Item(row, 2) = "x"
                     DG.Item(row, 3) = Tup.Text
@@ -538,6 +554,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tdown.Text
@@ -565,6 +582,7 @@ Partial Public Class FrmLottoSP4
                         End If
                     Next
                     DG.Rows.Add()
+                    If row = 0 Then row = DG.Rows.Count - 1
                     DG.Item(row, 1) = Tnum.Text
                     DG.Item(row, 2) = "x"
                     DG.Item(row, 3) = Ttod.Text
@@ -638,6 +656,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tup.Text
@@ -651,8 +670,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -665,6 +684,7 @@ Partial Public Class FrmLottoSP4
                         Next
 
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = "โต๊ด"
@@ -678,8 +698,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        sql = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -701,6 +721,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tup.Text
@@ -714,8 +735,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -737,6 +758,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tup.Text
@@ -750,8 +772,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -773,6 +795,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = "โต๊ด"
@@ -786,8 +809,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -799,6 +822,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = "โต๊ด"
@@ -812,8 +836,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        sql = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -835,6 +859,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tup.Text
@@ -846,8 +871,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -869,6 +894,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Tdown.Text
@@ -880,8 +906,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
@@ -904,6 +930,7 @@ Partial Public Class FrmLottoSP4
                             End If
                         Next
                         DG.Rows.Add()
+                        If row = 0 Then row = DG.Rows.Count - 1
                         DG.Item(row, 1) = Tnum.Text
                         DG.Item(row, 2) = "x"
                         DG.Item(row, 3) = Ttod.Text
@@ -915,8 +942,8 @@ Partial Public Class FrmLottoSP4
 
                         ตรวจสอบเลขปิด(row)
 
-                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}', '{11}' ,'{12}')", _
-                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), รหัสบุคคล, แผ่นที่)
+                        Dim sql As String = String.Format("INSERT INTO ""lotto32"" (""แผ่นที่"", ""ประเภท"", ""เลข"", ""แทง"", ""กลับ"", ""โพย"",""วันที่"", ""แทงบน"",""ตัวคูณ"", ""รหัสบุคคล"", ""แผ่นบงว""  ) VALUES ( '{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}' ,'{7}', '{8}', '{9}', '{10}')", _
+                                                DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, DG.Item(row, 6), "", "", รหัสบุคคล, แผ่นที่)
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG.Item(row, 1), DG.Item(row, 3), DG.Item(row, 4), DG.Item(row, 5), "", com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(row, 6), "", "")
 
