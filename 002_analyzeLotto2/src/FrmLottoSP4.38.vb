@@ -150,6 +150,8 @@ Partial Public Class FrmLottoSP4
         ElseIf Not IsNumeric(Tnum.Text.Replace(ChrW(3594), "").Replace(ChrW(3608), "")) And Not Tnum.Text = ChrW(3604) + Chr(254) + ChrW(3607) Then
 
             clearbox()
+        ElseIf Tnum.Text.IndexOf(".") <> -1 And Tnum.Text.Length >= 3 Then
+            clearbox()
         ElseIf Tnum.Text = ChrW(3641) + ChrW(3604) + ChrW(3586) Then
             clearbox()
         ElseIf Tnum.Text.IndexOf(ChrW(3594)) = 0 Then
@@ -295,14 +297,14 @@ Partial Public Class FrmLottoSP4
             clearbox()
         End If
         ' Clears every disabled box so an amount from an earlier number cannot be saved with this
-        ' one.
-        If Not Tup.Enabled Then
+        ' one, except the amounts clearbox keeps while CheckBoxMoney is checked.
+        If Not Tup.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
             Tup.Text = ""
         End If
-        If Not Tdown.Enabled Then
+        If Not Tdown.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
             Tdown.Text = ""
         End If
-        If Not Ttod.Enabled Then
+        If Not Ttod.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
             Ttod.Text = ""
         End If
     End Sub
