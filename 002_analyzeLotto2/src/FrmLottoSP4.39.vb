@@ -27,7 +27,7 @@ Partial Public Class FrmLottoSP4
 		If txt = "" Then Exit Sub
 
 		Dim Cust_id As String = ""
-		Dim ds As DataSet = connect("select CUST_ID,CUST_NAME from lotto_cust where CUST_ID like '" & EscapeSqlLiteral(txt) & "'")
+		Dim ds As DataSet = connect("select CUST_ID,CUST_NAME from lotto_cust where CUST_ID like '" & EscapeSqlLiteral(txt).Replace("*", "%") & "'")
 		' With no matching row, Cust_id stays empty and the not-found message is shown.
 		If ds.Tables(0).Rows.Count <> 0 Then
 			FrmFindCust.CUST_Search = txt
@@ -193,7 +193,7 @@ Partial Public Class FrmLottoSP4
     End Sub
 
 	Public Sub CHK_S()
-		If Server_STATUS <> "Disconnect" Then
+		If Server_STATUS = "Disconnect" Then
 			Label_status.Text = "ไม่สามารถเข้าถึงข้อมูลได้"
 			Label_status.BackColor = Color.Red
 			If lang = "T" Then
