@@ -48,7 +48,7 @@ Partial Public Class FrmLottoSP4
         PanelEx4.Text = ""
 
       
-        Dim ds = connect("select * from stock_detail where BOOK_NO='" & รหัสบุคคล & "' and SECTION_NAME='" & ListView2.SelectedItems(0).SubItems(0).Text & "' and CDATE='" & ListView2.SelectedItems(0).SubItems(1).Text & "'  order by AUTO_NO DESC")
+        Dim ds = connect("select * from stock_detail where BOOK_NO='" & Replace(รหัสบุคคล, "'", "''") & "' and SECTION_NAME='" & Replace(ListView2.SelectedItems(0).SubItems(0).Text, "'", "''") & "' and CDATE='" & Replace(ListView2.SelectedItems(0).SubItems(1).Text, "'", "''") & "'  order by AUTO_NO DESC")
         Dim C = ds.Tables(0).Rows.Count
         Dim u As String = 1
 
