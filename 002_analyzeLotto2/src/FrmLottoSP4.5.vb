@@ -21,10 +21,10 @@ Partial Public Class FrmLottoSP4
         Dim sText As String = ""
         'ย่อยเลข
         Dim arrList As New ArrayList
-        ' A plain number of any length without "-" is checked as entered, with no expansion.
-        If IsNumeric(num) And num.IndexOf("-") = -1 Then 'ถ้าเป็นเลขตัว เดียว
+        ' A plain number of any length without "-", other than "00", is checked as entered, with no expansion.
+        If IsNumeric(num) And num.IndexOf("-") = -1 And num <> "00" Then 'ถ้าเป็นเลขตัว เดียว
             arrList.Add(num)
-        ElseIf num.IndexOf("#") = 0 Then 'ย่อยเลขกลัม เลขเบิ้ล
+        ElseIf num.IndexOf("#") = 0 And num.IndexOf("##") <> 0 Then 'ย่อยเลขกลัม เลขเบิ้ล
             num = num.Replace("#", "")
             If IsNumeric(num) Then 'เช็คว่าเป็น ตัวเลขหรือไม่
                 Dim B_str3 As New ArrayList
