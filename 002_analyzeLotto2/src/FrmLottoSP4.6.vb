@@ -126,7 +126,7 @@ Partial Public Class FrmLottoSP4
 
                 ElseIf wx = 8 Then
                     Try
-                        If Trim(key) = "true" Then
+                        If Trim(key).ToUpper = "TRUE" Then
                             ButtonX3_Click(Nothing, Nothing)
                         End If
                     Catch : End Try
