@@ -103,7 +103,7 @@ Partial Public Class FrmLottoSP4
             ' The timestamp only goes down to the second. A second backup in the same second with
             ' the same name overwrites the first, because append is False.
             Dim PathBack = Path & "\backup_file\bill_ " & com_use.Text & "_" & extraname & Format(Date.Now, "yyyyMMdd_HHmmss") & ".txt"
-            Dim writer As New StreamWriter(PathBack, False, System.Text.Encoding.UTF8)
+            Using writer As New StreamWriter(PathBack, False, System.Text.Encoding.UTF8)
 
             writer.AutoFlush = True
             Dim abcd As String = ""
@@ -144,7 +144,7 @@ Partial Public Class FrmLottoSP4
                                  & "/,/" & cm_company _
                                  & "")
             Next
-            writer.Close()
+            End Using
             ' Reached only after every row is written. Any exception skips the counters and is
             ' swallowed.
             COUNT_BACKUP_OK += 1
@@ -164,7 +164,7 @@ Partial Public Class FrmLottoSP4
 
             Dim PathBack = Path & "\backup_file\bill_" & แทรก_com & "_on_" & แทรก_cust & "_" & แทรก_cust & "_" & Format(Date.Now, "yyyyMMdd_HHmmss") & ".txt"
             ' The file is created even when no row matches, so an empty backup is possible.
-            Dim writer As New StreamWriter(PathBack, False, System.Text.Encoding.UTF8)
+            Using writer As New StreamWriter(PathBack, False, System.Text.Encoding.UTF8)
 
             writer.AutoFlush = True
             Dim abcd As String = ""
@@ -201,7 +201,7 @@ Partial Public Class FrmLottoSP4
                 End If
 
             Next
-            writer.Close()
+            End Using
             ' Counts a finished filtered backup the same as a full one and resets COUNT_KEY.
             COUNT_BACKUP_OK += 1
             COUNT_KEY = 0
