@@ -205,7 +205,7 @@ Partial Public Class FrmLottoSP4_1080
 
             End If
 
-        ElseIf N1.Length = 2 Then
+        ElseIf N1.Length = 2 Or N1 = "ลอย" Then
             If N1 = "ลอย" Then
                 L2up.Text = CDec(L2up.Text) + CDbl(P1) * 10
                 If cust = รหัสบุคคล Then
