@@ -159,7 +159,7 @@ Partial Public Class FrmLottoSP4_1080
                     ' new key.
                     Dim sql As String = _
                "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`new_red`) " & _
-               "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')"
+               "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}')"
                     ' Placeholders are filled by argument position. Adding or moving a column
                     ' means changing the column list and these arguments together. SqlText escapes
                     ' each value for the single-quoted literals.
@@ -185,7 +185,7 @@ Partial Public Class FrmLottoSP4_1080
                     ' nothing or a whole statement ending in ";", or the batch breaks.
                     Dim sql As String = _
                "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`time_line`) " & _
-               "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}');" & _
+               "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}');" & _
                     get_sql_servertime() & _
                     "select now() as `mine`,( select now())- `time_line` as `math`, `time_line` " & _
                     "from `list_no` where `เลขที่` = '" & SqlText(red) & "' and `user`='" & SqlText(com_use.Text) & "'"
@@ -246,7 +246,7 @@ Partial Public Class FrmLottoSP4_1080
                     If red = "" Then
                         Dim sql As String = _
                    "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`new_red`) " & _
-                   "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')"
+                   "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}')"
                         sql = String.Format(sql, SqlText(DG.Item(CCC.r1, 1)), _
                                             SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), _
                                             SqlText(DG.Item(CCC.r1, 5)), SqlText(str), SqlText(com_use.Text), _
@@ -266,7 +266,7 @@ Partial Public Class FrmLottoSP4_1080
                     Else
                         Dim sql As String = _
                 "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`time_line`) " & _
-                "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}');" & _
+                "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}');" & _
                         get_sql_servertime() & _
                         "select now() as `mine`,( select now())- `time_line` as `math`, `time_line` " & _
                         "from `list_no` where `เลขที่` = '" & SqlText(red) & "' and `user`='" & SqlText(com_use.Text) & "'"
@@ -322,7 +322,7 @@ Partial Public Class FrmLottoSP4_1080
                     If red = "" Then
                         Dim sql As String = _
                    "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`new_red`) " & _
-                   "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')"
+                   "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}')"
                         sql = String.Format(sql, SqlText(DG.Item(CCC.r1, 1)), _
                                             SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), _
                                             SqlText(DG.Item(CCC.r1, 5)), SqlText(str), SqlText(com_use.Text), _
@@ -342,7 +342,7 @@ Partial Public Class FrmLottoSP4_1080
                     Else
                         Dim sql As String = _
                 "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`time_line`) " & _
-                "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}');" & _
+                "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}');" & _
                         get_sql_servertime() & _
                         "select now() as `mine`,( select now())- `time_line` as `math`, `time_line` " & _
                         "from `list_no` where `เลขที่` = '" & SqlText(red) & "' and `user`='" & SqlText(com_use.Text) & "'"
@@ -398,7 +398,7 @@ Partial Public Class FrmLottoSP4_1080
                     If red = "" Then
                         Dim sql As String = _
                    "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`new_red`) " & _
-                   "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')"
+                   "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}')"
                         sql = String.Format(sql, SqlText(DG.Item(CCC.r1, 1)), _
                                             SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), _
                                             SqlText(DG.Item(CCC.r1, 5)), SqlText(str), SqlText(com_use.Text), _
@@ -418,7 +418,7 @@ Partial Public Class FrmLottoSP4_1080
                     Else
                         Dim sql As String = _
                 "insert into list_no(`เลขที่`,`การซื้อ`,`บน`,`ล่าง`,`เลือก`,`user`,`รหัสบุคคล`,`แผ่น`,`time_line`) " & _
-                "values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}');" & _
+                "values('{6}','{0}','{2}','{3}','{4}','{5}','{7}','{8}','{1}');" & _
                         get_sql_servertime() & _
                         "select now() as `mine`,( select now())- `time_line` as `math`, `time_line` " & _
                         "from `list_no` where `เลขที่` = '" & SqlText(red) & "' and `user`='" & SqlText(com_use.Text) & "'"
