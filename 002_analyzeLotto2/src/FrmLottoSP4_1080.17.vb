@@ -17,9 +17,9 @@ Partial Public Class FrmLottoSP4_1080
 
         oldfix = 1
         For i = 1 To DG.Rows.Count - 1
-            ' A marker row has columns 1 and 2 equal and column 3 filled. The last one found
+            ' A marker row holds UP, DOWN, TOD or GROUP in columns 1 and 2, with column 3 filled. The last one found
             ' before the first empty row sets the current marker.
-            If DG.Item(i, 1) = DG.Item(i, 2) And DG.Item(i, 3) <> "" Then
+            If DG.Item(i, 1) = DG.Item(i, 2) And DG.Item(i, 3) <> "" And (DG.Item(i, 1) = UP Or DG.Item(i, 1) = DOWN Or DG.Item(i, 1) = TOD Or DG.Item(i, 1) = GROUP) Then
                 last_mode = DG.Item(i, 1)
                 oldfix = i
             End If
@@ -148,7 +148,7 @@ Partial Public Class FrmLottoSP4_1080
         oldfix = 1
         For i = 1 To DG.Rows.Count - 1
 
-            If DG.Item(i, 1) = DG.Item(i, 2) And DG.Item(i, 3) <> "" Then
+            If DG.Item(i, 1) = DG.Item(i, 2) And DG.Item(i, 3) <> "" And (DG.Item(i, 1) = UP Or DG.Item(i, 1) = DOWN Or DG.Item(i, 1) = TOD Or DG.Item(i, 1) = GROUP) Then
                 MODE = DG.Item(i, 1)
                 oldfix = i
             End If
