@@ -152,7 +152,7 @@ Partial Public Class FrmLottoSP4_1080
         SUM()
 
 
-        For X0 As Integer = 0 To DG.Rows.Count - 1
+        For X0 As Integer = 0 To DG.Rows.Count - 2
             DG.RemoveItem(1)
         Next
 
