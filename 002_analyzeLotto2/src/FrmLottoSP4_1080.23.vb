@@ -176,6 +176,7 @@ Partial Public Class FrmLottoSP4_1080
         Dim o As New FrmRunUP
         o.MODE = "คีย์หน้า"
         o.GETCOM = com_use.Text
+        o.ShowDialog()
     End Sub
 
     Private Sub F8_Click(sender As System.Object, e As System.EventArgs) Handles F8.Click
@@ -184,6 +185,7 @@ Partial Public Class FrmLottoSP4_1080
         Dim o As New FrmRunDown
         o.MODE = "คีย์หน้า"
         o.GETCOM = com_use.Text
+        o.ShowDialog()
     End Sub
 
     Private Sub F9_Click(sender As System.Object, e As System.EventArgs) Handles F9.Click
@@ -306,10 +308,14 @@ Partial Public Class FrmLottoSP4_1080
 
         End Try
 
+        Dim allPrinted As Boolean = FormWait.ProgressBarX1.Value = FormWait.ProgressBarX1.Maximum
         FormWait.Close()
         ' The summary is closed with the option chosen in the type dialog. FormWait is already
         ' closed by this point.
         PrintReport.PrintSumEnd(FormSelectReportType.Radio1.Checked)
+        If Not allPrinted Then
+            MessageBox.Show("พิมพ์รายงานไม่ครบทุกประเภท", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
 
     End Sub
 
