@@ -38,7 +38,7 @@ Partial Public Class FrmLottoSP4_1080
         End If
         If sender.Name = TextBoxX2.Name Then
             If TextBoxX1.Text <> "" Then
-                If TextBoxX2.Text <> "" And TextBoxX2.Text <> LastPage Then Enterแผ่น(ssshowErr)
+                If TextBoxX2.Text = "" Or TextBoxX2.Text <> LastPage Then Enterแผ่น(ssshowErr)
                 ssshowErr = False
             End If
         End If
