@@ -102,7 +102,7 @@ Partial Public Class FrmLottoSP4_1080
         Dim datarow() As DataRow
         ' Filters by sheet, person and shop, so a sheet number that exists under another shop is
         ' never mixed in.
-        datarow = data_local.DataInDB.Select("แผ่นที่ = '" & แผ่นที่ & "' and ID = '" & รหัสบุคคล & "' and COMname = '" & SEARCH_COM & "' order by ทาง,id,sid")
+        datarow = data_local.DataInDB.Select("แผ่นที่ = '" & แผ่นที่ & "' and ID = '" & รหัสบุคคล & "' and COMname = '" & SEARCH_COM & "'", "ทาง,id,sid")
         Dim grouping As String = ""
         Dim grouping_row As Integer = 1
         DG.BeginUpdate()
