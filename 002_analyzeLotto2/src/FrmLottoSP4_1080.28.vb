@@ -62,7 +62,7 @@ Partial Public Class FrmLottoSP4_1080
                             ' 2-character entry loses them only when column 4 is "*".
                             If (DG.Item(vRow, 1).ToString.Length = 3) Then DG.Item(vRow, 4) = "" : DG.Item(vRow, 5) = ""
                             If (DG.Item(vRow, 1).ToString.Length = 2) Then
-                                If (DG.Item(vRow, 4).ToString.ToUpper = "*") Then
+                                If (Convert.ToString(DG.Item(vRow, 4)).ToUpper = "*") Then
                                     DG.Item(vRow, 4) = "" : DG.Item(vRow, 5) = ""
                                 End If
                             End If
@@ -118,7 +118,8 @@ Partial Public Class FrmLottoSP4_1080
             End If
 
         Catch ex As Exception
-
+            STOP_GO = False
+            MessageBox.Show(ex.Message, "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
