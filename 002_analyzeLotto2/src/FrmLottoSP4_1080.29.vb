@@ -84,7 +84,7 @@ Partial Public Class FrmLottoSP4_1080
                 connect("update pai_work_underpaper set ชื่อ_นสก='" & SqlText(FormEditCust.TextBox1.Text) & "',เบอร์โทร='" & SqlText(FormEditCust.TextBox2.Text) & "' where รหัสบุคคล='" & SqlText(รหัสบุคคล) & "'")
                 connect("update pai_receive_tran set ชื่อ_นสก='" & SqlText(FormEditCust.TextBox1.Text) & "',เบอร์โทร='" & SqlText(FormEditCust.TextBox2.Text) & "' where รหัสบุคคล='" & SqlText(รหัสบุคคล) & "'")
                 custt = connect("SELECT * FROM pai_cust")
-                LOG("เปลี่ยนเบอร์รหัสบุคคลจากเดิม " & รหัสบุคคล & "รหัสบุคคล " & DA.Tables(0).Rows(0).Item("ชื่อสกุล") & "เบอร์โทร" & FormEditCust.TextBox1.Text, True)
+                LOG("เปลี่ยนชื่อเบอร์ของรหัสบุคคล " & รหัสบุคคล & " ชื่อเดิม " & DA.Tables(0).Rows(0).Item("ชื่อสกุล") & " ชื่อใหม่ " & FormEditCust.TextBox1.Text & " เบอร์โทร " & FormEditCust.TextBox2.Text, True)
                 ListView1.SelectedItems.Item(0).SubItems(1).Text = FormEditCust.TextBox1.Text
             End If
         End If
