@@ -85,6 +85,7 @@ Partial Public Class FrmLottoSP4_1080
                     End If
                 Next
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -112,6 +113,7 @@ Partial Public Class FrmLottoSP4_1080
                     End If
                 Next
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -143,6 +145,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -179,6 +182,7 @@ Partial Public Class FrmLottoSP4_1080
                     Next
 
                     DG.Rows.Add()
+                    If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                     DG(rownew, 1) = Tnum.Text
                     DG(rownew, 2) = "เลขบน"
@@ -209,6 +213,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -241,6 +246,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -261,6 +267,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -292,6 +299,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -323,6 +331,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -354,6 +363,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -374,6 +384,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -404,6 +415,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -433,6 +445,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -462,6 +475,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                 DG(rownew, 1) = Tnum.Text
                 DG(rownew, 2) = "เลขบน"
@@ -494,6 +508,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
 
                 DG.Rows.Add()
+                If rownew = 0 Then rownew = DG.Rows.Count - 1
 
 
                 DG(rownew, 1) = Tnum.Text
@@ -510,7 +525,7 @@ Partial Public Class FrmLottoSP4_1080
 
 
         If Me.CheckBoxกลับ.Checked = True Then
-            If Tnum.Text.Length = 2 Then
+            If Tnum.Text.Length = 2 AndAlso Tnum.Text.Chars(0) <> Tnum.Text.Chars(1) Then
                 Tnum.Text = Tnum.Text.Chars(1) & Tnum.Text.Chars(0)
                 Dim chkdown As Boolean = False
                 If Tup.Text <> "" Then
@@ -531,6 +546,7 @@ Partial Public Class FrmLottoSP4_1080
                     Next
 
                     DG.Rows.Add()
+                    If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                     DG(rownew, 1) = Tnum.Text
                     DG(rownew, 2) = "เลขบน"
@@ -568,6 +584,7 @@ Partial Public Class FrmLottoSP4_1080
                         Next
 
                         DG.Rows.Add()
+                        If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                         DG(rownew, 1) = Tnum.Text
                         DG(rownew, 2) = "เลขบน"
@@ -598,6 +615,7 @@ Partial Public Class FrmLottoSP4_1080
                     Next
 
                     DG.Rows.Add()
+                    If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                     DG(rownew, 1) = Tnum.Text
                     DG(rownew, 2) = "เลขบน"
@@ -675,13 +693,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Tup.Text
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Tdown.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -690,7 +709,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
                             rownew = 0
@@ -702,13 +721,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = "เลขกลับ"
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Ttod.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -716,7 +736,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            sql = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            sql = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
 
@@ -739,13 +759,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Tup.Text
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Tdown.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -753,7 +774,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
 
@@ -776,13 +797,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Tup.Text
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Ttod.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -791,7 +813,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
 
@@ -814,13 +836,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = "เลขกลับ"
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Tdown.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -829,7 +852,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
                             rownew = 0
@@ -841,13 +864,14 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = "เลขกลับ"
                             DG(rownew, 4) = "เลขล่าง"
                             DG(rownew, 5) = Ttod.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -856,7 +880,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            sql = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            sql = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
 
@@ -880,11 +904,12 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Tup.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -893,7 +918,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
                         ElseIf Tdown.Text <> "" And Tup.Text = "" And Ttod.Text = "" Then
@@ -916,11 +941,12 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Tdown.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -929,7 +955,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
 
@@ -953,11 +979,12 @@ Partial Public Class FrmLottoSP4_1080
                             Next
 
                             DG.Rows.Add()
+                            If rownew = 0 Then rownew = DG.Rows.Count - 1
 
                             DG(rownew, 1) = Tnum.Text
                             DG(rownew, 2) = "เลขบน"
                             DG(rownew, 3) = Ttod.Text
-                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd hh:mm:ss " & RANDOM_ALL())
+                            DG(rownew, 6) = Format(Date.Now, "yyyy-MM-dd HH:mm:ss " & RANDOM_ALL())
                             DG(rownew, 7) = "กลุ่มที่ 1"
                             DG(rownew, 8) = "עallpages"
                             DG(rownew, 9) = "สถานะ"
@@ -966,7 +993,7 @@ Partial Public Class FrmLottoSP4_1080
                             'สำหรับการตรวจสอบเลขปิด
                             ตรวจสอบเลขปิด(rownew)
 
-                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", DG(rownew, 1), DG(rownew, 3), DG(rownew, 4), DG(rownew, 5), "เลขกลับ", com_use.Text, DG(rownew, 6), รหัสบุคคล, แผ่นที่)
+                            Dim sql As String = String.Format("insert into forward2(checknumber,top,bottom,company_type,user,dateset,groups,raipage,status) value('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", SqlText(DG(rownew, 1)), SqlText(DG(rownew, 3)), SqlText(DG(rownew, 5)), "เลขกลับ", SqlText(com_use.Text), SqlText(DG(rownew, 6)), รหัสบุคคล, แผ่นที่, DG(rownew, 9))
                             connect(sql)
                             data_local.DataInDB.AddDataInDBRow(CType(DG(rownew, 1), String), CType(DG(rownew, 3), String), CType(DG(rownew, 4), String), CType(DG(rownew, 5), String), "เลขกลับ", com_use.Text, รหัสบุคคล, แผ่นที่, CType(DG(rownew, 6), String), "สถานะ", "neverdoanything")
                         End If
