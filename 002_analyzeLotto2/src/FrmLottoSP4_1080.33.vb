@@ -93,6 +93,12 @@ Partial Public Class FrmLottoSP4_1080
             ' The label shows the number and its reversal, e.g. "12" gives "กลับ12 (21".
             CheckBoxกลับ.Text = "กลับ" + Tnum.Text + " (" + Tnum.Text(1) + Tnum.Text(0)
 
+            ' Two equal digits have no other ordering, so the label is reset and the box disabled.
+            If Tnum.Text(0) = Tnum.Text(1) Then
+                CheckBoxกลับ.Text = "กลับ"
+                CheckBoxกลับ.Enabled = False
+            End If
+
         ElseIf Tnum.Text.Length = 3 And Tnum.Text.IndexOf("-") = -1 And Tnum.Text.IndexOf("/") = -1 Then
             Dim lotx As String = Tnum.Text
             Dim chktod As Boolean = False
@@ -164,6 +170,8 @@ Partial Public Class FrmLottoSP4_1080
         If Tnum.Text = "" Then
             clearbox()
         ElseIf Not IsNumeric(Tnum.Text.Replace("-", "").Replace("/", "")) And Tnum.Text <> "กลับ" Then
+            clearbox()
+        ElseIf Tnum.Text.IndexOf(".") <> -1 And Tnum.Text.Length >= 3 Then
             clearbox()
 
         ElseIf Tnum.Text = "กลับ2" Then
