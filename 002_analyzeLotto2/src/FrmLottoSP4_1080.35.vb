@@ -36,7 +36,7 @@ Partial Public Class FrmLottoSP4_1080
         '------------------------
         PanelEx4.Visible = True
         PanelEx4.Text = "กำลังคืนหลัง"
-        ds = connect("select * from `lotto_buyfile_temp` WHERE PID = '" & รหัสบุคคล & "' AND File = '" & ListView2.SelectedItems(0).SubItems(0).Text & "' AND COM = '" & ListView2.SelectedItems(0).SubItems(1).Text & "'")
+        ds = connect("select * from `lotto_buyfile_temp` WHERE PID = '" & SqlText(รหัสบุคคล) & "' AND File = '" & SqlText(ListView2.SelectedItems(0).SubItems(0).Text) & "' AND COM = '" & SqlText(ListView2.SelectedItems(0).SubItems(1).Text) & "'")
         Dim allrow As Integer = ds.Tables(0).Rows.Count
         Dim sbody As String = 1
         For I As Integer = 0 To ds.Tables(0).Rows.Count - 1
@@ -50,7 +50,7 @@ Partial Public Class FrmLottoSP4_1080
             ds.Tables(0).Rows(I)("kp").ToString(), _
             com_use.Text, _
             tdate, _
-            ds.Tables(0).Rows(I)("PID").ToString(), _
+            SqlText(ds.Tables(0).Rows(I)("PID").ToString()), _
             Convert.ToDouble(CDec(ds.Tables(0).Rows(I)("ACC_VAL").ToString())) + 0.1)
             connect(sql2)
             sbody = Convert.ToDouble(CDec(ds.Tables(0).Rows(I)("ACC_VAL").ToString())) + 0.1
@@ -159,6 +159,7 @@ Partial Public Class FrmLottoSP4_1080
                 Dim Dataväl As Object = FrmSP_วินเลข.TextBox3.Text
                 PanelEx4.Text = "กำลังบันทึกเลข " & NO & " " & Dataväl
                 DG.Rows.Add()
+                If FOUNDROWS = 0 Then FOUNDROWS = DG.Rows.Count - 1
                 DG(FOUNDROWS, 1) = NO
                 DG(FOUNDROWS, 2) = "-"
                 DG(FOUNDROWS, 3) = Dataväl
@@ -179,7 +180,7 @@ Partial Public Class FrmLottoSP4_1080
                     DG.Rows(FOUNDROWS).Style = DG.Styles(DOWN & "_ZOOM")
                 End If
                 ตรวจสอบเลขปิด(FOUNDROWS)
-                Dim sss As String = String.Format(Sql_Save, DG(FOUNDROWS, 1), DG.Item(FOUNDROWS, 3), DG.Item(FOUNDROWS, 4), DG.Item(FOUNDROWS, 5), TTTT, com_use.Text, DG.Item(FOUNDROWS, 6), รหัสบุคคล, แผ่นที่)
+                Dim sss As String = String.Format(Sql_Save, DG(FOUNDROWS, 1), DG.Item(FOUNDROWS, 3), DG.Item(FOUNDROWS, 4), DG.Item(FOUNDROWS, 5), TTTT, com_use.Text, DG.Item(FOUNDROWS, 6), SqlText(รหัสบุคคล), แผ่นที่)
                 connect(sss)
                 data_local.DataInDB.AddDataInDBRow(DG.Item(FOUNDROWS, 1), DG.Item(FOUNDROWS, 3), DG.Item(FOUNDROWS, 4), DG.Item(FOUNDROWS, 5), TTTT, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(FOUNDROWS, 6), "0", "นายทุน")
 
