@@ -32,11 +32,11 @@ Partial Public Class FrmLottoSP4_1080
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Wed" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
-                L1.Items(L1.Items.Count - 1).SubItems.Add("จันทร์")
+                L1.Items(L1.Items.Count - 1).SubItems.Add("พุธ")
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Thu" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
-                L1.Items(L1.Items.Count - 1).SubItems.Add("อังคาร")
+                L1.Items(L1.Items.Count - 1).SubItems.Add("พฤหัสบดี")
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Fri" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
@@ -44,11 +44,11 @@ Partial Public Class FrmLottoSP4_1080
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Sat" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
-                L1.Items(L1.Items.Count - 1).SubItems.Add("ศุกร์")
+                L1.Items(L1.Items.Count - 1).SubItems.Add("เสาร์")
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Sun" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
-                L1.Items(L1.Items.Count - 1).SubItems.Add("จันทร์")
+                L1.Items(L1.Items.Count - 1).SubItems.Add("อาทิตย์")
             ElseIf da1.Tables(0).Rows(i).Item("dayCheck") = "Day8" Then
                 L1.Items.Add(i + 1)
                 L1.Items(L1.Items.Count - 1).SubItems.Add(da1.Tables(0).Rows(i).Item("dayCheck"))
