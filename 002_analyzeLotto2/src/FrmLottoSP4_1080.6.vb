@@ -83,7 +83,7 @@ Partial Public Class FrmLottoSP4_1080
                     End Try
                 ElseIf i = 8 Then
                     Try
-                        If Trim(lines) = "เปิดอย่างง่าย" Then
+                        If CBool(lines) = True Then
                             ButtonX3_Click(Nothing, Nothing)
                         End If
                     Catch
@@ -255,9 +255,9 @@ Partial Public Class FrmLottoSP4_1080
 
             ' The name is stamped to the hour, and append is False, so a later backup in the same
             ' hour replaces the file.
-            Dim sPath As String = Path & "Backup店调度" & com_use.Text & vbCrLf & Format(DateTime.Now, "yyyy_MM_dd_HH") & ".txt"
+            Dim sPath As String = Path & "Backup店调度" & com_use.Text & "_" & Format(DateTime.Now, "yyyy_MM_dd_HH") & ".txt"
 
-            Dim sw As New StreamWriter(sPath, False, System.Text.Encoding.UTF8)
+            Using sw As New StreamWriter(sPath, False, System.Text.Encoding.UTF8)
             ' Each line reaches disk as it is written, so rows already written are kept if a later
             ' row throws.
             sw.AutoFlush = True
@@ -281,6 +281,7 @@ Partial Public Class FrmLottoSP4_1080
                 sw.WriteLine("'1234567890" & data_local.DataInDB.Rows(i).Item("2 ตัวบน") & "','" & data_local.DataInDB.Rows(i).Item("2 ตัวล่าง") & "','" & data_local.DataInDB.Rows(i).Item("2 ตัวโต๊ด") & "','" & data_local.DataInDB.Rows(i).Item("3 ตัวบน") & "','" & data_local.DataInDB.Rows(i).Item("3 ตัวล่าง") & "','" & data_local.DataInDB.Rows(i).Item("3 โต๊ด") & "','" & data_local.DataInDB.Rows(i).Item("เพิ่มเวลา") & "', " & data_local.DataInDB.Rows(i).Item("Name") & "','" & data_local.DataInDB.Rows(i).Item("01") & "', " & Kab & "','" & press & "','" & textz & "")
             Next
             sw.Close()
+            End Using
             ' Both counters change only when every row was written. Any exception is swallowed and
             ' leaves them unchanged.
             COUNT_BACKUP_OK += 1 'นับจำนวนครั้งที่สำรองเสร็จ
