@@ -235,9 +235,9 @@ Partial Public Class FrmLottoSP4_1080
                         If sBORDER = "0JPNz8WIjMjbsQ==" Then
 
                             Dim SW1_BOOL As Boolean = False
-                            Dim T1 As String = pNUM.GetValue(0)
-                            Dim T2 As String = pNUM.GetValue(1)
-                            Dim T3 As String = pNUM.GetValue(2)
+                            Dim T1 As String = CStr(pNUM).Substring(0, 1)
+                            Dim T2 As String = CStr(pNUM).Substring(1, 1)
+                            Dim T3 As String = CStr(pNUM).Substring(2, 1)
                             If T1 = T2 Or T1 = T3 Or T2 = T3 Then
                                 SW1_BOOL = True
                             End If
@@ -407,9 +407,9 @@ Partial Public Class FrmLottoSP4_1080
                         If sBORDER = "0JPNz8WIjMjbsQ==" Then
 
                             Dim SW1_BOOL As Boolean = False
-                            Dim T1 As String = pNUM.GetValue(0)
-                            Dim T2 As String = pNUM.GetValue(1)
-                            Dim T3 As String = pNUM.GetValue(2)
+                            Dim T1 As String = CStr(pNUM).Substring(0, 1)
+                            Dim T2 As String = CStr(pNUM).Substring(1, 1)
+                            Dim T3 As String = CStr(pNUM).Substring(2, 1)
                             If T1 = T2 Or T1 = T3 Or T2 = T3 Then
                                 SW1_BOOL = True
                             End If
