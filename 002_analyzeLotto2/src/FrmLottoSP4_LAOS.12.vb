@@ -23,8 +23,8 @@ Partial Public Class FrmLottoSP4_LAOS
         If program_login_mode <> DATAOUTONLY Then PanelCOM.Visible = False
 
         Dim Alreadyadd As Boolean = False
-        If FlowLayoutPanel1.Controls.Count <> 0 Then
-            If FlowLayoutPanel1.Controls.Item(0).Name = mainPC Then Alreadyadd = True
+        If FlowLayoutPanel1.Controls.Count > 1 Then
+            If FlowLayoutPanel1.Controls.Item(1).Name = mainPC Then Alreadyadd = True
         End If
         If Alreadyadd <> True Then
             FlowLayoutPanel1.Controls.Clear()
