@@ -112,7 +112,7 @@ Partial Public Class FrmLottoSP4_LAOS
         Else
             typeorder = " CAST([orderuse] As int) "
         End If
-        Dim rs As DataSet = connect("Select orderuse from dataorderlao14 where autoid='" & Replace(รหัสบุคคล, "'", "''") & "' group by orderuse order by " & typeorder)
+        Dim rs As DataSet = connect("Select orderuse, typename from dataorderlao14 where autoid='" & Replace(รหัสบุคคล, "'", "''") & "' group by orderuse, typename order by " & typeorder)
 
         For i As Integer = 0 To rs.Tables(0).Rows.Count - 1
             ListView2.Items.Add(rs.Tables(0).Rows(i).Item("orderuse"))
