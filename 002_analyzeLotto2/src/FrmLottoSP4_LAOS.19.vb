@@ -96,8 +96,8 @@ Partial Public Class FrmLottoSP4_LAOS
                                 SQLX = "SP4"
                             End If
                         Else
-                            strr = String.Format("insert into alltable (NUMBER_,_MONEY,_MONEY_LAOS,_MONEY_LAOS_AFTER_CUT,TYPE_FOR,USER_OF_COM,BILL_COM,USER_ID,BILL_NUMBER) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", _
-                                                SqlText(Me.DG.Item(i, 1)), SqlText(Me.DG.Item(i, 3)), SqlText(Me.DG.Item(i, 4)), SqlText(Me.DG.Item(i, 5)), SQLX, SqlText(nameuse), SqlText(Me.DG.Item(i, 6)), SqlText(รหัสบุคคล), SqlText(แผนที่))
+                            strr = String.Format("insert into alltable (NUMBER_,_MONEY,_MONEY_LAOS,_MONEY_LAOS_AFTER_CUT,TYPE_FOR,USER_OF_COM,BILL_COM,USER_ID,BILL_NUMBER,TYPE_) values('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}')", _
+                                                SqlText(Me.DG.Item(i, 1)), SqlText(Me.DG.Item(i, 3)), SqlText(Me.DG.Item(i, 4)), SqlText(Me.DG.Item(i, 5)), SQLX, SqlText(รหัสบุคคล), SqlText(แผนที่), SqlText(nameuse), SqlText(Me.DG.Item(i, 6)), SqlText(nameuse))
                             connect(strr)
                         End If
                     End If
@@ -171,6 +171,9 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = slip
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        slip.Close()
+        slip.Dispose()
 
 
     End Sub
@@ -192,6 +195,9 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = slip
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        slip.Close()
+        slip.Dispose()
 
     End Sub
 
