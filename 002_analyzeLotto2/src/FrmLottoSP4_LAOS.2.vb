@@ -64,7 +64,7 @@ Partial Public Class FrmLottoSP4_LAOS
             ' One file per value of com_use and calendar day. The False in the next line
             ' overwrites it, so each run leaves only the latest snapshot.
             Dim FileJack As String = Path & "\DataFileBackup\" & com_use.Text & "" & Format(Date.Now, "yyyy-MM-dd") & ".txt"
-            Dim OstreamJack As New StreamWriter(FileJack, False, System.Text.Encoding.UTF8)
+            Using OstreamJack As New StreamWriter(FileJack, False, System.Text.Encoding.UTF8)
             ' Each line reaches disk as it is written, so a run that stops midway still leaves the
             ' rows already written.
             OstreamJack.AutoFlush = True
@@ -95,7 +95,7 @@ Partial Public Class FrmLottoSP4_LAOS
 
             Next
 
-            OstreamJack.Close()
+            End Using
             ' Reached only when every row was written. Any exception skips it, leaving
             ' COUNT_BACKUP_OK and COUNT_KEY unchanged.
             COUNT_BACKUP_OK += 1
