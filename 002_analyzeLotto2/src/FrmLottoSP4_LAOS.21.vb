@@ -168,7 +168,7 @@ Partial Public Class FrmLottoSP4_LAOS
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()
             For i As Integer = 0 To FrmSP_ปักเลข4ตัว.ReturnNNNN.Count - 1
-                Dim ADD_LINE_SEAT As Integer = 0
+                Dim ADD_LINE_SEAT As Integer = DG.Rows.Count
                 For XX As Integer = 1 To DG.Rows.Count - 1
                     If DG.Item(XX, 1) = "" Then
                         ADD_LINE_SEAT = XX
