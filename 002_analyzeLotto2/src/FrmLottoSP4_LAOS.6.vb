@@ -18,7 +18,7 @@ Partial Public Class FrmLottoSP4_LAOS
             Application.DoEvents()
 
             For z As Integer = 0 To FrmSP_กลับเลข4ตัว.ReturnNNNN.Count - 1
-                Dim noy As Integer = 0
+                Dim noy As Integer = DG.Rows.Count
                 'หาช่องว่าง
                 For t As Integer = 1 To DG.Rows.Count - 1
                     If DG.Item(t, 1) = "" Then
@@ -49,8 +49,8 @@ Partial Public Class FrmLottoSP4_LAOS
                 Dim sqlinsert_XX As String = ""
                 sqlinsert_XX = String.Format("INSERT INTO data_main (number,Tod_top,Tod_bottom,Tod7,Up_Down,u_type_pay,user_id,UserPage,Save_Times_Mobile)" & _
                             " VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{7}','{8}','{6}')" _
-                            , DG.Item(noy, 1), DG.Item(noy, 3), DG.Item(noy, 4), DG.Item(noy, 5), UDTGT, com_use.Text, _
-                            DG.Item(noy, 6), รหัสบุคคล, แผ่นที่)
+                            , SqlText(DG.Item(noy, 1)), SqlText(DG.Item(noy, 3)), SqlText(DG.Item(noy, 4)), SqlText(DG.Item(noy, 5)), UDTGT, SqlText(com_use.Text), _
+                            SqlText(DG.Item(noy, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                 connect(sqlinsert_XX)
 
                 data_local.DataInDB.AddDataInDBRow(DG.Item(noy, 1), DG.Item(noy, 3), DG.Item(noy, 4), DG.Item(noy, 5), UDTGT, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(noy, 6), "Yes", "เท่ากับ")
@@ -88,7 +88,7 @@ Partial Public Class FrmLottoSP4_LAOS
             Application.DoEvents()
 
             For z As Integer = 0 To FrmSP_กลับเลข4ตัว.ReturnNNNN.Count - 1
-                Dim noy As Integer = 0
+                Dim noy As Integer = DG.Rows.Count
                 'หาช่องว่าง
                 For t As Integer = 1 To DG.Rows.Count - 1
                     If DG.Item(t, 1) = "" Then
@@ -120,8 +120,8 @@ Partial Public Class FrmLottoSP4_LAOS
                 Dim sqlinsert_XX As String = ""
                 sqlinsert_XX = String.Format("INSERT INTO data_main (number,Tod_top,Tod_bottom,Tod7,Up_Down,u_type_pay,user_id,UserPage,Save_Times_Mobile)" & _
                             " VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{7}','{8}','{6}')" _
-                            , DG.Item(noy, 1), DG.Item(noy, 3), DG.Item(noy, 4), DG.Item(noy, 5), UDTGT, com_use.Text, _
-                            DG.Item(noy, 6), รหัสบุคคล, แผ่นที่)
+                            , SqlText(DG.Item(noy, 1)), SqlText(DG.Item(noy, 3)), SqlText(DG.Item(noy, 4)), SqlText(DG.Item(noy, 5)), UDTGT, SqlText(com_use.Text), _
+                            SqlText(DG.Item(noy, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                 connect(sqlinsert_XX)
 
                 data_local.DataInDB.AddDataInDBRow(DG.Item(noy, 1), DG.Item(noy, 3), DG.Item(noy, 4), DG.Item(noy, 5), UDTGT, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(noy, 6), "Yes", "เท่ากับ")
