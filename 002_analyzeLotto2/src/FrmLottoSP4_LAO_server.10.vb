@@ -31,7 +31,7 @@ Partial Public Class FrmLottoSP4_LAO_server
         frm3tod.ShowDialog()
     End Sub
 
-    Private Sub F6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles F5.Click
+    Private Sub F6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles F6.Click
         BeforeReport("TOP.rpt", "")
         Dim frm3up As New Frm3Front
         frm3up.MODE = "Front"
