@@ -187,6 +187,7 @@ Partial Public Class FrmLottoSP4_LAO_server
             ' thread was started yet, the error is swallowed.
             If Not t.Join(0) Then
                 t.Abort()
+                t.Join()
             End If
 
 
@@ -195,7 +196,8 @@ Partial Public Class FrmLottoSP4_LAO_server
         End Try
     End Sub
     ''' <summary>
-    ''' Returns False on every path, so the key is not reported as handled.
+    ''' A key it does not handle goes to the base handler; for the others it returns False, so the
+    ''' key is not reported as handled.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -223,6 +225,8 @@ Partial Public Class FrmLottoSP4_LAO_server
             Call F10_Click(Nothing, Nothing)
         ElseIf keyData = (Keys.Alt Or Keys.X) Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
 
