@@ -77,13 +77,13 @@ Partial Public Class FrmLottoSP4_LAO_server
                 End If
                 If i = "" Then
                     Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                    sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                    sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
 
                     connect(sql)
                     data_local.DataInDB.AddDataInDBRow(DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, รหัสบุคคล, แผ่นที่, DG(CCC.r1, 6), "I", "0")
                 Else
                     Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "_" & i & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                    sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                    sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
 
                     connect(sql)
                     Dim rows() As DataRow = data_local.DataInDB.Select("timeno='" & i & "'")
@@ -119,13 +119,13 @@ Partial Public Class FrmLottoSP4_LAO_server
                     If HHH = "" Then
 
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
 
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, รหัสบุคคล, แผ่นที่, DG(CCC.r1, 6), "I", "0")
                     Else
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "_" & HHH & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
                         connect(sql)
                         Dim rows() As DataRow = data_local.DataInDB.Select("timeno='" & HHH & "'")
                         If rows IsNot Nothing AndAlso rows.Length > 0 Then
@@ -159,13 +159,13 @@ Partial Public Class FrmLottoSP4_LAO_server
                     If WWW = "" Then
 
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, รหัสบุคคล, แผ่นที่, DG(CCC.r1, 6), "I", "0")
 
                     Else
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "_" & WWW & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
                         connect(sql)
                         Dim rows() As DataRow = data_local.DataInDB.Select("timeno='" & WWW & "'")
                         If rows IsNot Nothing AndAlso rows.Length > 0 Then
@@ -198,13 +198,13 @@ Partial Public Class FrmLottoSP4_LAO_server
                     If VVV = "" Then
 
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
                         connect(sql)
                         data_local.DataInDB.AddDataInDBRow(DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, รหัสบุคคล, แผ่นที่, DG(CCC.r1, 6), "I", "0")
 
                     Else
                         Dim sqlstr As String = "insert into data_in_db (roundno,head,amt,typeno,no,status,user_name,idno,sheetno,timeno) values ('" & "{0}" & "_" & VVV & "','99','" & "{1}" & "','" & "{2}" & "','" & "{3}" & "','" & "{4}" & "','{5}','{6}','{7}','{8}')"
-                        sql = String.Format(sqlstr, DG(CCC.r1, 1), DG(CCC.r1, 3), DG(CCC.r1, 4), DG(CCC.r1, 5), modename, com_name, DG(CCC.r1, 6), รหัสบุคคล, แผ่นที่)
+                        sql = String.Format(sqlstr, SqlText(DG(CCC.r1, 1)), SqlText(DG(CCC.r1, 3)), SqlText(DG(CCC.r1, 4)), SqlText(DG(CCC.r1, 5)), modename, com_name, รหัสบุคคล, แผ่นที่, SqlText(DG(CCC.r1, 6)))
                         connect(sql)
                         Dim rows() As DataRow = data_local.DataInDB.Select("timeno='" & VVV & "'")
                         If rows IsNot Nothing AndAlso rows.Length > 0 Then
@@ -339,4 +339,8 @@ Partial Public Class FrmLottoSP4_LAO_server
         End If
 
     End Sub
+
+    Private Function SqlText(ByVal v As Object) As String
+        Return Convert.ToString(v).Replace("\", "\\").Replace("'", "''")
+    End Function
 End Class
