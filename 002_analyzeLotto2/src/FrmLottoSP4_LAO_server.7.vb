@@ -8,6 +8,7 @@ Partial Public Class FrmLottoSP4_LAO_server
     Public Sub searchLastMode()
         Dim TMP_OLD_MODE As Object = GROUP
         Dim agg As Integer = 1
+        Dim blankFound As Boolean = False
         For r As Integer = 1 To DG.Rows.Count - 1
             ' A mode header repeats the same text across its columns, so equal first and second
             ' cells with a non-empty third mark one. The last such row above the first blank row
@@ -20,9 +21,15 @@ Partial Public Class FrmLottoSP4_LAO_server
             ' marks the entry point.
             If DG(r, 1) = "" And DG(r, 2) = "" And DG(r, 3) = "" And DG(r, 4) = "" And DG(r, 5) = "" And DG(r, 6) = "" Then
                 agg = r
+                blankFound = True
                 Exit For
             End If
         Next
+        ' With no blank row left, a new row is appended to serve as the entry point.
+        If Not blankFound Then
+            DG.Rows.Add()
+            agg = DG.Rows.Count - 1
+        End If
         ' Fixed cycle GROUP, UP, DOWN, TOD. With no header found the start value GROUP yields UP.
         ' An unrecognised value passes through unchanged.
         If TMP_OLD_MODE = GROUP Then
