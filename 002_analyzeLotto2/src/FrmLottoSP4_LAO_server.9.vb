@@ -262,6 +262,7 @@ Partial Public Class FrmLottoSP4_LAO_server
         F.MODE = "真实"
         F.MODE_TEXT = "จ่าย./ชนะ"
         F.ShowDialog()
+        F.Dispose()
     End Sub
 
     ''' <summary>
@@ -273,6 +274,7 @@ Partial Public Class FrmLottoSP4_LAO_server
         F.MODE = "真实"
         F.MODE_TEXT = "จ่าย./ชนะ"
         F.ShowDialog()
+        F.Dispose()
     End Sub
 
 End Class
