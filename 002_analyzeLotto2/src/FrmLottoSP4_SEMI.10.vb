@@ -248,7 +248,7 @@ Partial Public Class FrmLottoSP4_SEMI
     End Sub
 
     Public Sub Auto_Backup(ByVal art As Boolean)
-        ' Any failure ends the backup without a message, even when art is True.
+        ' Any failure ends the backup, and the error is shown only when art is True.
         Try
             If System.IO.Directory.Exists(Path & "DBAutoBackup") = False Then
                 System.IO.Directory.CreateDirectory(Path & "DBAutoBackup")
@@ -256,7 +256,7 @@ Partial Public Class FrmLottoSP4_SEMI
             ' There is one file per day, and opening with append False replaces any earlier backup
             ' from the same day. The content is UTF-8 text lines despite the .xls name.
             Dim FileName As String = Path & "DBAutoBackup\" & Format(Date.Now, "yyyy_MM_dd") & ".xls"
-            Dim sw As New System.IO.StreamWriter(FileName, False, System.Text.Encoding.UTF8)
+            Using sw As New System.IO.StreamWriter(FileName, False, System.Text.Encoding.UTF8)
             sw.AutoFlush = True
             Dim st As String = ""
             Dim dt As DataSet = connect("SELECT * FROM sponsor")
@@ -277,13 +277,15 @@ Partial Public Class FrmLottoSP4_SEMI
                 Next
                 sw.WriteLine("เลขที่... " & data_local.DataInDBsemi.Rows(r1).Item("disc_no") & " " & data_local.DataInDBsemi.Rows(r1).Item("n1") & " - " & data_local.DataInDBsemi.Rows(r1).Item("n2") & " - " & data_local.DataInDBsemi.Rows(r1).Item("n3") & " - " & data_local.DataInDBsemi.Rows(r1).Item("n4") & " - " & data_local.DataInDBsemi.Rows(r1).Item("n5") & " - " & data_local.DataInDBsemi.Rows(r1).Item("n6") & "    " & data_local.DataInDBsemi.Rows(r1).Item("sp_name") & " " & data_local.DataInDBsemi.Rows(r1).Item("total1") & "    " & sp & " " & id & " - " & Date_NewID & "")
             Next
-            sw.Close()
+            End Using
             ' art only controls the confirmation. The file is written either way.
             If art Then
                 MessageBox.Show("Auto Backup File Utf8.XLS " & FileName, "แฟ้มข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             End If
         Catch ex As Exception
-
+            If art Then
+                MessageBox.Show(ex.Message, "แฟ้มข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End If
         End Try
     End Sub
 
