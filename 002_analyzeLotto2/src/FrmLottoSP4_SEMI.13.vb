@@ -15,9 +15,9 @@ Partial Public Class FrmLottoSP4_SEMI
         If keychange Then Exit Sub
         'LrunUpT,L2upT,L3upT,L2down,L3down,L2todT,L3tod,LrunDownT,memn,LT3,LT2,LrunUp,LrunDown
         LTrun.Text = CDec(LrunUpT) + CDec(LrunDownT)
-        LT2.Text = CDec(L2upT) + CDec(L2down.Text) + CDec(L2todT)
-        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3tod.Text)
-        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2down.Text) + CDec(L3downT) + CDec(L2todT) + CDec(L3tod.Text)
+        LT2.Text = CDec(L2upT) + CDec(L2downT) + CDec(L2todT)
+        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3todT)
+        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2downT) + CDec(L3downT) + CDec(L2todT) + CDec(L3todT)
         LTrun_c.Text = CDec(LrunUp_cT) + CDec(LrunDown_cT)
         LT2_c.Text = CDec(L2up_cT) + CDec(L2down_cT) + CDec(L2tod_cT)
         LT3_c.Text = CDec(L3up_cT) + CDec(L3down_cT) + CDec(L3tod_cT)
@@ -68,9 +68,9 @@ Partial Public Class FrmLottoSP4_SEMI
         LT3_p.Text = Format(CDec(LT3_p.Text), "#")
         LTOTAL_p.Text = Format(CDec(LTOTAL_p.Text), "#")
 
-        LTOTAL_p23.Text = Format(CDec(LT2_p.Text) + CDec(LT3_p.Text), "#")
-        LTOTAL_c23.Text = Format(CDec(LT2_c.Text) + CDec(LT3_c.Text), "#")
-        LTOTAL23.Text = Format(CDec(LT2.Text) + CDec(LT3.Text), "#")
+        LTOTAL_p23.Text = Format(Val(LT2_p.Text) + Val(LT3_p.Text), "#")
+        LTOTAL_c23.Text = Format(Val(LT2_c.Text) + Val(LT3_c.Text), "#")
+        LTOTAL23.Text = Format(Val(LT2.Text) + Val(LT3.Text), "#")
     End Sub
 
 #End Region
@@ -117,7 +117,7 @@ Partial Public Class FrmLottoSP4_SEMI
     ''' O''Neil. Convert.ToString turns Nothing into "".
     ''' </summary>
     Private Shared Function SqlSafe(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
+        Return Convert.ToString(value).Replace("\", "\\").Replace("'", "''")
     End Function
 
     Public Sub CHK_แทรก()
