@@ -623,9 +623,9 @@ Partial Public Class FrmLottoSP4_SEMI
         If CheckBoxกลับ.Checked = True Then
             ' Tnum.Text is overwritten with the swapped digits, for example "12" becomes "21", and
             ' rows are added again as in the 2-digit pass. Equal digits such as "11" swap to
-            ' themselves and are added a second time. 1-digit numbers and numbers longer than 3
+            ' themselves, so they get no reversal. 1-digit numbers and numbers longer than 3
             ' digits get no reversal.
-            If Tnum.Text.Length = 2 Then
+            If Tnum.Text.Length = 2 AndAlso Tnum.Text.Chars(0) <> Tnum.Text.Chars(1) Then
                 Tnum.Text = Tnum.Text.Chars(1) & Tnum.Text.Chars(0)
 
                 '-บน
@@ -659,10 +659,9 @@ Partial Public Class FrmLottoSP4_SEMI
                     DG.Item(b, 2) = ZXMODE.ROXAG1 ' mode จดกลับ 1 -บน  2 - ล่าง    3 - โต๊ด
                     DG.Item(b, 3) = Tup.Text ' เลข 1
 
-                    ' Same shared-row rule as the first pass, but only IsNumeric is tested, and
-                    ' column 4 gets ZXMODE.Ttod.
+                    ' Same shared-row rule as the first pass, but only IsNumeric is tested.
                     If IsNumeric(Tnum.Text) And Tdown.Text <> "" Then
-                        DG.Item(b, 4) = ZXMODE.Ttod ' mode จดกลับ 1 -บน  2 - ล่าง   3 - โต๊ด
+                        DG.Item(b, 4) = ZXMODE.ROXAG1 ' mode จดกลับ 1 -บน  2 - ล่าง   3 - โต๊ด
                         DG.Item(b, 5) = Tdown.Text ' เลข 2
 
                         DG.Select(b, 5)
