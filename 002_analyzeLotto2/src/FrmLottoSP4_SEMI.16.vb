@@ -135,7 +135,7 @@ Partial Public Class FrmLottoSP4_SEMI
         Tnum.Text = Trim(Tnum.Text)
         If Tnum.Text = "" Then
             clearbox()
-        ElseIf Not IsNumeric(Tnum.Text.Replace("-", "").Replace("/", "")) And Tnum.Text <> "//" Then
+        ElseIf (Not IsNumeric(Tnum.Text.Replace("-", "").Replace("/", "")) Or (Tnum.Text.Contains(".") And Tnum.Text.Length > 2)) And Tnum.Text <> "//" Then
             clearbox()
         ElseIf Tnum.Text = "ขั้น" Then
             clearbox()
