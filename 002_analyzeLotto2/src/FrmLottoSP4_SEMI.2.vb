@@ -526,9 +526,6 @@ Partial Public Class FrmLottoSP4_SEMI
                                     Next
                                     If Not IBlack Then group.Add(str & ix)
                                 Next
-                                ' Drops the first entry added, which is 0 followed by the pair
-                                ' (012 for 12). This leaves 53 strings for 12.
-                                group.RemoveAt(0)
                             End If
                         ElseIf num.Length = 3 Then
                             Dim str As String = num
