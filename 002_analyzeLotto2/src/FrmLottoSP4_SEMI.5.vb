@@ -110,6 +110,7 @@ Partial Public Class FrmLottoSP4_SEMI
             Next
 
 
+            L3tod.Text = CDec(L3tod.Text) + Math.Ceiling(CDec(P1) / CDec(al.Count))
             If cust = รหัสบุคคล Then
                 ' The stake is split across the arrangements and each share is rounded up. For
                 ' example, 100 over the 24 numbers of "1234" gives Math.Ceiling(4.1667) = 5.
