@@ -335,7 +335,7 @@ Partial Public Class FrmLottoSP4_SEMI
                     End If
 
                 End If
-                If CType(DG.Item(DG.Row + 1, 1), String) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CType(DG.Item(DG.Row + 1, 1), String) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
                     DG.Select(CInt(DG.Row + 1), DG.Col)
                 Else
                     Try
@@ -575,7 +575,7 @@ Partial Public Class FrmLottoSP4_SEMI
             If DG.Col = 1 Then
                 If DG.Item(DG.Row, 6) <> "" And DG.Item(DG.Row, DG.Col) <> UP And DG.Item(DG.Row, DG.Col) <> DOWN And DG.Item(DG.Row, DG.Col) <> TOD And DG.Item(DG.Row, DG.Col) <> GROUP Then
                     '*** ลบในตาราง DOC_LIST ****************************************************************************
-                    Call connect(" DELETE FROM doc_list WHERE docnum=" & Me.DG.Item(Me.DG.Row, 6) & " and comno=" & Me.com_use.Text)
+                    Call connect(" DELETE FROM doc_list WHERE docnum=" & Me.DG.Item(Me.DG.Row, 6) & " and comno='" & SqlValue(Me.com_use.Text) & "'")
                     '*** ลบ ย่อย ****************************************************************************
                     Dim CF1() As DataRow = data_local.DataInDBsemi.Select("docnum=" & Me.DG.Item(Me.DG.Row, 6))
                     If Not CF1 Is Nothing AndAlso CF1.Length > 0 Then
