@@ -17,9 +17,9 @@ Partial Public Class FrmLottoSP4_SEMI
                     If Label1.Text = UP Then
                         ' In top mode, both 2- and 3-digit numbers are top bets. Any other length
                         ' clears the type and the amount.
-                        If CStr(DG.Item(C5_ROW, 1)).Length = 2 Then
+                        If Convert.ToString(DG.Item(C5_ROW, 1)).Length = 2 Then
                             DG.Item(C5_ROW, 4) = "บน"
-                        ElseIf CStr(DG.Item(C5_ROW, 1)).Length = 3 Then
+                        ElseIf Convert.ToString(DG.Item(C5_ROW, 1)).Length = 3 Then
                             DG.Item(C5_ROW, 4) = "บน"
                         Else
                             DG.Item(C5_ROW, 4) = ""
@@ -27,7 +27,7 @@ Partial Public Class FrmLottoSP4_SEMI
                         End If
                     ElseIf Label1.Text = DOWN Then
                         ' Bottom mode accepts only 2-digit numbers.
-                        If CStr(DG.Item(C5_ROW, 1)).Length = 2 Then
+                        If Convert.ToString(DG.Item(C5_ROW, 1)).Length = 2 Then
                             DG.Item(C5_ROW, 4) = "ล่าง"
                         Else
                             DG.Item(C5_ROW, 4) = ""
