@@ -36,7 +36,7 @@ Partial Public Class FrmLottoSP4_SEMI
             ' Example of the file name: backup\2024-03-15.txt. There is one file per calendar day.
             Dim filename = Path + "\" + "backup" + "\" + Format(Date.Now, "yyyy-MM-dd") + ".txt"
             ' Append is False, so a second backup on the same day replaces that day's file.
-            Dim sw As IO.StreamWriter = New IO.StreamWriter(filename, False, System.Text.Encoding.UTF8)
+            Using sw As IO.StreamWriter = New IO.StreamWriter(filename, False, System.Text.Encoding.UTF8)
             sw.AutoFlush = True
             Dim nn = ""
             For di = 0 To data_local.DataInDBsemi.Rows.Count - 1
@@ -58,7 +58,7 @@ Partial Public Class FrmLottoSP4_SEMI
                 ' field that holds a pipe would shift every column after it.
                 sw.WriteLine("##|" & data_local.DataInDBsemi.Rows(di).Item("YID") & "|" & data_local.DataInDBsemi.Rows(di).Item("dd") & "|" & data_local.DataInDBsemi.Rows(di).Item("MM") & "|" & data_local.DataInDBsemi.Rows(di).Item("YY") & "|" & data_local.DataInDBsemi.Rows(di).Item("NumA") & "|" & data_local.DataInDBsemi.Rows(di).Item("NumB") & "|" & data_local.DataInDBsemi.Rows(di).Item("N6") & "|" & data_local.DataInDBsemi.Rows(di).Item("cusRegNomal") & "|" & data_local.DataInDBsemi.Rows(di).Item("NumC") & "|" & nam & "|" & nam1 & "|" & tel & "")
             Next
-            sw.Close()
+            End Using
         Catch ex As Exception : End Try
     End Sub
 
