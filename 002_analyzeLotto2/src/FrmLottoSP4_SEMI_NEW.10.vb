@@ -34,7 +34,7 @@ Dim RRR As DataRow()
             If DG.Item(CCC.r1, 1) = "" Then
 
                 If CStr(DG.Item(CCC.r1, 6)) <> "" Then
-                    connect("SELECT * FROM sp4_semi_newW WHERE BILLKEY='" & SqlText(DG.Item(CCC.r1, 6)) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'")
+                    connect("DELETE FROM sp4_semi_newW WHERE BILLKEY='" & SqlText(DG.Item(CCC.r1, 6)) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'")
 
                     RRR = data_local.DataInDB_SEMI_NEWW.Select("BILLKEY ='" & CStr(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
                     If RRR IsNot Nothing AndAlso RRR.Length > 0 Then
@@ -130,7 +130,7 @@ Dim RRR As DataRow()
 
                     StartThreadSound()
                 Else
-                    Dim DEL As String = "DELETE FROM sp4_semi_neww WHERE BILLKEY='" & get_sql_servertime & "' AND BUYB='' AND BUYT='' AND NUMBERX='" & SqlText(bill) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'"
+                    Dim DEL As String = "UPDATE sp4_semi_neww SET NUMBERX='{0}', BUYC='{1}', BUYT='{2}', BUYB='{3}', MODE='{4}', รหัสบุคคล='{7}', แผ่นที่='{8}' WHERE BILLKEY='" & SqlText(bill).Replace("{", "{{").Replace("}", "}}") & "' AND  MEMBERCODE='{5}'"
                     Dim SQL As String = String.Format(DEL, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(ABC), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
 
                     connect(SQL)
@@ -184,7 +184,7 @@ Dim RRR As DataRow()
 
                         StartThreadSound()
                     Else
-                        Dim DEL As String = "DELETE FROM sp4_semi_neww WHERE BILLKEY='" & get_sql_servertime & "' AND BUYB='' AND BUYT='' AND NUMBERX='" & SqlText(bill) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'"
+                        Dim DEL As String = "UPDATE sp4_semi_neww SET NUMBERX='{0}', BUYC='{1}', BUYT='{2}', BUYB='{3}', MODE='{4}', รหัสบุคคล='{7}', แผ่นที่='{8}' WHERE BILLKEY='" & SqlText(bill).Replace("{", "{{").Replace("}", "}}") & "' AND  MEMBERCODE='{5}'"
                         Dim SQL As String = String.Format(DEL, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(ABC), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         connect(SQL)
                         n = "1"
@@ -235,7 +235,7 @@ Dim RRR As DataRow()
 
                         StartThreadSound()
                     Else
-                        Dim DEL As String = "DELETE FROM sp4_semi_neww WHERE BILLKEY='" & get_sql_servertime & "' AND BUYB='' AND BUYT='' AND NUMBERX='" & SqlText(bill) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'"
+                        Dim DEL As String = "UPDATE sp4_semi_neww SET NUMBERX='{0}', BUYC='{1}', BUYT='{2}', BUYB='{3}', MODE='{4}', รหัสบุคคล='{7}', แผ่นที่='{8}' WHERE BILLKEY='" & SqlText(bill).Replace("{", "{{").Replace("}", "}}") & "' AND  MEMBERCODE='{5}'"
                         Dim SQL As String = String.Format(DEL, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(ABC), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         connect(SQL)
                         DG.Item(CCC.r1, 6) = bill
@@ -283,7 +283,7 @@ Dim RRR As DataRow()
 
                         StartThreadSound()
                     Else
-                        Dim DEL As String = "DELETE FROM sp4_semi_neww WHERE BILLKEY='" & get_sql_servertime & "' AND BUYB='' AND BUYT='' AND NUMBERX='" & SqlText(bill) & "' AND  MEMBERCODE='" & SqlText(com_use.Text) & "'"
+                        Dim DEL As String = "UPDATE sp4_semi_neww SET NUMBERX='{0}', BUYC='{1}', BUYT='{2}', BUYB='{3}', MODE='{4}', รหัสบุคคล='{7}', แผ่นที่='{8}' WHERE BILLKEY='" & SqlText(bill).Replace("{", "{{").Replace("}", "}}") & "' AND  MEMBERCODE='{5}'"
                         Dim SQL As String = String.Format(DEL, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(ABC), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         connect(SQL)
                         DG.Item(CCC.r1, 6) = bill
