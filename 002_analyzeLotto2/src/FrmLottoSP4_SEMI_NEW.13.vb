@@ -297,7 +297,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
         keychange = True
         SUM()
 
-        For index As Integer = 0 To DG.Rows.Count - 1
+        For index As Integer = 1 To DG.Rows.Count - 1
             ' Always removing index 1 keeps header row 0, and each removal shifts the next row up.
             DG.RemoveItem(1)
         Next
