@@ -52,10 +52,10 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 Label1.Text = FormChangeGroup.MODE
 
                 int_row = DG.Row + 1
-                Dim STR_DG As String = DG(int_row, 1)
+                Dim STR_DG As String = If(int_row < DG.Rows.Count, CStr(DG(int_row, 1)), "")
 
                 Do Until STR_DG = ""
-                    If DG(int_row, 1) = UP Or DG(int_row, 1) = DOWN Or DG(int_row, 1) = TOD Or DG(int_row, 1) = GROUP Or DG(int_row, 1) = "" Then
+                    If int_row >= DG.Rows.Count OrElse DG(int_row, 1) = UP Or DG(int_row, 1) = DOWN Or DG(int_row, 1) = TOD Or DG(int_row, 1) = GROUP Or DG(int_row, 1) = "" Then
                         STR_DG = ""
                     Else
                         Dim mode_new As Object = ""
@@ -95,10 +95,10 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                                 data_local.DataInDB_SEMI_NEWW.Rows(j)("RND_BLAUM") = แผ่นที่
                                 data_local.DataInDB_SEMI_NEWW.Rows(j)("RND_CODE") = DG(int_row, 6)
                                 data_local.DataInDB_SEMI_NEWW.Rows(j)("RND_OPTION") = "MODE"
-                                Dim sql As String = String.Format("update tb_user_semi_new_win set RND_RECORD='" & get_sql_servertime() & "',RND_DATETIME='" & DG(int_row, 6) &
-                                                    "',MODE_MODE='" & com_use.Text & "',RND_ITEM='{0}',RND_GROUP='{1}',RND_PRICE='{2}',RND_PROFIT='{3}',RND_MODE='{4}' " &
+                                Dim sql As String = String.Format("update tb_user_semi_new_win set RND_RECORD='{7}',RND_BLAUM='{8}',RND_DATETIME='" & get_sql_servertime() &
+                                                    "',MODE_MODE='" & SqlText(com_use.Text) & "',RND_ITEM='{0}',RND_GROUP='{1}',RND_PRICE='{2}',RND_PROFIT='{3}',RND_MODE='{4}' " &
                                                     " where RND_CODE='{6}' and RND_ROUND=0 and RND_USER_INPUT='MODE'",
-                                                    DG(int_row, 1), DG(int_row, 3), DG(int_row, 4), DG(int_row, 5), mode_new, com_use.Text, DG(int_row, 6), รหัสบุคคล, แผ่นที่)
+                                                    SqlText(DG(int_row, 1)), SqlText(DG(int_row, 3)), SqlText(DG(int_row, 4)), SqlText(DG(int_row, 5)), SqlText(mode_new), SqlText(com_use.Text), SqlText(DG(int_row, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
 
                                 connect(sql)
                                 DG(int_row, 9) = "MODE"
@@ -128,7 +128,8 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             End If
 
         Catch ex As Exception
-
+            STOP_GO = False
+            MessageBox.Show(ex.Message, program_name, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
