@@ -23,7 +23,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 ISbuSy = True
                 Dim TYPE_NUM As String = ""
                 ''''
-                Call connect("delete from detail_lotto_temp where ผู้ใช้='" & SqlText(แผ่นที่) & "' and password='" & SqlText(รหัสบุคคล) & "' and  form='" & SqlText(com_use.Text) & "' ")
+                Call connect("delete from detail_lotto_temp where ผู้ใช้='" & SqlText(รหัสบุคคล) & "' and password='" & SqlText(แผ่นที่) & "' and  form='" & SqlText(com_use.Text) & "' ")
 
                 ''''''''''
                 Dim TOTAL_ROW As Integer = DG.Rows.Count
@@ -50,7 +50,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                         ' ORDER_ROW is one more than the highest existing value for this user and
                         ' form, or 1 when there is none. For example, existing 1..7 gives 8. Each
                         ' value goes inside single quotes, which SqlText relies on.
-                        Dim strsqlinsert As String = "INSERT INTO detail_lotto_temp(number,up,down,tod,group_of,form,money_aw,ผู้ใช้,password,ORDER_ROW) VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}',iF((SELECT max(ORDER_ROW) FROM  detail_lotto_temp WHERE ผู้ใช้='{7}' and password='{8}' AND `form`= `detail_lotto_temp`.`form`),  (SELECT max(ORDER_ROW) FROM  detail_lotto_temp WHERE ผู้ใช้='{7}' and password='{8}' AND `form`= `detail_lotto_temp`.`form`) +1, 1) )"
+                        Dim strsqlinsert As String = "INSERT INTO detail_lotto_temp(number,up,down,tod,group_of,form,money_aw,ผู้ใช้,password,ORDER_ROW) VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}',iF((SELECT max(ORDER_ROW) FROM  detail_lotto_temp WHERE ผู้ใช้='{7}' and password='{8}' AND `form`= '{5}'),  (SELECT max(ORDER_ROW) FROM  detail_lotto_temp WHERE ผู้ใช้='{7}' and password='{8}' AND `form`= '{5}') +1, 1) )"
                         ''''''''''''''''''''''''''''''''''''
                         Dim STRSQL As String = String.Format(strsqlinsert, SqlText(DG(ROW, 1)), SqlText(DG(ROW, 3)), SqlText(DG(ROW, 4)), SqlText(DG(ROW, 5)), SqlText(TYPE_NUM), SqlText(com_use.Text), SqlText(DG(ROW, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                         '''''''''''
