@@ -114,7 +114,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 Dim countrow As Integer = 0
 
                 ' This finds the first row whose number cell is empty. If every row is filled,
-                ' countrow stays 0 and the writes below land on row 0.
+                ' the writes below land on the row just added.
                 For i As Integer = 1 To DG.Rows.Count - 1                                      'Ęčç˘ŁÑşŕ˘éŇ¨ŇˇŕˇčŇç
                     If DG(i, 1) = "" Then                                                 '·Ń¡ŕ§ÔčÁÍ¨ˇÇčŇç 
                         countrow = i
@@ -124,6 +124,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 ' A row is added before the found row is filled, so an empty row always remains
                 ' below the newest line for the next search.
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -155,6 +156,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tdown.Text
@@ -183,6 +185,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -226,6 +229,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                         End If
                     Next
                     DG.Rows.Add()
+                    If countrow = 0 Then countrow = DG.Rows.Count - 1
                     DG(countrow, 1) = Tnum.Text
                     DG(countrow, 2) = "ÂÔˇ"                                                     'ˇÓËÁ´ËÇÂ
                     DG(countrow, 3) = Tdown.Text
@@ -251,6 +255,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Ttod.Text
@@ -281,6 +286,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 ' With all three stakes there are two rows. The first holds up and down, and the
                 ' second holds the fixed marker in column 3 with the any-order stake in column 5.
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                    'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -297,6 +303,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                     'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = "č"
@@ -322,6 +329,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -347,6 +355,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -372,6 +381,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = "č"
@@ -388,6 +398,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                     'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = "č"
@@ -413,6 +424,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                           'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tup.Text
@@ -437,6 +449,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                  'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Tdown.Text
@@ -460,6 +473,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                  'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Ttod.Text
@@ -486,6 +500,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End If
                 Next
                 DG.Rows.Add()
+                If countrow = 0 Then countrow = DG.Rows.Count - 1
                 DG(countrow, 1) = Tnum.Text
                 DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                 DG(countrow, 3) = Ttod.Text
@@ -497,11 +512,11 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
         End If
 
         If CheckBoxกลับ.Checked = True Then
-            If Tnum.Text.Length = 2 Then
+            If Tnum.Text.Length = 2 AndAlso Tnum.Text(0) <> Tnum.Text(1) Then
 
                 ' Reversal swaps the two digits, for example "12" becomes "21", and then repeats
                 ' the same entries for the new number. For "11" the reversed number is the same,
-                ' so the same lines are added again.
+                ' so nothing more is added.
                 Tnum.Text = Tnum.Text(1) & Tnum.Text(0)
                 Dim keytrue As Boolean = False
 
@@ -522,6 +537,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                         End If
                     Next
                     DG.Rows.Add()
+                    If countrow = 0 Then countrow = DG.Rows.Count - 1
                     DG(countrow, 1) = Tnum.Text
                     DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                     DG(countrow, 3) = Tup.Text
@@ -564,6 +580,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                     'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tdown.Text
@@ -589,6 +606,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                         End If
                     Next
                     DG.Rows.Add()
+                    If countrow = 0 Then countrow = DG.Rows.Count - 1
                     DG(countrow, 1) = Tnum.Text
                     DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                     DG(countrow, 3) = Ttod.Text
@@ -667,6 +685,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                    'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tup.Text
@@ -708,6 +727,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                     'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = "č"
@@ -743,6 +763,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tup.Text
@@ -780,6 +801,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tup.Text
@@ -817,6 +839,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = "č"
@@ -845,6 +868,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
 
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                 'ˇÓËÁ´ËÇÂ
@@ -881,6 +905,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                   'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tup.Text
@@ -915,6 +940,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                    'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Tdown.Text
@@ -951,6 +977,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                             End If
                         Next
                         DG.Rows.Add()
+                        If countrow = 0 Then countrow = DG.Rows.Count - 1
                         DG(countrow, 1) = Tnum.Text
                         DG(countrow, 2) = "ÂÔˇ"                                                 'ˇÓËÁ´ËÇÂ
                         DG(countrow, 3) = Ttod.Text
