@@ -131,7 +131,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End Try
                 ElseIf count = 8 Then
                     Try
-                        If Trim(items) = "MODE_KAB" Then ButtonX3_Click(Nothing, Nothing)
+                        If CType(Trim(items), Boolean) Then ButtonX3_Click(Nothing, Nothing)
                     Catch
                     End Try
                 ElseIf count = 9 Then
@@ -177,7 +177,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                     End Try
                 ElseIf count = 12 Then
                     Try
-                        If items.ToUpper = "MODE_KAB" Then
+                        If CType(Trim(items), Boolean) Then
                             ButtonRows.Text = "แถว :เปิด"
                             ButtonRows.Image = My.Resources.gem_okay
                             ShowRows = True
