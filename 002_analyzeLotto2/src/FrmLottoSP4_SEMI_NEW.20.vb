@@ -195,7 +195,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
         Tnum.Text = Trim(Tnum.Text)
         If Tnum.Text = "" Then
             clearbox()
-        ElseIf Not IsNumeric(Tnum.Text.Replace("/", "").Replace("-", "")) And Tnum.Text <> "กลับ" Then
+        ElseIf (Not IsNumeric(Tnum.Text.Replace("/", "").Replace("-", "")) Or (Tnum.Text.IndexOf(".") <> -1 And Tnum.Text.Length > 2)) And Tnum.Text <> "กลับ" Then
             clearbox()
         ElseIf Tnum.Text = "ชุด" Then
             clearbox()
