@@ -112,7 +112,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
             End If
             For i = 0 To FrmSP_วินเลข.ReturnNNNN.Count - 1
-                Dim NEXTRow As Integer = 0
+                Dim NEXTRow As Integer = DG.Rows.Count
                 For n As Integer = 1 To DG.Rows.Count - 1
                     If DG.Item(n, 1) = "" Then
                         NEXTRow = n
@@ -233,7 +233,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 End If
             Next
             If ROW_ET <> -1 Then
-                connect("DELETE FROM DATAINDB WHERE LOTTO_ID='" & DG.Item(ROW_ET, 6) & "' AND COMNAME='" & com_use.Text & "';")
+                connect("DELETE FROM DATAINDB_SEMI_NEW WHERE LOTTO_ID='" & DG.Item(ROW_ET, 6) & "' AND COMNAME='" & com_use.Text & "';")
                 Dim tgRow_DATA() As Data.DataRow = data_local.DataInDB_SEMI_NEWW.Select("LOTTO_ID='" & DG.Item(ROW_ET, 6) & "' ;")
                 If Not tgRow_DATA Is Nothing AndAlso tgRow_DATA.Length > 0 Then
                     Dim j As Integer
