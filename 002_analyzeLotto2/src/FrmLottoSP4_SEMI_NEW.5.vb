@@ -69,7 +69,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 check:
             ' NotGOTO is set before every prompt, including each repeat.
             Me.NotGOTO = True
-            If MessageBox.Show("ใส่เลข " & num & "  ยอดอั้น " & Block2UP & " กรุณาเปลี่ยนยอด" & "  ยอดที่ท่านระบุคือ ", "ข้อความแจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("ใส่เลข " & num & "  ยอดอั้น " & Block2UP & " กรุณาเปลี่ยนยอด" & "  ยอดที่ท่านระบุคือ " & price, "ข้อความแจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
 
                 ' The over-limit stake is logged once, only after the user confirms, with the user
                 ' code and agent.
@@ -231,6 +231,7 @@ check:
             End If
             ' Focus moves to Tnum even when the panel was already open.
             Tnum.Focus()
+            Return True
         End If
         If keyData = Keys.PageUp Then
 
@@ -244,13 +245,16 @@ check:
 
             ' Runs on every PageUp, whether or not the panel was open.
             GOTO_LAST_ROW(True)
+            Return True
 
         End If
         If keyData = (Keys.Control Or Keys.F) Then
             ' Ctrl+F only enables TimerFind. The search itself runs from the timer.
             TimerFind.Enabled = True
+            Return True
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Public Sub SUM()
