@@ -515,7 +515,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
                 ' If the next row already has a number, the cursor moves down in the same column
                 ' for correction. Otherwise a blank row is appended and entry restarts in column
                 ' 1. A failed AddItem is tried once more.
-                If CStr(DG(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CStr(DG(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
                     DG.Select(DG.Row + 1, DG.Col)
 
                 Else
@@ -583,7 +583,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
                 ' Same move-down-or-append rule as column 3, after which LAST_ values are taken
                 ' from the committed row.
-                If CStr(DG(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CStr(DG(DG.Row + 1, 1)) <> "" And (DG.Col = 3 Or DG.Col >= 5) Then
                     DG.Select(DG.Row + 1, DG.Col)
 
                 Else
