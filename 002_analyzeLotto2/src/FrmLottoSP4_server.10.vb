@@ -242,7 +242,7 @@ Partial Public Class FrmLottoSP4_server
             ' rewrites it with a full snapshot. LottoModule.Path is joined directly and must end
             ' with a separator.
             Dim fileBackup As String = LottoModule.Path & "backup\Log_" & Format(Date.Now, "yyyy_MM_dd") & ".txt"
-            Dim Sw As New IO.StreamWriter(fileBackup, False, System.Text.Encoding.UTF8)
+            Using Sw As New IO.StreamWriter(fileBackup, False, System.Text.Encoding.UTF8)
             Sw.AutoFlush = True
             Dim allData As String = ""
             ds = connect("select * from DB_THANGTRUOC")
@@ -266,7 +266,7 @@ Partial Public Class FrmLottoSP4_server
                  & LottoModule.data_local.DataInDB.Rows(i)("Ngay") & vbTab & LottoModule.data_local.DataInDB.Rows(i)("Thu") & " - " _
                 & ngaythang & vbTab & kquasoxo & "," & masoLaDB & "")
             Next
-            Sw.Close()
+            End Using
             ' Updated only after the file is closed, so a run that throws is retried by the next
             ' call.
             lastTotalBackup = LottoModule.data_local.DataInDB.Rows.Count
