@@ -101,7 +101,7 @@ Partial Public Class FrmLottoSP4_server
             Next
 
         For I As Integer = 0 To Return3ตรง.Count - 1
-            Dim i_number As String = Format(DateTime.Now, DesEncrypt("10457|9969|25442") & Format(DateTime.Now.Millisecond + 1, DesEncrypt("36671")))
+            Dim i_number As String = Format(DateTime.Now, DesEncrypt("10457|9969|25442") & Format(DateTime.Now.Millisecond + 1, DesEncrypt("36671")) & RANDOM_ALL())
 
 
             sql2 = String.Format(DesEncrypt("38964|61829|37980|29490|44972|82533|41008|53057|11009|52231|11009|29490|57598|40232|11009|51236|41667|32631|11009|102646|41667|11009|29490|65200|57598|40232|11101|11015|11007|11007|29490|65200|57598|40232|11009|51236|41667|32631|11009|102646|41667|11009|29490|11178|35087|11009|124804|34081|11251|11278|29490|11178|35087|11009|124804|34081|11460|11288|29490|125060|11103|125063|29490|125060|27171|11066|12689|27131|125255|127044|125063|29490|125060|49294|11009|12880|11460|11308|29490|12726|51740|11260|15468"), Return3ตรง(I)(0), CDec(Return3ตรง(I)(1)) * 6, "", "", DesEncrypt("155440|17930|63420"), DesEncrypt("64775|17662|17359"), i_number, DesEncrypt("12726|51740|11260|15468"), MAX_INDEX)
@@ -118,6 +118,7 @@ Partial Public Class FrmLottoSP4_server
         PanelEx3.Visible = False
         SUM()
         LOADแผ่น()
+        TimerAuto.Enabled = True
     End Sub
 
     Private Sub F3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F3.Click
