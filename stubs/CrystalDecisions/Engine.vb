@@ -32,6 +32,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         ''' <summary>There is no renderer: nothing is sent to the printer.</summary>
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
         End Sub
+
+        ''' <summary>Lets go of the data the report was handed.</summary>
+        Public Sub Close()
+            _DataSource = Nothing
+        End Sub
     End Class
 
     Public Class ReportClass
