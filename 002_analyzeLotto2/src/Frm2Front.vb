@@ -186,7 +186,7 @@ Public Class Frm2Front
                     ListViewEx1.Items(j).SubItems(0).Text = ListViewEx1.Items(j).SubItems(3).Text & " = " & CDec(ListViewEx1.Items(j).SubItems(2).Text)
                 End If
             Next
-            Tnet.Text = Format((total_sum), "###,###,###.00").Replace(",00", "").Replace(".00", "")
+            Tnet.Text = Format((total_sum), "###,###,##0.00").Replace(",00", "").Replace(".00", "")
 
         End With
 
@@ -427,7 +427,7 @@ Public Class Frm2Front
                 ' not of the bets.
                 total_sum += CDec(ListViewEx1.Items(j).SubItems(2).Text)
             Next
-            Tnet.Text = Format((total_sum), "###,###,###.00")
+            Tnet.Text = Format((total_sum), "###,###,##0.00")
 
         End With
 
