@@ -1,0 +1,85 @@
+Imports analyze_Lotto2
+
+''' <summary>
+''' The tally screens of the two- and three-digit numbers (CUST_Frm*, Frm3Front): their lists and
+''' grids as the user sees them after the totals are built.
+''' </summary>
+Public Class TallyScreensTests
+
+    ' The buttons are clicked as the user would, without showing the form (its Load reads the database).
+    Private Shared Sub Click(ByVal f As Form, ByVal button As String)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Controls.Find(button, True)(0), New Object() {EventArgs.Empty})
+    End Sub
+
+    ' The entries of the period, as the three-digit screens read them from data_local, which has no
+    ' table of that name of its own. The table stays (taking a table out of data_local unsets its
+    ' typed tables); its rows go after each test.
+    Private Shared Function H1(ByVal ParamArray rows As String()()) As DataTable
+        Dim table = data_local.Tables("H1")
+        If table Is Nothing Then
+            table = data_local.Tables.Add("H1")
+            For Each column In {"num", "pay", "pay_10334", "num_rate", "num_mode_2"}
+                table.Columns.Add(column)
+            Next
+        End If
+        For Each row In rows
+            table.Rows.Add(row)
+        Next
+        Return table
+    End Function
+
+    <Fact>
+    Public Sub TheFilterOfACustomerTallyDropsEmptyRowsAndHidesAPeriodWithNoAmounts()
+        Using f As New CUST_Frm2Tod()
+            ' The list as ยอดรวม leaves it: a column per period, the totals row last, zeros blank.
+            Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+            list.Columns.Clear()
+            For Each header In {"งวด", "1 / 01/12/2026", "2 / 16/12/2026", "ความ"}
+                list.Columns.Add(header, 80)
+            Next
+            For Each row In {({"00", "50", "", "50"}), ({"01", "", "", ""}), ({"ความ", "50", "", "50"})}
+                list.Items.Add(New ListViewItem(row))
+            Next
+
+            Click(f, "Button1")
+
+            Dim grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+            Assert.Equal({"00", "ความ"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+            Assert.Equal({True, True, False, True}, grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Visible).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFrontThreeDigitTilesAddTheirNumbersAndPassOverTwoDigitOnes()
+        Dim entries = H1({"123", "50", "", "สอง", ""}, {"12", "20", "", "สอง", ""}, {"12345", "30", "", "สอง", ""})
+        Try
+            Using f As New Frm3Front()
+                f.ยอดรวม()
+
+                Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                Assert.Equal("80", list.Items(123).SubItems(2).Text)
+                Assert.Equal("0", list.Items(12).SubItems(2).Text)
+                Assert.Equal("80", f.Tnet.Text)
+            End Using
+        Finally
+            entries.Rows.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheFrontExportCountsTheRateFPairsAndTheirReversesAndPassesOverThreeDigitNumbers()
+        Dim entries = H1({"37", "40", "10", "F", ""}, {"456", "30", "", "F", ""})
+        Try
+            Using f As New Frm3Front()
+                f.ยอดส่งออก()
+
+                Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                Assert.Equal({"40", "10"}, {list.Items(37).SubItems(2).Text, list.Items(73).SubItems(2).Text})
+                Assert.Equal("50", f.Tnet.Text)
+            End Using
+        Finally
+            entries.Rows.Clear()
+        End Try
+    End Sub
+
+End Class
