@@ -63,19 +63,21 @@ Public Class Formถามส่งออก
 
     End Sub
     ''' <summary>
-    ''' No value is returned, so the result is False and every key, these included, still goes
-    ''' through normal processing.
+    ''' F12 and Escape are handled here; every other key, F2 and F6 included, goes through
+    ''' normal processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F12 Then
             ButtonX1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
         ElseIf keyData = Keys.F6 Then
         ElseIf keyData = Keys.Escape Then
             IS_CUT = False
             Me.Close()
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Formถามส่งออก_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IS_ปัดเลข = False
