@@ -17,7 +17,7 @@ Partial Public Class FormFindNumber
             If i Mod 1000 = 0 Then Application.DoEvents()
             ProgressBarX1.Value = i
 
-            Dim ชื่อหวย As String = dataSet1.Tables("Table").Rows(i).Item("เลข")
+            Dim ชื่อหวย As String = dataSet1.Tables("Table").Rows(i).Item("เลข").ToString
             Dim การใช้เงิน As String = ""
             Dim ทุน As Decimal = 0
             Dim ราคาขายถูก As Decimal = 0
