@@ -14,7 +14,7 @@ Partial Public Class FormGarphTOP
     Sub rundata2UP()
         Dim data_show = data_local
         For i As Integer = 0 To data_show.Tables(tb).Rows.Count - 1
-            Dim number As String = data_show.Tables(tb).Rows(i).Item("number")
+            Dim number As String = data_show.Tables(tb).Rows(i).Item("number").ToString
             Dim indexnumber As String = ""
             ' Both amounts start at zero, so an empty or null amount column adds nothing instead
             ' of failing the conversion.
