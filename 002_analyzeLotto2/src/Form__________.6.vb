@@ -23,6 +23,7 @@ Partial Public Class Formความเสี่ยง
       L2TOD_per.Text = Format(CDec(f.Ltotal1.Text), "#,###")
       L2TOD_in.Text = Format(CDec(f.Ltotal2.Text), "#,###")
       L2TOD_เลข.Text = f.Labelnumover.Text.Replace("เลขที่เกิน : ", "")
+      f.Dispose()
       sumควมเสี่ยง()
 
    End Sub
@@ -50,6 +51,7 @@ Partial Public Class Formความเสี่ยง
       L3TOD_per.Text = Format(CDec(f.Ltotal1.Text), "#,###")
       L3TOD_in.Text = Format(CDec(f.Ltotal2.Text), "#,###")
       L3TOD_เลข.Text = f.Labelnumover.Text.Replace("เลขที่เกิน : ", "")
+      f.Dispose()
       sumควมเสี่ยง()
    End Sub
 ''' <summary>
@@ -77,6 +79,7 @@ Partial Public Class Formความเสี่ยง
       LrunUP_per.Text = Format(CDec(f.Ltotal1.Text), "#,###")
       LrunUP_in.Text = Format(CDec(f.Ltotal2.Text), "#,###")
       LrunUP_เลข.Text = f.Labelnumover.Text.Replace("เลขที่เกิน : ", "")
+      f.Dispose()
       sumควมเสี่ยง()
    End Sub
 
@@ -100,6 +103,7 @@ Partial Public Class Formความเสี่ยง
       LrunDown_per.Text = Format(CDec(f.Ltotal1.Text), "#,###")
       LrunDown_in.Text = Format(CDec(f.Ltotal2.Text), "#,###")
       LrunDown_เลข.Text = f.Labelnumover.Text.Replace("เลขที่เกิน : ", "")
+      f.Dispose()
       sumควมเสี่ยง()
    End Sub
 
