@@ -187,6 +187,21 @@ Public Class FrmLottoSP4CustomerTests
         Assert.DoesNotContain("12", Enumerable.Range(0, f.DG.Rows.Count).Select(Function(r) CStr(f.DG(r, 1))))
     End Sub
 
+    <Fact>
+    Public Sub TheReportPerSheetListsEachSheetOfTheCustomer()
+        ' The screen's menu opens FormReportแผ่น for the chosen customer; it lists the customer's
+        ' income sheets from temp_report (which no code of the program creates), one line a sheet.
+        LottoModule.connect("CREATE TABLE temp_report (mm_id VARCHAR(20), mm_name VARCHAR(50), status1 VARCHAR(10), status2 VARCHAR(20), mm_com VARCHAR(20))")
+        LottoModule.connect("CREATE TABLE mm (mm_id VARCHAR(20), mm_name VARCHAR(50))")
+        LottoModule.connect("INSERT INTO temp_report VALUES ('A1','Somchai','1','รายได้',''), ('A1','Somchai','1','รายได้',''), ('A1','Somchai','2','รายได้',''), ('B2','Somsak','3','รายได้','')")
+        Using report As New FormReportแผ่น
+            report.cust_no = "A1"
+            report.loadcust()
+            Assert.Equal({"1", "2"}, report.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text).ToArray())
+            Assert.Equal("A1", report.ListView1.Items(0).Text)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
