@@ -270,10 +270,11 @@ Public Class MainJobsTests
     <Fact>
     Public Sub FrmDelete2EmptiesTheCheckedTablesForAKnownUserCodeOnly()
         LottoModule.connect("INSERT INTO tb_action (User) VALUES ('1234')")
-        For Each t In {"Lottonumbers", "Tb_alert", "Tb_pc"}
+        LottoModule.connect("INSERT INTO tb_Lottonumbers (Number) VALUES ('1'), ('2')")
+        For Each t In {"Tb_alert", "Tb_pc"}
             LottoModule.connect("INSERT INTO " & t & " (Id) VALUES (1), (2)")
         Next
-        Dim count = Function() CInt(LottoModule.connect("SELECT (SELECT COUNT(*) FROM Lottonumbers) + (SELECT COUNT(*) FROM Tb_alert) + (SELECT COUNT(*) FROM Tb_pc)").Tables(0).Rows(0)(0))
+        Dim count = Function() CInt(LottoModule.connect("SELECT (SELECT COUNT(*) FROM tb_Lottonumbers) + (SELECT COUNT(*) FROM Tb_alert) + (SELECT COUNT(*) FROM Tb_pc)").Tables(0).Rows(0)(0))
         Using New DialogCloser()
             Dim f As New FrmDelete2()
             f.Show()
