@@ -64,6 +64,7 @@ Partial Public Class FrmBalanceAll
             Dim R As Integer = Math.Floor(CInt(WIN_NUM_T3) / 100)
             Dim C As Integer = CInt(WIN_NUM_T3) - (R * 100)
             ' A zero balance is counted as a win.
+            SyncLock DG
             If ยอดส่วนลด < 0 Then
 
                 DG.SetCellStyle(R, C, STYLE4)
@@ -94,6 +95,7 @@ Partial Public Class FrmBalanceAll
                 DG2.Item(CInt(WIN_NUM_T3) + 1, 2) = ยอดส่วนลด
                 DG2.SetCellStyle(CInt(WIN_NUM_T3) + 1, 2, STYLE3)
             End If
+            End SyncLock
         Next
     End Sub
     ''' <summary>
@@ -140,6 +142,7 @@ Partial Public Class FrmBalanceAll
             ยอดส่วนลด = ยอดขายTotal - ยอดเสีย - SEND_DIS_PRICE + ยอดเก็บ
             Dim R As Integer = Math.Floor(CInt(WIN_NUM_T4) / 100)
             Dim C As Integer = CInt(WIN_NUM_T4) - (R * 100)
+            SyncLock DG
             If ยอดส่วนลด < 0 Then
 
                 DG.SetCellStyle(R, C, STYLE4)
@@ -168,6 +171,7 @@ Partial Public Class FrmBalanceAll
                 DG2.Item(CInt(WIN_NUM_T4) + 1, 2) = ยอดส่วนลด
                 DG2.SetCellStyle(CInt(WIN_NUM_T4) + 1, 2, STYLE3)
             End If
+            End SyncLock
         Next
     End Sub
 
