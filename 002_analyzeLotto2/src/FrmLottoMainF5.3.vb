@@ -139,7 +139,9 @@ Partial Public Class FrmLottoMainF5
 
             Panel1.Size = New Size(1128, (DataGridView1.RowCount + 1) * 22 + 241)
 
-            TakeScreenShot(Panel1, 0).Save(isscreenShort, Imaging.ImageFormat.Png)
+            Using screenCap As Bitmap = TakeScreenShot(Panel1, 0)
+                screenCap.Save(isscreenShort, Imaging.ImageFormat.Png)
+            End Using
 
             Me.Close()
 
