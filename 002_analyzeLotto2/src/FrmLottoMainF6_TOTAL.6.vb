@@ -50,6 +50,7 @@ Partial Public Class FrmLottoMainF6_TOTAL
         myWriter = New System.IO.StreamWriter(SaveFileDialog1.FileName, _
                       False, System.Text.Encoding.UTF8)
         myWriter.AutoFlush = True
+        Try
 
         Remark = ""
         Dim fg As Object = vbTab 'tab
@@ -101,8 +102,10 @@ Partial Public Class FrmLottoMainF6_TOTAL
         ' and with group separators, e.g. 12345.6 gives "12,346".
         myWriter.WriteLine(fg & "Total" & fg & " " & fg & "" & fg & " " & fg & "" & fg & " " & fg & Format(SumLimitPay, "##,##0") & fg & " " & fg & Format(SumCost, "##,##0") & fg & " " & fg & Format(SumLimitKeep, "##,##0") & fg & " " & fg & Format(SumPricePay, "##,##0") & fg & " " & fg & Format(SumPriceKeep, "##,##0") & fg)
 
+        Finally
         ' The writer is closed before the file is opened by another program.
         myWriter.Close()
+        End Try
         If MessageBox.Show("Do you want to open the file?", "Input data", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
             Process.Start(SaveFileDialog1.FileName)
         End If
