@@ -290,4 +290,19 @@ Public Class MainJobsTests
         Assert.Equal(0, count())
     End Sub
 
+    <Fact>
+    Public Sub ARowLoggedWhileTheLogListIsOpenComesFirst()
+        LottoModule.connect("INSERT INTO log_file (dddd, spc, log) VALUES (NOW(), 'PC1', 'first'), (NOW(), 'PC2', 'second')")
+        Dim f As New FrmLog()
+        Using New DialogCloser()
+            f.Show()
+        End Using
+        LottoModule.connect("INSERT INTO log_file (dddd, spc, log) VALUES (NOW(), 'PC3', 'third')")
+        f.loaddd()
+
+        Assert.Equal(New String() {"PC3 third", "PC2 second", "PC1 first"},
+                     f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text & " " & i.SubItems(4).Text).ToArray())
+        f.Close()
+    End Sub
+
 End Class

@@ -127,6 +127,14 @@ Public Class FrmFindCustTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub ACustomerWithoutAMemoIsListedToo()
+        LottoModule.connect("INSERT INTO lotto_customer (CUST_NAME) VALUES ('สมหมาย')")
+        Dim f = Opened("สม")
+        Assert.Equal(New String() {"สมชาย|C", "สมศรี|B", "สมหมาย|"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & "|" & i.SubItems(2).Text).ToArray())
+        f.Close()
+    End Sub
+
 End Class
 
 ''' <summary>
