@@ -400,6 +400,31 @@ Public Class FrmLottoSP4BetTests
         Assert.Matches("^\d\d:\d\d:\d\d$", CStr(row("row_id")))
     End Sub
 
+    <Fact>
+    Public Sub AReversedPairOfEqualDigitsIsEnteredOnce()
+        Open()
+        ChooseSheet("1")
+        f.CheckBoxกลับ.Checked = True
+        Bet("11", "60", "", "")
+
+        ' "11" reversed is "11" again, so the bet is not entered a second time.
+        Assert.Equal(1, Enumerable.Range(1, f.DG.Rows.Count - 1).Count(Function(r) CStr(f.DG(r, 1)) = "11"))
+    End Sub
+
+    <Fact>
+    Public Sub AReversedThreeDigitNumberWithAllThreeAmountsEntersEveryOtherOrder()
+        Open()
+        ChooseSheet("1")
+        f.CheckBoxกลับ.Checked = True
+        Bet("123", "10", "20", "30")
+
+        ' The number and each of its five other orders are in the grid.
+        Dim numbers = Enumerable.Range(1, f.DG.Rows.Count - 1).Select(Function(r) CStr(f.DG(r, 1))).ToList()
+        For Each n In {"123", "132", "213", "231", "312", "321"}
+            Assert.Contains(n, numbers)
+        Next
+    End Sub
+
 End Class
 
 ''' <summary>
