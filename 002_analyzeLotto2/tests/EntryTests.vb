@@ -85,6 +85,19 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KeptAmountsOutlastARefusedNumber()
+        Using closer As New DialogCloser(), f As New FrmLottoSP4
+            f.CheckBoxMoney.Checked = True
+            f.Tup.Text = "50"
+            Assert.Equal({False, False, False}, EnterNumber(f, "1a"))
+
+            ' The amount is kept for the next number.
+            Assert.Equal({True, True, True}, EnterNumber(f, "12"))
+            Assert.Equal("50", f.Tup.Text)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
