@@ -50,7 +50,7 @@ Partial Public Class FrmLottoSP4
             Me.Button21.Text = "Auto backup " & Me.COUNT_BACKUP_OK & " time"
             If art = True Then MessageBox.Show("Complete Backup to Server" & vbCrLf & filename, LT_Name, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Catch ex As Exception
-
+            If o IsNot Nothing Then o.Close()
         End Try
 
     End Sub
