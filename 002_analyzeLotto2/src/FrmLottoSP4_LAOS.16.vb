@@ -198,7 +198,7 @@ Partial Public Class FrmLottoSP4_LAOS
     Sub Enterแผ่น(Optional showErr As Boolean = False)
         ' Rejected examples: "" and "abc", plus ".5" (leading dot) and "5." (trailing dot).
         If TextBoxX2.Text = "" Then
-            MessageBox.Show("กรุณากรอก แผ่น")
+            If showErr Then MessageBox.Show("กรุณากรอก แผ่น")
         ElseIf IsNumeric(TextBoxX2.Text) = 0 Then
 
             MessageBox.Show("กรุณากรอก แผ่น")
@@ -269,9 +269,9 @@ Partial Public Class FrmLottoSP4_LAOS
 
 
     ''' <summary>
-    ''' Both boxes share this handler. A box is processed only when its text is non-empty and
-    ''' differs from what it held on focus, so leaving without a change does no reload. The sheet is
-    ''' processed only once a customer code exists.
+    ''' Both boxes share this handler. A box is processed only when its text differs from what it
+    ''' held on focus, so leaving without a change does no reload. An empty customer box is skipped;
+    ''' an empty sheet is warned of on Enter. The sheet is processed only once a customer code exists.
     ''' </summary>
     Private Sub TextBoxX2_LostFocus(sender As Object, e As EventArgs) Handles TextBoxX1.LostFocus, TextBoxX2.LostFocus
 
@@ -286,7 +286,7 @@ Partial Public Class FrmLottoSP4_LAOS
         End If
         If sender.name = "TextBoxX2" Then
             If TextBoxX1.Text <> "" Then
-                If TextBoxX2.Text <> "" And LastPage <> TextBoxX2.Text Then
+                If TextBoxX2.Text = "" Or LastPage <> TextBoxX2.Text Then
 
                     Enterแผ่น(ssshowErr)
 
