@@ -9,9 +9,9 @@ Partial Public Class FrmLottoSP4_LAOS
         If SHOW_GROUP_NUMBER_LAOS = True Then SLH = TOD
         SLT = 1
         For I = 1 To DG.Rows.Count - 1
-            ' A row whose first two cells match and whose third is filled counts as a section
-            ' header. SLH keeps the last header's mode and SLT keeps its row.
-            If DG.Item(I, 1) = DG.Item(I, 2) And DG.Item(I, 3) <> "" Then SLH = DG.Item(I, 1) : SLT = I
+            ' A row whose first two cells hold the same UP, DOWN, TOD or GROUP and whose third is
+            ' filled counts as a section header. SLH keeps the last header's mode and SLT keeps its row.
+            If DG.Item(I, 1) = DG.Item(I, 2) And DG.Item(I, 3) <> "" And (DG.Item(I, 1) = UP Or DG.Item(I, 1) = DOWN Or DG.Item(I, 1) = TOD Or DG.Item(I, 1) = GROUP) Then SLH = DG.Item(I, 1) : SLT = I
             ' The first row blank in columns 1 to 6 ends the scan. With no such row, SLT stays on
             ' the last header.
             If DG.Item(I, 1) = "" And DG.Item(I, 2) = "" And DG.Item(I, 3) = "" And DG.Item(I, 4) = "" And DG.Item(I, 5) = "" And DG.Item(I, 6) = "" Then SLT = I : Exit For
@@ -107,7 +107,7 @@ Partial Public Class FrmLottoSP4_LAOS
         Dim I, SLT As Integer
         SLT = 1
         For I = 1 To DG.Rows.Count - 1
-            If DG.Item(I, 1) = DG.Item(I, 2) And DG.Item(I, 3) <> "" Then MODE = DG.Item(I, 1) : SLT = I
+            If DG.Item(I, 1) = DG.Item(I, 2) And DG.Item(I, 3) <> "" And (DG.Item(I, 1) = UP Or DG.Item(I, 1) = DOWN Or DG.Item(I, 1) = TOD Or DG.Item(I, 1) = GROUP) Then MODE = DG.Item(I, 1) : SLT = I
             ' SLT ends on the row before the first blank one, so the selection lands on that blank
             ' row.
             If DG.Item(I, 1) = "" And DG.Item(I, 2) = "" And DG.Item(I, 3) = "" And DG.Item(I, 4) = "" And DG.Item(I, 5) = "" And DG.Item(I, 6) = "" Then SLT = I - 1 : Exit For
