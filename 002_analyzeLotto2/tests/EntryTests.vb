@@ -98,6 +98,17 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheSimpleEntryOf1080RefusesANumberWithADecimalPoint()
+        Using closer As New DialogCloser(), f As New FrmLottoSP4_1080
+            ' Three characters with a point are no three-digit number: refused, no amount opens.
+            f.Tnum.Text = "1.5"
+            Raise(f.Tnum, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal("", f.Tnum.Text)
+            Assert.Equal({False, False, False}, {f.Tup.Enabled, f.Tdown.Enabled, f.Ttod.Enabled})
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -280,6 +291,33 @@ Public Class FrmLottoSP4_LAOSTests
             RemoveHandler dialog.VisibleChanged, answerOnShow
             database.Dispose()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingACustomerListsTheSheetsStoredForThem()
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
+        Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
+            LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1')")
+            LottoModule.connect("INSERT INTO dataorderlao14 (autoid, orderuse, no, typename) VALUES ('L1', '3', 'a', 'PC1'), ('L1', '3', 'b', 'PC1')")
+            LottoModule.ชื่อเครื่องหลัก = "PC1"
+            ' No customer is preselected at login, so the screen lists them all and opens on none.
+            LottoModule.รหัสบุคคลแสดง = ""
+            Try
+                Using f As New FrmLottoSP4_LAOS
+                    f.Show()
+                    Assert.Equal(0, f.ListView2.Items.Count)
+
+                    ' The user picks the customer in the list.
+                    f.ListView1.Items(0).Selected = True
+
+                    ' One line a sheet, with the workstation it was keyed on.
+                    Assert.Equal({"3|PC1"}, f.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).ToArray())
+                End Using
+            Finally
+                LottoModule.รหัสบุคคลแสดง = shownCustomers
+                LottoModule.ชื่อเครื่องหลัก = mainName
+            End Try
+        End Using
     End Sub
 
 End Class
