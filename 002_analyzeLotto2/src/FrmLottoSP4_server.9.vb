@@ -23,11 +23,12 @@ Partial Public Class FrmLottoSP4_server
             End If
 
             ' The first fully blank row ends the scan and becomes the target row. With no blank
-            ' row, the last heading found, or row 1, is used.
+            ' row, a new row is added at the end and used.
             If DG(i, 1) = "" And DG(i, 2) = "" And DG(i, 3) = "" And DG(i, 4) = "" And DG(i, 5) = "" And DG(i, 6) = "" Then
                 MODEROW = i
                 Exit For
             End If
+            If i = DG.Rows.Count - 1 Then DG.Rows.Add() : MODEROW = DG.Rows.Count - 1
         Next
         ' Cycle is GROUP, UP, DOWN, TOD, then GROUP again. Any other text leaves MODE unchanged.
         If MODE = GROUP Then
