@@ -25,12 +25,13 @@ Partial Public Class FrmLottoSP4_SEMI
                 lastRow = i ' เก็บบรรทัดไว้
             End If
 
-            ' The first row with columns 1 to 6 blank ends the scan. If none is blank, lastRow
-            ' stays at the last header row found.
+            ' The first row with columns 1 to 6 blank ends the scan. If none is blank, a new row
+            ' is added at the end and used.
             If DG(i, 1) = "" And DG(i, 2) = "" And DG(i, 3) = "" And DG(i, 4) = "" And DG(i, 5) = "" And DG(i, 6) = "" Then
                 lastRow = i
                 Exit For
             End If
+            If i = DG.Rows.Count - 1 Then DG.Rows.Add() : lastRow = DG.Rows.Count - 1
 
         Next
 
