@@ -32,6 +32,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             If DG(i, 1) = "" And DG(i, 2) = "" And DG(i, 3) = "" And DG(i, 4) = "" And DG(i, 5) = "" And DG(i, 6) = "" Then
                 STOP_List = i : Exit For
             End If
+            If i = DG.Rows.Count - 1 Then DG.Rows.Add() : STOP_List = DG.Rows.Count - 1
         Next
 
         ' With group numbers the cycle is TOD, UP, DOWN, TOD. Without them it is GROUP, UP, DOWN,
