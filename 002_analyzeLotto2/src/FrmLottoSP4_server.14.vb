@@ -36,7 +36,7 @@ Partial Public Class FrmLottoSP4_server
                 data_local.DataInDB.AddDataInDBRow(ReturnNUMBER(i)(0), "" & ReturnNUMBER(i)(1), "", "", "3ตัว", "ออฟไลน์", "", max, D, "ไม่รับตรง", "รหัส")
             Next
             For i As Integer = 0 To Return3ตรง.Count - 1
-                Dim n As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss.fff" & Format(Date.Now.Millisecond + 1, "000"))
+                Dim n As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss.fff" & RANDOM_ALL())
                 Dim sSQL As String = String.Format("INSERT INTO BILL_TOD  VALUES({0},'{1}','{2}','{3}','{4}','{5}','{6}','{7}',{8})", Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "3ตัว", "ออฟไลน์", n, "", max)
                 connect(sSQL)
 
