@@ -103,7 +103,7 @@ Partial Public Class FrmLottoSP4_server
                     PanelEx3.Visible = True
                     Application.DoEvents()
 
-                    Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & Format(Date.Now.Millisecond + 1, "000"))
+                    Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & RANDOM_ALL())
                     Dim sql6 = String.Format("INSERT INTO `data_2tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
                     connect(sql6)
                     data_local.DataInDB.AddDataInDBRow(Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", FC_Frm_Main1.txtlotto_type.Text, "ชุด", page, date_time_now, "0", FC_Frm_Main1.txtuser.Text)
@@ -231,7 +231,7 @@ Partial Public Class FrmLottoSP4_server
                     PanelEx3.Text = "บันทึกข้อมูลของ ยกเลิก " & Format(kKK / Return3ตรง.Count * 100, "0.00") & "% กรุณารอสักครู่..."
                     PanelEx3.Visible = True
                     Application.DoEvents()
-                    Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & Format(Date.Now.Millisecond + 1, "000"))
+                    Dim date_time_now = Format(Date.Now, "yyyy-MM-dd HH:mm:ss." & RANDOM_ALL())
                     Dim sql6 = String.Format("INSERT INTO `data_3tod`(`betid`,`number`,`amount`,`head`,`tail`,`realamount`,`type`,`member_comment`,`submember_comment`,`page`,`date_time_now`,`pay`,`username`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}','{12}')", Return3ตรง(kKK)(0), Return3ตรง(kKK)(1), "", "", "ยกเลิก", Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(FC_Frm_Main1.txtlotto_type.Text), date_time_now, "ชุด", page)
 
                     connect(sql6)
