@@ -99,6 +99,20 @@ Public Class FrmLottoSP4Tests
     End Sub
 
     <Fact>
+    Public Sub TheSemiScreensTotalsTimerShowsEmptyTotalsBlankTickAfterTick()
+        ' The totals of FrmLottoSP4_SEMI are rebuilt from its running sums on each tick of its
+        ' timer; a zero shows as a blank label, and the next tick must still add up.
+        Using f As New FrmLottoSP4_SEMI
+            For tick As Integer = 1 To 2
+                GetType(System.Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TimerShowSum, New Object() {EventArgs.Empty})
+            Next
+            Assert.Equal("", f.L2down.Text)
+            Assert.Equal("", f.LT2.Text)
+            Assert.Equal("", f.LTOTAL23.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheSimpleEntryOf1080RefusesANumberWithADecimalPoint()
         Using closer As New DialogCloser(), f As New FrmLottoSP4_1080
             ' Three characters with a point are no three-digit number: refused, no amount opens.
@@ -106,6 +120,17 @@ Public Class FrmLottoSP4Tests
             Raise(f.Tnum, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal("", f.Tnum.Text)
             Assert.Equal({False, False, False}, {f.Tup.Enabled, f.Tdown.Enabled, f.Ttod.Enabled})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSemiNewScreenRestoresItsSavedRowsSetting()
+        ' The settings file as SAVE_อย่างง่าย writes it on Windows, one value a line, the last one
+        ' ShowRows.
+        Using folder As New ProgramFolder(), f As New FrmLottoSP4_SEMI_NEW
+            IO.File.WriteAllText(folder.Name & "ง่าย.DAT", String.Join(vbCrLf, {"False", "False", "False", "False", "False", "False", "False", "False", "False", "NO_KAB", "NO_KAB", "True"}) & vbCrLf)
+            f.load_กรอกอย่าง่าย()
+            Assert.Equal("แถว :เปิด", f.ButtonRows.Text)
         End Using
     End Sub
 
@@ -433,7 +458,7 @@ Public Class FrmLottoSP4BetTests
         ChooseSheet("1")
         Bet("12", "60", "", "")
         ' The totals are shown once, as their timer does, before the number is typed over.
-        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TimerShowSum, New Object() {EventArgs.Empty})
+        GetType(System.Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TimerShowSum, New Object() {EventArgs.Empty})
         Dim id = f.DG(2, 6)
 
         f.DG.Select(2, 1)
