@@ -145,8 +145,9 @@ Partial Public Class FrmLottoSP4_server
 
     ''' <summary>
     ''' keyData carries the modifiers, so each Case matches only that exact combination. Shift+F1
-    ''' never reaches the F1 case, and Ctrl or extra modifiers match nothing. The function never
-    ''' assigns a result, so it returns False and every key still goes on to normal processing.
+    ''' never reaches the F1 case, and Ctrl or extra modifiers match nothing. A key with no case
+    ''' goes to the base handler; for the others it returns False, so they still go on to normal
+    ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
 
@@ -270,7 +271,8 @@ Partial Public Class FrmLottoSP4_server
             Case Keys.Q Or Keys.Alt
                 Button21_Click(Nothing, Nothing)
 
-
+            Case Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
         End Select
 
     End Function
