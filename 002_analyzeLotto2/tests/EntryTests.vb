@@ -134,6 +134,19 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheSemiNewScreenLoadsItsSheetIntoFreshEntryRows()
+        Using database As New TestDatabase(), closer As New DialogCloser(), f As New FrmLottoSP4_SEMI_NEW
+            f.Loaddata()
+            ' The header row, the first mode heading and four blank rows.
+            Assert.Equal(6, f.DG.Rows.Count)
+            Assert.NotEqual("", CStr(f.DG(1, 1)))
+            Assert.Equal(f.DG(1, 1), f.DG(1, 9))
+            Assert.False(f.DG.Rows(1).AllowEditing)
+            Assert.Null(f.DG(2, 1))
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
