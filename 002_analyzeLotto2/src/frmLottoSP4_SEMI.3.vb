@@ -186,13 +186,14 @@ Partial Public Class FrmLottoSP4_SEMI
         End If
     End Sub
     ''' <summary>
-    ''' Escape closes the form. No value is returned, so every key, Escape included, still goes on
-    ''' to normal processing.
+    ''' Escape closes the form. Every key, Escape included, then goes to the base handler, so menu
+    ''' shortcuts still work.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
