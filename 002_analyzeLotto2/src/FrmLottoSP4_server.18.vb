@@ -86,6 +86,9 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = RP2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        RP2.Close()
+        RP2.Dispose()
     End Sub
 
     Private Sub ButtonItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem10.Click
@@ -100,6 +103,9 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = RP2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        RP2.Close()
+        RP2.Dispose()
     End Sub
 
     Sub BEFORE_REPORT_SLIP()
