@@ -262,6 +262,9 @@ Partial Public Class FrmLottoSP4_server
             FrmPrint.CrystalReportViewer1.ReportSource = rpt2
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
+            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+            rpt2.Close()
+            rpt2.Dispose()
         End If
     End Sub
 
@@ -276,6 +279,9 @@ Partial Public Class FrmLottoSP4_server
             FrmPrint.CrystalReportViewer1.ReportSource = rpt2
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
+            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+            rpt2.Close()
+            rpt2.Dispose()
         End If
     End Sub
 
