@@ -139,6 +139,9 @@ Partial Public Class FrmTOP
         FrmPrint.CrystalReportViewer1.ReportSource = Rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        Rpt.Close()
+        Rpt.Dispose()
     End Sub
 
 End Class
