@@ -272,6 +272,9 @@ Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm"), Format(totolrate, "0.
             End If
 
             FrmPrint.ShowDialog()
+            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+            report.Close()
+            report.Dispose()
         Else
             Dim report As New Report_SEND_TT_noG
             report.SetDataSource(data_local)
@@ -282,6 +285,9 @@ Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm"), Format(totolrate, "0.
             End If
 
             FrmPrint.ShowDialog()
+            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+            report.Close()
+            report.Dispose()
         End If
 
     End Sub
