@@ -306,6 +306,9 @@ Partial Public Class FrmTOPSendServerViewAll
         FrmPrint.CrystalReportViewer1.RefreshReport()
         ' ShowDialog blocks until the viewer is closed.
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        rpt.Close()
+        rpt.Dispose()
     End Sub
 
 End Class
