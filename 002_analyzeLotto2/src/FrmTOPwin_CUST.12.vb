@@ -166,6 +166,9 @@ Partial Public Class FrmTOPwin_CUST
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
+        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+        rpt.Close()
+        rpt.Dispose()
 
 
     End Sub
