@@ -218,6 +218,9 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
+                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+                    report.Close()
+                    report.Dispose()
                 ElseIf rps = "Report2" Then
                     FrmPrint.Close()
                     Dim report As New Report2
@@ -225,6 +228,9 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
+                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+                    report.Close()
+                    report.Dispose()
                 Else
                     FrmPrint.Close()
                     Dim report As New Report23
@@ -232,6 +238,9 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
+                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+                    report.Close()
+                    report.Dispose()
                 End If
             Else
                 If ShowPrinter() Then
@@ -271,6 +280,9 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
+                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
+                report.Close()
+                report.Dispose()
             ElseIf rps = "Report2" Then
                 FrmPrint2.Close()
                 Dim report As New Report2
@@ -278,6 +290,9 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
+                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
+                report.Close()
+                report.Dispose()
             Else
                 FrmPrint2.Close()
                 Dim report As New Report23
@@ -285,6 +300,9 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
+                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
+                report.Close()
+                report.Dispose()
             End If
         End If
     End Sub
