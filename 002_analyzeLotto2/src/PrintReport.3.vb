@@ -534,6 +534,10 @@ Partial Module PrintReport
                 End If
             End If
             FrmPrint.ShowDialog()
+            Dim shown As ReportDocument = FrmPrint.CrystalReportViewer1.ReportSource
+            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
+            shown.Close()
+            shown.Dispose()
 
         Else
 
@@ -563,7 +567,6 @@ Partial Module PrintReport
                         ' PrintSet.PrinterSettings.
                         rptDoc.PrintToPrinter(PrintSet.PrinterSettings.Copies, PrintSet.PrinterSettings.Collate, PrintSet.PrinterSettings.FromPage, PrintSet.PrinterSettings.ToPage)
                         ' The report document is disposed right after sending it to the printer.
-                        ' Preview keeps its document, because the viewer still holds it.
                         rptDoc.Dispose()
                     ElseIf m_print_type = showlB1 Then
 
