@@ -105,7 +105,7 @@ Partial Public Class FrmLottoSP4_1080
     ''' <summary>
     ''' Adds one tod entry. Two and three digits add the stake as given. Four or more digits are
     ''' expanded into their distinct three-digit orderings, and a rounded-up share of the stake goes
-    ''' to the customer and page totals.
+    ''' to the overall, customer and page totals.
     ''' </summary>
     Public Sub SUM_tod(ByVal N1 As String, ByVal P1 As String, ByVal P2 As String, ByVal op As String, ByVal cust As String, ByVal page As String)
 
@@ -183,6 +183,7 @@ Partial Public Class FrmLottoSP4_1080
                 Next
             Next
 
+            L3tod.Text = CDec(L3tod.Text) + Math.Ceiling(CDec(P1) / arrNumber.Count)
             If cust = รหัสบุคคล Then
                 ' The share is rounded up. "1234" gives 24 orderings, so a stake of 100 adds
                 ' Ceiling(100 / 24) = 5.
