@@ -17,6 +17,7 @@ Partial Public Class FrmLottoSP4_1080
 
         ' The number's length picks the branch and Label1.Text picks the bet kind. Only the first
         ' length that matches is used.
+        If DG(แถว, 1) Is Nothing Then Exit Sub
         If CStr(DG(แถว, 1)).Length() = 1 Then ' เลขตัวเดียว
             If Label1.Text = UP Then
 
