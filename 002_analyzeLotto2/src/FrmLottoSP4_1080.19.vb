@@ -21,7 +21,7 @@ Partial Public Class FrmLottoSP4_1080
             Dim fileName As String = Path & "\BACKUP\" & com_use.Text & "_" & Format(Date.Now, "ddMMyyyy") & ".txt"
 
             ' Append is False, so a second backup on the same day overwrites that day's file.
-            Dim sw As New StreamWriter(fileName, False, System.Text.Encoding.UTF8)
+            Using sw As New StreamWriter(fileName, False, System.Text.Encoding.UTF8)
             sw.AutoFlush = True
             Dim ALLSTRING As String = ""
             ' The customer table is read once and then scanned linearly for each entry.
@@ -44,7 +44,7 @@ Partial Public Class FrmLottoSP4_1080
                 ' order.
                 sw.WriteLine("INSERT INTO `lotto2`.`DATA`(`TYPE`, `NUM`, `VAL`, `UP`, `DOWN`, `TOD`, `DAY`, `CUSTOMER`, `SIGN`, `แผ่น`, `ชื่อ`, `NOTE`) VALUES ('" & SqlText(data_local.DataInDB.Rows(o)("TYPE")) & "', '" & SqlText(data_local.DataInDB.Rows(o)("NUM")) & "','" & SqlText(data_local.DataInDB.Rows(o)("VAL")) & "','" & SqlText(data_local.DataInDB.Rows(o)("UP")) & "','" & SqlText(data_local.DataInDB.Rows(o)("DOWN")) & "','" & SqlText(data_local.DataInDB.Rows(o)("TOD")) & "','" & SqlText(data_local.DataInDB.Rows(o)("DAY")) & "' , '" & SqlText(data_local.DataInDB.Rows(o)("CUSTOMER")) & "', '" & SqlText(data_local.DataInDB.Rows(o)("SIGN")) & "' , '" & SqlText(col_col) & "', '" & SqlText(cu_Name) & "','" & SqlText(Notee) & "');")
             Next
-            sw.Close()
+            End Using
             ' The counters change only after every row has been written and the file closed.
             COUNT_BACKUP_OK = COUNT_BACKUP_OK + 1
             COUNT_BACKUP = 0
