@@ -28,7 +28,7 @@ Partial Public Class FrmLottoSP4_LAOS
             ' within the same second get the same name.
             file = Path & "\backup\" & com_use.Text & "-" & Format(Date.Now, "dd-MM-yyyy  HH-mm-ss") & ".txt"
             ' False overwrites a file of the same name instead of appending.
-            Dim oWrite As New StreamWriter(file, False, Encoding.UTF8)
+            Using oWrite As New StreamWriter(file, False, Encoding.UTF8)
             ' Flushing each line keeps the rows written before an exception in the file.
             oWrite.AutoFlush = True
 
@@ -77,7 +77,7 @@ Partial Public Class FrmLottoSP4_LAOS
                                  data_local.DataInDB.Rows(i).Item("DATA_UP_TIME") & "," & _
                                  UP_DATE & "'," & DATA_UP_ID & "," & DATA_DATA_UP_OK & "")
             Next
-            oWrite.Close()
+            End Using
 
             ' Only reached when the whole file was written. It resets the other counters and shows
             ' the backups made this session.
