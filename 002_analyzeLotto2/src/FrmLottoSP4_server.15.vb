@@ -157,9 +157,13 @@ Partial Public Class FrmLottoSP4_server
         End Try
 
 
+        Dim allPrinted As Boolean = FormWait.ProgressBarX1.Value = FormWait.ProgressBarX1.Maximum
         FormWait.Close()
 
         PrintSumEnd(FormSelectReportType.Radio1.Checked)
+        If Not allPrinted Then
+            MessageBox.Show("พิมพ์รายงานไม่ครบทุกประเภท", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
 
     End Sub
     Private Sub SF1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SF1.Click
