@@ -18,9 +18,9 @@ Partial Public Class FrmLottoSP4_SEMI
 
         Dim lastRow = 1, alr = 1 '.เลขบรรทัดเริ่มค้น
         For i = alr To DG.Rows.Count - 1 'จนถึงบรรทัดสุดท้าย
-            ' A header row has the mode repeated in every column, so equal columns 1 and 2 with a
-            ' non-empty column 3 mark one; the last one found decides the next mode.
-            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" Then ' ถ้าเหมือน = true
+            ' A header row has the mode repeated in every column, so equal mode labels in columns 1
+            ' and 2 with a non-empty column 3 mark one; the last one found decides the next mode.
+            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" And (DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP) Then ' ถ้าเหมือน = true
                 tmpMode = DG(i, 1) ' เก็บโหมดไว้
                 lastRow = i ' เก็บบรรทัดไว้
             End If
