@@ -26,7 +26,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
         If SHOW_GROUP_NUMBER = True Then MODE = TOD
         Dim STOP_List As Integer = 1
         For i As Integer = 1 To DG.Rows.Count - 1
-            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" Then
+            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" And (DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP) Then
                 MODE = DG(i, 1) : STOP_List = i
             End If
             If DG(i, 1) = "" And DG(i, 2) = "" And DG(i, 3) = "" And DG(i, 4) = "" And DG(i, 5) = "" And DG(i, 6) = "" Then
@@ -109,7 +109,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
         Dim STOP_List As Integer = 1
         For i As Integer = 1 To DG.Rows.Count - 1
-            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" Then
+            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" And (DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP) Then
                 ' This writes the MODE field, unlike the local in searchLastMode.
                 MODE = DG(i, 1) : STOP_List = i
             End If
