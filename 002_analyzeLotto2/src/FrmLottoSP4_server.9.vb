@@ -14,9 +14,9 @@ Partial Public Class FrmLottoSP4_server
         Dim i As Integer
 
         For i = 1 To DG.Rows.Count - 1
-            ' A heading row holds the same text in every column, so equal first two cells with a
-            ' non-empty third cell mark one.
-            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" Then
+            ' A heading row holds the same mode label in every column, so equal first two cells
+            ' holding a mode with a non-empty third cell mark one.
+            If DG(i, 1) = DG(i, 2) And DG(i, 3) <> "" And (DG(i, 1) = UP Or DG(i, 1) = DOWN Or DG(i, 1) = TOD Or DG(i, 1) = GROUP) Then
                 MODE = DG(i, 1)
                 MODEROW = i
 
