@@ -61,7 +61,7 @@ Partial Public Class FrmLottoSP4
             For C = 0 To FrmSP_วินเลข.ReturnNNNN.Count - 1
                 ' This finds the first row whose column 1 is empty. The row added below is a
                 ' separate new row, and the values go into the row found here. If no empty row
-                ' exists, ROWS stays 0.
+                ' exists, they go into the row just added.
                 Dim ROWS As Integer = 0
                 For xRow = 1 To DG.Rows.Count - 1
                     If DG(xRow, 1) = "" Then
@@ -73,6 +73,7 @@ Partial Public Class FrmLottoSP4
                 bbb = FrmSP_วินเลข.TextBox3.Text
                 PanelEx4.Text = "กำลังคีย์เลข  " & nnn & " ยอด  :" & bbb
                 DG.Rows.Add()
+                If ROWS = 0 Then ROWS = DG.Rows.Count - 1
                 DG.Item(ROWS, 1) = nnn
                 DG.Item(ROWS, 2) = "="
                 DG.Item(ROWS, 3) = bbb
