@@ -159,7 +159,7 @@ Partial Public Class FrmTOPกระจาย
 
             For ii = 0 To Return3ตรง.Count - 1
 
-                Dim GID = Format(Date.Now, "YYMMdd_HHmmss" & Format(Date.Now.Millisecond + 1, "00"))
+                Dim GID = Format(Date.Now, "YYMMdd_HHmmss" & Format(Date.Now.Millisecond + 1, "00") & RANDOM_ALL())
 
                 PanelEx3.Text = "...กำลังคำนวณ.." & ii + 1 & "/" & Return3ตรง.Count
 
