@@ -81,9 +81,9 @@ Partial Public Class FrmTOPกระจาย
                 data_local.DataInDB.AddDataInDBRow(ReturnNUMBER(i)(0), CDec(ReturnNUMBER(i)(1)) * (-1), "", "", "", "2", "เต็ง", max_DateKey, today, "", JB)
             Next
             For i As Integer = 0 To Return3ตรง.Count - 1
-                ' The suffix is the millisecond plus one, padded to three digits: 41 ms appends
-                ' 042.
-                Dim today = Format(Date.Now, "yyyy/MM/dd" & Format(Date.Now.Millisecond + 1, "000"))
+                ' The suffix is the millisecond plus one, padded to three digits, then RANDOM_ALL:
+                ' 41 ms appends 042 and six random digits.
+                Dim today = Format(Date.Now, "yyyy/MM/dd" & Format(Date.Now.Millisecond + 1, "000") & RANDOM_ALL())
                 PanelEx3.Text = "ระบบกำลังบันทึกผลการวิเคราะห์ยอด 2 ตัวบน " & i + 1 & " จาก " & Return3ตรง.Count
                 ' The ending gets ten times the minimum, so 50 stores 500, matching its ten
                 ' entries of -50.
