@@ -84,7 +84,7 @@ NextData:
             Next
 
             For i As Integer = 0 To Return3ตรง.Count - 1
-                Dim CREATE_DATE_STRING As String = Microsoft.VisualBasic.Format(DateTime.Now, "yyyyMMdd" & Microsoft.VisualBasic.Format(DateTime.Now.Millisecond + 1, "0000"))
+                Dim CREATE_DATE_STRING As String = Microsoft.VisualBasic.Format(DateTime.Now, "yyyyMMdd" & Microsoft.VisualBasic.Format(DateTime.Now.Millisecond + 1, "0000") & RANDOM_ALL())
                 PanelEx3.Text = "กำลังแทง 3 ตัว[ตรง] " & (i + 1) & "/" & Return3ตรง.Count
                 Dim T3TODSTR = String.Format("INSERT INTO tod VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}')", Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "13", "3", CREATE_DATE_STRING, "กระจาย", CIP_MAX)
                 connect(T3TODSTR)
