@@ -141,14 +141,14 @@ Public Class FrmRunUP
                 Me.ListViewEx1.Items(i).SubItems(0).Text = Me.ListViewEx1.Items(i).SubItems.Item(3).Text & " แปดตัว " & CDec(ListViewEx1.Items(i).SubItems.Item(2).Text)
             End If
         Next
-        Ttotal.Text = Format(sum, "###,###,###,###,###,###.00")
+        Ttotal.Text = Format(sum, "###,###,###,###,###,##0.00")
         ' Convert.ToInt32 rounds half to even and throws OverflowException beyond the Int32 range.
         ' With per = 3, a sum of 1,250 gives 37.5, rounded to 38, while 1,150 gives 34.5, rounded
         ' to 34.
-        Tper.Text = Format(System.Convert.ToInt32((sum * per) / 100), "###,###,###,###,###,###.00")
+        Tper.Text = Format(System.Convert.ToInt32((sum * per) / 100), "###,###,###,###,###,##0.00")
         ' The net amount reads the discount back from Tper.Text, so Tper must be filled first and
         ' must stay in a format CDec can parse.
-        Tnet.Text = Format(sum - CDec(Tper.Text), "###,###,###,###,###,###.00")
+        Tnet.Text = Format(sum - CDec(Tper.Text), "###,###,###,###,###,##0.00")
         PanelEx1.Visible = False
         Me.ListViewEx1.EndUpdate()
     End Sub
@@ -235,9 +235,9 @@ Public Class FrmRunUP
             ' excess.
             sum += CDec(ListViewEx1.Items(i).SubItems(2).Text)
         Next
-        Ttotal.Text = Format(sum, "###,###,###,###,###,###.00")
-        Tper.Text = Format(System.Convert.ToInt32((sum * per) / 100), "###,###,###,###,###,###.00")
-        Tnet.Text = Format(sum - CDec(Tper.Text), "###,###,###,###,###,###.00")
+        Ttotal.Text = Format(sum, "###,###,###,###,###,##0.00")
+        Tper.Text = Format(System.Convert.ToInt32((sum * per) / 100), "###,###,###,###,###,##0.00")
+        Tnet.Text = Format(sum - CDec(Tper.Text), "###,###,###,###,###,##0.00")
         PanelEx1.Visible = False
         Me.ListViewEx1.EndUpdate()
     End Sub
