@@ -24,10 +24,10 @@ Partial Public Class FrmTOP
             ' totalled and not recoloured, so they keep whatever colour they had before.
             If L2up.Items(i).SubItems(0).Text <> "" Then
                 ' The amount cell is overwritten with its formatted text first, and the total and
-                ' limit check below read that rewritten text back. CInt rounds any fraction to the
-                ' nearest even integer, and it throws OverflowException above Integer.MaxValue.
+                ' limit check below read that rewritten text back. The limit check rounds with CInt,
+                ' to the nearest even integer, and throws OverflowException above Integer.MaxValue.
                 L2up.Items(i).SubItems(1).Text = Cdec0((L2up.Items(i).SubItems(1).Text)).ToString(formatNum)
-                _2U += CInt(L2up.Items(i).SubItems(1).Text)
+                _2U += CDec(L2up.Items(i).SubItems(1).Text)
                 ' The limit is reset to the category keep value for every number. Without this, a
                 ' per-number limit found for an earlier row would carry over to later rows. An
                 ' empty or non-numeric keep box makes CDec throw.
@@ -65,7 +65,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items(i).SubItems(0).Text <> "" Then
                 L2down.Items(i).SubItems(1).Text = Cdec0((L2down.Items(i).SubItems(1).Text)).ToString(formatNum)
-                _2D += CInt(L2down.Items(i).SubItems(1).Text)
+                _2D += CDec(L2down.Items(i).SubItems(1).Text)
                 _2DLimit = CDec(Keep2Down.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342688) Then
@@ -90,7 +90,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(i).SubItems(0).Text <> "" Then
                 L3up.Items(i).SubItems(1).Text = Cdec0(L3up.Items(i).SubItems(1).Text).ToString(formatNum)
-                _3U += CInt(L3up.Items(i).SubItems(1).Text)
+                _3U += CDec(L3up.Items(i).SubItems(1).Text)
                 _3ULimit = CDec(Keep3Up.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342702) Then
@@ -116,7 +116,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items(i).SubItems(0).Text <> "" Then
                 L3down.Items(i).SubItems(1).Text = Cdec0(L3down.Items(i).SubItems(1).Text).ToString(formatNum)
-                _3D += CInt(L3down.Items(i).SubItems(1).Text)
+                _3D += CDec(L3down.Items(i).SubItems(1).Text)
                 _3DLimit = CDec(Keep3Down.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342712) Then
@@ -142,7 +142,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(i).SubItems(0).Text <> "" Then
                 L2tod.Items(i).SubItems(1).Text = Cdec0(L2tod.Items(i).SubItems(1).Text).ToString(formatNum)
-                _2T += CInt(L2tod.Items(i).SubItems(1).Text)
+                _2T += CDec(L2tod.Items(i).SubItems(1).Text)
                 _2TLimit = CDec(Keep2tod.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342726) Then
@@ -169,7 +169,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(i).SubItems(0).Text <> "" Then
                 L3tod.Items(i).SubItems(1).Text = Cdec0(L3tod.Items(i).SubItems(1).Text).ToString(formatNum)
-                _3T += CInt(L3tod.Items(i).SubItems(1).Text)
+                _3T += CDec(L3tod.Items(i).SubItems(1).Text)
                 _3TLimit = CDec(Keep3tod.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342738) Then
@@ -197,7 +197,7 @@ Partial Public Class FrmTOP
             ' The two run loops feed their own grand total, TRUN, and are kept out of T1.
             If LrunUp.Items(i).SubItems(0).Text <> "" Then
                 LrunUp.Items(i).SubItems(1).Text = Cdec0(LrunUp.Items(i).SubItems(1).Text).ToString(formatNum)
-                _2Run += CInt(LrunUp.Items(i).SubItems(1).Text)
+                _2Run += CDec(LrunUp.Items(i).SubItems(1).Text)
                 _2RunLimit = CDec(KeepRunUp.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342750) Then
@@ -224,7 +224,7 @@ Partial Public Class FrmTOP
         For i As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(i).SubItems(0).Text <> "" Then
                 LrunDown.Items(i).SubItems(1).Text = Cdec0(LrunDown.Items(i).SubItems(1).Text).ToString(formatNum)
-                _3Run += CInt(LrunDown.Items(i).SubItems(1).Text)
+                _3Run += CDec(LrunDown.Items(i).SubItems(1).Text)
                 _3RunLimit = CDec(KeepRunDown.Text)
                 For j As Integer = 0 To data_local.DataKEEP2.Rows.Count - 1
                     If data_local.DataKEEP2.Rows(j)(Long_CNAME(11618)) = Long_CNAME(342764) Then
@@ -248,7 +248,7 @@ Partial Public Class FrmTOP
         Next
 
         ' The per-category totals are assigned without the format used for the two grand totals
-        ' below. Each total is a sum of CInt values, so it is always whole.
+        ' below.
         T2Up.Text = _2U
         T2Down.Text = _2D
         T3Up.Text = _3U
