@@ -117,9 +117,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L2up.Items(i).SubItems(1).Text = 0
                     End If
-                    ' CInt rounds the stored text to a whole number, so fractional amounts are
-                    ' summed as rounded values.
-                    sum_up2_up += CInt(.L2up.Items(i).SubItems(1).Text)
+                    sum_up2_up += CDec(.L2up.Items(i).SubItems(1).Text)
                 End If
             Next
             For ii = 0 To .L2down.Items.Count - 1
@@ -132,7 +130,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L2down.Items(ii).SubItems(1).Text = 0
                     End If
-                    sum_up2_down += CInt(.L2down.Items(ii).SubItems(1).Text)
+                    sum_up2_down += CDec(.L2down.Items(ii).SubItems(1).Text)
 
                 End If
             Next
@@ -146,7 +144,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L3up.Items(iii).SubItems(1).Text = 0
                     End If
-                    sum_down3_up += CInt(.L3up.Items(iii).SubItems(1).Text)
+                    sum_down3_up += CDec(.L3up.Items(iii).SubItems(1).Text)
 
 
                 End If
@@ -161,7 +159,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L3down.Items(iv).SubItems(1).Text = 0
                     End If
-                    sum_down3_down += CInt(.L3down.Items(iv).SubItems(1).Text)
+                    sum_down3_down += CDec(.L3down.Items(iv).SubItems(1).Text)
                 End If
             Next
             For v = 0 To .L2tod.Items.Count - 1
@@ -174,7 +172,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L2tod.Items(v).SubItems(1).Text = 0
                     End If
-                    sum_down2_down += CInt(.L2tod.Items(v).SubItems(1).Text)
+                    sum_down2_down += CDec(.L2tod.Items(v).SubItems(1).Text)
                 End If
             Next
             For vi = 0 To .L3tod.Items.Count - 1
@@ -187,7 +185,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .L3tod.Items(vi).SubItems(1).Text = 0
                     End If
-                    sum_up3_up += CInt(.L3tod.Items(vi).SubItems(1).Text)
+                    sum_up3_up += CDec(.L3tod.Items(vi).SubItems(1).Text)
                 End If
             Next
             For vii = 0 To .LrunUp.Items.Count - 1
@@ -200,7 +198,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .LrunUp.Items(vii).SubItems(1).Text = 0
                     End If
-                    SUMRunUp += CInt(.LrunUp.Items(vii).SubItems(1).Text)
+                    SUMRunUp += CDec(.LrunUp.Items(vii).SubItems(1).Text)
                 End If
             Next
             For viii = 0 To .LrunDown.Items.Count - 1
@@ -213,7 +211,7 @@ Partial Public Class FrmTOPSend
                     Else
                         .LrunDown.Items(viii).SubItems(1).Text = 0
                     End If
-                    SUMRunDown += CInt(.LrunDown.Items(viii).SubItems(1).Text)
+                    SUMRunDown += CDec(.LrunDown.Items(viii).SubItems(1).Text)
                 End If
             Next
 
