@@ -110,9 +110,8 @@ Partial Public Class FrmTOPSendServer
                 End If
 
                 ' Adds the cell after it has been rewritten, so the sum counts kept or passed-on
-                ' amounts, not the original bets. CInt throws if the text is not a number in Int32
-                ' range.
-                sum2UP += CInt(L2up.Items(i).SubItems(1).Text)
+                ' amounts, not the original bets. CDec throws if the text is not a number.
+                sum2UP += CDec(L2up.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -160,7 +159,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sum2DOWN += CInt(L2down.Items(i).SubItems(1).Text)
+                sum2DOWN += CDec(L2down.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -207,7 +206,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sum3UP += CInt(L3up.Items(i).SubItems(1).Text)
+                sum3UP += CDec(L3up.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -255,7 +254,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sum3DOWN += CInt(L3down.Items(i).SubItems(1).Text)
+                sum3DOWN += CDec(L3down.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -302,7 +301,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sum2TOD += CInt(L2tod.Items(i).SubItems(1).Text)
+                sum2TOD += CDec(L2tod.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -349,7 +348,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sum3TOD += CInt(L3tod.Items(i).SubItems(1).Text)
+                sum3TOD += CDec(L3tod.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -397,7 +396,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sumRunUP += CInt(LrunUp.Items(i).SubItems(1).Text)
+                sumRunUP += CDec(LrunUp.Items(i).SubItems(1).Text)
             End If
         Next
         Application.DoEvents()
@@ -445,7 +444,7 @@ Partial Public Class FrmTOPSendServer
                     End If
                 End If
 
-                sumRunDOWN += CInt(LrunDown.Items(i).SubItems(1).Text)
+                sumRunDOWN += CDec(LrunDown.Items(i).SubItems(1).Text)
             End If
         Next
 
