@@ -1280,7 +1280,7 @@ Module MYSQL
         Sql.Append("CREATE TABLE IF NOT EXISTS `tb_action` (")
         Sql.Append("  `User` varchar(255) collate utf8_unicode_ci default NULL")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
-        ' The numbers that FrmDelete2 backs up, with the edits of tb_useredited.
+        ' The numbers that FrmDelete2 backs up and empties, with the edits of tb_useredited.
         Sql.Append("CREATE TABLE IF NOT EXISTS `tb_Lottonumbers` (")
         Sql.Append("  `Day` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `Month` varchar(255) collate utf8_unicode_ci default NULL,")
@@ -1297,11 +1297,7 @@ Module MYSQL
         Sql.Append("  `Number` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `Money` varchar(255) collate utf8_unicode_ci default NULL")
         Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
-        ' FrmDelete2 empties Lottonumbers, Tb_alert and Tb_pc.
-        Sql.Append("CREATE TABLE IF NOT EXISTS `Lottonumbers` (")
-        Sql.Append("  `Id` int(11) NOT NULL auto_increment,")
-        Sql.Append("  PRIMARY KEY  (`Id`)")
-        Sql.Append(") ENGINE=InnoDB  DEFAULT CHARSET=utf8 COLLATE=utf8_unicode_ci; ")
+        ' FrmDelete2 empties Tb_alert and Tb_pc.
         Sql.Append("CREATE TABLE IF NOT EXISTS `Tb_alert` (")
         Sql.Append("  `Id` int(11) NOT NULL auto_increment,")
         Sql.Append("  PRIMARY KEY  (`Id`)")

@@ -20,7 +20,8 @@ Public Class MysqlConnectTests
     ''' <summary>
     ''' The tables of every job of ../shared/SCHEMA-JOBS.md, whatever the case its code writes them in
     ''' (my_buy_number, sub_cutcom2 and running_number, which the entry and keep-limit mends left
-    ''' unused, aside); those read as Rows(0) with no screen filling them first hold one row.
+    ''' unused, and Lottonumbers, since FrmDelete2 empties tb_Lottonumbers, aside); those read as
+    ''' Rows(0) with no screen filling them first hold one row.
     ''' </summary>
     <Fact>
     Public Sub CreateMysqlDatabaseMakesTheTablesOfEveryJob()
@@ -34,7 +35,7 @@ Public Class MysqlConnectTests
             "tb_COM", "uncle", "number_set", "Settings", "configs", "lotto_Expire_math", "lotto_send_server_keep",
             "lotto_send_server_before_distribute", "lotto_send_server_after_distribute", "Head_tob", "lotto_runningnumber", "listrunning_now",
             "setting", "data_setting2", "type_group", "settings_report", "lotto_rate_laos",
-            "open_round", "tb_action", "tb_Lottonumbers", "tb_useredited", "Lottonumbers", "Tb_alert", "Tb_pc", "lotto1",
+            "open_round", "tb_action", "tb_Lottonumbers", "tb_useredited", "Tb_alert", "Tb_pc", "lotto1",
             "F5_Lotto", "F5_Lotto_DETAIL", "F5_Lotto_DETAIL_A", "BRANCH", "BANK_ACCOUNT"}
         Dim made = LottoModule.connect("SHOW TABLES").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).ToLowerInvariant()).ToList()
 
