@@ -46,9 +46,8 @@ Partial Public Class FrmTOPSendServerView
                     L2up.Items(A).SubItems(1).Text = 0
                 End If
                 ' The sum reads back the text that was just rewritten, so it totals only the
-                ' excess or zero, never the original amount. CInt rounds a fractional excess to a
-                ' whole number here.
-                sumL2up += CInt(L2up.Items(A).SubItems(1).Text)
+                ' excess or zero, never the original amount.
+                sumL2up += CDec(L2up.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -62,7 +61,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     L2down.Items(A).SubItems(1).Text = 0
                 End If
-                sum2down += CInt(L2down.Items(A).SubItems(1).Text)
+                sum2down += CDec(L2down.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -75,7 +74,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     L3up.Items(A).SubItems(1).Text = 0
                 End If
-                sumL3up += CInt(L3up.Items(A).SubItems(1).Text)
+                sumL3up += CDec(L3up.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -88,7 +87,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     L3down.Items(A).SubItems(1).Text = 0
                 End If
-                sumL3down += CInt(L3down.Items(A).SubItems(1).Text)
+                sumL3down += CDec(L3down.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -101,7 +100,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     L2tod.Items(A).SubItems(1).Text = 0
                 End If
-                sumL2tod += CInt(L2tod.Items(A).SubItems(1).Text)
+                sumL2tod += CDec(L2tod.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -114,7 +113,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     L3tod.Items(A).SubItems(1).Text = 0
                 End If
-                sumL3tod += CInt(L3tod.Items(A).SubItems(1).Text)
+                sumL3tod += CDec(L3tod.Items(A).SubItems(1).Text)
             End If
         Next
 
@@ -127,7 +126,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     LrunUp.Items(A).SubItems(1).Text = 0
                 End If
-                sumLrunUp += CInt(LrunUp.Items(A).SubItems(1).Text)
+                sumLrunUp += CDec(LrunUp.Items(A).SubItems(1).Text)
             End If
         Next
         For A = 0 To LrunDown.Items.Count - 1
@@ -139,7 +138,7 @@ Partial Public Class FrmTOPSendServerView
                 Else
                     LrunDown.Items(A).SubItems(1).Text = 0
                 End If
-                sumLrunDown += CInt(LrunDown.Items(A).SubItems(1).Text)
+                sumLrunDown += CDec(LrunDown.Items(A).SubItems(1).Text)
             End If
         Next
         '----ตัดจำนวนโต๊ด-----
