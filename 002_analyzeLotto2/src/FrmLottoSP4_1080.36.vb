@@ -125,6 +125,7 @@ Partial Public Class FrmLottoSP4_1080
 
 
                 DG.Rows.Add()
+                If k = 0 Then k = DG.Rows.Count - 1
 
                 DG.Item(k, 1) = AnNum
                 DG.Item(k, 2) = ChrW(1570) & ChrW(1607)
