@@ -313,13 +313,7 @@ Partial Public Class FrmLottoSP4_1080
                         End If
                     End If
                 End If
-                Dim NEXT_NUM As String = ""
-                Try
-                    NEXT_NUM = CStr(DG(DG.Row + 1, C_NUM1))
-                Catch ex As Exception
-
-                End Try
-                If NEXT_NUM <> "" And (DG.Col = C_jum1 Or DG.Col >= 5) Then
+                If DG.Row + 1 < DG.Rows.Count AndAlso CStr(DG(DG.Row + 1, C_NUM1)) <> "" And (DG.Col = C_jum1 Or DG.Col >= 5) Then
                     DG.Select(DG.Row + 1, DG.Col)
                 Else
                     Try
