@@ -341,6 +341,6 @@ Partial Public Class FrmLottoSP4_LAO_server
     End Sub
 
     Private Function SqlText(ByVal v As Object) As String
-        Return Convert.ToString(v).Replace("\", "\\").Replace("'", "''")
+        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(v))
     End Function
 End Class
