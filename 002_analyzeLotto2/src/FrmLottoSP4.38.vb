@@ -298,14 +298,16 @@ Partial Public Class FrmLottoSP4
         End If
         ' Clears every disabled box so an amount from an earlier number cannot be saved with this
         ' one, except the amounts clearbox keeps while CheckBoxMoney is checked.
-        If Not Tup.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
-            Tup.Text = ""
-        End If
-        If Not Tdown.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
-            Tdown.Text = ""
-        End If
-        If Not Ttod.Enabled AndAlso Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
-            Ttod.Text = ""
+        If Not (CheckBoxMoney.Checked AndAlso Tnum.Text = "") Then
+            If Not Tup.Enabled Then
+                Tup.Text = ""
+            End If
+            If Not Tdown.Enabled Then
+                Tdown.Text = ""
+            End If
+            If Not Ttod.Enabled Then
+                Ttod.Text = ""
+            End If
         End If
     End Sub
 
