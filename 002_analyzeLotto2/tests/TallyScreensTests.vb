@@ -6,11 +6,6 @@ Imports analyze_Lotto2
 ''' </summary>
 Public Class TallyScreensTests
 
-    ' The buttons are clicked as the user would, without showing the form (its Load reads the database).
-    Private Shared Sub Click(ByVal f As Form, ByVal button As String)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Controls.Find(button, True)(0), New Object() {EventArgs.Empty})
-    End Sub
-
     ' The entries of the period, as the three-digit screens read them from data_local, which has no
     ' table of that name of its own. The table stays (taking a table out of data_local unsets its
     ' typed tables); its rows go after each test.
@@ -41,7 +36,8 @@ Public Class TallyScreensTests
                 list.Items.Add(New ListViewItem(row))
             Next
 
-            Click(f, "Button1")
+            ' The button is clicked as the user would, without showing the form (its Load reads the database).
+            FrmLottoSP4Tests.Raise(f.Controls.Find("Button1", True)(0), "OnClick", EventArgs.Empty)
 
             Dim grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
             Assert.Equal({"00", "ความ"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
