@@ -21,7 +21,7 @@ Partial Public Class FrmLottoMainF5_NEW
     Private Sub DataGridView1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DataGridView1.Paint
 
         'Create a StringFormat object to describe the text alignment in the Header
-        Dim _format As New StringFormat
+        Using _format As New StringFormat, headerFont As New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold), greenBrush As New SolidBrush(Color.LightGreen), pinkBrush As New SolidBrush(Color.LightPink)
         _format.Alignment = StringAlignment.Center
         Dim strWidth As Integer
 
@@ -48,13 +48,9 @@ Partial Public Class FrmLottoMainF5_NEW
         Rect.Height = Rect.Height / 2 - 2
 
         'Fill in the background of the spanned colums and give it a color
-        Using greenBrush As New SolidBrush(Color.LightGreen)
-            e.Graphics.FillRectangle(greenBrush, Rect)
-        End Using
+        e.Graphics.FillRectangle(greenBrush, Rect)
         'Draw the text
-        Using headerFont As New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold)
-            e.Graphics.DrawString(EncodedText.StringTable.Decode(7954), headerFont, Brushes.Black, Rect, _format)
-        End Using
+        e.Graphics.DrawString(EncodedText.StringTable.Decode(7954), headerFont, Brushes.Black, Rect, _format)
 
         '-----------------------------------
 
@@ -79,14 +75,10 @@ Partial Public Class FrmLottoMainF5_NEW
         Rect.Height = Rect.Height / 2 - 2
 
         'Fill in the background of the spanned colums and give it a color
-        Using pinkBrush As New SolidBrush(Color.LightPink)
-            e.Graphics.FillRectangle(pinkBrush, Rect)
-        End Using
+        e.Graphics.FillRectangle(pinkBrush, Rect)
         'Draw the text
-        Using headerFont As New System.Drawing.Font(EncodedText.StringTable.Decode(1116), 12, FontStyle.Bold)
-            e.Graphics.DrawString(EncodedText.StringTable.Decode(7972), headerFont, Brushes.Black, Rect, _format)
+        e.Graphics.DrawString(EncodedText.StringTable.Decode(7972), headerFont, Brushes.Black, Rect, _format)
         End Using
-        _format.Dispose()
 
         '-----------------------------------
 
