@@ -105,6 +105,12 @@ Partial Public Class FrmBalance
 
 #Region "load_WIN & create range"
     Private winNumMissing As Boolean
+
+    ''' <summary>The amount a total shows, read back with its ½ turned into .50 again.</summary>
+    Private Shared Function ShownAmount(ByVal text As String) As Decimal
+        Return CDec(text.Replace("½", ".50"))
+    End Function
+
     Public Sub load_WIN()
         winNumMissing = False
         ' Dates are stored 543 years ahead of the Gregorian year, so they are shifted back before
@@ -187,7 +193,7 @@ Partial Public Class FrmBalance
             End If
 
 
-            รวมยอด.Text = Format(CType(รวมยอด.Text.Replace("½", ".50"), Decimal) + total_price, "N").Replace(".00", "").Replace(".50", "½")
+            รวมยอด.Text = Format(ShownAmount(รวมยอด.Text) + total_price, "N").Replace(".00", "").Replace(".50", "½")
 
             con = ds.Tables(0).Rows(row).Item("ชื่อเซียน") & "" & ds.Tables(0).Rows(row).Item("user_id")
             count += 1
@@ -224,17 +230,17 @@ Partial Public Class FrmBalance
                 ListView2.Items(row - num_row).SubItems.Add(Format(WIN, "N").Replace(".00", "").Replace(".50", "½"))
                 ListView2.ForeColor = Color.DarkGreen
 
-                SEND_WIN.Text = Format(CType(SEND_WIN.Text.Replace("½", ".50"), Decimal) + (WIN * ds.Tables(0).Rows(row).Item(6)), "N").Replace(".00", "").Replace(".50", "½")
+                SEND_WIN.Text = Format(ShownAmount(SEND_WIN.Text) + (WIN * ds.Tables(0).Rows(row).Item(6)), "N").Replace(".00", "").Replace(".50", "½")
             Else
                 num_row = num_row + 1
             End If
 
-            SEND_ชุด.Text = Format(CType(SEND_ชุด.Text.Replace("½", ".50"), Decimal) + ds.Tables(0).Rows(row).Item(6), "N").Replace(".00", "").Replace(".50", "½")
+            SEND_ชุด.Text = Format(ShownAmount(SEND_ชุด.Text) + ds.Tables(0).Rows(row).Item(6), "N").Replace(".00", "").Replace(".50", "½")
             ' These are recalculated on every row, so only the values after the last row are
             ' final. For example, 10 sets × 80 gives 800, and with a 25 share the net is 800 − 200
             ' = 600.
-            SEND_PRICE_TOTAL.Text = Format(CType(SEND_ชุด.Text.Replace("½", ".50"), Decimal) * CType(SEND_PRICE.Text.Replace("½", ".50"), Decimal), "N").Replace(".00", "").Replace(".50", "½")
-            SEND_DIS_PRICE.Text = Format(CType(SEND_PRICE_TOTAL.Text.Replace("½", ".50"), Decimal) - (CType(SEND_PRICE_TOTAL.Text.Replace("½", ".50"), Decimal) * CType(SEND_PER.Text.Replace("½", ".50"), Decimal)) / 100, "N").Replace(".00", "").Replace(".50", "½")
+            SEND_PRICE_TOTAL.Text = Format(ShownAmount(SEND_ชุด.Text) * ShownAmount(SEND_PRICE.Text), "N").Replace(".00", "").Replace(".50", "½")
+            SEND_DIS_PRICE.Text = Format(ShownAmount(SEND_PRICE_TOTAL.Text) - (ShownAmount(SEND_PRICE_TOTAL.Text) * ShownAmount(SEND_PER.Text)) / 100, "N").Replace(".00", "").Replace(".50", "½")
 
         Next
     End Sub

@@ -35,8 +35,8 @@ Partial Public Class FrmBalance
                 WIN_2หลังกลับ.Text = Format(CDec(WIN_2หลังกลับ.Text) + CDec(ListView1.Items.Item(i).SubItems(3).Text), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
             End If
         Next
-        รวมยอดขาย.Text = Format(CDec(รวมยอด.Text.Replace("½", ".50")) * CDec(ราคา.Text.Replace("½", ".50")), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
-        เหลือยอดขาย.Text = Format(CDec(รวมยอดขาย.Text) - (CDec(รวมยอดขาย.Text) * CDec(ส่วนลด.Text.Replace("½", ".50")) / 100), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
+        รวมยอดขาย.Text = Format(ShownAmount(รวมยอด.Text) * ShownAmount(ราคา.Text), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
+        เหลือยอดขาย.Text = Format(CDec(รวมยอดขาย.Text) - (CDec(รวมยอดขาย.Text) * ShownAmount(ส่วนลด.Text) / 100), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
 
         ' Sales above, for example: 100 × 10 = 1000, less a 15% discount gives 850. Each payout is
         ' its rate times the summed win amount, e.g. 500 × 20 = 10000. This needs the loop's sums
@@ -57,7 +57,7 @@ Partial Public Class FrmBalance
 
         ' A value of zero or less takes the first branch. Take SEND_DIS_PRICE 800 and SEND_WIN
         ' 1000: the result is -200, which is shown as 200 on green.
-        SEND_NET.Text = Format(CDec(SEND_DIS_PRICE.Text.Replace("½", ".50")) - CDec(SEND_WIN.Text.Replace("½", ".50")), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
+        SEND_NET.Text = Format(ShownAmount(SEND_DIS_PRICE.Text) - ShownAmount(SEND_WIN.Text), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
         If CDec(SEND_NET.Text) <= 0 Then
             Label69.Text = RKjsGMCY9(515398)
             SEND_NET.BackColor = Color.DarkGreen
@@ -75,10 +75,10 @@ Partial Public Class FrmBalance
             balance.Text = Format(CDec(เหลือยอดขาย.Text) - CDec(TOTAL_WIN.Text) - CDec(SEND_NET.Text), RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "")
         End If
 
-        ส่วนลด.Text = RKjsGMCY9(124494) & Format((CDec(รวมยอดขาย.Text) * CDec(ส่วนลด.Text.Replace("½", ".50"))) / 100, RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "") & RKjsGMCY9(234384) & ส่วนลด.Text
+        ส่วนลด.Text = RKjsGMCY9(124494) & Format((CDec(รวมยอดขาย.Text) * ShownAmount(ส่วนลด.Text)) / 100, RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "") & RKjsGMCY9(234384) & ส่วนลด.Text
         ' This line and the one above turn the percentage into display text, e.g. 1000 × 15 / 100
         ' = 150. They must stay after every CDec of ส่วนลด and SEND_PER.
-        SEND_PER.Text = RKjsGMCY9(124494) & Format((CDec(SEND_PRICE_TOTAL.Text.Replace("½", ".50")) * CDec(SEND_PER.Text.Replace("½", ".50"))) / 100, RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "") & RKjsGMCY9(234384) & SEND_PER.Text
+        SEND_PER.Text = RKjsGMCY9(124494) & Format((ShownAmount(SEND_PRICE_TOTAL.Text) * ShownAmount(SEND_PER.Text)) / 100, RKjsGMCY9(505680)).Replace(RKjsGMCY9(487068), "").Replace(RKjsGMCY9(507106), "") & RKjsGMCY9(234384) & SEND_PER.Text
 
         ' Only a negative balance sets the colour. Nothing here resets it.
         If CDec(balance.Text) < 0 Then balance.BackColor = Color.Red
@@ -87,7 +87,7 @@ Partial Public Class FrmBalance
         ' gives 0.
         Dim tot As Decimal = 0
         For i As Integer = 0 To ListView1.Items.Count - 1
-            tot += CDec(ListView1.Items(i).SubItems(4).Text.Replace("½", ".50"))
+            tot += ShownAmount(ListView1.Items(i).SubItems(4).Text)
         Next
         ListView1.Items.Add(RKjsGMCY9(5332))
         ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("")
@@ -103,7 +103,7 @@ Partial Public Class FrmBalance
         ' column.
         tot = 0
         For i As Integer = 0 To ListView2.Items.Count - 1
-            tot += CDec(ListView2.Items(i).SubItems(3).Text.Replace("½", ".50"))
+            tot += ShownAmount(ListView2.Items(i).SubItems(3).Text)
         Next
         ListView2.Items.Add(RKjsGMCY9(5332))
         ListView2.Items(ListView2.Items.Count - 1).SubItems.Add("")
