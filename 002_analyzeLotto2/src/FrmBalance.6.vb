@@ -238,6 +238,5 @@ Partial Public Class FrmBalance
         ' before the report is shown again.
         FrmPrint.Close()
         RPT = New ReportWinLaos : RPT.SetDataSource(data_local) : FrmPrint.CrystalReportViewer1.ReportSource = RPT : FrmPrint.CrystalReportViewer1.RefreshReport() : FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing : RPT.Close() : RPT.Dispose()
     End Sub
 End Class

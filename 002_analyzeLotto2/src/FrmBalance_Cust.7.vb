@@ -358,9 +358,6 @@ Partial Public Class FrmBalance_Cust
         FrmPrint.CrystalReportViewer1.ReportSource = ReportWinn
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        ReportWinn.Close()
-        ReportWinn.Dispose()
     End Sub
     Sub print2()
         Dim Report1CC As Report1C_laos
@@ -389,9 +386,6 @@ Partial Public Class FrmBalance_Cust
         FrmPrint.CrystalReportViewer1.ReportSource = Report1CC
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report1CC.Close()
-        Report1CC.Dispose()
     End Sub
 
 End Class

@@ -153,9 +153,6 @@ Partial Public Class FrmBalance_Cust_old
         FrmPrint.CrystalReportViewer1.ReportSource = s
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        s.Close()
-        s.Dispose()
     End Sub
 
     Private Sub ListView2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.SelectedIndexChanged

@@ -329,10 +329,6 @@ Partial Public Class FrmLottoMainF6
         ' Blocks until the report window is closed.
         FrmPrint.ShowDialog()
 
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        cryRpt.Close()
-        cryRpt.Dispose()
-
     End Sub
 
     Private Sub ButtonX7_Click(sender As Object, e As System.EventArgs) Handles ButtonX7.Click

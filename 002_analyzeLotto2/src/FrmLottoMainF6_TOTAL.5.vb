@@ -197,9 +197,6 @@ Partial Public Class FrmLottoMainF6_TOTAL
         FrmPrint.CrystalReportViewer1.ReportSource = rptBooking
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rptBooking.Close()
-        rptBooking.Dispose()
 
 
     End Sub

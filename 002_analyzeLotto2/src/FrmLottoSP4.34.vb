@@ -120,9 +120,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.RefreshReport()
         ' Blocks until the viewer is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report_Slip.Close()
-        Report_Slip.Dispose()
     End Sub
 
     Private Sub ButtonX1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonX1.MouseEnter
@@ -144,9 +141,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.ReportSource = Report_Slip
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report_Slip.Close()
-        Report_Slip.Dispose()
 
 
     End Sub

@@ -153,9 +153,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.ReportSource = myReport
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        myReport.Close()
-        myReport.Dispose()
 
     End Sub
     Private Sub พมพA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles พมพA4ToolStripMenuItem.Click
@@ -186,9 +183,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.ReportSource = myReport
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        myReport.Close()
-        myReport.Dispose()
     End Sub
     ''' <summary>
     ''' This prints without a chosen sheet and uses BEFORE_REPORT_SLIP instead of the per-sheet
@@ -207,9 +201,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.ReportSource = myReport
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        myReport.Close()
-        myReport.Dispose()
     End Sub
 
     Private Sub พมพสลป80mmToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles พมพสลป80mmToolStripMenuItem1.Click
@@ -225,9 +216,6 @@ Partial Public Class FrmLottoSP4
         FrmPrint.CrystalReportViewer1.ReportSource = myReport
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        myReport.Close()
-        myReport.Dispose()
     End Sub
 
     ''' <summary>

@@ -67,9 +67,6 @@ Partial Public Class FrmLottoSP4_1080
         FrmPrint.CrystalReportViewer1.ReportSource = ReportSLIP_A4
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        ReportSLIP_A4.Close()
-        ReportSLIP_A4.Dispose()
 
     End Sub
     Private Sub ButtonX1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.MouseEnter
@@ -91,9 +88,6 @@ Partial Public Class FrmLottoSP4_1080
         FrmPrint.CrystalReportViewer1.ReportSource = ReportSLIP_80mm
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        ReportSLIP_80mm.Close()
-        ReportSLIP_80mm.Dispose()
 
     End Sub
 

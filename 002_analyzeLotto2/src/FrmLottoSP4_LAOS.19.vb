@@ -171,9 +171,6 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = slip
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        slip.Close()
-        slip.Dispose()
 
 
     End Sub
@@ -195,9 +192,6 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = slip
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        slip.Close()
-        slip.Dispose()
 
     End Sub
 

@@ -26,9 +26,6 @@ Partial Public Class FrmLottoSP4_LAO_server
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
 
     End Sub
     Sub BEFORE_REPORT_SLIP()

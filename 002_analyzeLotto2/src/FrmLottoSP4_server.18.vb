@@ -86,9 +86,6 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = RP2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        RP2.Close()
-        RP2.Dispose()
     End Sub
 
     Private Sub ButtonItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem10.Click
@@ -103,9 +100,6 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = RP2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        RP2.Close()
-        RP2.Dispose()
     End Sub
 
     Sub BEFORE_REPORT_SLIP()

@@ -262,9 +262,6 @@ Partial Public Class FrmLottoSP4_server
             FrmPrint.CrystalReportViewer1.ReportSource = rpt2
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt2.Close()
-            rpt2.Dispose()
         End If
     End Sub
 
@@ -279,9 +276,6 @@ Partial Public Class FrmLottoSP4_server
             FrmPrint.CrystalReportViewer1.ReportSource = rpt2
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt2.Close()
-            rpt2.Dispose()
         End If
     End Sub
 

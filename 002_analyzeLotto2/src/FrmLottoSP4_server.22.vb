@@ -61,9 +61,6 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
     End Sub
 
     Private Sub พมพA4ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles พมพA4ToolStripMenuItem1.Click
@@ -78,9 +75,6 @@ Partial Public Class FrmLottoSP4_server
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
     End Sub
 
     Private Sub แสดงยอดรายแผนToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles แสดงยอดรายแผนToolStripMenuItem.Click

@@ -139,9 +139,6 @@ Partial Public Class FrmTOP
         FrmPrint.CrystalReportViewer1.ReportSource = Rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Rpt.Close()
-        Rpt.Dispose()
     End Sub
 
 End Class

@@ -272,9 +272,6 @@ Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm"), Format(totolrate, "0.
             End If
 
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            report.Close()
-            report.Dispose()
         Else
             Dim report As New Report_SEND_TT_noG
             report.SetDataSource(data_local)
@@ -285,9 +282,6 @@ Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm"), Format(totolrate, "0.
             End If
 
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            report.Close()
-            report.Dispose()
         End If
 
     End Sub

@@ -230,9 +230,6 @@ Partial Public Class FrmTOP
         FrmPrint.CrystalReportViewer1.ReportSource = report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        report.Close()
-        report.Dispose()
     End Sub
 
     Private Sub Keep2Up_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keep2Up.TextChanged, TextBoxX3.TextChanged

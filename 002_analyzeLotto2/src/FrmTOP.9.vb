@@ -241,9 +241,6 @@ Partial Public Class FrmTOP
             My.Forms.FrmPrint.CrystalReportViewer1.RefreshReport()
             ' ShowDialog blocks until the preview is closed.
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            report.Close()
-            report.Dispose()
             Exit Sub
         Else
             Dim report As New ReportSEND5_100
@@ -251,9 +248,6 @@ Partial Public Class FrmTOP
             My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = report
             My.Forms.FrmPrint.CrystalReportViewer1.RefreshReport()
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            report.Close()
-            report.Dispose()
             Exit Sub
         End If
 

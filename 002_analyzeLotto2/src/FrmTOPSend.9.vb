@@ -202,9 +202,6 @@ Partial Public Class FrmTOPSend
 
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rep.Close()
-        rep.Dispose()
 
     End Sub
 

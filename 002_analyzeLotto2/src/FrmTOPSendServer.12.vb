@@ -229,18 +229,12 @@ Partial Public Class FrmTOPSendServer
             FrmPrint.CrystalReportViewer1.ReportSource = cr1
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            cr1.Close()
-            cr1.Dispose()
         Else
             Dim cr1 As New ReportSEND5_100
             cr1.SetDataSource(data_local)
             FrmPrint.CrystalReportViewer1.ReportSource = cr1
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            cr1.Close()
-            cr1.Dispose()
         End If
 
     End Sub

@@ -185,9 +185,6 @@ Partial Public Class FrmTOPSendServer
 
             ' ShowDialog blocks, so the next copy starts only after the user closes the viewer.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptการฝากแทง.Close()
-            rptการฝากแทง.Dispose()
             num += 1
         End While
 

@@ -298,9 +298,6 @@ dscomm.Tables(0).Rows(0).Item("company_name"), dscomm.Tables(0).Rows(0).Item("ad
             End If
             ' The viewer is modal, so the next sheet waits until this one is closed.
             frmPrint.ShowDialog()
-            frmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
             i += 1
         End While
     End Sub

@@ -267,9 +267,6 @@ Partial Public Class FrmTOPSendServer
                 End If
                 ' ShowDialog blocks, so the next copy starts only after this preview is closed.
                 FrmPrint.ShowDialog()
-                FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                report_PER.Close()
-                report_PER.Dispose()
                 ReportNO += 1
             End While
         Else
@@ -287,9 +284,6 @@ Partial Public Class FrmTOPSendServer
                     report_PERNO.PrintToPrinter(1, True, 0, 0)
                 End If
                 FrmPrint.ShowDialog()
-                FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                report_PERNO.Close()
-                report_PERNO.Dispose()
                 ReportNO += 1
             End While
         End If

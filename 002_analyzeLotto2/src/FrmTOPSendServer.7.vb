@@ -137,9 +137,6 @@ Partial Public Class FrmTOPSendServer
                     ' this value. The viewer is shown either way.
                     If ds.Tables(0).Rows(0)("Ton").ToString = "PP1550,1" Then r3.PrintToPrinter(1, True, 0, 0)
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    r3.Close()
-                    r3.Dispose()
                 Else
                     Dim r3 As New ReportCut3_2
                     r3.SetDataSource(data_local)
@@ -147,9 +144,6 @@ Partial Public Class FrmTOPSendServer
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     If ds.Tables(0).Rows(0)("Ton").ToString = "PP1550,1" Then r3.PrintToPrinter(1, True, 0, 0)
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    r3.Close()
-                    r3.Dispose()
                 End If
             Else
                 If BonTodLang = True Then
@@ -159,9 +153,6 @@ Partial Public Class FrmTOPSendServer
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     If ds.Tables(0).Rows(0)("Ton").ToString = "PP1550,1" Then r3.PrintToPrinter(1, True, 0, 0)
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    r3.Close()
-                    r3.Dispose()
                 Else
                     Dim r3 As New ReportCut3_2_land
                     r3.SetDataSource(data_local)
@@ -169,9 +160,6 @@ Partial Public Class FrmTOPSendServer
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     If ds.Tables(0).Rows(0)("Ton").ToString = "PP1550,1" Then r3.PrintToPrinter(1, True, 0, 0)
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    r3.Close()
-                    r3.Dispose()
                 End If
 
             End If

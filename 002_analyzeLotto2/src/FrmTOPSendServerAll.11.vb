@@ -212,9 +212,6 @@ Partial Public Class FrmTOPSendServerAll
         End If
 
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rp.Close()
-        rp.Dispose()
 
     End Sub
 

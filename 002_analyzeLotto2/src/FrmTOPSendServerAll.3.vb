@@ -163,8 +163,5 @@ Partial Public Class FrmTOPSendServerAll
         End If
         ' The call is modal, so this method returns only after the viewer is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
     End Sub
 End Class

@@ -238,8 +238,5 @@ Partial Public Class FrmTOPSendServerView
         FrmPrint.CrystalReportViewer1.RefreshReport()
         ' ShowDialog blocks until the user closes the viewer.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Rp.Close()
-        Rp.Dispose()
     End Sub
 End Class

@@ -192,18 +192,12 @@ Partial Public Class FrmTOPSendServerView
             FrmPrint.CrystalReportViewer1.ReportSource = Report1
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            Report1.Close()
-            Report1.Dispose()
         Else
             Dim Report1 As New ReportSEND5_100
             Report1.SetDataSource(data_local)
             FrmPrint.CrystalReportViewer1.ReportSource = Report1
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            Report1.Close()
-            Report1.Dispose()
         End If
 
     End Sub

@@ -284,9 +284,6 @@ Partial Public Class FrmTOPSendServerView
                 dv.PrintToPrinter(1, True, 0, 0)
             End If
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            dv.Close()
-            dv.Dispose()
         Else
             ' This layout gets the same data and the same printing rule as the grouped one. Only
             ' the report class differs.
@@ -298,9 +295,6 @@ Partial Public Class FrmTOPSendServerView
                 dv.PrintToPrinter(1, True, 0, 0)
             End If
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            dv.Close()
-            dv.Dispose()
         End If
     End Sub
 End Class

@@ -133,9 +133,6 @@ Partial Public Class FrmTOPSendServerView
         FrmPrint.CrystalReportViewer1.RefreshReport()
 
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Print.Close()
-        Print.Dispose()
     End Sub
 #End Region
 

@@ -306,9 +306,6 @@ Partial Public Class FrmTOPSendServerViewAll
         FrmPrint.CrystalReportViewer1.RefreshReport()
         ' ShowDialog blocks until the viewer is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
     End Sub
 
 End Class

@@ -242,9 +242,6 @@ Partial Public Class FrmTOPSendServerViewAll
         FrmPrint.CrystalReportViewer1.ReportSource = rpt2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt2.Close()
-        rpt2.Dispose()
 
     End Sub
 

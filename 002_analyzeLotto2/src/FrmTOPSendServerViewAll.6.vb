@@ -305,9 +305,6 @@ Partial Public Class FrmTOPSendServerViewAll
             ' means all pages.
             If dsSets.Tables(0).Rows(0).Item(_printbySend).ToString = True_lang Then ShowRpt.PrintToPrinter(1, True, 0, 0)
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            ShowRpt.Close()
-            ShowRpt.Dispose()
         Else
             Dim ShowRpt As New Report_SEND3_noG
             ShowRpt.SetDataSource(data_local)
@@ -315,9 +312,6 @@ Partial Public Class FrmTOPSendServerViewAll
             FrmPrint.CrystalReportViewer1.RefreshReport()
             If dsSets.Tables(0).Rows(0).Item(_printbySend).ToString = True_lang Then ShowRpt.PrintToPrinter(1, True, 0, 0)
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            ShowRpt.Close()
-            ShowRpt.Dispose()
         End If
 
     End Sub

@@ -211,9 +211,6 @@ Partial Public Class FrmTOPSendServerViewAll
             FrmPrint.CrystalReportViewer1.RefreshReport()
             ' ShowDialog blocks until the preview is closed.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptDoc3.Close()
-            rptDoc3.Dispose()
         Else
             Dim rptDoc2 As ReportSEND5_100 = New ReportSEND5_100
             rptDoc2.SetDataSource(data_local)
@@ -221,9 +218,6 @@ Partial Public Class FrmTOPSendServerViewAll
             FrmPrint.CrystalReportViewer1.ReportSource = rptDoc2
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptDoc2.Close()
-            rptDoc2.Dispose()
         End If
 
     End Sub

@@ -243,9 +243,6 @@ Partial Public Class FrmTOPSendServer_onTOP
                 crTO.PrintToPrinter(1, True, 0, 0)
             End If
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            crTO.Close()
-            crTO.Dispose()
         Else
             Dim crTO As New ReportAll_PER_no
             crTO.SetDataSource(data_local)
@@ -255,9 +252,6 @@ Partial Public Class FrmTOPSendServer_onTOP
                 crTO.PrintToPrinter(1, True, 0, 0)
             End If
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            crTO.Close()
-            crTO.Dispose()
         End If
 
 

@@ -158,9 +158,6 @@ Partial Public Class FrmTOPSendServer_onTOP
             report.PrintToPrinter(1, True, 0, 0)
         End If
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        report.Close()
-        report.Dispose()
     End Sub
     Public Sub ตัดยอด2บน()
         ' Cutting is blocked while either distribution option is still checked. The leftover 2-

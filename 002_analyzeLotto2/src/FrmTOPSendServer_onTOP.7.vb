@@ -118,9 +118,6 @@ Partial Public Class FrmTOPSendServer_onTOP
         End If
         ' The window is modal, so the method returns only after the user closes it.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        f.Close()
-        f.Dispose()
     End Sub
 
 End Class

@@ -306,9 +306,6 @@ Partial Public Class FrmTOPSendServer_onTOP
         End If
         ' The preview is modal, so this method returns only after it is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        obj.Close()
-        obj.Dispose()
     End Sub
 
 #End Region

@@ -203,9 +203,6 @@ Partial Public Class FrmTOP_OLD
         FrmPrint.CrystalReportViewer1.ReportSource = Report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report.Close()
-        Report.Dispose()
     End Sub
 
     Private Sub Keep2Up_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Keep2Up.TextChanged

@@ -153,9 +153,6 @@ Partial Public Class FrmTOP_OLD
         FrmPrint.CrystalReportViewer1.ReportSource = rpt3
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt3.Close()
-        rpt3.Dispose()
 
     End Sub
 

@@ -301,9 +301,6 @@ Partial Public Class FrmTOP_OLD
             FrmPrint.CrystalReportViewer1.RefreshReport()
             ' ShowDialog blocks until the preview is closed.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptTest.Close()
-            rptTest.Dispose()
 
         Else
             Dim rptTest As New ReportSEND5_100
@@ -311,9 +308,6 @@ Partial Public Class FrmTOP_OLD
             FrmPrint.CrystalReportViewer1.ReportSource = rptTest
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptTest.Close()
-            rptTest.Dispose()
 
         End If
 

@@ -221,9 +221,6 @@ Partial Public Class FrmTOP_OLD
             ' is closed.
             If ds2.Tables(0).Rows(0)("LPAPER").ToString = "หมด" Then rpt.PrintToPrinter(1, True, 0, 0)
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
         Else
             Dim rpt As New Report_SEND_TT_noG
             rpt.SetDataSource(data_local)
@@ -233,9 +230,6 @@ Partial Public Class FrmTOP_OLD
             ' Same print rule as the grouped report, so keep both conditions in step.
             If ds2.Tables(0).Rows(0)("LPAPER").ToString = "หมด" Then rpt.PrintToPrinter(1, True, 0, 0)
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
         End If
 
     End Sub

@@ -280,9 +280,6 @@ Partial Public Class FrmTOP_OLD_UN
 
         ' Shown modally, so PrintALL returns only after the report window is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Reportsub16.Close()
-        Reportsub16.Dispose()
 
 
     End Sub

@@ -151,9 +151,6 @@ Partial Public Class FrmTOP_OLD_UN
         FrmPrint.CrystalReportViewer1.ReportSource = report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        report.Close()
-        report.Dispose()
 
     End Sub
 End Class

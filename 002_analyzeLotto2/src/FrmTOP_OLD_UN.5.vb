@@ -253,18 +253,12 @@ Partial Public Class FrmTOP_OLD_UN
             My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = rpt1000
             My.Forms.FrmPrint.CrystalReportViewer1.RefreshReport()
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt1000.Close()
-            rpt1000.Dispose()
         Else
             Dim rpt100 As New ReportSEND5_100
             rpt100.SetDataSource(data_local)
             My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = rpt100
             My.Forms.FrmPrint.CrystalReportViewer1.RefreshReport()
             My.Forms.FrmPrint.ShowDialog()
-            My.Forms.FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rpt100.Close()
-            rpt100.Dispose()
         End If
 
     End Sub

@@ -267,9 +267,6 @@ Partial Public Class FrmTOP_OLD_UN
             End If
             ' ShowDialog blocks until the viewer is closed.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            prt.Close()
-            prt.Dispose()
         Else
             Dim prt_nogroup As New Report_SEND_TT_noG
             prt_nogroup.SetDataSource(data_local)  ' ข้อมูลตาราง
@@ -279,9 +276,6 @@ Partial Public Class FrmTOP_OLD_UN
                 prt_nogroup.PrintToPrinter(1, True, 0, 0)
             End If
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            prt_nogroup.Close()
-            prt_nogroup.Dispose()
         End If
     End Sub
 

@@ -178,9 +178,6 @@ Partial Public Class FrmTOP_laos
         FrmPrint.CrystalReportViewer1.ReportSource = report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        report.Close()
-        report.Dispose()
     End Sub
 
     Private Sub Keep2Up_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX3.TextChanged

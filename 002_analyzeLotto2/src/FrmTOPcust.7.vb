@@ -153,8 +153,5 @@ Partial Public Class FrmTOPcust
         FrmPrint.CrystalReportViewer1.ReportSource = rptDocument
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rptDocument.Close()
-        rptDocument.Dispose()
     End Sub
 End Class

@@ -238,9 +238,6 @@ Partial Public Class FrmTOPcustPAGE
         ' ShowDialog blocks until the print window is closed. Only then does this form close
         ' itself.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        RP_top_cust.Close()
-        RP_top_cust.Dispose()
         Me.Close()
 
     End Sub

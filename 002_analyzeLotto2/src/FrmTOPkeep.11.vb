@@ -259,9 +259,6 @@ Partial Public Class FrmTOPkeep
             End If
             ' The preview is modal, so this call does not return until the print form is closed.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            cr.Close()
-            cr.Dispose()
         Else
             Dim cr As New Report_SEND4_noG
             cr.SetDataSource(data_local)
@@ -271,9 +268,6 @@ Partial Public Class FrmTOPkeep
                 cr.PrintToPrinter(1, True, 0, 0)
             End If
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            cr.Close()
-            cr.Dispose()
         End If
     End Sub
 

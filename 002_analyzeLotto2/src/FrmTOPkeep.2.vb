@@ -223,9 +223,6 @@ Partial Public Class FrmTOPkeep
             FrmPrint.CrystalReportViewer1.RefreshReport()
             ' ShowDialog blocks until the viewer is closed.
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptDoc.Close()
-            rptDoc.Dispose()
         Else
             Dim rptDoc As ReportDocument
             rptDoc = New ReportSEND5_100
@@ -233,9 +230,6 @@ Partial Public Class FrmTOPkeep
             FrmPrint.CrystalReportViewer1.ReportSource = rptDoc
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            rptDoc.Close()
-            rptDoc.Dispose()
         End If
     End Sub
 End Class

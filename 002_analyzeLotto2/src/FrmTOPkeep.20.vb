@@ -242,9 +242,6 @@ Partial Public Class FrmTOPkeep
         FrmPrint.CrystalReportViewer1.ReportSource = Report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report.Close()
-        Report.Dispose()
     End Sub
 
     Private Sub GFO(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeepRunUp.GotFocus, KeepRunDown.GotFocus, Keep3tod.GotFocus, Keep2tod.GotFocus, Keep3Down.GotFocus, Keep2Down.GotFocus, Keep3Up.GotFocus, Keep2Up.GotFocus

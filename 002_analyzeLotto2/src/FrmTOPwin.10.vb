@@ -150,9 +150,6 @@ Partial Public Class FrmTOPwin
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
     End Sub
 
 End Class

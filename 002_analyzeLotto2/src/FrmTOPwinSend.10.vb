@@ -167,9 +167,6 @@ Partial Public Class FrmTOPwinSend
         FrmPrint.CrystalReportViewer1.ReportSource = r1
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        r1.Close()
-        r1.Dispose()
 
     End Sub
 

@@ -166,9 +166,6 @@ Partial Public Class FrmTOPwin_CUST
         FrmPrint.CrystalReportViewer1.ReportSource = rpt
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rpt.Close()
-        rpt.Dispose()
 
 
     End Sub

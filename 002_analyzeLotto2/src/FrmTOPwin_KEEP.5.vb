@@ -229,9 +229,6 @@ Partial Public Class FrmTOPwin_KEEP
         FrmPrint.CrystalReportViewer1.RefreshReport()
         ' ShowDialog blocks until the print window is closed.
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        Report.Close()
-        Report.Dispose()
 
     End Sub
 

@@ -199,9 +199,6 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         FrmPrint.CrystalReportViewer1.ReportSource = report
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        report.Close()
-        report.Dispose()
 
     End Sub
     Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

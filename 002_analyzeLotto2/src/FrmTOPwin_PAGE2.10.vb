@@ -135,8 +135,5 @@ Partial Public Class FrmTOPwin_PAGE2
         FrmPrint.CrystalReportViewer1.ReportSource = rptDocument
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        rptDocument.Close()
-        rptDocument.Dispose()
     End Sub
 End Class

@@ -143,9 +143,6 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         FrmPrint.CrystalReportViewer1.ReportSource = RPs
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        RPs.Close()
-        RPs.Dispose()
 
     End Sub
 

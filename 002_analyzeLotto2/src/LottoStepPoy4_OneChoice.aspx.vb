@@ -44,9 +44,6 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = frm_transprotoColo2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        frm_transprotoColo2.Close()
-        frm_transprotoColo2.Dispose()
 
     End Sub
 
@@ -66,9 +63,6 @@ Partial Public Class FrmLottoSP4_LAOS
         FrmPrint.CrystalReportViewer1.ReportSource = frm_transprotoColo2
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        frm_transprotoColo2.Close()
-        frm_transprotoColo2.Dispose()
 
     End Sub
 

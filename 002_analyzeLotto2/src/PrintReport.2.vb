@@ -218,9 +218,6 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    report.Close()
-                    report.Dispose()
                 ElseIf rps = "Report2" Then
                     FrmPrint.Close()
                     Dim report As New Report2
@@ -228,9 +225,6 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    report.Close()
-                    report.Dispose()
                 Else
                     FrmPrint.Close()
                     Dim report As New Report23
@@ -238,9 +232,6 @@ Partial Module PrintReport
                     FrmPrint.CrystalReportViewer1.ReportSource = report
                     FrmPrint.CrystalReportViewer1.RefreshReport()
                     FrmPrint.ShowDialog()
-                    FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-                    report.Close()
-                    report.Dispose()
                 End If
             Else
                 If ShowPrinter() Then
@@ -280,9 +271,6 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
-                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
-                report.Close()
-                report.Dispose()
             ElseIf rps = "Report2" Then
                 FrmPrint2.Close()
                 Dim report As New Report2
@@ -290,9 +278,6 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
-                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
-                report.Close()
-                report.Dispose()
             Else
                 FrmPrint2.Close()
                 Dim report As New Report23
@@ -300,9 +285,6 @@ Partial Module PrintReport
                 FrmPrint2.CrystalReportViewer1.ReportSource = report
                 FrmPrint2.CrystalReportViewer1.RefreshReport()
                 FrmPrint2.ShowDialog()
-                FrmPrint2.CrystalReportViewer1.ReportSource = Nothing
-                report.Close()
-                report.Dispose()
             End If
         End If
     End Sub

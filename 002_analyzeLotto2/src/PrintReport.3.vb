@@ -534,10 +534,6 @@ Partial Module PrintReport
                 End If
             End If
             FrmPrint.ShowDialog()
-            Dim shown As ReportDocument = FrmPrint.CrystalReportViewer1.ReportSource
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            shown.Close()
-            shown.Dispose()
 
         Else
 

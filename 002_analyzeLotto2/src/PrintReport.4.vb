@@ -49,18 +49,12 @@ Partial Module PrintReport
             FrmPrint.CrystalReportViewer1.ReportSource = frmReport
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            frmReport.Close()
-            frmReport.Dispose()
         Else
             Dim frmReport As New Report2UP_noG
             frmReport.SetDataSource(data_local)
             FrmPrint.CrystalReportViewer1.ReportSource = frmReport
             FrmPrint.CrystalReportViewer1.RefreshReport()
             FrmPrint.ShowDialog()
-            FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-            frmReport.Close()
-            frmReport.Dispose()
         End If
     End Sub
 End Module

@@ -132,9 +132,6 @@ Partial Public Class FrmTOPkeep
         FrmPrint.CrystalReportViewer1.ReportSource = RPT
         FrmPrint.CrystalReportViewer1.RefreshReport()
         FrmPrint.ShowDialog()
-        FrmPrint.CrystalReportViewer1.ReportSource = Nothing
-        RPT.Close()
-        RPT.Dispose()
 
     End Sub
 #End Region
