@@ -18,7 +18,7 @@ Partial Public Class FrmLottoSP4_server
         PanelEx3.Visible = True
         PanelEx3.Text = "กำลังตรวจสอบ... กรุณารอสักครู่"
         Dim ds As DataSet = connect("SELECT DATEPLAY FROM STATUSEND")
-        If ds.Tables(0).Rows.Count = 0 Then
+        If ds.Tables(0).Rows.Count > 0 Then
             connect("delete from STATUSEND ")
         End If
 
