@@ -46,7 +46,7 @@ Partial Public Class FrmLottoSP4_server
                 End If
 
                 ' CInt rounds half to even, so 12.5 is stored as 12 and 13.5 as 14. A value beyond
-                ' Int32 throws and is swallowed by the Catch before anything is saved.
+                ' Int32 throws and is reported by the Catch before anything is saved.
                 LottoModule.connect("UPDATE BillLotto SET qty=" & LottoModule.get_sql_servertime() & ",cost=" & CInt(qty_value) & " WHERE id=" & VER)
 
                 For i = 0 To LottoModule.data_local.DataInDB.Rows.Count - 1
@@ -112,8 +112,9 @@ Partial Public Class FrmLottoSP4_server
                 Call SUM()
             End If
 
+        Catch ex As OverflowException
+            MessageBox.Show(ex.Message, "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
-
         End Try
     End Sub
 
