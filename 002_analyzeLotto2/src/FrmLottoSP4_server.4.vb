@@ -126,8 +126,7 @@ ProcessTheadX:
                     GoTo ProcessTheadX
                 End If
                 ' Each row has its own Try. A row whose stake CDec cannot convert is skipped and
-                ' the pass goes on, but anything that row added before the failure stays in the
-                ' totals.
+                ' the pass goes on; nothing from that row is added to the totals.
                 Try
                     ' Rows whose buy_type equals a mode marker are headers. They switch L_MODE for
                     ' the rows after them and are not summed themselves. Other rows may set the
@@ -155,15 +154,15 @@ ProcessTheadX:
                         display = data_local.DataInDB.Rows(idx)("reference").ToString
                         type = data_local.DataInDB.Rows(idx)("gallery").ToString
 
-                        ' An empty number leaves the whole method, not just this row. The wait
-                        ' loop below is then never reached, and sumnow is no longer watched.
+                        ' An empty number skips only this row; the pass goes on.
                         If num = "" Then
-                            Exit Sub
+                            Continue For
                         End If
                         ' Empty stakes count as 0 so the additions below do not fail on an empty
                         ' string.
                         If limit3top = "" Then limit3top = 0
                         If betOverLimit = "" Then betOverLimit = 0
+                        betOverLimit = CDec(betOverLimit)
                         ' A one-digit number is a run bet. Its first stake goes to the run-top
                         ' totals and its second stake is not booked.
                         If num.Length = 1 Then
@@ -323,10 +322,11 @@ pass3:
                         display = data_local.DataInDB.Rows(idx)("reference").ToString
                         type = data_local.DataInDB.Rows(idx)("gallery").ToString
                         If num = "" Then
-                            Exit Sub
+                            Continue For
                         End If
                         If limit3top = "" Then limit3top = 0
                         If betOverLimit = "" Then betOverLimit = 0
+                        betOverLimit = CDec(betOverLimit)
                         If num.Length = 1 Then
                             LrunDownT = CDec(LrunDownT) + CDec(limit3top)
                             If permission = รหัสบุคคล Then
@@ -447,7 +447,7 @@ pass2:
                         display = data_local.DataInDB.Rows(idx)("reference").ToString
                         type = data_local.DataInDB.Rows(idx)("gallery").ToString
                         If num = "" Then
-                            Exit Sub
+                            Continue For
                         End If
 
                         If limit3top = "" Then limit3top = 0
@@ -573,7 +573,7 @@ pass2:
                         display = data_local.DataInDB.Rows(idx)("reference").ToString
                         type = data_local.DataInDB.Rows(idx)("gallery").ToString
                         If num = "" Then
-                            Exit Sub
+                            Continue For
                         End If
 
                         If limit3top = "" Then limit3top = 0
