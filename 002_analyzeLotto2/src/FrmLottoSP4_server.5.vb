@@ -126,8 +126,8 @@ Partial Public Class FrmLottoSP4_server
     ''' <summary>
     ''' Stops the totalling worker. It sets tc first so the worker can exit on its own. Join(0) only
     ''' tests whether it has already finished and does not wait, and Abort is used only if it is
-    ''' still running. Any exception is swallowed, including the one raised when t was never
-    ''' created, so SUM always goes on.
+    ''' still running, after which Join waits for it to end. Any exception is swallowed, including
+    ''' the one raised when t was never created, so SUM always goes on.
     ''' </summary>
     Private Sub CancelThread()
 
@@ -136,6 +136,7 @@ Partial Public Class FrmLottoSP4_server
 
             If (t.Join(0) = False) Then
                 t.Abort()
+                t.Join()
             End If
         Catch ex As Exception
 
