@@ -67,7 +67,7 @@ Partial Public Class FrmLottoSP4_server
                     DG.Item(CCC.r1, 5) = ""
                 End If
 
-                If (DG.Item(CCC.r1, 1)).ToString.IndexOf("+-/*") <> -1 Then
+                If (DG.Item(CCC.r1, 1)).ToString.IndexOfAny("+-/*".ToCharArray()) <> -1 Then
 
 
                     DG.Item(CCC.r1, 4) = ""
@@ -114,7 +114,7 @@ Partial Public Class FrmLottoSP4_server
 
                 Else
 
-                    Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('" & ราคา & "&',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                    Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
 
                     Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
                     connect(sql2)
@@ -172,7 +172,7 @@ Partial Public Class FrmLottoSP4_server
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('" & ราคา & "&',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
 
                         Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
                         connect(sql2)
@@ -229,7 +229,7 @@ Partial Public Class FrmLottoSP4_server
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('" & ราคา & "&',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
 
                         Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
                         connect(sql2)
@@ -286,7 +286,7 @@ Partial Public Class FrmLottoSP4_server
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('" & ราคา & "&',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
 
                         Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
                         connect(sql2)
