@@ -34,13 +34,17 @@ Public Class FrmNewUpdate2
         AddHandler wClient.DownloadFileCompleted, AddressOf client_DownloadCompleted
 
         If NumF = 1 Then
-            F_NAME = "update.txt"
+            F_NAME = Path & "update.txt"
         Else
             F_NAME = URL.Substring(URL.LastIndexOf("/") + 1, URL.Length - URL.LastIndexOf("/") - 1)
         End If
 
         If waitdownload = True Then
-            wClient.DownloadFile(New Uri(URL), F_NAME)
+            Try
+                wClient.DownloadFile(New Uri(URL), F_NAME)
+            Catch ex As WebException
+                ISLoading = False
+            End Try
         Else
 
             'asynchronous download: DownloadFileAsync(url,file path)
@@ -65,6 +69,9 @@ Public Class FrmNewUpdate2
     End Sub
 
     Private Sub client_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If (e.Error IsNot Nothing OrElse e.Cancelled) AndAlso System.IO.File.Exists(F_NAME) Then
+            System.IO.File.Delete(F_NAME)
+        End If
         ISLoading = False
     End Sub
 
@@ -93,6 +100,7 @@ Public Class FrmNewUpdate2
         If (System.IO.File.Exists(Path & "update.txt")) Then
             System.IO.File.Delete(Path & "update.txt")
         End If
+        NumF = 1
         DL(Linkss & "UPDATE_LIST_SUFFIX", True)
 
         If Not (System.IO.File.Exists(Path & "update.txt")) Then
