@@ -167,8 +167,9 @@ Public Class FrmRestore
     Public Sub GoRestore()
         Aconn.Close()
         Try
-            ' The delete runs before the copy, so a failure here leaves the working database in
-            ' place. If the copy below fails, DBPATH has already been deleted.
+            ' The backup is opened before the delete, so a missing or unreadable backup, or a
+            ' failed delete, leaves the working database in place.
+            System.IO.File.OpenRead(TextBox1.Text & "\" & ListView1.SelectedItems(0).SubItems(0).Text).Close()
             System.IO.File.Delete(DBPATH)
         Catch ex As Exception
             MsgBox(ex.Message + vbNewLine + "กำลังยกเลิกการทำงาน.")
@@ -196,6 +197,7 @@ Public Class FrmRestore
             Try
                 System.IO.File.Delete(TextBox1.Text & "\" & ListView1.SelectedItems(i).SubItems(0).Text)
             Catch ex1 As Exception
+                MsgBox(ex1.Message)
             End Try
         Next
         ListLocalFiles(TextBox1.Text)
