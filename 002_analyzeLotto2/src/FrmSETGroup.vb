@@ -3,6 +3,7 @@ Public Class FrmSETGroup
 
     Dim Badd = "เพิ่ม"
     Dim Bupdate = "บันทึก"
+    Dim editId As String = ""
 
     'FUNCTION ของแป้นพิมพ์ +esc ปิดหน้า
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, _
@@ -10,9 +11,10 @@ Public Class FrmSETGroup
 
         If keyData = Keys.Escape Then
             Me.Close()
-
+            Return True
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub add_seeds_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -97,8 +99,17 @@ Public Class FrmSETGroup
 
             Else
 
-                connect((String.Format("UPDATE `TYPE_group` SET `name` = '{0}' WHERE `type_group`.`id` ='{1}' LIMIT 1", EscapeSql(TextBox1.Text), ListView1.SelectedItems(0).SubItems(0).Text)))
-                MessageBox.Show("แก้ไข ข้อมูลเรียบร้อย")
+                Dim cmd As New Global.MySql.Data.MySqlClient.MySqlCommand("SELECT COUNT(*) FROM type_group WHERE `name` = @name AND `id` <> @id", conn_MYSQL)
+                cmd.Parameters.AddWithValue("@name", TextBox1.Text)
+                cmd.Parameters.AddWithValue("@id", editId)
+                If conn_MYSQL.State = ConnectionState.Closed Then conn_MYSQL.Open()
+
+                If CInt(cmd.ExecuteScalar()) <> 0 Then
+                    MessageBox.Show("มี ชื่อกลุ่มชั้นนี้แล้วในระบบ")
+                Else
+                    connect((String.Format("UPDATE `TYPE_group` SET `name` = '{0}' WHERE `type_group`.`id` ='{1}' LIMIT 1", EscapeSql(TextBox1.Text), EscapeSql(editId))))
+                    MessageBox.Show("แก้ไข ข้อมูลเรียบร้อย")
+                End If
 
             End If
             load_type()
@@ -128,6 +139,7 @@ Public Class FrmSETGroup
 
         If ListView1.SelectedItems.Count <> 0 Then
             Button1.Text = Bupdate
+            editId = ListView1.SelectedItems(0).SubItems(0).Text
             TextBox1.Text = ListView1.SelectedItems(0).SubItems(1).Text
         Else
             MessageBox.Show("กรุณาเลือกรายชื่อ หรือ ข้อมูลที่ต้องการ ลบ ออกจากระบบครับ", "แก้ไขข้อมูล", MessageBoxButtons.OK, MessageBoxIcon.Error)
