@@ -85,9 +85,10 @@ Public Class FrmSelectCust
     End Sub
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If programload = True Then Exit Sub
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim your_select As Integer = 0
         Try
-            ' With no selection this throws, your_select stays 0, and the label keeps its previous
+            ' With no selection the handler has already exited, so the label keeps its previous
             ' value.
             your_select = ListView1.SelectedItems(0).Index
             LabelX2.Text = ListView1.Items(your_select).SubItems(1).Text
