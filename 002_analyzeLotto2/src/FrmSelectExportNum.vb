@@ -48,7 +48,7 @@ Public Class FrmSelectExportNum
         Me.Close()
     End Sub
     Private Sub ButtonX1_Click(sender As System.Object, e As System.EventArgs) Handles ButtonX1.Click
-        If LabelX2.Text = "" Then
+        If LabelX2.Text = "" AndAlso ListView1.Items(0).ImageIndex <> 1 Then
             MessageBox.Show("กรุณาเลือก ชื่อที่ต้องการแสดงอย่างน้อย 1 ชื่อ", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             CUST_ID = LabelX2.Text
