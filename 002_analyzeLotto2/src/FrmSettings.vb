@@ -139,7 +139,7 @@ Public Class FrmSettings
     Private Sub Tallper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T2UP_PER.KeyDown
 
         If e.KeyData = Keys.Up Then
-            Ttod2.Focus()
+            Tother.Focus()
 
         End If
         If e.KeyData = Keys.Down Or e.KeyData = Keys.Return Then
@@ -161,7 +161,7 @@ Public Class FrmSettings
     Private Sub T2UP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T2UP.KeyDown
 
         If e.KeyData = Keys.Up Then
-            Ttod2_PER.Focus()
+            Tother_PER.Focus()
 
         End If
         If e.KeyData = Keys.Down Or e.KeyData = Keys.Return Then
