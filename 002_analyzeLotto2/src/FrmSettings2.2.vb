@@ -48,11 +48,11 @@ Partial Public Class FrmSettings2
                 B_3DOWN.ForeColor = Color.Red
 
             ElseIf ds.Tables(0).Rows(i).Item("list") = "3โต๊ด" Then
+                B_3TOD.Text = "3 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
+                B_3TOD.ForeColor = Color.Red
+            ElseIf ds.Tables(0).Rows(i).Item("list") = "2โต๊ด" Then
                 B_2TOD.Text = "2 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
                 B_2TOD.ForeColor = Color.Red
-            ElseIf ds.Tables(0).Rows(i).Item("list") = "2โต๊ด" Then
-                B_3TOD.Text = "2 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
-                B_3TOD.ForeColor = Color.Red
 
 
             ElseIf ds.Tables(0).Rows(i).Item("list") = "วิ่งบน" Then
@@ -108,11 +108,11 @@ Partial Public Class FrmSettings2
                 C_3DOWN.ForeColor = Color.Red
 
             ElseIf ds.Tables(0).Rows(i).Item("list") = "3โต๊ด" Then
+                C_3TOD.Text = "3 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
+                C_3TOD.ForeColor = Color.Red
+            ElseIf ds.Tables(0).Rows(i).Item("list") = "2โต๊ด" Then
                 C_2TOD.Text = "2 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
                 C_2TOD.ForeColor = Color.Red
-            ElseIf ds.Tables(0).Rows(i).Item("list") = "2โต๊ด" Then
-                C_3TOD.Text = "2 โต๊ด " & ds.Tables(0).Rows(i).Item("num") & "</>"
-                C_3TOD.ForeColor = Color.Red
 
 
             ElseIf ds.Tables(0).Rows(i).Item("list") = "วิ่งบน" Then
