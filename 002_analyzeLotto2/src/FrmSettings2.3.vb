@@ -46,25 +46,25 @@ Partial Class FrmSettings2
                 U_2UP.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "3TOD" Then
 
-                U_2DOWN.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_2DOWN.Text = "ฝั่ง 3TOD : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_2DOWN.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "DIMUP" Then
-                U_3UP.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_3UP.Text = "ฝั่ง DIMUP : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_3UP.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "DIMDOWN" Then
-                U_3DOWN.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_3DOWN.Text = "ฝั่ง DIMDOWN : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_3DOWN.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "2TOP" Then
-                U_2TOD.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_2TOD.Text = "ฝั่ง 2TOP : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_2TOD.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "2TOD" Then
-                U_3TOD.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_3TOD.Text = "ฝั่ง 2TOD : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_3TOD.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "RUNUP" Then
-                U_RUNUP.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_RUNUP.Text = "ฝั่ง RUNUP : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_RUNUP.ForeColor = Color.Red
             ElseIf ds1.Tables(0).Rows(i)("catagory") = "RUNDOWN" Then
-                U_RUNDOWN.Text = "ฝั่ง 3ตัวบน : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
+                U_RUNDOWN.Text = "ฝั่ง RUNDOWN : " & ds1.Tables(0).Rows(i)("gay") & " บาท"
                 U_RUNDOWN.ForeColor = Color.Red
             End If
         Next
