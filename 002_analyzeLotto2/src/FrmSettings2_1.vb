@@ -535,6 +535,12 @@ Public Class FrmSettings2_1
 
         Else
 
+            If Not IsNumeric(zzNO) Then
+                MessageBox.Show("กรุณาใส่เป็นตัวเลขครับ")
+                Tnum.Focus()
+                Exit Sub
+            End If
+
             DataGridView1.Rows(zzNO).Cells(1).Value = Text_PRICE.Text
 
             ' This branch replaces the summary instead of appending to it.
