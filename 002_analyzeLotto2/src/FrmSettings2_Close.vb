@@ -234,7 +234,7 @@ Public Class FrmSettings2_Close
         Dim A As String = Tnum.Text
         If A = "-" Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(I & I).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(I & I).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(I & I)
 
                 str = str & " " & I & I
@@ -242,21 +242,21 @@ Public Class FrmSettings2_Close
 
         ElseIf A.LastIndexOf("-") = 0 And A.Length = 2 Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(I & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(I & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(I & A.Replace("-", ""))
 
                 str = str & " " & I & A.Replace("-", "") & " "
             Next
         ElseIf A.LastIndexOf("-") = 1 And A.Length = 2 Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(A.Replace("-", "") & I).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(A.Replace("-", "") & I).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(A.Replace("-", "") & I)
                 str = str & " " & A.Replace("-", "") & I & " "
             Next
 
-        ElseIf A = "00" Then
+        ElseIf A = "00" And Tnum.MaxLength = 3 Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(I & I & I).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(I & I & I).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(I & I & I)
                 str = str & " " & I & I & I & " "
             Next
@@ -264,7 +264,7 @@ Public Class FrmSettings2_Close
             Dim count As Integer = 0
             For I As Integer = 0 To 9
                 For j As Integer = 0 To 9
-                    Me.DataGridView1.Rows(I & j & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                    Me.DataGridView1.Rows(I & j & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                     gotoRows(I & j & A.Replace("-", ""))
                     str = str & I & j & A.Replace("-", "") & " "
                     count = count + 1
@@ -280,7 +280,7 @@ Public Class FrmSettings2_Close
             Dim count As Integer = 0
             For I As Integer = 0 To 9
                 For j As Integer = 0 To 9
-                    Me.DataGridView1.Rows(A.Replace("-", "") & I & j).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                    Me.DataGridView1.Rows(A.Replace("-", "") & I & j).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                     gotoRows(A.Replace("-", "") & I & j)
                     str = str & A.Replace("-", "") & I & j & " "
                     count = count + 1
@@ -291,7 +291,7 @@ Public Class FrmSettings2_Close
             Next
         ElseIf A.IndexOf("-") = 0 And A.LastIndexOf("-") = 0 And A.Length = 3 Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(I & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(I & A.Replace("-", "")).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(I & A.Replace("-", ""))
                 str = str & " " & I & A.Replace("-", "") & " "
 
@@ -300,7 +300,7 @@ Public Class FrmSettings2_Close
             For I As Integer = 0 To 9
 
 
-                Me.DataGridView1.Rows(A.Replace("-", "") & I).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(A.Replace("-", "") & I).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
 
                 gotoRows(A.Replace("-", "") & I)
                 str = str & " " & A.Replace("-", "") & I & " "
@@ -308,7 +308,7 @@ Public Class FrmSettings2_Close
             Next
         ElseIf A.IndexOf("-") = 1 And A.LastIndexOf("-") = 1 And A.Length = 3 Then
             For I As Integer = 0 To 9
-                Me.DataGridView1.Rows(A.Replace("-", "").ToString.Chars(0) & I & A.Replace("-", "").ToString.Chars(1)).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(A.Replace("-", "").ToString.Chars(0) & I & A.Replace("-", "").ToString.Chars(1)).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 gotoRows(A.Replace("-", "").ToString.Chars(0) & I & A.Replace("-", "").ToString.Chars(1))
                 str = str & " " & A.Replace("-", "").ToString.Chars(0) & I & A.Replace("-", "").ToString.Chars(1) & " "
             Next
@@ -316,7 +316,7 @@ Public Class FrmSettings2_Close
             Dim count As Integer = 0
             For I As Integer = 0 To 9
                 For J As Integer = 0 To 9
-                    Me.DataGridView1.Rows(I & A.Replace("-", "") & J).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                    Me.DataGridView1.Rows(I & A.Replace("-", "") & J).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                     gotoRows(I & A.Replace("-", "") & J)
                     str = str & I & A.Replace("-", "") & J & " "
                     count = count + 1
@@ -331,8 +331,8 @@ Public Class FrmSettings2_Close
             If CheckBoxกลับ.Checked = True Then
 
                 If Tnum.Text.Length = 2 Then
-                    DataGridView1.Rows(Tnum.Text(0) & Tnum.Text(1)).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
-                    DataGridView1.Rows(Tnum.Text(1) & Tnum.Text(0)).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                    DataGridView1.Rows(Tnum.Text(0) & Tnum.Text(1)).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
+                    DataGridView1.Rows(Tnum.Text(1) & Tnum.Text(0)).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                     gotoRows(Tnum.Text(0) & Tnum.Text(1))
                     gotoRows(Tnum.Text(1) & Tnum.Text(0))
 
@@ -378,13 +378,13 @@ Public Class FrmSettings2_Close
 
                     For i = 0 To l.Count - 1
 
-                        Me.DataGridView1.Rows(l(i)).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                        Me.DataGridView1.Rows(l(i)).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                         str = str & " " & l(i) & " "
                         gotoRows(l(i))
                     Next
                 End If
             Else
-                Me.DataGridView1.Rows(A).Cells(1).Value = Me.ComboBox1.Text.Replace("เลือกเลข", "ใช้ได้").Replace("ไม่เลือกเลข", "อั้น")
+                Me.DataGridView1.Rows(A).Cells(1).Value = Me.ComboBox1.Text.Replace("ไม่เลือกเลข", "อั้น").Replace("เลือกเลข", "ใช้ได้")
                 str = " " & A & " "
                 gotoRows(A)
 
@@ -568,7 +568,7 @@ Public Class FrmSettings2_Close
     ''' </summary>
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = 1 And e.RowIndex >= 0 Then
             If Me.DataGridView1.Rows(e.RowIndex).Cells(1).Value = "ใช้ได้" Then
 
                 Me.DataGridView1.Rows(e.RowIndex).Cells(1).Value = "อั้น"
