@@ -444,7 +444,7 @@ Public Class FrmSettings2_UN
 
         Tnum.Text = ""
         Tnum.Focus()
-        If s.IndexOf("---") <> -1 Then
+        If s.EndsWith(", ") Then
             s = s.Substring(0, s.Length - 2)
         End If
         ' Colours are refreshed in one pass after all marks are written.
@@ -565,7 +565,7 @@ Public Class FrmSettings2_UN
         Cursor = Cursors.WaitCursor
 
         ' Old rows for the group are deleted first, and then each blocked row is inserted again.
-        connect("DELETE FROM `tb_number` where st='1' and tb_group LIKE '" & SqlEscape(Link_Group) & "' limit 999999")
+        connect("DELETE FROM `tb_number` where st='อั้น' and tb_group LIKE '" & SqlEscape(Link_Group) & "' limit 999999")
 
         Dim sql As String = ""
         ' IDs are given out one by one from get_id's result, one per inserted row.
@@ -621,7 +621,7 @@ Public Class FrmSettings2_UN
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = 1 And e.RowIndex >= 0 Then
             ' Any value other than แทง flips to แทง, so an empty cell becomes แทง on its first
             ' click.
             If DataGridView1.Rows(e.RowIndex).Cells(1).Value = "แทง" Then
