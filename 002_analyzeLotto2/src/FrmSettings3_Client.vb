@@ -97,7 +97,8 @@ Public Class FrmSettings3_Client
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ' Shown modally, so this window waits until the sound test is closed.
-        Dim f As New FormTestSound
-        f.ShowDialog()
+        Using f As New FormTestSound
+            f.ShowDialog()
+        End Using
     End Sub
 End Class
