@@ -108,31 +108,31 @@ Partial Public Class FrmSettings4_Jaw
                 If arr(i)(1).ToString <> "" Then
                     ' The count is read back from the label, so the text must stay "บนละ " + n +
                     ' "บาท". For example, "บนละ 2บาท" becomes "บนละ 3บาท".
-                    U_RUNUP.Text = "บนละ " & CInt(U_RUNUP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_RUNUP.Text = "บนละ " & Val(U_RUNUP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
                 If arr(i)(2).ToString <> "" Then
-                    U_RUNDOWN.Text = "บนละ " & CInt(U_RUNDOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_RUNDOWN.Text = "บนละ " & Val(U_RUNDOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
             ElseIf arr(i)(0).ToString.Length = 2 Then
                 If arr(i)(1).ToString <> "" Then   '2บน2ล่าง2โต๊ด -----------------------------------------------
-                    U_2UP.Text = "บนละ " & CInt(U_2UP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_2UP.Text = "บนละ " & Val(U_2UP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
                 If arr(i)(2).ToString <> "" Then
-                    U_2DOWN.Text = "บนละ " & CInt(U_2DOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_2DOWN.Text = "บนละ " & Val(U_2DOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
                 If arr(i)(3).ToString <> "" Then
-                    U_2TOD.Text = "บนละ " & CInt(U_2TOD.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_2TOD.Text = "บนละ " & Val(U_2TOD.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
 
             ElseIf arr(i)(0).ToString.Length = 3 Then
                 If arr(i)(1).ToString <> "" Then   ' 3บน3ล่าง3โต๊ด ------------------------------------------
-                    U_3UP.Text = "บนละ " & CInt(U_3UP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_3UP.Text = "บนละ " & Val(U_3UP.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
                 If arr(i)(2).ToString <> "" Then
-                    U_3DOWN.Text = "บนละ " & CInt(U_3DOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_3DOWN.Text = "บนละ " & Val(U_3DOWN.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
                 If arr(i)(3).ToString <> "" Then
-                    U_3TOD.Text = "บนละ " & CInt(U_3TOD.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
+                    U_3TOD.Text = "บนละ " & Val(U_3TOD.Text.Replace("บนละ ", "").Replace("บาท", "")) + 1 & "บาท"
                 End If
             End If
 
