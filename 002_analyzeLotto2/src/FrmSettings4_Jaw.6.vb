@@ -20,19 +20,19 @@ Partial Public Class FrmSettings4_Jaw
         ' A sender whose name matches none of the listed values causes no database write.
         If sender.text = "0" Then
             If sender.name = "GLOGOLD LIVE" Then
-                connect("UPDATE GLOGOLD2_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE GLOGOLD2_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "MERIDIEN 11AM" Then
-                connect("UPDATE meridian1130_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE meridian1130_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "MERIDIEN 4PM" Then
-                connect("UPDATE meridian1630_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE meridian1630_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "MERIDIEN 8PM" Then
-                connect("UPDATE meridian2000_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE meridian2000_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "SUWERTE" Then
-                connect("UPDATE suwerte_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE suwerte_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "LOTTO" Then
-                connect("UPDATE lotto_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE lotto_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "HEARTS2HEARTS" Then
-                connect("UPDATE hearts2hearts_JAW SET set2tod = " + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+                connect("UPDATE hearts2hearts_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
             ElseIf sender.name = "" Then
                 connect("" + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
             End If
