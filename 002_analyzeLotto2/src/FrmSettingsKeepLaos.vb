@@ -2,7 +2,7 @@ Public Class FrmSettingsKeepLaos
 
     Private Sub TextBoxX1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PRICE4ตรง.KeyDown
         If e.KeyData = Keys.Enter Then
-            PRICE4ตรง.Focus()
+            PRICE3ตรง.Focus()
         End If
     End Sub
     Private Sub TextBoxX2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PRICE3ตรง.KeyDown
