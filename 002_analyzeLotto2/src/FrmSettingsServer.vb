@@ -4,8 +4,9 @@ Public Class FrmSettingsServer
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Dim NC As Integer = 0
@@ -165,7 +166,7 @@ Public Class FrmSettingsServer
     End Sub
 
     Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
-        If System.IO.File.GetAttributes(Path + "server.ini") = IO.FileAttributes.ReadOnly Then
+        If (System.IO.File.GetAttributes(Path + "server.ini") And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             MessageBox.Show("ขณะนี้ การตั้งค่าเป็น ReadOnly จะไม่สามารถ แก้ไขหรือบันทึก ไฟล์ ini ได้ โปรดยกเลิก คลิกขวา และกดเลือก", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Hand)
         Else
             ComboBox1.SelectedIndex = 0
@@ -192,7 +193,7 @@ Public Class FrmSettingsServer
     'ย้ายเก็บข้อมูลที่เครื่องลูกข่าย
     Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
        
-        If System.IO.File.GetAttributes(Path + "server.ini") = IO.FileAttributes.ReadOnly Then
+        If (System.IO.File.GetAttributes(Path + "server.ini") And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             MessageBox.Show("ขณะนี้ การตั้งค่าเป็น ReadOnly จะไม่สามารถ แก้ไขหรือบันทึก ไฟล์ ini ได้ โปรดยกเลิก คลิกขวา และกดเลือก", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Hand)
      
         Else
@@ -268,8 +269,12 @@ Public Class FrmSettingsServer
         Info.UseShellExecute = True
 
         ' Start the process
-        Process = Process.Start(Info)
-        If Not Process Is Nothing Then Process.Dispose()
+        Try
+            Process = Process.Start(Info)
+            If Not Process Is Nothing Then Process.Dispose()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
@@ -291,8 +296,12 @@ Public Class FrmSettingsServer
         Info.UseShellExecute = True
 
         ' Start the process
-        Process = Process.Start(Info)
-        If Not Process Is Nothing Then Process.Dispose()
+        Try
+            Process = Process.Start(Info)
+            If Not Process Is Nothing Then Process.Dispose()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
      
     End Sub
 
@@ -303,7 +312,7 @@ Public Class FrmSettingsServer
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         ' -----บันทึก ini-----
-        If System.IO.File.GetAttributes(Path + "server.ini") = IO.FileAttributes.ReadOnly Then
+        If (System.IO.File.GetAttributes(Path + "server.ini") And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             MessageBox.Show("ขณะนี้ การตั้งค่าเป็น ReadOnly จะไม่สามารถ แก้ไขหรือบันทึก ไฟล์ ini ได้ โปรดยกเลิก คลิกขวา และกดเลือก", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End If
@@ -391,7 +400,7 @@ Public Class FrmSettingsServer
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
 
         ' ไฟล์มี read only หรือยัง ถ้าไม่ให้ทำ read only ถ้าให้ยกเลิกให้
-        If System.IO.File.GetAttributes(Path + "server.ini") = IO.FileAttributes.ReadOnly Then
+        If (System.IO.File.GetAttributes(Path + "server.ini") And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             Dim attributes As System.IO.FileAttributes = IO.FileAttributes.Normal
             System.IO.File.SetAttributes(Path + "server.ini", attributes)
         Else
@@ -403,7 +412,7 @@ Public Class FrmSettingsServer
 
     Public Sub CHK_FILE()
 
-        If System.IO.File.GetAttributes(Path + "server.ini") = IO.FileAttributes.ReadOnly Then
+        If (System.IO.File.GetAttributes(Path + "server.ini") And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             ButtonX6.Text = "Read Only"
         Else
             ButtonX6.Text = "Writeable"
