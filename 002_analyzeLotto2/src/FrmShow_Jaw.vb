@@ -8,8 +8,9 @@ Public Class FrmShow_Jaw
         ' the close button, so whatever they held stays in place.
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Sub List_เลขอั้น()
@@ -33,10 +34,10 @@ Public Class FrmShow_Jaw
             search = "อั้นเจ้ามือ"
         End If
 
-        ' The name is matched with like '%...%', so any customer whose name contains this one is
-        ' included too. Quotes are doubled to keep the literal intact.
-        a = connect("select * from " & search & " where  รายชื่อ like '%" & Label6.Text.Replace("ชื่อ: ", "").Replace("'", "''") & "%'")
-        ajustshow = connect("select * from อั้นเจ้ามือ_ยอดปัจจุบัน  where  รายชื่อ like '%" & Label6.Text.Replace("ชื่อ: ", "").Replace("'", "''") & "%'")
+        ' The name must match exactly, so only this customer's rows are included. Quotes are
+        ' doubled to keep the literal intact.
+        a = connect("select * from " & search & " where  รายชื่อ = '" & Label6.Text.Replace("ชื่อ: ", "").Replace("'", "''") & "'")
+        ajustshow = connect("select * from อั้นเจ้ามือ_ยอดปัจจุบัน  where  รายชื่อ = '" & Label6.Text.Replace("ชื่อ: ", "").Replace("'", "''") & "'")
         Dim i2 As String
         For i1 As Integer = 0 To a.Tables(0).Rows.Count - 1
             ' i2 is the index in ar of the entry for this number, or -1 if there is none yet. Rows
@@ -184,15 +185,15 @@ Public Class FrmShow_Jaw
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         Label6.Text = ""
         ' Clearing the selection also raises this event. SelectedItems(0) then throws and is
-        ' swallowed, Label6 stays empty and select_name keeps the previous pick.
+        ' swallowed, Label6 stays empty and select_name is cleared.
         Try
             Label6.Text = ("ชื่อ: " & ListView1.SelectedItems(0).SubItems(1).Text)
             select_name = ListView1.SelectedItems(0).SubItems(1).Text
 
         Catch ex As Exception
+            select_name = ""
         End Try
-        ' With Label6 empty the name filter becomes like '%%', which matches every row in both
-        ' tables.
+        ' With Label6 empty the name filter matches no customer, so no rows are shown.
         List_เลขอั้น()
         Timer1.Enabled = True
 
@@ -231,6 +232,12 @@ Public Class FrmShow_Jaw
             MessageBox.Show("ยังไม่เลือกรายชื่อลูกค้า", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        For Each tb As Control In New Control() {TextBox2up, TextBox2down, TextBox3up, TextBox3down, TextBox2tod, TextBox3tod, TextBoxrunup, TextBoxrundown}
+            If Not IsNumeric(tb.Text) Then
+                MessageBox.Show("กรุณากรอกตัวเลข", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+        Next
         อั้นเจ้ามือ2บน = -1
         อั้นเจ้ามือ3บน = -1
         อั้นเจ้ามือ2ล่าง = -1
