@@ -105,9 +105,9 @@ Partial Public Class FrmTOP
             strTemp2 = Num(i)(1)
             strTemp3 = Num(i)(2)
             strTemp4 = Num(i)(3)
-            Sum1 = Sum1 + CDec(strTemp2)
-            Sum2 = Sum2 + CDec(strTemp3)
-            Sum3 = Sum3 + CDec(strTemp4)
+            If strTemp2 <> "" Then Sum1 = Sum1 + CDec(strTemp2)
+            If strTemp3 <> "" Then Sum2 = Sum2 + CDec(strTemp3)
+            If strTemp4 <> "" Then Sum3 = Sum3 + CDec(strTemp4)
             If strTemp2 = "" Then strTemp2 = ""
             If strTemp3 = "" Then strTemp3 = ""
             If strTemp4 = "" Then strTemp4 = ""
