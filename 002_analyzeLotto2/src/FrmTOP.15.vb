@@ -25,7 +25,7 @@ Partial Public Class FrmTOP
                     ' For these rows the total becomes the straight amount and nothing goes to the
                     ' reversed number. Clearing dura_tot means any later add of it is zero.
                     If .Tables("tb_lotto").Rows(i).Item("type2").ToString = "17จ" And .Tables("tb_lotto").Rows(i).Item("name2").ToString = "เปิด17จหลังE" Then
-                        dura_x = .Tables("tb_lotto").Rows(i).Item("dura_tot")
+                        dura_x = dura_tot
                         dura_tot = 0
                     End If
                     ' Patterns with a z or x wildcard get no reversed entry, because their
