@@ -176,7 +176,7 @@ Partial Public Class FrmTOP
         SortNUM(LrunDown)
 
         Dim myds As DataSet
-        myds = connect("select KEEP.* from KEEP,no where KEEP.mylotto_id=no.mylotto_id and   no.active='1' and keep.active='1' and no.no_amount>0 and keep.mylotto_id=")
+        myds = connect("select KEEP.* from KEEP,no where KEEP.mylotto_id=no.mylotto_id and   no.active='1' and keep.active='1' and no.no_amount>0 and keep.mylotto_id=no.mylotto_id")
         For IR As Integer = 0 To myds.Tables(0).Rows.Count - 1
             ' KEEP_ID1 only ever grows here: it keeps the highest keep_mainid seen, across rows
             ' and across calls, and this method never resets it.
