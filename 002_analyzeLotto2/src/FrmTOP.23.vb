@@ -243,7 +243,8 @@ Partial Public Class FrmTOP
         If ButtonX1.Visible = False Then Exit Sub
         ' The button text holds the countdown. For "ระหว่างกำหนด5วินาที", stripping the prefix and
         ' suffix leaves 5, and the next tick shows 4.
-        Dim second As Integer = ButtonX1.Text.Replace("ระหว่างกำหนด", "").Replace("วินาที", "")
+        Dim second As Integer
+        If Not Integer.TryParse(ButtonX1.Text.Replace("ระหว่างกำหนด", "").Replace("วินาที", ""), second) Then Exit Sub
 
         Select Case second
             Case 0
