@@ -36,7 +36,7 @@ Partial Public Class FrmTOP
                 Else
                     ' Rows of any other type jump straight past the expansions. k_again is still
                     ' empty at that point, so they add nothing at all.
-                    If .Tables("lotto").Rows(k).Item("type_1").ToString <> "3ตัวบน" Then
+                    If Not .Tables("lotto").Rows(k).Item("type_1").ToString.StartsWith("สองตัวบน") Then
                         GoTo xxx
                     End If
 
