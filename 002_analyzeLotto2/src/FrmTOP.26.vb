@@ -30,7 +30,7 @@ Partial Public Class FrmTOP
                     ' For ระบบ7 rows with SPC05 ระบบ8, the vmoney2 amount becomes the main stake
                     ' and vv is zeroed, so a reversed number set below receives nothing.
                     If .Tables("Table1").Rows(i)("note").ToString = "ระบบ7" And .Tables("Table1").Rows(i)("SPC05").ToString = "ระบบ8" Then
-                        v = .Tables("Table1").Rows(i)("vmoney2")
+                        v = vv
                         vv = 0
                     End If
                     ' A reversed number is made only when vmoney2 is filled and the code has no P
@@ -56,7 +56,8 @@ Partial Public Class FrmTOP
                             L2down.Items(CInt(ar_head(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head(j))).SubItems(1).Text) + v
                         Next
                     ' A code starting with P spreads the full stake over ten keys, each letter
-                    ' followed by the code's second char.
+                    ' followed by the code's second char. Here and below, a key that is not a
+                    ' number names no row of L2down and is skipped.
                     ElseIf .Tables("Table1").Rows(i)("sbill").ToString.IndexOf("P") = 0 Then
                         Dim ar_head_3 As New ArrayList
                         ar_head_3.Add("P" & .Tables("Table1").Rows(i)("sbill").ToString.Chars(1))
@@ -70,7 +71,7 @@ Partial Public Class FrmTOP
                         ar_head_3.Add("Z" & .Tables("Table1").Rows(i)("sbill").ToString.Chars(1))
                         ar_head_3.Add("S" & .Tables("Table1").Rows(i)("sbill").ToString.Chars(1))
                         For j As Integer = 0 To ar_head_3.Count - 1
-                            L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text) + v
+                            If IsNumeric(ar_head_3(j)) Then L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text) + v
                         Next
                     ' With P as the second char, the ten keys are the first char followed by each
                     ' letter.
@@ -87,7 +88,7 @@ Partial Public Class FrmTOP
                         ar_head_3.Add(.Tables("Table1").Rows(i)("sbill").ToString.Chars(0) & "Z")
                         ar_head_3.Add(.Tables("Table1").Rows(i)("sbill").ToString.Chars(0) & "S")
                         For j As Integer = 0 To ar_head_3.Count - 1
-                            L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text) + v
+                            If IsNumeric(ar_head_3(j)) Then L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_3(j))).SubItems(1).Text) + v
                         Next
                     ' Codes with R anywhere add the stake to the first char followed by each of
                     ' the ten letters, then to each letter followed by the first char; the letter
@@ -136,7 +137,7 @@ Partial Public Class FrmTOP
                             ar_head_All.Add("S" & .Tables("Table1").Rows(i)("sbill").ToString.Chars(0))
                         End If
                         For j As Integer = 0 To ar_head_All.Count - 1
-                            L2down.Items(CInt(ar_head_All(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_All(j))).SubItems(1).Text) + v
+                            If IsNumeric(ar_head_All(j)) Then L2down.Items(CInt(ar_head_All(j))).SubItems(1).Text = CDec(L2down.Items(CInt(ar_head_All(j))).SubItems(1).Text) + v
                         Next
                     ElseIf IsNumeric(l1) Then
                         ' The row at index CInt(l1) is taken as that number's row, so "07" adds to
