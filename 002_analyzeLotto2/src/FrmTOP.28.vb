@@ -115,7 +115,7 @@ Partial Public Class FrmTOP
     End Sub
     Public Sub LOAD_SEMI_3Tod()
         'สามตัวบน
-        PanelEx1.Text = "สองตัวบน"
+        PanelEx1.Text = "สามตัวบน"
         Dim data_local As DataSet = LottoModule.data_local
         For ii = 0 To data_local.Tables("DATA_LOCAL").Rows.Count - 1
             Dim data As String = CStr(data_local.Tables("DATA_LOCAL").Rows(ii).Item("NUM"))
