@@ -43,7 +43,7 @@ Partial Public Class FrmTOP
                     GoTo nextP
                 ElseIf da.Tables(tbBlockList).Rows(i)("no1").ToString = chrTOPM And da.Tables(tbBlockList).Rows(i)("no3").ToString = chrTOPM_3UP Then
                     'change price to 3up if include =*?61
-                    amt0 = da.Tables(tbBlockList).Rows(i)("p1")
+                    amt0 = amt1
                     ' Such a row spreads its p1 amount, and the reversed pair below then adds
                     ' nothing.
                     amt1 = 0
