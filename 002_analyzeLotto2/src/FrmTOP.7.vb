@@ -132,7 +132,7 @@ Partial Public Class FrmTOP
             Next
         End If
         FormShowCloud.RichTextBox1.Text += vbNewLine
-        FormShowCloud.RichTextBox1.Text = FormShowCloud.RichTextBox1.Text.Replace("0.00 ºÒ·", vbNewLine)
+        FormShowCloud.RichTextBox1.Text = FormShowCloud.RichTextBox1.Text.Replace(" = 0.00 ºÒ·", " = " + vbNewLine)
         ' The name is joined to Path directly, so Path must end with a separator; an existing
         ' list.txt is overwritten.
         Dim sr As New StreamWriter(Path & "list.txt")
