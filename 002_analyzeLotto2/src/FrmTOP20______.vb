@@ -4,7 +4,7 @@ Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub B5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX4.Click
-        If CDec(T2tod.Text) = 0 Then
+        If Not IsNumeric(T2tod.Text) OrElse CDec(T2tod.Text) = 0 Then
             MessageBox.Show("กรุณาระบุราคาก่อนค่ะ", "ข้อผิดพลาด", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
         End If
         If MessageBox.Show("ยืนยันกระจาย 3 ตัว จากหน้านี้(กระจายยกชุด)" & vbCrLf & "ถ้าแทงเรียบร้อยแล้ว อย่ากระจายซ้ำ" & vbCrLf & "ถ้ากระจายซ้ำเงินจะเพิ่มขึ้นเป็นเท่าตัว", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then Exit Sub
