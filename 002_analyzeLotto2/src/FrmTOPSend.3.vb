@@ -89,7 +89,9 @@ Partial Public Class FrmTOPSend
                                 ar.Add("頭獎" & .Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.Chars(1))
                                 ar.Add("頭獎" & .Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.Chars(1))
                                 For iar As Integer = 0 To ar.Count - 1
-                                    L2up.Items(CInt(ar(iar))).SubItems(1).Text = CDec(L2up.Items(CInt(ar(iar))).SubItems(1).Text) + bonus2
+                                    If IsNumeric(ar(iar)) Then
+                                        L2up.Items(CInt(ar(iar))).SubItems(1).Text = CDec(L2up.Items(CInt(ar(iar))).SubItems(1).Text) + bonus2
+                                    End If
                                 Next
                             ElseIf .Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.IndexOf("合") = 1 Then
                                 Dim ar As New ArrayList
@@ -104,7 +106,9 @@ Partial Public Class FrmTOPSend
                                 ar.Add(.Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.Chars(0) & "頭獎")
                                 ar.Add(.Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.Chars(0) & "頭獎")
                                 For iar As Integer = 0 To ar.Count - 1
-                                    L2up.Items(CInt(ar(iar))).SubItems(1).Text = CDec(L2up.Items(CInt(ar(iar))).SubItems(1).Text) + bonus2
+                                    If IsNumeric(ar(iar)) Then
+                                        L2up.Items(CInt(ar(iar))).SubItems(1).Text = CDec(L2up.Items(CInt(ar(iar))).SubItems(1).Text) + bonus2
+                                    End If
                                 Next
                             ElseIf .Tables(TABLE低頻號碼).Rows(i)("中獎號碼").ToString.IndexOf("頭尾總合") <> -1 Then
                                 Dim ar As New ArrayList
