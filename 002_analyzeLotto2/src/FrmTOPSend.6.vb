@@ -129,7 +129,7 @@ Partial Public Class FrmTOPSend
     ''' </summary>
     Public Sub Load3Tod()
 
-        PanelEx1.Text = "2 ตัว"
+        PanelEx1.Text = "3 ตัว"
         Dim dataCenter As DataSet = data_local
         For i As Integer = 0 To dataCenter.Tables("data").Rows.Count - 1
             Dim number As String = dataCenter.Tables("data").Rows(i).Item("number")
