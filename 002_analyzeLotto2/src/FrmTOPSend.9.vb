@@ -185,9 +185,8 @@ Partial Public Class FrmTOPSend
 
             ' The slots are passed as 1,2,5,6,3,4, so the row's column order is 2 up, 3 up, 2
             ' down, 3 down, which differs from the slot order. The totals, header fields, date and
-            ' time are repeated on every row. The "h:m:ss tt" format does not pad minutes, so
-            ' 9:05:07 prints as "9:5:07 AM".
-            data_local.Data_SEND_ALL.AddData_SEND_ALLRow("", arr(I)(0), arr(I)(1), arr(I)(2), arr(I)(5), arr(I)(6), arr(I)(3), arr(I)(4), arr(I)(7), arr(I)(8), arr(I)(9), arr(I)(10), arr(I)(11), arr(I)(12), arr(I)(13), arr(I)(14), arr(I)(15), arr(I)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, ds2.Tables(0).Rows(0)("Sblank1"), ds2.Tables(0).Rows(0)("Stitle"), ds2.Tables(0).Rows(0)("Sname"), ds2.Tables(0).Rows(0)("top"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "h:m:ss tt"), T1.Text, TRUN.Text)
+            ' time are repeated on every row.
+            data_local.Data_SEND_ALL.AddData_SEND_ALLRow("", arr(I)(0), arr(I)(1), arr(I)(2), arr(I)(5), arr(I)(6), arr(I)(3), arr(I)(4), arr(I)(7), arr(I)(8), arr(I)(9), arr(I)(10), arr(I)(11), arr(I)(12), arr(I)(13), arr(I)(14), arr(I)(15), arr(I)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, ds2.Tables(0).Rows(0)("Sblank1"), ds2.Tables(0).Rows(0)("Stitle"), ds2.Tables(0).Rows(0)("Sname"), ds2.Tables(0).Rows(0)("top"), Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "h:mm:ss tt"), T1.Text, TRUN.Text)
         Next
         ' Closes any viewer that is already open before a new report is bound and shown.
         FrmPrint.Close()
