@@ -81,8 +81,8 @@ Partial Public Class FrmTOPSendServer
             For i = 0 To Me.L2tod.Items.Count - 1
 
                 ' The "*" mark is stripped from the number before saving. Two-digit rows are
-                ' stored under the type "TXBORG", the same name used for the batch number.
-                INSERT_KEEP(vid, "TXBORG", Me.L2tod.Items(i).SubItems(0).Text.Replace("*", ""), Me.L2tod.Items(i).SubItems(1).Text, STRดำ, Mydate)
+                ' stored under the type "2t".
+                INSERT_KEEP(vid, "2t", Me.L2tod.Items(i).SubItems(0).Text.Replace("*", ""), Me.L2tod.Items(i).SubItems(1).Text, STRดำ, Mydate)
                 ' The guard keeps the progress bar value from passing its Maximum, which would
                 ' throw.
                 If ProgressBarX1.Value <> ProgressBarX1.Maximum Then ProgressBarX1.Value += 1
