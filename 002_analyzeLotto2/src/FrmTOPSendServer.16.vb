@@ -168,6 +168,7 @@ dscomm.Tables(0).Rows(0).Item("company_name"), dscomm.Tables(0).Rows(0).Item("ad
         For I3d = 0 To L3down.Items.Count - 1
             If CDec(L3down.Items(I3d).SubItems(1).Text) = 0 Then
             Else
+                Count = Count + 1
                 sn = sn + Cdec2(L3down.Items(I3d).SubItems(1).Text, False)
 
                 sc = Math.Ceiling(sn * rate / 100)
@@ -210,6 +211,7 @@ dscomm.Tables(0).Rows(0).Item("company_name"), dscomm.Tables(0).Rows(0).Item("ad
         For I3 = 0 To L3tod.Items.Count - 1
             If CDec(L3tod.Items(I3).SubItems(1).Text) = 0 Then
             Else
+                Count = Count + 1
                 sn = sn + Cdec2(L3tod.Items(I3).SubItems(1).Text, False)
 
                 sc = Math.Ceiling(sn * rate / 100)
@@ -275,7 +277,7 @@ dscomm.Tables(0).Rows(0).Item("company_name"), dscomm.Tables(0).Rows(0).Item("ad
                 MessageBox.Show("พิมพ์แผ่นที่ " & i & " เป็นที่เสร็จสิ้น จากแบ่งยอดทั้งหมด " & CInt(formถามส่งออก.Comboแบ่งยอด.Text), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
-            Dim rpt As New ReportDocument
+            Dim rpt As ReportDocument
 
             ' ggroup chooses between the grouped layout and the ungrouped one.
             If ggroup = True Then
