@@ -200,13 +200,13 @@ Partial Public Class FrmTOPSendServer
             If I_ID <= 99 Then
                 Dim LItemNo As New ListViewItem(I_ID + 1)
                 ' Format with "0#" pads only to two digits: 7 shows as "07" and 123 as "123". The
-                ' 3-digit lists therefore show 00 to 99, then 100 to 999, with no leading zero.
-                Dim LItem3up As New ListViewItem(Format(I_ID, "0#"))
+                ' 3-digit lists use "00#" here, so they show 000 to 099, then 100 to 999.
+                Dim LItem3up As New ListViewItem(Format(I_ID, "00#"))
                 ' Ten zeros stand as the starting amount for each number.
                 LItem3up.SubItems.Add("0000000000")
-                Dim LItem3down As New ListViewItem(Format(I_ID, "0#"))
+                Dim LItem3down As New ListViewItem(Format(I_ID, "00#"))
                 LItem3down.SubItems.Add("0000000000")
-                Dim LItem3tod As New ListViewItem(Format(I_ID, "0#"))
+                Dim LItem3tod As New ListViewItem(Format(I_ID, "00#"))
                 LItem3tod.SubItems.Add("0000000000")
                 Dim LItem2up As New ListViewItem(Format(I_ID, "0#"))
                 LItem2up.SubItems.Add("0000000000")
