@@ -87,7 +87,7 @@ Partial Public Class FrmTOPSendServer
                         Next
                     ElseIf dset2.Tables("tb_result").Rows(i).Item("no_r").ToString.IndexOf("*") = 0 Then
                         Dim str_19 As New ArrayList
-                        str_19.Add("*" & dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(1))
+                        str_19.Add("0" & dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(1))
                         str_19.Add("1" & dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(1))
                         str_19.Add("2" & dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(1))
                         str_19.Add("3" & dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(1))
@@ -102,7 +102,7 @@ Partial Public Class FrmTOPSendServer
                         Next
                     ElseIf dset2.Tables("tb_result").Rows(i).Item("no_r").ToString.IndexOf("*") = 1 Then
                         Dim str_19 As New ArrayList
-                        str_19.Add(dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(0) & "*")
+                        str_19.Add(dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(0) & "0")
                         str_19.Add(dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(0) & "1")
                         str_19.Add(dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(0) & "2")
                         str_19.Add(dset2.Tables("tb_result").Rows(i).Item("no_r").ToString(0) & "3")
