@@ -59,8 +59,8 @@ Partial Public Class FrmTOPSendServer
     End Sub
 
     ''' <summary>
-    ''' Every path leaves the return value at its default of False, so no key is reported as
-    ''' handled, and the base ProcessCmdKey is not called.
+    ''' Keys the form handles are reported as handled; all other keys go to the base
+    ''' ProcessCmdKey.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -68,7 +68,7 @@ Partial Public Class FrmTOPSendServer
         ' While PanelEx1 is shown, every key is ignored, including Escape, so the screen cannot be
         ' closed from the keyboard then.
         If PanelEx1.Visible = True Then
-            Exit Function
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
         If keyData = Keys.F1 Then
@@ -105,8 +105,11 @@ Partial Public Class FrmTOPSendServer
         ElseIf keyData = Keys.Escape Then
             ' Closing the form does not stop the background threads.
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
+        Return True
     End Function
 
 End Class
