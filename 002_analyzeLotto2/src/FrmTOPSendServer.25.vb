@@ -65,7 +65,7 @@ Partial Public Class FrmTOPSendServer
                 ' For these rows the q138 amount becomes the main stake and the reversed stake is
                 ' zeroed, so the reversed key still built below receives 0.
                 If (dtLoad2Down.Tables(W64).Rows(no).Item(q109).ToString = W69) And (dtLoad2Down.Tables(W64).Rows(no).Item(q99).ToString = W74) Then
-                    number = CDec(dtLoad2Down.Tables(W64).Rows(no).Item(q138))
+                    number = numbert
                     numbert = 0
                 End If
                 ' The reversed key swaps the two characters, so "12" gives "21". Keys containing
