@@ -109,6 +109,7 @@ Partial Public Class FrmTOPSendServer
 
         ' Overwrites any existing file. UTF-8 keeps the Thai labels readable.
         sw = New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+        Try
         sw.AutoFlush = True
         Dim reposit As String = ""
         sw.WriteLine("รายการความเสี่ยงที่ " & ครั้งที่)
@@ -124,9 +125,9 @@ Partial Public Class FrmTOPSendServer
             NBon = Num(i)(1)
             Nlang = Num(i)(2)
             Ntode = Num(i)(3)
-            rndamt += CDec(NBon)
-            rnlang += CDec(Nlang)
-            rntode += CDec(Ntode)
+            rndamt += If(NBon = "", 0D, CDec(NBon))
+            rnlang += If(Nlang = "", 0D, CDec(Nlang))
+            rntode += If(Ntode = "", 0D, CDec(Ntode))
             If NBon = "" Then NBon = ""
             If Nlang = "" Then Nlang = ""
             If Ntode = "" Then Ntode = ""
@@ -142,7 +143,9 @@ Partial Public Class FrmTOPSendServer
         ' 20 tod give 170.
         sw.WriteLine("รวม,," & rndamt & ",," & rnlang & ",," & rntode & ",," & rndamt + rnlang + rntode)
 
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
 
         If MessageBox.Show("คุณต้องการเรียกดูแฟ้มข้อมูล Excel ไหม?", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
             ' Opens the file with whatever application Windows associates with its extension.
@@ -189,12 +192,12 @@ Partial Public Class FrmTOPSendServer
         For i = 0 To Num.Count - 1
             If CStr(Num(i)(0)) = NN Then
                 If Ntype = "บน" Then
-                    Num(i)(1) = CDec(Num(i)(1)) + Nprice
+                    Num(i)(1) = If(CStr(Num(i)(1)) = "", 0D, CDec(Num(i)(1))) + Nprice
                 ElseIf Ntype = "ล่าง" Then
-                    Num(i)(2) = CDec(Num(i)(2)) + Nprice
+                    Num(i)(2) = If(CStr(Num(i)(2)) = "", 0D, CDec(Num(i)(2))) + Nprice
 
                 ElseIf Ntype = "โต๊ด" Then
-                    Num(i)(3) = CDec(Num(i)(3)) + Nprice
+                    Num(i)(3) = If(CStr(Num(i)(3)) = "", 0D, CDec(Num(i)(3))) + Nprice
                 End If
                 ' Row labels are unique across the three groups because their lengths differ, so
                 ' the search can stop at the first hit.
