@@ -17,7 +17,7 @@ Partial Public Class FrmTOPSendServer
         End If
         Dim value As DataSet = Nothing
         If CUT_CUST = "" Then
-            value = connect("Select * from data_จัดการข้อมูล" & sql & " where order by num ")
+            value = connect("Select * from data_จัดการข้อมูล" & sql & " order by num ")
         Else
             ' Single quotes in the customer id are doubled so the id stays one SQL string literal.
             value = connect("Select * from " & "data_จัดการข้อมูล" & sql & " where cust_id='" & Replace(CStr(CUT_CUST), "'", "''") & "' order by num ")
