@@ -48,7 +48,7 @@ Partial Public Class FrmTOPSendServer
 
                 ' Each bet gets one colour, so its before and after rows can be matched by eye.
                 ' Values from 200 to 255 keep the background light.
-                Dim randcolor As New Random
+                Static randcolor As New Random
                 Dim ch As Color = Color.FromArgb(randcolor.Next(200, 256), randcolor.Next(200, 256), randcolor.Next(200, 256))
                 With ListViewBefore
                     .Items.Add("(")
