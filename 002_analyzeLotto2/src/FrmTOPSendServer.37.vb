@@ -103,7 +103,7 @@ Ss:
             If CInt(AryA(I)(2)) = 6 And CDec(AryA(I)(1)) > 0 Then
                 ' A single random light color is shared by the six before-rows and the after-row,
                 ' so they can be matched by eye.
-                Dim Rdom As New Random
+                Static Rdom As New Random
                 Dim Col As Color = Color.FromArgb(Rdom.Next(200, 256), Rdom.Next(200, 256), Rdom.Next(200, 256))
                 Dim Nt1 As String = AryA(I)(0).ToString()(0)
                 Dim Nt2 As String = AryA(I)(0).ToString()(1)
@@ -192,9 +192,9 @@ Ss:
                 With ListViewAfter ''äÇé¡è¹¢Íá»ÅÊ¹ÑºÊ¹ØÍà¾¨Ð¨
                     .Items.Add("¢Íá»ÅÊ¹ÑºÊ¹ØÍà¾¨Ð¨")
                     .Items(.Items.Count - 1).SubItems.Add(AryA(I)(0))
-                    ' The after-list shows the unrounded smallest amount times six. For example,
+                    ' The after-list shows the rounded-up smallest amount times six. For example,
                     ' 15 shows as 90.
-                    .Items(.Items.Count - 1).SubItems.Add(CDec(AryA(I)(1)) * 6)
+                    .Items(.Items.Count - 1).SubItems.Add(Math.Ceiling(HmNum) * 6)
                     .Items(.Items.Count - 1).BackColor = Col
                 End With
 
@@ -209,7 +209,7 @@ Ss:
                         If L3tod.Items(j).SubItems(0).Text.Replace("ºÇ¡Å", "") = AryA(I)(0) Then
                             Ck111 = True
                             ' The Decimal makes += add numerically rather than join strings.
-                            L3tod.Items(j).SubItems(1).Text += CDec(AryA(I)(1)) * 6
+                            L3tod.Items(j).SubItems(1).Text += Math.Ceiling(HmNum) * 6
                             L3tod.Items(j).ForeColor = Color.Yellow
                             Exit For
                         End If
@@ -219,14 +219,14 @@ Ss:
                         ' The suffix matches the form of existing rows, so the Replace lookup
                         ' finds this row on later passes.
                         L3tod.Items.Add(AryA(I)(0) & "ºÇ¡Å")
-                        L3tod.Items(L3tod.Items.Count - 1).SubItems.Add(CDec(AryA(I)(1)) * 6)
+                        L3tod.Items(L3tod.Items.Count - 1).SubItems.Add(Math.Ceiling(HmNum) * 6)
                         L3tod.Items(L3tod.Items.Count - 1).ForeColor = Color.Yellow
                     End If
 
                 Else
                     For j As Integer = 0 To L3tod.Items.Count - 1
                         If L3tod.Items(j).SubItems(0).Text.Replace("ºÇ¡Å", "") = AryA(I)(0) Then
-                            L3tod.Items(j).SubItems(1).Text += CDec(AryA(I)(1)) * 6
+                            L3tod.Items(j).SubItems(1).Text += Math.Ceiling(HmNum) * 6
                             L3tod.Items(j).ForeColor = Color.Yellow
                             Exit For
                         End If
