@@ -47,7 +47,7 @@ Partial Public Class FrmTOPSendServer
 
                 Dim arr2(2) As String
                 arr2(0) = thisNum
-                arr2(1) = MAXLIMIT_OF_AGENT
+                arr2(1) = Math.Ceiling(MAXLIMIT_OF_AGENT)
 
                 _เลขที่ถูก.Add(arr2)
             End If
