@@ -8,7 +8,7 @@ Partial Public Class FrmTOPSendServer
         debugSMS("TimerCheckCut_Tick")
         Dim iI As Integer = 0
 
-        Dim s As String = "กำลังตรวจสอบ"
+        Dim s As String = "กำลังตรวจสอบ 2บน 2ล่าง 3บน 3ล่าง 2โต๊ด 3โต๊ด วิ่งบน วิ่งล่าง"
         If ok2Up = True Then
             iI = iI + 1
             s = s.Replace("2บน", "<2บน>")
