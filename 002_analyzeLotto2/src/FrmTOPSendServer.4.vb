@@ -159,7 +159,7 @@ Partial Public Class FrmTOPSendServer
                     If nx Mod 49 = 0 Then Application.DoEvents()
                 End If
             Next
-            PanelEx1.Text = "2ตัวบน"
+            PanelEx1.Text = "3ตัวบน"
             ProgressBarX1.Value = 0
             ProgressBarX1.Maximum = L3up.Items.Count
             For nx = 0 To L3up.Items.Count - 1
