@@ -29,8 +29,8 @@ Partial Public Class FrmTOPSendServer
                     IsFalse = True
                 End If
 
-                ' A zero stake has nothing to spread, even when the number has a repeated digit.
-                If CDec(AsFocus) = 0 Then '4 แม่
+                ' A zero or empty stake has nothing to spread, even when the number has a repeated digit.
+                If L3tod.Items(i).SubItems(1).Text = "" OrElse CDec(AsFocus) = 0 Then '4 แม่
                     IsFalse = False
                 End If
                 If IsFalse Then
@@ -63,9 +63,11 @@ Partial Public Class FrmTOPSendServer
                     For ii = 0 To L3up.Items.Count - 1
                         If L3up.Items(ii).SubItems(0).Text.Replace("3L", "") = ABC.Chars(0) & ABC.Chars(1) & ABC.Chars(2) Then
                             L3up.Items(ii).SubItems(1).Text = CDec(L3up.Items(ii).SubItems(1).Text) + Math.Round(AsFocus / 3)
-                        ElseIf L3up.Items(ii).SubItems(0).Text.Replace("3L", "") = ABC.Chars(1) & ABC.Chars(0) & ABC.Chars(2) Then '01xx
+                        End If
+                        If L3up.Items(ii).SubItems(0).Text.Replace("3L", "") = ABC.Chars(1) & ABC.Chars(0) & ABC.Chars(2) Then '01xx
                             L3up.Items(ii).SubItems(1).Text = CDec(L3up.Items(ii).SubItems(1).Text) + Math.Round(AsFocus / 3)
-                        ElseIf L3up.Items(ii).SubItems(0).Text.Replace("3L", "") = ABC.Chars(2) & ABC.Chars(1) & ABC.Chars(0) Then '01xx
+                        End If
+                        If L3up.Items(ii).SubItems(0).Text.Replace("3L", "") = ABC.Chars(2) & ABC.Chars(1) & ABC.Chars(0) Then '01xx
                             L3up.Items(ii).SubItems(1).Text = CDec(L3up.Items(ii).SubItems(1).Text) + Math.Round(AsFocus / 3)
                         End If
                     Next
@@ -150,9 +152,9 @@ Partial Public Class FrmTOPSendServer
                     Dim B As String = RowToArray(ii)(0).ToString.Chars(1)
                     Dim C As String = RowToArray(ii)(0).ToString.Chars(2)
                     Dim DecToInt As Decimal = RowToArray(ii)(1)
-                    ' Each ordering gives up the rounded-up amount, but the any-order side gets
-                    ' the unrounded amount times six. For example, 10.5 takes 11 from each (66 in
-                    ' all) and adds 63.
+                    ' Each ordering gives up the rounded-up amount, and the any-order side gets
+                    ' that amount times six. For example, 10.5 takes 11 from each (66 in
+                    ' all) and adds 66.
                     INSERT_ก่อนกระจาย(IDD, "3on", A & B & C, Math.Ceiling(DecToInt))
                     INSERT_ก่อนกระจาย(IDD, "3on", A & C & B, Math.Ceiling(DecToInt))
                     INSERT_ก่อนกระจาย(IDD, "3on", B & A & C, Math.Ceiling(DecToInt))
@@ -175,22 +177,23 @@ Partial Public Class FrmTOPSendServer
                             L3up.Items(ix).SubItems(1).Text = CDec(L3up.Items(ix).SubItems(1).Text) - Math.Ceiling(DecToInt)
                         End If
                     Next
-                    INSERT_หลังกระจาย(IDD, "3on", RowToArray(ii)(0), CDec(RowToArray(ii)(1)) * 6)
+                    INSERT_หลังกระจาย(IDD, "3on", RowToArray(ii)(0), Math.Ceiling(DecToInt) * 6)
                     Dim iv As Integer
                     For iv = 0 To L3tod.Items.Count - 1
                         ' Only the first any-order row with the sorted number is credited. If
                         ' there is no such row, only the record is written.
                         If L3tod.Items(iv).SubItems(0).Text.Replace("3L", "") = RowToArray(ii)(0) Then
-                            L3tod.Items(iv).SubItems(1).Text = CDec(L3tod.Items(iv).SubItems(1).Text) + CDec(RowToArray(ii)(1)) * 6
+                            L3tod.Items(iv).SubItems(1).Text = CDec(L3tod.Items(iv).SubItems(1).Text) + Math.Ceiling(DecToInt) * 6
                             Exit For
                         End If
                     Next
                 End If
             Next
 
-            If Formถามส่งออก.CheckBox1.Checked = True Or Formถามส่งออก.CheckBox2.Checked = True Then
-                SumALLonly()
-            End If
+        End If
+
+        If Formถามส่งออก.CheckBox1.Checked = True Or Formถามส่งออก.CheckBox2.Checked = True Then
+            SumALLonly()
         End If
     End Sub
 
