@@ -91,6 +91,7 @@ Partial Public Class FrmTOPSendServerAll
 
             ' False overwrites an existing file instead of appending to it.
             Dim sw As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+            Try
             sw.AutoFlush = True
             Dim stp As String = ""
             sw.WriteLine("<numbers>")
@@ -101,9 +102,9 @@ Partial Public Class FrmTOPSendServerAll
                 u2 = Num.Item(i)(1)
                 L2 = Num.Item(i)(2)
                 L3 = Num.Item(i)(3)
-                U2N += CDec(u2)
-                L2N += CDec(L2)
-                L3N += CDec(L3)
+                U2N += If(u2 = "", 0D, CDec(u2))
+                L2N += If(L2 = "", 0D, CDec(L2))
+                L3N += If(L3 = "", 0D, CDec(L3))
                 If (u2 = "") Then u2 = ""
                 If (L2 = "") Then L2 = ""
                 If (L3 = "") Then L3 = ""
@@ -115,7 +116,9 @@ Partial Public Class FrmTOPSendServerAll
             ' The last value is the grand total of the three column totals, for example 100 + 50 +
             ' 25 = 175.
             sw.WriteLine("<balance number=""" & U2N & """ L2=""" & L2N & """ L2=""" & L3N & """ L2=""" & (U2N + L2N + L3N))
+            Finally
             sw.Close()
+            End Try
             If (MessageBox.Show("คุณต้องการเปิดไฟล์รายการหรือไม่",
                         "บันทึกเสร็จสิ้น",
                         MessageBoxButtons.YesNo,
@@ -125,8 +128,11 @@ Partial Public Class FrmTOPSendServerAll
             End If
         ElseIf (keyData = System.Windows.Forms.Keys.Escape) Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
+        Return True
     End Function
     ''' <summary>
     ''' Cancels the normal wheel scroll and sends ten arrow keys instead, so one notch moves ten
@@ -172,11 +178,11 @@ Partial Public Class FrmTOPSendServerAll
             If (CStr(Num.Item(i)(0)) = NN) Then
                 If (Ntype = "76") Then
                     ' The Decimal sum is stored back into the String array as text.
-                    Num.Item(i)(1) = CDec(Num.Item(i)(1)) + Nprice
+                    Num.Item(i)(1) = If(CStr(Num.Item(i)(1)) = "", 0D, CDec(Num.Item(i)(1))) + Nprice
                 ElseIf (Ntype = "91") Then
-                    Num.Item(i)(2) = CDec(Num.Item(i)(2)) + Nprice
+                    Num.Item(i)(2) = If(CStr(Num.Item(i)(2)) = "", 0D, CDec(Num.Item(i)(2))) + Nprice
                 ElseIf (Ntype = "118") Then
-                    Num.Item(i)(3) = CDec(Num.Item(i)(3)) + Nprice
+                    Num.Item(i)(3) = If(CStr(Num.Item(i)(3)) = "", 0D, CDec(Num.Item(i)(3))) + Nprice
                 End If
                 Exit Sub
             End If
