@@ -32,15 +32,15 @@ Partial Public Class FrmTOPSendServerAll
                     .Items.Add(i + 1)
                 End With
                 With L3up
-                    .Items.Add(Format(i, "00"))
+                    .Items.Add(Format(i, "000"))
                     .Items(i).SubItems.Add("")
                 End With
                 With L3down
-                    .Items.Add(Format(i, "00"))
+                    .Items.Add(Format(i, "000"))
                     .Items(i).SubItems.Add("")
                 End With
                 With L3tod
-                    .Items.Add(Format(i, "00"))
+                    .Items.Add(Format(i, "000"))
                     .Items(i).SubItems.Add("")
                 End With
 
