@@ -44,7 +44,7 @@ Partial Public Class FrmTOPSendServerAll
                       .Tables(cn_tblAtom).Rows(i)("colTo").ToString = "บน" Then
                     ' For type2Total rows the sell amount becomes the base amount and m2 is
                     ' zeroed, so any reversed number gets nothing added.
-                    m = CDec(.Tables(cn_tblAtom).Rows(i)("mun"))
+                    m = m2
                     m2 = 0
                 End If
 
