@@ -77,7 +77,7 @@ Partial Public Class FrmTOPSendServerView
                             'เตรียมข้อมูล
                             Dim arr_run2 As New ArrayList
                             'ใส่ข้อมูลทั้งหมด
-                            arr_run2.Add("X" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(1))
+                            arr_run2.Add("0" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(1))
                             arr_run2.Add("1" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(1))
                             arr_run2.Add("2" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(1))
                             arr_run2.Add("3" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(1))
@@ -97,7 +97,7 @@ Partial Public Class FrmTOPSendServerView
                             'เตรียมข้อมูล
                             Dim arr_run2 As New ArrayList
                             'ใส่ข้อมูลทั้งหมด
-                            arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "X")
+                            arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "0")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "1")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "2")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "3")
@@ -118,7 +118,7 @@ Partial Public Class FrmTOPSendServerView
                             'เตรียมข้อมูล
                             Dim arr_run2 As New ArrayList
                             'ใส่ข้อมูลทั้งหมด
-                            arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "X")
+                            arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "0")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "1")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "2")
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "3")
@@ -130,8 +130,8 @@ Partial Public Class FrmTOPSendServerView
                             arr_run2.Add(.Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) & "9")
                             ' Each guard drops the pair whose tens equals the digit. This keeps
                             ' the double, e.g. 33 already added above, from being counted twice.
-                            If .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) <> ("X") Then
-                                arr_run2.Add("X" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0))
+                            If .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) <> ("0") Then
+                                arr_run2.Add("0" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0))
                             End If
                             If .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0) <> ("1") Then
                                 arr_run2.Add("1" & .Tables("tb_result").Rows(i)("L2up").ToString.Chars(0))
