@@ -62,7 +62,7 @@ Partial Public Class FrmTOPSendServerView
                     ' In the StrToChuad1Set case the slide stake becomes the main stake and the
                     ' slide is zeroed. Any reversed number then gets nothing extra.
                     If data.Tables("Data").Rows(i).Item(cChuadnum).ToString = StrToChuad1Set And data.Tables("Data").Rows(i).Item(cChuadnumHead).ToString = StrWinRewardHead3Top Then
-                        total_top_buy = data.Tables("Data").Rows(i).Item(cTotalTopBuySlide)
+                        total_top_buy = total_top_buy_slide
                         total_top_buy_slide = Decimal.Zero
                     End If
 
