@@ -51,7 +51,7 @@ Partial Public Class FrmTOPSendServerView
                     End If
 
                     '=====================  เลขเดิม โต๊ด ===============================
-                    If .Tables("numberTickets").Rows(row)("type_lotto").ToString = "3 หลักหน้า" And price2 <> 0 Then
+                    If IsNumeric(.Tables("numberTickets").Rows(row)("id")) And price2 <> 0 Then
                         Dim three As Decimal = 0
                         Dim oneCT3 = False
                         Dim oneNumber1, oneNumber2, oneNumber3 As String
