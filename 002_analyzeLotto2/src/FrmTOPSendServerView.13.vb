@@ -137,7 +137,7 @@ Partial Public Class FrmTOPSendServerView
     ''' adds cost_bottom, while a "2tode" row adds cost_top.
     ''' </summary>
     Public Sub Load3Tod()
-        PanelEx1.Text = " 2 ตัวบน "
+        PanelEx1.Text = " 3 ตัวโต๊ด "
         Dim dataSetLocal As DataSet
         dataSetLocal = data_local
         Dim i As Integer
