@@ -121,6 +121,7 @@ Partial Public Class FrmTOPSendServerView
             ' False overwrites an existing file. UTF-8 writes a byte-order mark so the Thai header
             ' is recognised.
             s = New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+            Try
             s.AutoFlush = True
             Dim D$ = ""
             s.WriteLine("เลข,  บน,  โต๊ด,  ล่าง")
@@ -136,9 +137,9 @@ Partial Public Class FrmTOPSendServerView
                 up = Num.Item(i)(1)
                 tod = Num.Item(i)(2)
                 down = Num.Item(i)(3)
-                stup += CDec(up)
-                sttod += CDec(tod)
-                stdown += CDec(down)
+                If up <> "" Then stup += CDec(up)
+                If tod <> "" Then sttod += CDec(tod)
+                If down <> "" Then stdown += CDec(down)
                 If up = "" Then up = ""
                 If tod = "" Then tod = ""
                 If down = "" Then down = ""
@@ -152,8 +153,10 @@ Partial Public Class FrmTOPSendServerView
             ' The last column is the sum of the three totals, e.g. 100 + 50 + 20 = 170.
             s.WriteLine("รวม,  " & stup & ",  " & sttod & ",  " & stdown & ",  " & stup + sttod + stdown)
 
+            Finally
             ' The writer is closed before the file is opened, so it is complete and not held open.
             s.Close()
+            End Try
             If MessageBox.Show("Do you want to open the file?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
             End If
