@@ -183,6 +183,7 @@ Partial Public Class FrmTOPSendServerView
             If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
                 Exit For
             End If
+            group += 1
             total2 += Cdec2(L3down.Items(i).SubItems(1).Text, False)
             part2 = Math.Ceiling((total2 * rate) / 100)
             'sen Data
@@ -224,6 +225,7 @@ Partial Public Class FrmTOPSendServerView
             If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
                 Exit For
             End If
+            group += 1
             total2 += Cdec2(L3tod.Items(i).SubItems(1).Text, False)
             part2 = Math.Ceiling((total2 * rate) / 100)
             'sen Data
