@@ -79,7 +79,7 @@ Partial Public Class FrmTOPSendServerViewAll
                             End If
                         Next
                     End If
-                    If .Tables((RKjsGMCY9(2554))).Rows(Index).Item((RKjsGMCY9(345980))).ToString = RKjsGMCY9(346508) And cIncomeTJ <> 0 Then
+                    If .Tables((RKjsGMCY9(2554))).Rows(Index).Item((RKjsGMCY9(345980))).ToString = RKjsGMCY9(346508) And cIncomeTJ <> 0 And IsNumeric(number3) Then
                         L3down.Items(CInt(number3)).SubItems(1).Text = CDec(L3down.Items(CInt(number3)).SubItems(1).Text) + cIncomeTJ
                     End If
                 End If
