@@ -175,9 +175,9 @@ Partial Public Class FrmTOPSendServerViewAll
 
         Else
             Label1.Text = "พิมพ์รายชื่อ  ID " & CUST_ID
-            ' Single quotes in the ID are doubled so the value stays inside the SQL string
-            ' literal.
-            ds = connect("SELECT * FROM TOP_SEND_SERVER_BY_CUST_ID where CUST_ID='" & Replace(CStr(CUST_ID & ""), "'", "''") & "' ")
+            ' Backslashes and single quotes in the ID are doubled so the value stays inside the
+            ' SQL string literal.
+            ds = connect("SELECT * FROM TOP_SEND_SERVER_BY_CUST_ID where CUST_ID='" & Replace(Replace(CStr(CUST_ID & ""), "\", "\\"), "'", "''") & "' ")
         End If
 
         ' ITM is the row index in the target list, so that row must already exist from Run. Its
