@@ -142,7 +142,7 @@ Partial Public Class FrmTOPSendServerViewAll
 
                 ' False overwrites any existing file. Encoding.UTF8 writes a byte-order mark, so
                 ' the Thai labels open correctly in editors.
-                Dim writer As New StreamWriter(SaveFileDialog1.FileName, False, Encoding.UTF8)
+                Using writer As New StreamWriter(SaveFileDialog1.FileName, False, Encoding.UTF8)
 
                 writer.AutoFlush = True
                 Dim Msg2 As String = ""
@@ -163,9 +163,9 @@ Partial Public Class FrmTOPSendServerViewAll
                     N3 = Num(A)(2)
                     N4 = Num(A)(3)
 
-                    Sum1 += CDec(N1)
-                    Sum2 += CDec(N3)
-                    Sum3 += CDec(N4)
+                    If N1 <> "" Then Sum1 += CDec(N1)
+                    If N3 <> "" Then Sum2 += CDec(N3)
+                    If N4 <> "" Then Sum3 += CDec(N4)
                     If N1 = "" Then N1 = ""
                     If N3 = "" Then N3 = ""
                     If N4 = "" Then N4 = ""
@@ -184,7 +184,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 ' 100, 50 and 0 end with 150.
                 writer.WriteLine("ยอดรวม " & Sum1 & " , " & Sum2 & " , " & Sum3 & " , " & (Sum1 + Sum2 + Sum3))
 
-                writer.Close()
+                End Using
 
                 If MessageBox.Show("บันทึกไฟล์เรียบร้อย ต้องการเปิดไฟล์ ?", " ", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
                     ' Opens the file with whatever program Windows associates with its extension.
