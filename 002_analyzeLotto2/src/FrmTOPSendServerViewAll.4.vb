@@ -60,7 +60,7 @@ Partial Public Class FrmTOPSendServerViewAll
             Next
         End If
 
-        If ประเภทเลข = "3ตัวโต๊ด" Or ประเภทเลข = "ทั้งหมด" Then
+        If ประเภทเลข = "3ตัวบน" Or ประเภทเลข = "ทั้งหมด" Then
             For i = 0 To L3up.Items.Count - 1
                 ' This list has no blank check, so every amount must be numeric text or CDec
                 ' throws.
@@ -110,7 +110,7 @@ Partial Public Class FrmTOPSendServerViewAll
             Next
         End If
 
-        If ประเภทเลข = "3ตัวโต๊ด" Or ประเภทเลข = "ทั้งหมด" Then
+        If ประเภทเลข = "3ตัวล่าง" Or ประเภทเลข = "ทั้งหมด" Then
             For i = 0 To L3down.Items.Count - 1
                 ' With no blank check here, a blank amount throws instead of ending the list.
                 If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
