@@ -188,13 +188,13 @@ Partial Public Class FrmTOPSendServerViewAll
 
             ' A1, A2 and A3 are running totals over every number in order, so each report row
             ' holds the sums up to and including that number.
-            A1 = A1 + CDec(n3)
+            If n3 <> "" Then A1 = A1 + CDec(n3)
 
 
-            A2 = A2 + CDec(n4)
+            If n4 <> "" Then A2 = A2 + CDec(n4)
 
 
-            A3 = A3 + CDec(n6)
+            If n6 <> "" Then A3 = A3 + CDec(n6)
 
             '------------------------
             If n3 = "" Then
