@@ -152,6 +152,7 @@ Partial Public Class FrmTOPSendServerViewAll
         Price_com = 0
         i = 0
         For Indexrow2 = 0 To L3up.Items.Count - 1
+            If L3up.Items(Indexrow2).SubItems(1).Text = "" Then Exit For
             If CDec(L3up.Items(Indexrow2).SubItems(1).Text) = 0 Then Exit For
             i += 1
             price += Cdec2(L3up.Items(Indexrow2).SubItems(1).Text, False)
@@ -198,7 +199,9 @@ Partial Public Class FrmTOPSendServerViewAll
         Price_com = 0
         i = 0
         For Indexrow2 = 0 To L3down.Items.Count - 1
+            If L3down.Items(Indexrow2).SubItems(1).Text = "" Then Exit For
             If CDec(L3down.Items(Indexrow2).SubItems(1).Text) = 0 Then Exit For
+            i += 1
 
 
             price += Cdec2(L3down.Items(Indexrow2).SubItems(1).Text, False)
@@ -243,7 +246,9 @@ Partial Public Class FrmTOPSendServerViewAll
         Price_com = 0
         i = 0
         For Indexrow2 = 0 To L3tod.Items.Count - 1
+            If L3tod.Items(Indexrow2).SubItems(1).Text = "" Then Exit For
             If CDec(L3tod.Items(Indexrow2).SubItems(1).Text) = 0 Then Exit For
+            i += 1
             price += Cdec2(L3tod.Items(Indexrow2).SubItems(1).Text, False)
             Price_com = Math.Ceiling((price * c_top) / 100D)
 
