@@ -39,7 +39,10 @@ Partial Public Class FrmTOPSendServerViewAll
                         ' For such rows the second stake column becomes the main amount and the
                         ' swapped stake is zeroed. b2 may still be built below, but it then adds
                         ' 0.
-                        Numss = .Tables(EncStrings.Decoder.Decode(2554)).Rows(i)(EncStrings.Decoder.Decode(4828)) : NumsKee = 0
+                        ' A blank second stake left NumsKee at 0, so the cell is read only when it
+                        ' holds one.
+                        Numss = 0
+                        If NumsKee <> 0 Then Numss = .Tables(EncStrings.Decoder.Decode(2554)).Rows(i)(EncStrings.Decoder.Decode(4828)) : NumsKee = 0
                     End If
 
                     ' A swapped number is built only when a second stake exists and the entry
