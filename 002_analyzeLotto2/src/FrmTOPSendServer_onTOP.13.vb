@@ -119,7 +119,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         Next
     End Sub
     Sub Load3Tod()
-        PanelEx1.Text = "2 ตัวโต๊ด"
+        PanelEx1.Text = "3 ตัวโต๊ด"
         Dim ds As DataSet = data_local
         Me.ProgressBarX1.Value = 0
         Me.ProgressBarX1.Maximum = ds.Tables("history").Rows.Count
