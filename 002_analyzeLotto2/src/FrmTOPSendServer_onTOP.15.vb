@@ -234,9 +234,9 @@ Partial Public Class FrmTOPSendServer_onTOP
         TrunUp.Text = TotalLrunUP
         TrunDown.Text = TotalLrunDOWN
         ' T1 sums only the six 2- and 3-digit types. Run bets are totalled separately in TRUN.
-        T1.Text = Format(TotalL2up + TotalL2down + TotalL3up + TotalL3down + TotalL2tod + TotalL3tod, "MM-," & _
+        T1.Text = Format(TotalL2up + TotalL2down + TotalL3up + TotalL3down + TotalL2tod + TotalL3tod, _
                            "###,###,###,###,##0.00 บ.")
-        TRUN.Text = Format(TotalLrunUP + TotalLrunDOWN, "MM-," & _
+        TRUN.Text = Format(TotalLrunUP + TotalLrunDOWN, _
                            "###,###,###,###,##0.00 บ.")
 
 
