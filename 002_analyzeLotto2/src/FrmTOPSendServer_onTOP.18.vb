@@ -7,7 +7,7 @@ Partial Public Class FrmTOPSendServer_onTOP
     ''' </summary>
     Sub PrintALL(ByVal Snum As String)
 
-        Dim DAPrint As DataSet = connect("SELECT T1NUM,T2NUM,T2toD,T3NUM,T3toD,T3TOTAL,T2TOTAL FROM SET_NUM_PER")
+        Dim DAPrint As DataSet = connect("SELECT T1NUM,T2NUM,T2toD,T3NUM,T3toD,T3TOTAL,T2TOTAL,TrunTOTAL,PrintName FROM SET_NUM_PER")
         Dim Count As Integer
         Dim T2UpPer As Object = DAPrint.Tables(0).Rows(0)("T1NUM")
         Dim T2DownPer As Object = DAPrint.Tables(0).Rows(0)("T2NUM")
