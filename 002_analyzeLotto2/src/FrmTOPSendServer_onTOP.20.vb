@@ -46,7 +46,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 End If
 
 
-                Dim cr As New Random
+                Static cr As New Random
                 Dim cl As Color
                 ' One light random colour marks the before row and its after rows as a single
                 ' group.
@@ -108,7 +108,7 @@ Partial Public Class FrmTOPSendServer_onTOP
 
                 ' With the flag set, only the first matching L3up row takes the share, and a
                 ' number without a row is added with the " : บน" suffix so later lookups, which
-                ' strip it, still find it; for three equal digits no row is added.
+                ' strip it, still find it.
                 If LottoModule.เรียงเลข = True Then
 
                     If n1 = n2 And n2 = n3 Then
@@ -122,6 +122,11 @@ Partial Public Class FrmTOPSendServer_onTOP
                                 Exit For
                             End If
                         Next
+                        If found_it = False Then
+                            L3up.Items.Add(Numss(0) & Numss(1) & Numss(2) & " : บน")
+                            L3up.Items(L3up.Items.Count - 1).SubItems.Add(amt)
+                            L3up.Items(L3up.Items.Count - 1).ForeColor = Color.Yellow
+                        End If
                     Else
                         Dim found_it As Boolean = False
                         found_it = False
