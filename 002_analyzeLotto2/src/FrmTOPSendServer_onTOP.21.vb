@@ -72,14 +72,18 @@ Partial Public Class FrmTOPSendServer_onTOP
                         ' The group keeps the smallest amount seen, the most that can be taken
                         ' from every ordering.
                         arl3up(index)(1) = Math.Min(CDec(arl3up(index)(1)), CDec(guess))
-                        arl3up(index)(2) = CInt(arl3up(index)(2)) + 1
+                        If Not CStr(arl3up(index)(3)).Contains("," & num1 & num2 & num3 & ",") Then
+                            arl3up(index)(2) = CInt(arl3up(index)(2)) + 1
+                            arl3up(index)(3) = CStr(arl3up(index)(3)) & num1 & num2 & num3 & ","
+                        End If
                     Else
-                        ' The array has four slots; only 0 to 2 are used: key, smallest amount,
-                        ' row count.
+                        ' The array has four slots: key, smallest amount, count of distinct
+                        ' orderings, and the orderings seen.
                         Dim arrAdd(3) As String
                         arrAdd(0) = number
                         arrAdd(1) = CDec(guess)
                         arrAdd(2) = 1
+                        arrAdd(3) = "," & num1 & num2 & num3 & ","
                         arl3up.Add(arrAdd)
                     End If
                 End If
@@ -106,7 +110,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 Dim n1 As String = arl3up(i)(0).ToString()(0)
                 Dim n2 As String = arl3up(i)(0).ToString()(1)
                 Dim n3 As String = arl3up(i)(0).ToString()(2)
-                Dim guess As Decimal = arl3up(i)(1)
+                Dim guess As Decimal = Math.Floor(CDec(arl3up(i)(1)))
                 ' back up
                 With ListViewBefore
                     .Items.Add("*")
@@ -181,7 +185,7 @@ Partial Public Class FrmTOPSendServer_onTOP
 
                     .Items(.Items.Count - 1).SubItems.Add(arl3up(i)(0))
                     ' Six times the minimum, e.g. 10 becomes 60.
-                    .Items(.Items.Count - 1).SubItems.Add(CDec(arl3up(i)(1)) * 6)
+                    .Items(.Items.Count - 1).SubItems.Add(guess * 6)
                     .Items(.Items.Count - 1).BackColor = random
                 End With
 
@@ -196,7 +200,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                     For i2 As Integer = 0 To L3tod.Items.Count - 1
                         If L3tod.Items(i2).SubItems(0).Text.Replace("-", "") = arl3up(i)(0) Then
                             checkFound = True
-                            L3tod.Items(i2).SubItems(1).Text = CDec(L3tod.Items(i2).SubItems(1).Text) + (CDec(arl3up(i)(1)) * 6)
+                            L3tod.Items(i2).SubItems(1).Text = CDec(L3tod.Items(i2).SubItems(1).Text) + (guess * 6)
                             L3tod.Items(i2).ForeColor = System.Drawing.Color.Yellow
                             Exit For
                         End If
@@ -205,7 +209,7 @@ Partial Public Class FrmTOPSendServer_onTOP
 
                     If checkFound = False Then
                         L3tod.Items.Add(arl3up(i)(0) & "-")
-                        L3tod.Items(L3tod.Items.Count - 1).SubItems.Add(CDec(arl3up(i)(1)) * 6)
+                        L3tod.Items(L3tod.Items.Count - 1).SubItems.Add(guess * 6)
                         L3tod.Items(L3tod.Items.Count - 1).ForeColor = System.Drawing.Color.Yellow
                     End If
 
@@ -214,7 +218,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                     ' created.
                     For i2 As Integer = 0 To L3tod.Items.Count - 1
                         If L3tod.Items(i2).SubItems(0).Text.Replace("-", "") = arl3up(i)(0) Then
-                            L3tod.Items(i2).SubItems(1).Text = CDec(L3tod.Items(i2).SubItems(1).Text) + (CDec(arl3up(i)(1)) * 6)
+                            L3tod.Items(i2).SubItems(1).Text = CDec(L3tod.Items(i2).SubItems(1).Text) + (guess * 6)
                             L3tod.Items(i2).ForeColor = System.Drawing.Color.Yellow
                             Exit For
                         End If
