@@ -36,6 +36,10 @@ Partial Public Class FrmTOPSendServer_onTOP
                 If CDec(ยอด) = 0 Then
                     ChkDup = False
                 End If
+                ' Three equal digits have a single permutation, so the row is left alone.
+                If a = b And b = c Then
+                    ChkDup = False
+                End If
 
                 If ChkDup = True Then
                     Dim NumX As String = ""
@@ -138,12 +142,16 @@ Partial Public Class FrmTOPSendServer_onTOP
                             ' Keeps the smallest amount among the permutations, which is the most
                             ' that can be taken from every one of the six.
                             L3upArr(L3filter)(1) = Math.Min(CDec(L3upArr(L3filter)(1)), CDec(chupoeyod))
-                            L3upArr(L3filter)(2) = CInt(L3upArr(L3filter)(2)) + 1
+                            If Not CStr(L3upArr(L3filter)(3)).Contains("," & a & b & c & ",") Then
+                                L3upArr(L3filter)(2) = CInt(L3upArr(L3filter)(2)) + 1
+                                L3upArr(L3filter)(3) = CStr(L3upArr(L3filter)(3)) & a & b & c & ","
+                            End If
                         Else
                             Dim addarr(3) As String
                             addarr(0) = chupoearr
                             addarr(1) = CDec(chupoeyod)
                             addarr(2) = 1
+                            addarr(3) = "," & a & b & c & ","
                             L3upArr.Add(addarr)
                         End If
 
@@ -156,14 +164,14 @@ Partial Public Class FrmTOPSendServer_onTOP
             Next
 
             For i As Integer = 0 To L3upArr.Count - 1
-                ' A count of 6 means six nonzero rows share these digits. The minimum must be
-                ' positive, because negative amounts can also reach this point.
+                ' A count of 6 means nonzero rows hold all six orderings of these digits. The
+                ' minimum must be positive, because negative amounts can also reach this point.
                 If CInt(L3upArr(i)(2)) = 6 And CDec(L3upArr(i)(1)) > 0 Then
 
                     Dim a As String = L3upArr(i)(0).ToString.Chars(0)
                     Dim b As String = L3upArr(i)(0).ToString.Chars(1)
                     Dim c As String = L3upArr(i)(0).ToString.Chars(2)
-                    Dim ยอดชุด As Decimal = L3upArr(i)(1)
+                    Dim ยอดชุด As Decimal = Math.Floor(CDec(L3upArr(i)(1)))
 
                     INSERT_ก่อนกระจาย(IDD, "ชุด", a & b & c, Math.Ceiling(ยอดชุด))
                     INSERT_ก่อนกระจาย(IDD, "ชุด", a & c & b, Math.Ceiling(ยอดชุด))
@@ -190,13 +198,13 @@ Partial Public Class FrmTOPSendServer_onTOP
 
                     ' Example: a minimum of 20 takes 20 from each of the six top rows and adds 120
                     ' to the bottom row for the sorted key.
-                    INSERT_หลังกระจาย(IDD, "วิ่งสับล่าง", L3upArr(i)(0), CDec(L3upArr(i)(1)) * 6)
+                    INSERT_หลังกระจาย(IDD, "วิ่งสับล่าง", L3upArr(i)(0), ยอดชุด * 6)
 
                     For k As Integer = 0 To L3tod.Items.Count - 1
                         ' Only the first bottom row with the key is credited. If no row matches,
                         ' the history entry is still written.
                         If L3tod.Items(k).SubItems(0).Text.Replace("ล่าง", "") = L3upArr(i)(0) Then
-                            L3tod.Items(k).SubItems(1).Text = CDec(L3tod.Items(k).SubItems(1).Text) + CDec(L3upArr(i)(1)) * 6
+                            L3tod.Items(k).SubItems(1).Text = CDec(L3tod.Items(k).SubItems(1).Text) + ยอดชุด * 6
                             Exit For
                         End If
                     Next
@@ -204,12 +212,12 @@ Partial Public Class FrmTOPSendServer_onTOP
                 End If
             Next
 
-            ' This test only runs when CheckBox2 is checked, because it sits inside that block.
-            If Formถามส่งออก.CheckBox1.Checked = True Or Formถามส่งออก.CheckBox2.Checked = True Then
+        End If
 
-                SumALLonly()
+        ' Totals are refreshed when either step has run.
+        If Formถามส่งออก.CheckBox1.Checked = True Or Formถามส่งออก.CheckBox2.Checked = True Then
 
-            End If
+            SumALLonly()
 
         End If
 
