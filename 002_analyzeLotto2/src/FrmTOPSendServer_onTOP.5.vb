@@ -114,9 +114,9 @@ Partial Public Class FrmTOPSendServer_onTOP
             Low2 = Num(i)(1)
             up2 = Num(i)(2)
             low3_D = Num(i)(3)
-            sum_low2 = sum_low2 + CDec(Low2)
-            sum_up2 = sum_up2 + CDec(up2)
-            sum_low3_D = sum_low3_D + CDec(low3_D)
+            sum_low2 = sum_low2 + If(Low2 = "", 0D, CDec(Low2))
+            sum_up2 = sum_up2 + If(up2 = "", 0D, CDec(up2))
+            sum_low3_D = sum_low3_D + If(low3_D = "", 0D, CDec(low3_D))
             If Low2 = "" Then
                 Low2 = ""
             End If
