@@ -162,6 +162,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         ' X counts the rows written for this list.
         X = 0
         For k As Integer = 0 To L3up.Items.Count - 1
+            If L3up.Items(k).SubItems(1).Text = "" Then Exit For
             If CDec(L3up.Items(k).SubItems(1).Text) = 0 Then Exit For
             X += 1
             bettotal = bettotal + Cdec2(L3up.Items(k).SubItems(1).Text, False)
@@ -206,7 +207,9 @@ Partial Public Class FrmTOPSendServer_onTOP
         X = 0
 
         For k As Integer = 0 To L3down.Items.Count - 1
+            If L3down.Items(k).SubItems(1).Text = "" Then Exit For
             If CDec(L3down.Items(k).SubItems(1).Text) = 0 Then Exit For
+            X += 1
 
             bettotal = bettotal + Cdec2(L3down.Items(k).SubItems(1).Text, False)
             Cut = Ceiling(((bettotal * Pay) / 100))
@@ -245,7 +248,9 @@ Partial Public Class FrmTOPSendServer_onTOP
         X = 0
 
         For k As Integer = 0 To L3tod.Items.Count - 1
+            If L3tod.Items(k).SubItems(1).Text = "" Then Exit For
             If CDec(L3tod.Items(k).SubItems(1).Text) = 0 Then Exit For
+            X += 1
 
             bettotal = bettotal + Cdec2(L3tod.Items(k).SubItems(1).Text, False)
             Cut = Ceiling(((bettotal * Pay) / 100))
