@@ -28,8 +28,12 @@ Partial Public Class FrmTOP_OLD
             If data_local.Tables("result").Rows(noRowGrid_TOP)("round_price").ToString <> "" Then round_price = data_local.Tables("result").Rows(noRowGrid_TOP)("round_price")
             If data_local.Tables("result").Rows(noRowGrid_TOP)("rate_2A").ToString <> "" Then rate_2A = data_local.Tables("result").Rows(noRowGrid_TOP)("rate_2A")
 
-            ' Only numbers exactly two characters long are totalled; other rows are skipped.
-            If data_local.Tables("result").Rows(noRowGrid_TOP)("number").ToString.Length <> 2 Then
+            ' Only numbers exactly two characters long, "000" and the wildcard forms are totalled;
+            ' other rows are skipped.
+            If data_local.Tables("result").Rows(noRowGrid_TOP)("number").ToString.Length <> 2 And _
+               data_local.Tables("result").Rows(noRowGrid_TOP)("number").ToString <> "000" And _
+               data_local.Tables("result").Rows(noRowGrid_TOP)("number").ToString.IndexOf("X0") = -1 And _
+               data_local.Tables("result").Rows(noRowGrid_TOP)("number").ToString.IndexOf("X1") = -1 Then
             Else
                 ' Only 3top_d and 3top_u rows are counted here. Any other type moves on to the
                 ' next row.
