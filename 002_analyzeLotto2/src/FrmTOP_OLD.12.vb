@@ -117,7 +117,7 @@ Partial Public Class FrmTOP_OLD
     ''' Totals three-digit any-order numbers into L3tod, keyed by the result of SortString.
     ''' </summary>
     Public Sub Load3Tod()
-        PanelEx1.Text = "สถิติเลข 2 ตัวโต๊ด"
+        PanelEx1.Text = "สถิติเลข 3 ตัวโต๊ด"
         Dim ds As DataSet = LottoModule.data_local
         For i As Integer = 0 To ds.Tables("data_in_date").Rows.Count - 1
             Dim aa As String = ds.Tables("data_in_date").Rows(i).Item("number")
