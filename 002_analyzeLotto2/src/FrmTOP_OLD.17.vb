@@ -40,7 +40,7 @@ Partial Public Class FrmTOP_OLD
             If RadioNew.Checked Then
                 ' clear_data is not called on this path, so the existing counts in the list views
                 ' are kept.
-                Dim dt As DataSet = connect("select * from new_detailLotto where idlto>=" & MaxID & " order by idlto")
+                Dim dt As DataSet = connect("select * from new_detailLotto where idlto>" & MaxID & " order by idlto")
                 data_local.DataInReport2.Rows.Clear()
 
                 For i As Integer = 0 To dt.Tables(0).Rows.Count - 1
@@ -66,8 +66,8 @@ Partial Public Class FrmTOP_OLD
 
                 For i As Integer = 0 To dt.Tables(0).Rows.Count - 1
                     data_local.DataInReport2.AddDataInReport2Row(dt.Tables(0).Rows(i).Item("num4"), dt.Tables(0).Rows(i).Item("top4").ToString.Replace(".95", ""), dt.Tables(0).Rows(i).Item("num3"), dt.Tables(0).Rows(i).Item("top3").ToString.Replace(".95", ""), dt.Tables(0).Rows(i).Item("num2"), dt.Tables(0).Rows(i).Item("one_time"), dt.Tables(0).Rows(i).Item("runtime"), dt.Tables(0).Rows(i).Item("datetime"))
-                    ' Rows come newest first, so MaxID ends at the lowest id in this batch.
-                    MaxID = dt.Tables(0).Rows(i).Item("idlto")
+                    ' Rows come newest first, so MaxID takes the highest id from the first row.
+                    If i = 0 Then MaxID = dt.Tables(0).Rows(i).Item("idlto")
                 Next
                 LOAD_SEMI_2UP()
                 Application.DoEvents()
