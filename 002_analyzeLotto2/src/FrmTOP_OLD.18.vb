@@ -28,7 +28,7 @@ Partial Public Class FrmTOP_OLD
             ' this empty branch and is skipped.
             If (data_local.Tables("SEMI2").Rows(i)("type_lotto").ToString.Length() <> 2) Then
                 'Comment or not interes คอมเมนต์หรืออืน
-            ElseIf (data_local.Tables("SEMI2").Rows(i)("userName").ToString() <> "วิชัย") Then
+            ElseIf (data_local.Tables("SEMI2").Rows(i)("userName").ToString() <> "วิชัย") And (data_local.Tables("SEMI2").Rows(i)("userName").ToString() <> "มานพ") Then
                 'check with condition เช็ค USER และ หมายเลข
             ElseIf (data_local.Tables("SEMI2").Rows(i)("userName").ToString() = "มานพ") Then
                 '1.ตัวเดียงหน้า จะต้องมีค่าคอม
