@@ -138,6 +138,7 @@ Partial Public Class FrmTOP_OLD
             Next
             '*******************************************************************
             Dim oFile As StreamWriter = New StreamWriter(SaveFileDialog1.FileName, False, Encoding.UTF8)
+            Try
             ' With AutoFlush on, each line reaches the file as soon as it is written.
             oFile.AutoFlush = True
             '*******************************************************************
@@ -157,9 +158,9 @@ Partial Public Class FrmTOP_OLD
                 mStr2 = Num(i)(1)
                 mStr3 = Num(i)(2)
                 mStr4 = Num(i)(3)
-                s1 += CDec(mStr2)
-                s2 += CDec(mStr3)
-                s3 += CDec(mStr4)
+                If mStr2 <> "" Then s1 += CDec(mStr2)
+                If mStr3 <> "" Then s2 += CDec(mStr3)
+                If mStr4 <> "" Then s3 += CDec(mStr4)
                 If mStr2 = "" Then mStr2 = ""
                 If mStr3 = "" Then mStr3 = ""
                 If mStr4 = "" Then mStr4 = ""
@@ -183,7 +184,9 @@ Partial Public Class FrmTOP_OLD
                 (s1 + s2 + s3))
             ' The file is closed before it is offered for opening, so it is complete when the
             ' other program reads it.
-            oFile.Close()
+            Finally
+                oFile.Close()
+            End Try
             If MessageBox.Show("ต้องกรการเปิดไฟล์นี้ขึ้นมาตรวจสอบหรือไม่ ?", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 ' The file opens in whichever program is registered for its extension.
                 Process.Start(SaveFileDialog1.FileName)
