@@ -30,9 +30,9 @@ Partial Public Class FrmTOP_OLD
                 BN = ds.Tables(Tb).Rows(ROWS)("NN")
             End If
 
-            ' Rows whose CLSB is exactly three characters long are not counted here. Other rows
+            ' Rows whose CLSB is not exactly three characters long are not counted here. Other rows
             ' count only when FSB is "BGN" or NNB is "YY".
-            If ds.Tables(Tb).Rows(ROWS)("CLSB").ToString.Length = 3 Then
+            If ds.Tables(Tb).Rows(ROWS)("CLSB").ToString.Length <> 3 Then
             ElseIf ds.Tables(Tb).Rows(ROWS)("FSB").ToString <> "BGN" AndAlso ds.Tables(Tb).Rows(ROWS)("NNB").ToString <> "YY" Then
             Else
                 If IsNumeric(ds.Tables(Tb).Rows(ROWS)("CLSB")) And ds.Tables(Tb).Rows(ROWS)("NNB").ToString <> "YY" Then
@@ -108,10 +108,10 @@ Partial Public Class FrmTOP_OLD
             If ds.Tables(Tb).Rows(bROWS)("NN").ToString <> "" Then
                 NN = ds.Tables(Tb).Rows(bROWS)("NN")
             End If
-            ' Only rows whose FSB is "YYTT" and whose CLSB is not two characters long are counted.
+            ' Only rows whose FSB is "YYTT" and whose CLSB is two characters long are counted.
             ' The SortString result picks the item, so numbers that give the same string share one
             ' total.
-            If ds.Tables(Tb).Rows(bROWS)("CLSB").ToString.Length = 2 Then
+            If ds.Tables(Tb).Rows(bROWS)("CLSB").ToString.Length <> 2 Then
             ElseIf (ds.Tables(Tb).Rows(bROWS)("FSB").ToString <> "YYTT") Then
             ElseIf IsNumeric(NUM_CLSB) Then
                 NUM_CLSB = SortString(NUM_CLSB)
@@ -124,7 +124,7 @@ Partial Public Class FrmTOP_OLD
 
 #Region "3 ตัวโต๊ด"
     Sub LOAD_SEMI_3Tod()
-        PanelEx1.Text = "2 ตัวบน (ยอดขาย คำนวณใหม่หลังคีย์ เรียบร้อย)"
+        PanelEx1.Text = "3 ตัวโต๊ด (ยอดขาย คำนวณใหม่หลังคีย์ เรียบร้อย)"
         Dim ds As DataSet = data_local
         For ROWS As Integer = 0 To ds.Tables(Tb).Rows.Count - 1
             Dim NUM_CLSB As String = ds.Tables(Tb).Rows(ROWS)("CLSB")
@@ -157,8 +157,8 @@ Partial Public Class FrmTOP_OLD
                         L3tod.Items.Item(CInt(NUM_CLSB)).SubItems(1).Text = CDec(L3tod.Items.Item(CInt(NUM_CLSB)).SubItems(1).Text) + NT
                     End If
                 End If
-            ElseIf IsNumeric(NUM_CLSB) Then
-                ' A longer number is split into every set of three digits taken from distinct
+            ElseIf IsNumeric(NUM_CLSB) And ds.Tables(Tb).Rows(ROWS)("FSB").ToString = "YYTT" Then
+                ' A longer YYTT number is split into every set of three digits taken from distinct
                 ' positions. Each set is sorted ascending and kept once, so "1123" gives 112, 113
                 ' and 123.
                 Dim ALL_STRING As New ArrayList
