@@ -171,9 +171,9 @@ Partial Class FrmTOP_OLD
             Dim YYY As Integer = PanelEx2.Location.Y
 
             If Me.Width > หน้าต่าง_W Then
-                ' Half of the extra width is added to the panel's current X. With หน้าต่าง_W 800,
-                ' a width of 1000 and X 20, the new X is 120. CInt rounds 100.5 to 100.
-                ooo = PanelEx2.Location.X + CInt((Me.Width - หน้าต่าง_W) / 2)
+                ' Half of the extra width is added to the base X of 1. With หน้าต่าง_W 800 and
+                ' a width of 1000, the new X is 101. CInt rounds 100.5 to 100.
+                ooo = ooo + CInt((Me.Width - หน้าต่าง_W) / 2)
             End If
             ' Only X changes, so the panel keeps its vertical position.
             PanelEx2.Location = New Point(ooo, YYY)
