@@ -45,10 +45,10 @@ Partial Public Class FrmTOP_OLD
         End If
 
         If ประเภทเลข = "TOD" Or ประเภทเลข = "ALL" Then
-            ' This list has no blank-row stop, so every row's payout must parse as a decimal.
+            ' This list skips blank rows without ending.
             For n = 0 To L3up.Items.Count - 1
 
-                If CDec(L3up.Items(n).SubItems(1).Text) = 0 Then
+                If L3up.Items(n).SubItems(1).Text = "" OrElse CDec(L3up.Items(n).SubItems(1).Text) = 0 Then
                 Else
                     FormShowCloud.RichTextBox1.Text = FormShowCloud.RichTextBox1.Text + L3up.Items(n).SubItems(0).Text.Replace("=""center"">", "") + " จ่าย " + L3up.Items(n).SubItems(1).Text + vbCrLf
                 End If
@@ -72,10 +72,10 @@ Partial Public Class FrmTOP_OLD
 
 
         If ประเภทเลข = "R3" Or ประเภทเลข = "ALL" Then 'เริ่ม3ตัวล่าง'
-            ' No blank-row stop here either; every payout cell must hold a number.
+            ' Blank rows are skipped here too.
             For s = 0 To L3down.Items.Count - 1
 
-                If CDec(L3down.Items(s).SubItems(1).Text) = 0 Then
+                If L3down.Items(s).SubItems(1).Text = "" OrElse CDec(L3down.Items(s).SubItems(1).Text) = 0 Then
                 Else
                     FormShowCloud.RichTextBox1.Text = FormShowCloud.RichTextBox1.Text + L3down.Items(s).SubItems(0).Text.Replace("=""center"">", "") + " จ่าย " + L3down.Items(s).SubItems(1).Text + vbCrLf
                 End If
@@ -98,10 +98,10 @@ Partial Public Class FrmTOP_OLD
         End If
 
         If ประเภทเลข = "ITEM" Or ประเภทเลข = "ALL" Then '3 ตัวโต๊ด
-            ' No blank-row stop here either; every payout cell must hold a number.
+            ' Blank rows are skipped here too.
             For x = 0 To L3tod.Items.Count - 1
 
-                If CDec(L3tod.Items(x).SubItems(1).Text) = 0 Then
+                If L3tod.Items(x).SubItems(1).Text = "" OrElse CDec(L3tod.Items(x).SubItems(1).Text) = 0 Then
                 Else
 
                     FormShowCloud.RichTextBox1.Text = FormShowCloud.RichTextBox1.Text + L3tod.Items(x).SubItems(0).Text.Replace("=""center"">", "") + " จ่าย " + L3tod.Items(x).SubItems(1).Text + vbCrLf
@@ -158,9 +158,9 @@ Partial Public Class FrmTOP_OLD
         ' Marking the wheel handled stops the list's own scroll, so only the key presses move the
         ' selection.
         mouse.Handled = True
-        ' Ten key presses move the selection ten rows per wheel notch. A positive delta sends DOWN
+        ' Ten key presses move the selection ten rows per wheel notch. A negative delta sends DOWN
         ' and any other delta sends UP.
-        If e.Delta > 0 Then
+        If e.Delta < 0 Then
             SendKeys.Send("{DOWN}")
             SendKeys.Send("{DOWN}")
             SendKeys.Send("{DOWN}")
