@@ -113,9 +113,9 @@ Partial Public Class FrmTOP_OLD
             Num2_down = CStr(Num(i)(2))
             Num2_totod = CStr(Num(i)(3))
 
-            Gnum_Up += CDec(Num2_up)
-            Gnum_down += CDec(Num2_down)
-            Gnum_tod += CDec(Num2_totod)
+            Gnum_Up += If(Num2_up = "", 0D, CDec(Num2_up))
+            Gnum_down += If(Num2_down = "", 0D, CDec(Num2_down))
+            Gnum_tod += If(Num2_totod = "", 0D, CDec(Num2_totod))
 
             If Num2_up = "" Then
                 Num2_up = ""
