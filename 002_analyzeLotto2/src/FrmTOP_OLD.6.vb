@@ -74,7 +74,7 @@ Partial Public Class FrmTOP_OLD
             Next
 
             For jj = 0 To L3up.Items.Count - 1 ' คะแนนมากสุด
-                If CDec(L3up.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
+                If L3up.Items.Item(jj).SubItems(1).Text = "" OrElse CDec(L3up.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
                     Continue For
                 Else
                     ' Three-digit numbers index a list of 1000 slots, so the parsed value must
@@ -142,7 +142,7 @@ Partial Public Class FrmTOP_OLD
             Next
 
             For jj = 0 To L3down.Items.Count - 1 ' คะแนนมากสุด
-                If CDec(L3down.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
+                If L3down.Items.Item(jj).SubItems(1).Text = "" OrElse CDec(L3down.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
                     Continue For
                 Else
                     kMaxNum3.Item(CInt(L3down.Items.Item(jj).SubItems(0).Text.Replace("ตัวเลข", ""))) = CDec(L3down.Items.Item(jj).SubItems(1).Text)
@@ -204,7 +204,7 @@ Partial Public Class FrmTOP_OLD
             Next
 
             For jj = 0 To L3tod.Items.Count - 1 ' คะแนนมากสุด
-                If CDec(L3tod.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
+                If L3tod.Items.Item(jj).SubItems(1).Text = "" OrElse CDec(L3tod.Items.Item(jj).SubItems(1).Text) = 0 Then  'subItem1 = 'คะแนน'
                     Continue For
                 Else
                     MaxNum3.Item(CInt(L3tod.Items.Item(jj).SubItems(0).Text.Replace("ตัวเลข", ""))) = CDec(L3tod.Items.Item(jj).SubItems(1).Text)
