@@ -21,11 +21,11 @@ Partial Public Class FrmTOP_OLD
             ' An empty or null cell leaves the amount at 0.
             If ds.Tables("tbHIT").Rows(i).Item("G_HITUP").ToString <> "" Then money = ds.Tables("tbHIT").Rows(i).Item("G_HITUP")
             If ds.Tables("tbHIT").Rows(i).Item("G_HITDOWN").ToString <> "" Then money2 = ds.Tables("tbHIT").Rows(i).Item("G_HITDOWN")
-            ' Only rows with a two-character Lotto and G_TYPE exactly "ANAL2" reach the expansion
-            ' below; every other row adds nothing.
+            ' Only rows with a two-character Lotto add anything: G_TYPE "ANAL2UP" adds the top
+            ' amount only, G_TYPE exactly "ANAL2" reaches the expansion below; every other row adds nothing.
             If ds.Tables("tbHIT").Rows(i).Item("Lotto").ToString.Length <> 2 Then
 
-            ElseIf ds.Tables("tbHIT").Rows(i).Item("G_TYPE").ToString <> "ANAL2" Then
+            ElseIf ds.Tables("tbHIT").Rows(i).Item("G_TYPE").ToString <> "ANAL2" And ds.Tables("tbHIT").Rows(i).Item("G_TYPE").ToString <> "ANAL2UP" Then
             ElseIf ds.Tables("tbHIT").Rows(i).Item("G_TYPE").ToString = "ANAL2UP" Then
                 ' The list item index is used as the number itself, so L2up must hold 100 rows
                 ' ordered 00 to 99. Column 1 must hold text that CDec can parse.
