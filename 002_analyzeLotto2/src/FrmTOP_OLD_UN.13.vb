@@ -9,8 +9,8 @@ Partial Public Class FrmTOP_OLD_UN
 #Region "AllSubRoutine"
 
     ''' <summary>
-    ''' Adds the front-digit totals into L3down. Rows whose number has exactly three characters are
-    ''' passed over. Of the rest, only "ตัดยกคะแนน" rows or "เลขกลับ"-type rows are counted.
+    ''' Adds the front-digit totals into L3down. Rows whose number does not have exactly three
+    ''' characters are passed over. Of the rest, only "ตัดยกคะแนน" rows or "เลขกลับ"-type rows are counted.
     ''' </summary>
     Sub Load3Down()
         PanelEx1.Text = "เลขตัวหน้า"
@@ -28,7 +28,7 @@ Partial Public Class FrmTOP_OLD_UN
             If ds.Tables(localTemp).Rows(i).Item(temp_shoot).ToString <> "" Then
                 Shoot = ds.Tables(localTemp).Rows(i).Item(temp_shoot)
             End If
-            If ds.Tables(localTemp).Rows(i).Item(chqnumber).ToString.Length = 3 Then
+            If ds.Tables(localTemp).Rows(i).Item(chqnumber).ToString.Length <> 3 Then
             Else
                 If ds.Tables(localTemp).Rows(i).Item(temp_shecknet).ToString <> "ตัดยกคะแนน" AndAlso ds.Tables(localTemp).Rows(i).Item(temp_type).ToString <> "เลขกลับ" Then Continue For
                 If IsNumeric(ds.Tables(localTemp).Rows(i).Item(chqnumber)) And ds.Tables(localTemp).Rows(i).Item(temp_type).ToString <> "เลขกลับ" Then
@@ -92,7 +92,7 @@ Partial Public Class FrmTOP_OLD_UN
         Sort(L3down)
     End Sub
     ''' <summary>
-    ''' Any-order two-digit totals. Rows with exactly two characters are passed over. Only
+    ''' Any-order two-digit totals. Rows without exactly two characters are passed over. Only
     ''' "ตัดยกคะแนน" rows add their Bon1.
     ''' </summary>
     Sub Load2Tod()
@@ -109,7 +109,7 @@ Partial Public Class FrmTOP_OLD_UN
             If ds.Tables(localTemp).Rows(i).Item(temp_shoot).ToString <> "" Then
                 Shoot = ds.Tables(localTemp).Rows(i).Item(temp_shoot)
             End If
-            If ds.Tables(localTemp).Rows(i).Item(chqnumber).ToString.Length = 2 Then
+            If ds.Tables(localTemp).Rows(i).Item(chqnumber).ToString.Length <> 2 Then
             Else
                 If ds.Tables(localTemp).Rows(i).Item(temp_shecknet).ToString <> "ตัดยกคะแนน" Then Continue For
                 If IsNumeric(val3) Then
