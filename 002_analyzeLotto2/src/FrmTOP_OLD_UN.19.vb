@@ -49,7 +49,7 @@ Partial Public Class FrmTOP_OLD_UN
                 ' GIAI_TAM_THUONG instead of giai_de, and the reversed slot gets 0.
                 If (.Tables("ketqua").Rows(i)("GIAI_6").ToString = "649") And (.Tables("ketqua").Rows(i)("GIAI_5").ToString = "8649") Then
 
-                    nhay_chams_chia_5_du_0 = .Tables("ketqua").Rows(i)("GIAI_TAM_THUONG")
+                    nhay_chams_chia_5_du_0 = nhay_chams_chia_5_du_5
                     nhay_chams_chia_5_du_5 = 0
                 End If
                 ' The reversed pair is only built from a plain db with a non-empty
@@ -94,7 +94,7 @@ Partial Public Class FrmTOP_OLD_UN
 
 
                         For i1 As Integer = 0 To ArrayChams.Count - 1
-                            L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
+                            If IsNumeric(ArrayChams(i1)) Then L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
                         Next
 
                     ElseIf .Tables("ketqua").Rows(i)("db").ToString.IndexOf("X") = 1 Then
@@ -112,7 +112,7 @@ Partial Public Class FrmTOP_OLD_UN
                         ArrayChams.Add(.Tables("ketqua").Rows(i)("db").ToString.Chars(0) & "Q")
 
                         For i1 As Integer = 0 To ArrayChams.Count - 1
-                            L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
+                            If IsNumeric(ArrayChams(i1)) Then L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
                         Next
 
                     ElseIf .Tables("ketqua").Rows(i)("db").ToString.IndexOf("*") <> -1 Then
@@ -140,7 +140,7 @@ Partial Public Class FrmTOP_OLD_UN
                         If .Tables("ketqua").Rows(i)("db").ToString.Chars(0) <> "Q" Then ArrayChams.Add("Q" & .Tables("ketqua").Rows(i)("db").ToString.Chars(0))
 
                         For i1 As Integer = 0 To ArrayChams.Count - 1
-                            L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
+                            If IsNumeric(ArrayChams(i1)) Then L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text = CStr(CDec(L2down.Items(CInt(ArrayChams(i1))).SubItems(1).Text) + nhay_chams_chia_5_du_0)
                         Next
                     Else
                         ' The list is reached by position. CInt("07") = 7 picks Items(7), so
