@@ -22,7 +22,7 @@ Partial Public Class FrmTOP_OLD_UN
             For y As Integer = 0 To .Tables("Lotto_data").Rows.Count - 1
 
                 ' print4right is read here for every row, before the bet type is checked.
-                i2 = .Tables("Lotto_data").Rows(y).Item("print4right")
+                i2 = .Tables("Lotto_data").Rows(y).Item("print4right").ToString
                 Dim m As String = ""
                 Dim total As Decimal = 0.0
                 Dim price As Decimal = 0.0
