@@ -105,7 +105,7 @@ Partial Public Class FrmTOP_OLD_UN
     End Sub
 
     Public Sub LOAD_SEMI_3Tod()
-        PanelEx1.Text = "2 ตัวโต๊ด"
+        PanelEx1.Text = "3 ตัวโต๊ด"
         Dim dt As DataSet = data_local
         For i = 0 To dt.Tables("tb1").Rows.Count - 1
             Dim n As String = dt.Tables("tb1").Rows(i)("num3d")
@@ -137,7 +137,7 @@ Partial Public Class FrmTOP_OLD_UN
                     ' Numbers longer than three digits are split into every set of three digit
                     ' positions. Each set's digits are sorted ascending and kept once. For
                     ' example, 1234 gives 123, 124, 134 and 234.
-                    If IsNumeric(n) = True Then
+                    If IsNumeric(n) = True And dt.Tables("tb1").Rows(i)("type").ToString = "TD" Then
                         Dim nCount As New ArrayList
                         For j = 0 To n.Length - 1
                             Dim n1 As String = ""
