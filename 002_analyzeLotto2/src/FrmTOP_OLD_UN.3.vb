@@ -56,9 +56,9 @@ Partial Public Class FrmTOP_OLD_UN
         If ประเภทเลข = "3โต๊ด" Or ประเภทเลข = "ทั้งหมด" Then
             For i As Integer = 0 To L3up.Items.Count - 1
 
-                ' This loop has no blank-row check, so every row must hold numeric text; a blank
-                ' or non-numeric amount makes CDec throw, and only the Close call is inside a Try.
-                If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
+                ' This loop skips blank rows without ending the section; a non-numeric amount
+                ' makes CDec throw, and only the Close call is inside a Try.
+                If L3up.Items(i).SubItems(1).Text = "" OrElse CDec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
                 FormShowLine.RichTextBox1.Text += L3up.Items(i).SubItems(0).Text.Replace(" ", "") +
                                                     " = " + L3up.Items(i).SubItems(1).Text + vbCrLf
 
@@ -103,7 +103,7 @@ Partial Public Class FrmTOP_OLD_UN
         If ประเภทเลข = "3ด้าบ" Or ประเภทเลข = "ทั้งหมด" Then
             For i As Integer = 0 To L3down.Items.Count - 1
 
-                If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
+                If L3down.Items(i).SubItems(1).Text = "" OrElse CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
                 FormShowLine.RichTextBox1.Text += L3down.Items(i).SubItems(0).Text.Replace(" ", "") +
                                                   " = " + L3down.Items(i).SubItems(1).Text + vbCrLf
 
@@ -132,7 +132,7 @@ Partial Public Class FrmTOP_OLD_UN
         ' The value "2โต๊ด" selects the L3tod rows.
         If ประเภทเลข = "2โต๊ด" Or ประเภทเลข = "ทั้งหมด" Then
             For i As Integer = 0 To L3tod.Items.Count - 1
-                If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
+                If L3tod.Items(i).SubItems(1).Text = "" OrElse CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
 
                 FormShowLine.RichTextBox1.Text += L3tod.Items(i).SubItems(0).Text.Replace(" ", "") +
                                                   " = " + L3tod.Items(i).SubItems(1).Text + vbCrLf
