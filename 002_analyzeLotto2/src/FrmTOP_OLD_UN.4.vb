@@ -123,9 +123,9 @@ Partial Public Class FrmTOP_OLD_UN
 
             num2 = Num(i)(2)
             num3 = Num(i)(3)
-            SumNums1 += CDec(lrun)
-            SumNums2 += CDec(num2)
-            SumNums3 += CDec(num3)
+            SumNums1 += If(lrun = "", 0D, CDec(lrun))
+            SumNums2 += If(num2 = "", 0D, CDec(num2))
+            SumNums3 += If(num3 = "", 0D, CDec(num3))
             If lrun = "" Then lrun = ""
             If num2 = "" Then num2 = ""
             If num3 = "" Then num3 = ""
