@@ -52,13 +52,13 @@ Partial Public Class FrmTOP_OLD_UN
                 Lpic2D.SubItems.Add(dbNum1)
 
                 Dim Lpic3DU As ListViewItem
-                Lpic3DU = New ListViewItem(Format(i, "00"))
+                Lpic3DU = New ListViewItem(Format(i, "000"))
                 Lpic3DU.SubItems.Add(dbNum1)
                 Dim Lpic3DD As ListViewItem
-                Lpic3DD = New ListViewItem(Format(i, "00"))
+                Lpic3DD = New ListViewItem(Format(i, "000"))
                 Lpic3DD.SubItems.Add(dbNum1)
                 Dim Lpic3DT As ListViewItem
-                Lpic3DT = New ListViewItem(Format(i, "00"))
+                Lpic3DT = New ListViewItem(Format(i, "000"))
                 Lpic3DT.SubItems.Add(dbNum1)
 
                 Dim LL2U As ListViewItem
