@@ -117,7 +117,7 @@ Partial Public Class FrmTOP_OLD_UN
 
             ' False overwrites any existing file. Encoding.UTF8 writes a byte-order mark ahead of
             ' the Thai header.
-            Dim file As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+            Using file As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
             file.AutoFlush = True
 
             Dim TextBlank As String = ""
@@ -147,9 +147,9 @@ Partial Public Class FrmTOP_OLD_UN
 
                 GCheck1 = Num.Item(i)(3)
 
-                SumF3 += GCheck3
-                SumF2 += GCheck2
-                SumF1 += GCheck1
+                If GCheck3 <> "" Then SumF3 += GCheck3
+                If GCheck2 <> "" Then SumF2 += GCheck2
+                If GCheck1 <> "" Then SumF1 += GCheck1
 
                 If GCheck3 = "" Then GCheck3 = ""
                 If GCheck2 = "" Then GCheck2 = ""
@@ -167,6 +167,7 @@ Partial Public Class FrmTOP_OLD_UN
 
             ' Closing first releases the file before another program is asked to open it.
             file.Close()
+            End Using
             If MessageBox.Show("Open File", "", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
             End If
