@@ -7,7 +7,7 @@ Partial Public Class FrmTOPกระจาย
 #Region "//*-3ตัวตรง-*/"
     '---------------------------------------3ตัวตรง---------------------------------------------
     Private Sub B7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
-        If CDec(TrunUp.Text) = 0 Then
+        If TrunUp.Text.Trim() = "" OrElse CDec(TrunUp.Text) = 0 Then
             MessageBox.Show("กรุณาใส่ ตัวเลข รันอัพ", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return
         End If
@@ -97,7 +97,7 @@ Partial Public Class FrmTOPกระจาย
             Dim run_check As Integer = 0
             Dim ds_FIFO As DataSet = connect("SELECT Max(tb_data_FIFO.FIFO_item_RUN)FROM tb_data_FIFO")
             For x As Integer = 0 To ds_FIFO.Tables(0).Rows.Count - 1
-                run_check = Math.Max(run_check, ds_FIFO.Tables(0).Rows(x).Item(0))
+                If Not IsDBNull(ds_FIFO.Tables(0).Rows(x).Item(0)) Then run_check = Math.Max(run_check, ds_FIFO.Tables(0).Rows(x).Item(0))
             Next
             run_check += 1
 
