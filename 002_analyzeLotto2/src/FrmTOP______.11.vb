@@ -2,7 +2,7 @@ Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Public Sub แปลง3โต๊ด(ByVal กระจายเฉพาะเลขเบิ้ล As Boolean)
-        If CDec(T3tod.Text) = 0 Then
+        If T3tod.Text.Trim() = "" OrElse CDec(T3tod.Text) = 0 Then
             MessageBox.Show("ยอดที่ใช้ในการกระจายเลขเบิ้ลไม่ถูกต้อง", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -52,6 +52,7 @@ Partial Public Class FrmTOPกระจาย
             Dim flagCheckNumber As Boolean = True
             If กระจายเฉพาะเลขเบิ้ล = True Then
                 Dim NumberTop As String = L3tod.Items(i).SubItems(0).Text.Replace("เลขShuffle: ", "")
+                If NumberTop.Length < 3 Then Continue For
                 Dim AmountTop3 As Object = L3tod.Items(i).SubItems(1).Text
                 Dim NumA As String = NumberTop.ToString.Chars(0)
                 Dim NumB As String = NumberTop.ToString.Chars(1)
