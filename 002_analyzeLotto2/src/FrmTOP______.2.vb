@@ -40,7 +40,10 @@ Partial Public Class FrmTOPกระจาย
             Call Sort(L3tod)
             Call Sort(LrunUp)
             Call Sort(LrunDown)
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
@@ -120,14 +123,14 @@ Partial Public Class FrmTOPกระจาย
                 Lno.Items.Add(i + 1)
 
                 With L3up
-                    ' The format "00" gives "07" for 7 and "123" for 123, so the three-digit lists
-                    ' show 00 to 99 with two digits.
-                    .Items.Add(Format(i, "00"))
+                    ' The format "000" gives "007" for 7 and "123" for 123, so the three-digit lists
+                    ' show 000 to 099 with three digits.
+                    .Items.Add(Format(i, "000"))
                     .Items(i).SubItems.Add("0")
                 End With
 
                 With L3tod
-                    .Items.Add(Format(i, "00"))
+                    .Items.Add(Format(i, "000"))
                     .Items(i).SubItems.Add("0")
 
                 End With
