@@ -26,7 +26,7 @@ Partial Public Class FrmTOPกระจาย
             If dt.Tables("LottoData").Rows(i)("วิ่ง").ToString <> "" Then
                 tempprice2 = dt.Tables("LottoData").Rows(i)("วิ่ง")
             End If
-            If dt.Tables("LottoData").Rows(i)("number").ToString.Length = 2 Then
+            If dt.Tables("LottoData").Rows(i)("number").ToString.Length = 3 Then
             Else
                 ' Only rows of type บน reach the tallies below.
                 If dt.Tables("LottoData").Rows(i)("ประเภท").ToString <> "บน" Then Continue For
