@@ -67,7 +67,7 @@ Partial Public Class FrmTOPกระจาย
 
         Dim ds As DataSet = Nothing
         If CUST_ID = "" Then
-            ds = connect("SELECT * FROM tb_keepNum where Q_Date='")
+            ds = connect("SELECT * FROM tb_keepNum where Q_Date=''")
         Else
             ' Doubling single quotes keeps the ID inside the string literal.
             ds = connect("select * from tb_keepNum where Q_Date='' and LOGIN_Id='" & Replace(CUST_ID & "", "'", "''") & "' and USE_FTO_ID=0 ")
