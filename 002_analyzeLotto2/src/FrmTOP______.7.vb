@@ -2,7 +2,7 @@ Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub B1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        If CDec(T2Up.Text) = 0 Then
+        If T2Up.Text.Trim() = "" OrElse CDec(T2Up.Text) = 0 Then
             MessageBox.Show("คุณยังไม่ใส่เปอร์เซ็นการกระจาย ", "คำเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -97,7 +97,7 @@ Partial Public Class FrmTOPกระจาย
             Dim C_App As Integer = 0
             Dim tb As DataSet = connect("SELECT MAX(COUNTCLICK) AS COUNTCLICK FROM RETURN1TIPS")
             For im As Integer = 0 To tb.Tables(0).Rows.Count - 1
-                C_App = Math.Max(CDec(C_App), CDec(tb.Tables(0).Rows(im).Item("COUNTCLICK")))
+                If Not IsDBNull(tb.Tables(0).Rows(im).Item("COUNTCLICK")) Then C_App = Math.Max(CDec(C_App), CDec(tb.Tables(0).Rows(im).Item("COUNTCLICK")))
             Next
             ' One number above the highest stored COUNTCLICK marks every row of this batch, and it
             ' is handed back through IS_กระจาย.
