@@ -3,10 +3,6 @@ Imports MySql.Data.MySqlClient
 Imports System.IO
 Partial Public Class FrmTOP_laos
     Inherits DevComponents.DotNetBar.Office2007Form
-    ''' <summary>
-    ''' No branch sets a return value, so the Function returns False and each key also goes on to
-    ''' normal handling.
-    ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Windows.Forms.Keys.F1 Then
             PrintALL()
@@ -81,6 +77,7 @@ Partial Public Class FrmTOP_laos
                 ' Passing False overwrites any existing file. UTF-8 keeps the Thai header and
                 ' total label readable.
                 Dim SW As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+                Try
                 ' Each line is written through as soon as it is produced.
                 SW.AutoFlush = True
                 Dim lastnumber As String = ""
@@ -109,13 +106,13 @@ Partial Public Class FrmTOP_laos
                     N3F = Num.Item(I)(5)
                     N4 = Num.Item(I)(6)
                     N4TOP = Num.Item(I)(7)
-                    Row2 += CDec(N2F)
-                    Row3 += CDec(N2B)
-                    Row3T += CDec(N3)
-                    Row3F += CDec(N3T)
-                    Row4 += CDec(N3F)
-                    Row4TOP += CDec(N4)
-                    RowPrice += CDec(N4TOP)
+                    Row2 += SlotDec(N2F)
+                    Row3 += SlotDec(N2B)
+                    Row3T += SlotDec(N3)
+                    Row3F += SlotDec(N3T)
+                    Row4 += SlotDec(N3F)
+                    Row4TOP += SlotDec(N4)
+                    RowPrice += SlotDec(N4TOP)
                     ' Untouched slots still hold the placeholder. Blanking them makes those cells
                     ' print empty.
                     If N2F = "--------" Then N2F = ""
@@ -136,7 +133,9 @@ Partial Public Class FrmTOP_laos
                 SW.WriteLine(" รวม " & Row2 & " " & Row3 & " " & Row3T & " " & Row3F & " " & Row4 & " " & Row4TOP & " " & RowPrice & "")
                 ' Closed before the prompt so the file is complete and released when another
                 ' program opens it.
-                SW.Close()
+                Finally
+                    SW.Close()
+                End Try
                 If MessageBox.Show("เปิดไฟล์เลย ใช่หรือไม่?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = System.Windows.Forms.DialogResult.Yes Then
                     ' Opens the file with whatever program Windows associates with its extension.
                     System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
@@ -154,7 +153,10 @@ Partial Public Class FrmTOP_laos
 
         ElseIf keyData = Windows.Forms.Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
     ''' <summary>
     ''' Adds a stake to the first row whose key matches NN exactly. A number with no matching key is
@@ -165,29 +167,34 @@ Partial Public Class FrmTOP_laos
             ' The match is on the exact string, so "05" only reaches the two-digit row and "005"
             ' only the three-digit row.
             If CStr(Num.Item(i)(0)) = NN Then
-                ' Ntype picks the slot: "4"→1, "4T"→2, "3"→3, "3T"→4, "3F"→5, "2F"→6, "2B"→7. An
+                ' Ntype picks the slot: "2F"→1, "2B"→2, "3"→3, "3T"→4, "3F"→5, "4"→6, "4T"→7. An
                 ' unknown type changes nothing, but the loop still stops at the matched row.
                 If Ntype = "4" Then
                     ' The slot's text is converted, the stake is added, and the sum is stored
                     ' back, so repeated bets on one number accumulate.
-                    Num.Item(i)(1) = CDec(Num.Item(i)(1)) + Nprice
+                    Num.Item(i)(6) = SlotDec(Num.Item(i)(6)) + Nprice
                 ElseIf Ntype = "4T" Then
-                    Num.Item(i)(2) = CDec(Num.Item(i)(2)) + Nprice
+                    Num.Item(i)(7) = SlotDec(Num.Item(i)(7)) + Nprice
                 ElseIf Ntype = "3" Then
-                    Num.Item(i)(3) = CDec(Num.Item(i)(3)) + Nprice
+                    Num.Item(i)(3) = SlotDec(Num.Item(i)(3)) + Nprice
                 ElseIf Ntype = "3T" Then
-                    Num.Item(i)(4) = CDec(Num.Item(i)(4)) + Nprice
+                    Num.Item(i)(4) = SlotDec(Num.Item(i)(4)) + Nprice
                 ElseIf Ntype = "3F" Then
-                    Num.Item(i)(5) = CDec(Num.Item(i)(5)) + Nprice
+                    Num.Item(i)(5) = SlotDec(Num.Item(i)(5)) + Nprice
                 ElseIf Ntype = "2F" Then
-                    Num.Item(i)(6) = CDec(Num.Item(i)(6)) + Nprice
+                    Num.Item(i)(1) = SlotDec(Num.Item(i)(1)) + Nprice
                 ElseIf Ntype = "2B" Then
-                    Num.Item(i)(7) = CDec(Num.Item(i)(7)) + Nprice
+                    Num.Item(i)(2) = SlotDec(Num.Item(i)(2)) + Nprice
                 End If
 
                 Exit Sub
             End If
         Next
     End Sub
+
+    Private Function SlotDec(ByVal s As Object) As Decimal
+        If CStr(s) = "--------" Then Return 0
+        Return CDec(s)
+    End Function
 
 End Class
