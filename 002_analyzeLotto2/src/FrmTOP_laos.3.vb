@@ -256,7 +256,7 @@ Partial Public Class FrmTOP_laos
                 Dim K2INP As Decimal = 0
                 Dim K2YEKE As Decimal = 0
                 ' Last three digits, e.g. "1234" gives "234".
-                KEY2 = KEY2(1) & KEY2(2) & KEY2(3)
+                If KEY2.Length = 4 Then KEY2 = KEY2(1) & KEY2(2) & KEY2(3)
                 If .Tables("data_query").Rows(I).Item("INPUT").ToString <> "" Then K2INP = .Tables("data_query").Rows(I).Item("INPUT")
                 If .Tables("data_query").Rows(I).Item("YEKE").ToString <> "" Then K2YEKE = .Tables("data_query").Rows(I).Item("YEKE")
 
@@ -284,7 +284,7 @@ Partial Public Class FrmTOP_laos
                 Dim K2YEKE As Decimal = 0
                 ' Last three digits passed through SortStringLaos. Entries with the same resulting
                 ' key add into one L3todd row.
-                KEY2 = SortStringLaos(KEY2(1) & KEY2(2) & KEY2(3))
+                If KEY2.Length = 4 Then KEY2 = SortStringLaos(KEY2(1) & KEY2(2) & KEY2(3))
                 If .Tables("data_query").Rows(I).Item("INPUT").ToString <> "" Then K2INP = .Tables("data_query").Rows(I).Item("INPUT")
                 If .Tables("data_query").Rows(I).Item("YEKE").ToString <> "" Then K2YEKE = .Tables("data_query").Rows(I).Item("YEKE")
                 If .Tables("data_query").Rows(I).Item("NUM").ToString.Length <> 4 Then
@@ -311,7 +311,7 @@ Partial Public Class FrmTOP_laos
                 Dim K2INP As Decimal = 0
                 Dim K2YEKE As Decimal = 0
                 ' First three digits, e.g. "1234" gives "123".
-                KEY2 = KEY2(0) & KEY2(1) & KEY2(2)
+                If KEY2.Length = 4 Then KEY2 = KEY2(0) & KEY2(1) & KEY2(2)
                 If .Tables("data_query").Rows(I).Item("INPUT").ToString <> "" Then K2INP = .Tables("data_query").Rows(I).Item("INPUT")
                 If .Tables("data_query").Rows(I).Item("YEKE").ToString <> "" Then K2YEKE = .Tables("data_query").Rows(I).Item("YEKE")
 
