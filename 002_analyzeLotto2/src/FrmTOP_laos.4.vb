@@ -57,9 +57,9 @@ Partial Public Class FrmTOP_laos
                 Dim TopSum As Decimal = 0
                 Dim ToodSum As Decimal = 0
 
-                ' Runs before the length test, so every sendTo_num must have at least four
-                ' characters or Chars throws.
-                num = num.Chars(2) & num.Chars(3)
+                ' Takes the last two digits only from four-character numbers; shorter ones are
+                ' skipped by the length test below.
+                If num.Length = 4 Then num = num.Chars(2) & num.Chars(3)
                 If .Tables("tb_SendTo").Rows(j).Item("_บน").ToString <> "" Then TopSum = .Tables("tb_SendTo").Rows(j).Item("_บน")
                 If .Tables("tb_SendTo").Rows(j).Item("_ล่าง").ToString <> "" Then ToodSum = .Tables("tb_SendTo").Rows(j).Item("_ล่าง")
                 If .Tables("tb_SendTo").Rows(j).Item("sendTo_num").ToString.Length <> 4 Then
