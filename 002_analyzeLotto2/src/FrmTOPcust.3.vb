@@ -40,7 +40,7 @@ Partial Public Class FrmTOPcust
                 ' For this row type, r_price2 becomes the price added at the number itself, and
                 ' clearing price2 keeps it from being added a second time at the reversal.
                 If .Tables("i_entitle").Rows(i)("lname").ToString = "ข" And .Tables("i_entitle").Rows(i)("shortname").ToString = "ค" Then
-                    price1 = .Tables("i_entitle").Rows(i)("r_price2")
+                    price1 = price2
                     price2 = 0
                 End If
                 ' numsub is the name reversed, e.g. "12" gives "21", and receives price2. It is
