@@ -81,9 +81,8 @@ Partial Public Class FrmTOPcust
         For I = 0 To L2up.Items.Count - 1
             ' A row with an empty number column is left out of both the sum and the highlight.
             If L2up.Items(I).SubItems(0).Text <> "" Then
-                ' CInt rounds each amount half to even before adding it, so 12.5 adds 12 and 13.5
-                ' adds 14. The cell text keeps its decimals.
-                ANS += CInt(L2up.Items(I).SubItems(1).Text)
+                ' CDec adds each amount with its decimals, as the cell text holds them.
+                ANS += CDec(L2up.Items(I).SubItems(1).Text)
                 ' The test is strictly greater, so an amount equal to the limit is not
                 ' highlighted. An empty or non-numeric limit box makes CDec throw.
                 If CInt(L2up.Items(I).SubItems(1).Text) > CDec(Keep2Up.Text) Then
@@ -96,7 +95,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To L2down.Items.Count - 1
             If L2down.Items(I).SubItems(0).Text <> "" Then
-                ANS2 += CInt(L2down.Items(I).SubItems(1).Text)
+                ANS2 += CDec(L2down.Items(I).SubItems(1).Text)
                 If CInt(L2down.Items(I).SubItems(1).Text) > CDec(Keep2Down.Text) Then
                     L2down.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2down.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -106,7 +105,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To L3up.Items.Count - 1
             If L3up.Items(I).SubItems(0).Text <> "" Then
-                AN3 += CInt(L3up.Items(I).SubItems(1).Text)
+                AN3 += CDec(L3up.Items(I).SubItems(1).Text)
                 If CInt(L3up.Items(I).SubItems(1).Text) > CDec(Keep3Up.Text) Then
                     L3up.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3up.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -116,7 +115,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To L3down.Items.Count - 1
             If L3down.Items(I).SubItems(0).Text <> "" Then
-                AN4 += CInt(L3down.Items(I).SubItems(1).Text)
+                AN4 += CDec(L3down.Items(I).SubItems(1).Text)
                 If CInt(L3down.Items(I).SubItems(1).Text) > CDec(Keep3Down.Text) Then
                     L3down.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3down.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -126,7 +125,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To L2tod.Items.Count - 1
             If L2tod.Items(I).SubItems(0).Text <> "" Then
-                ANS2tod += CInt(L2tod.Items(I).SubItems(1).Text)
+                ANS2tod += CDec(L2tod.Items(I).SubItems(1).Text)
                 If CInt(L2tod.Items(I).SubItems(1).Text) > CDec(Keep2tod.Text) Then
                     L2tod.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2tod.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -136,7 +135,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To L3tod.Items.Count - 1
             If L3tod.Items(I).SubItems(0).Text <> "" Then
-                AN3tod += CInt(L3tod.Items(I).SubItems(1).Text)
+                AN3tod += CDec(L3tod.Items(I).SubItems(1).Text)
                 If CInt(L3tod.Items(I).SubItems(1).Text) > CDec(Keep3tod.Text) Then
                     L3tod.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3tod.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -146,7 +145,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(I).SubItems(0).Text <> "" Then
-                ANSRunUp += CInt(LrunUp.Items(I).SubItems(1).Text)
+                ANSRunUp += CDec(LrunUp.Items(I).SubItems(1).Text)
                 If CInt(LrunUp.Items(I).SubItems(1).Text) > CDec(KeepRunUp.Text) Then
                     LrunUp.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunUp.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -156,7 +155,7 @@ Partial Public Class FrmTOPcust
         Next
         For I = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(I).SubItems(0).Text <> "" Then
-                ANSRunDown += CInt(LrunDown.Items(I).SubItems(1).Text)
+                ANSRunDown += CDec(LrunDown.Items(I).SubItems(1).Text)
                 If CInt(LrunDown.Items(I).SubItems(1).Text) > CDec(KeepRunDown.Text) Then
                     LrunDown.Items(I).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunDown.Items(I).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
