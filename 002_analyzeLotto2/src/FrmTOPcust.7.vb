@@ -127,7 +127,7 @@ Partial Public Class FrmTOPcust
         Next
 
         ' Single quotes in the ID are doubled so the value is compared as a literal.
-        Dim da As DataSet = connect("SELECT CUST_ID,CUST_NAME,CUST_LOCATION FROM TAB_CUST WHERE   ID='" & Replace(SELECT_CUST_ID, "'", "''") & "'")
+        Dim da As DataSet = connect("SELECT CUST_ID,CUST_NAME,CUST_LOCATION,CUST_GRP FROM TAB_CUST WHERE   ID='" & Replace(SELECT_CUST_ID, "'", "''") & "'")
         Dim cName As String = ""
         Dim cLocal As String = ""
         Dim cGrp As String = ""
@@ -142,7 +142,7 @@ Partial Public Class FrmTOPcust
             ' The arguments take the three-up pair (5, 6) before the two-down pair (3, 4). This
             ' follows the row's column order, not the slot order. The date is passed twice, once
             ' in each format.
-            data_local.Data_SEND_ALL.AddData_SEND_ALLRow("SELECT * FROM TAB_CUST WHERE   ID LIKE '%" & SELECT_CUST, list(i)(0), list(i)(1), list(i)(2), list(i)(5), list(i)(6), list(i)(3), list(i)(4), list(i)(7), list(i)(8), list(i)(9), list(i)(10), list(i)(11), list(i)(12), list(i)(13), list(i)(14), list(i)(15), list(i)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, cName, cLocal, "", cGrp, Format(DateTime.Now, "yyyy-MM-dd"), Format(DateTime.Now, "yyyy/MM/dd"), T1.Text, TRUN.Text)
+            data_local.Data_SEND_ALL.AddData_SEND_ALLRow(SELECT_CUST, list(i)(0), list(i)(1), list(i)(2), list(i)(5), list(i)(6), list(i)(3), list(i)(4), list(i)(7), list(i)(8), list(i)(9), list(i)(10), list(i)(11), list(i)(12), list(i)(13), list(i)(14), list(i)(15), list(i)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, cName, cLocal, "", cGrp, Format(DateTime.Now, "yyyy-MM-dd"), Format(DateTime.Now, "yyyy/MM/dd"), T1.Text, TRUN.Text)
         Next
         ' Any open print form is closed first, because ShowDialog cannot be called on a form that
         ' is already shown.
