@@ -11,7 +11,10 @@ Partial Public Class FrmTOPcust
             PrintALL()
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         ' Marking the wheel event handled stops the list's own scrolling, so only the keystrokes
@@ -55,29 +58,29 @@ Partial Public Class FrmTOPcust
     End Sub
     Public Sub Run()
         ' Every list gets 1000 rows so that row n lines up across all lists and with Lno, which
-        ' shows n + 1. Example: n = 5 gives Lno "6", L3up "05" and L2up "005".
+        ' shows n + 1. Example: n = 5 gives Lno "6", L3up "005" and L2up "05".
         For n As Integer = 0 To 999
             If n <= 99 Then
                 Lno.Items.Add(n + 1)
-                L3up.Items.Add(Format((n), "00"))
+                L3up.Items.Add(Format((n), "000"))
                 ' The empty subitem is column 1, the amount column that Sort orders by.
                 L3up.Items(n).SubItems.Add("")
-                L3down.Items.Add(Format((n), "00"))
+                L3down.Items.Add(Format((n), "000"))
                 L3down.Items(n).SubItems.Add("")
-                L3tod.Items.Add(Format((n), "00"))
+                L3tod.Items.Add(Format((n), "000"))
                 L3tod.Items(n).SubItems.Add("")
 
 
                 Dim L2upNum As Integer = L2up.Items.Count
-                L2up.Items.Add(Format((n), "000"))
+                L2up.Items.Add(Format((n), "00"))
                 L2up.Items(n).SubItems.Add("")
 
                 Dim L2downNum As Integer = L2down.Items.Count
-                L2down.Items.Add(Format((n), "000"))
+                L2down.Items.Add(Format((n), "00"))
                 L2down.Items(n).SubItems.Add("")
 
                 Dim L2todNum As Integer = L2tod.Items.Count
-                L2tod.Items.Add(Format((n), "000"))
+                L2tod.Items.Add(Format((n), "00"))
                 L2tod.Items(n).SubItems.Add("")
             Else
                 Lno.Items.Add(n + 1)
