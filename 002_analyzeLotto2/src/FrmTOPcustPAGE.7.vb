@@ -120,7 +120,7 @@ Partial Public Class FrmTOPcustPAGE
 
 #Region "run3Up"
     Sub Load3Tod()
-        PanelEx1.Text = "2 ตัว โต๊ด"
+        PanelEx1.Text = "3 ตัว โต๊ด"
         Dim ds As DataSet = data_local
         Dim e As Integer
         For e = 0 To ds.Tables(mydata).Rows.Count - 1
