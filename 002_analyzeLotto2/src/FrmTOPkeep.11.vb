@@ -10,7 +10,7 @@ Partial Public Class FrmTOPkeep
         ' Rows from an earlier run are cleared so they do not print again with this report.
         data_local.Data_SEND_ALL.Rows.Clear()
         'ข้อมูลบนหัว
-        Dim dsdata As DataSet = connect("SELECT PR_Name  From T_print WHERE status_print='1' AND PR_type='N'")
+        Dim dsdata As DataSet = connect("SELECT PR_Name,PR_name1,PR_name2,PR_name3  From T_print WHERE status_print='1' AND PR_type='N'")
         ' Only the first row of T_setppayrate is read. All rates are percentages used by the
         ' divide by 100 below.
         Dim dspaymaxrate As DataSet = connect("SELECT PAY_Rate,PAY_up1,PAY_front_down,PAY_down1_2,PAY_run_up,PAY_run_down From T_setppayrate")
@@ -167,6 +167,7 @@ Partial Public Class FrmTOPkeep
         rc = 0
         For i = 0 To L3down.Items.Count - 1
             If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
+            rc = rc + 1
             rateNOW2 = rateNOW2 + Cdec2(L3down.Items(i).SubItems(1).Text, False)
             Drate2 = Math.Ceiling(((rateNOW2 * number_lot) / 100))
             data_local.Data_SEND_ALL.AddData_SEND_ALLRow("เลข 3 ล่าง", Format(Total_Up, "00,000,000"), L3down.Items(i).SubItems(0).Text.Replace(":", ""), L3down.Items(i).SubItems(1).Text, rateNOW2, Drate2, (rateNOW2 - Drate2), number_lot, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "3 ล่าง", max_lot, dsdata.Tables(0).Rows(0)("PR_Name"), dsdata.Tables(0).Rows(0)("PR_name1"), dsdata.Tables(0).Rows(0)("PR_name2"), dsdata.Tables(0).Rows(0)("PR_name3"), Format(DateTime.Now, "dd/MM/yyyy"), Format(DateTime.Now, "hh:mm:ss"), Format(Total_Gweb, "00,000,000"), Format(Total_Num_Total, "00,000,000"))
@@ -200,6 +201,7 @@ Partial Public Class FrmTOPkeep
         rc = 0
         For i = 0 To L3tod.Items.Count - 1
             If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
+            rc = rc + 1
             rateNOW2 = rateNOW2 + Cdec2(L3tod.Items(i).SubItems(1).Text, False)
             Drate2 = Math.Ceiling(((rateNOW2 * number_lot) / 100))
             data_local.Data_SEND_ALL.AddData_SEND_ALLRow("เลข 3 ตั๋ว", Format(Total_Up, "00,000,000"), L3tod.Items(i).SubItems(0).Text.Replace(":", ""), L3tod.Items(i).SubItems(1).Text, rateNOW2, Drate2, (rateNOW2 - Drate2), number_lot, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "3 ตั๋ว", max_lot, dsdata.Tables(0).Rows(0)("PR_Name"), dsdata.Tables(0).Rows(0)("PR_name1"), dsdata.Tables(0).Rows(0)("PR_name2"), dsdata.Tables(0).Rows(0)("PR_name3"), Format(DateTime.Now, "dd/MM/yyyy"), Format(DateTime.Now, "hh:mm:ss"), Format(Total_Gweb, "00,000,000"), Format(Total_Num_Total, "00,000,000"))
