@@ -84,12 +84,12 @@ Partial Public Class FrmTOPkeep
                 Dim item As New ListViewItem(N + 1)
 
                 ' Format with "00" pads only to two digits: 7 gives "07" and 123 gives "123".
-                ' Three-digit labels below 100 therefore also show two digits.
-                Dim itemTodL3up As New ListViewItem(Format(N, "00"))
+                ' Three-digit labels below 100 therefore use "000" to show three digits.
+                Dim itemTodL3up As New ListViewItem(Format(N, "000"))
                 itemTodL3up.SubItems.Add("*")
-                Dim itemTodL3down As New ListViewItem(Format(N, "00"))
+                Dim itemTodL3down As New ListViewItem(Format(N, "000"))
                 itemTodL3down.SubItems.Add("*")
-                Dim itemTodL3tod As New ListViewItem(Format(N, "00"))
+                Dim itemTodL3tod As New ListViewItem(Format(N, "000"))
                 itemTodL3tod.SubItems.Add("*")
 
                 Dim itemTodL2up As New ListViewItem(Format(N, "00"))
