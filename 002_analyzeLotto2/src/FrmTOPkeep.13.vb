@@ -43,7 +43,7 @@ Partial Public Class FrmTOPkeep
                     ' ten fixed numbers listed below.
                     If data_local.Tables(tb_tmp).Rows(x).Item(tb_tmp_rand).ToString = demo_2double Then
                         L2Items = New ArrayList
-                        L2Items.Add(type_2upDn)
+                        L2Items.Add(demo_2upDn_run_number & demo_2upDn_run_number)
                         L2Items.Add(demo_2upDn_run_number & "1")
                         L2Items.Add(demo_2upDn_run_number & "2")
                         L2Items.Add(demo_2upDn_run_number & "3")
