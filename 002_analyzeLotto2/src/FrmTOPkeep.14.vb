@@ -37,7 +37,7 @@ Partial Public Class FrmTOPkeep
                     ElseIf .Tables(0).Rows(i)(16).ToString = "y" And .Tables(0).Rows(i)(18).ToString <> "4" Then
                         GoTo fbc1
                     ElseIf .Tables(0).Rows(i)(16).ToString = "y" And .Tables(0).Rows(i)(18).ToString = "4" Then
-                        xluck1 = .Tables(0).Rows(i)(3)
+                        xluck1 = xluck2
                         xluck2 = 0
                     End If
 
@@ -101,7 +101,7 @@ Partial Public Class FrmTOPkeep
                         For i2 = 0 To a.Count - 1
                             L2down.Items(CInt(a(i2))).SubItems(1).Text = CDec(L2down.Items(CInt(a(i2))).SubItems(1).Text) + xluck1
                         Next
-                    ElseIf .Tables(0).Rows(i)(1).ToString.IndexOf("AA") <> -1 Then
+                    ElseIf .Tables(0).Rows(i)(1).ToString.IndexOf("AA") <> -1 And IsNumeric(.Tables(0).Rows(i)(1).ToString.Chars(0)) Then
 
                         Dim a As New ArrayList
                         a.Add(.Tables(0).Rows(i)(1).ToString.Chars(0) & "0")
