@@ -32,7 +32,7 @@ Partial Public Class FrmTOPkeep
         End If
         If ok3down = True Then
             a += 1
-            s = s.Replace("ตอง3", ColorL3down)
+            s = s.Replace("ตอง4", ColorL3down)
         End If
         If ok2tod = True Then
             a += 1
@@ -126,8 +126,8 @@ Partial Public Class FrmTOPkeep
 
     ''' <summary>
     ''' Adds to each number's kept amount its cut share of bets not yet cut, won or given an IDCUT,
-    ''' grouped per id and NEW_ROUND. For example, SUM(PRICE) 333 at persentcut 10 gives ROUND(33.3)
-    ''' = 33.
+    ''' grouped per id, TYPECUT and NEW_ROUND. For example, SUM(PRICE) 333 at persentcut 10 gives
+    ''' ROUND(33.3) = 33.
     ''' </summary>
     Sub LoadKEEP_AFTER() 'ตัดเก็บทันที
         Dim ds As DataSet
@@ -149,10 +149,10 @@ Partial Public Class FrmTOPkeep
         ' containing the text is included.
         If CUST_ID = "" Then
 
-            ds = connect("SELECT id , ROUND((SUM( PRICE )*persentcut)/100)  as PRICE, PERSENTCUT, TYPECUT,NEW_ROUND from  " + DBN + ".TRANS_HEADER WHERE IDCUT='' AND CUT='N' AND WIN='' GROUP BY id,NEW_ROUND order by id")
+            ds = connect("SELECT id , ROUND((SUM( PRICE )*persentcut)/100)  as PRICE, PERSENTCUT, TYPECUT,NEW_ROUND from  " + DBN + ".TRANS_HEADER WHERE IDCUT='' AND CUT='N' AND WIN='' GROUP BY id,TYPECUT,NEW_ROUND order by id")
 
         Else
-            ds = connect("SELECT id , ROUND((SUM( PRICE )*persentcut)/100)  as PRICE, PERSENTCUT, TYPECUT,NEW_ROUND from  " + DBN + ".TRANS_HEADER WHERE IDCUT='' AND CUT='N' AND WIN='' AND CUST_ID like '%" & CStr(CUST_ID).Replace("\", "\\").Replace("'", "''") & "%'   GROUP BY id,NEW_ROUND order by id")
+            ds = connect("SELECT id , ROUND((SUM( PRICE )*persentcut)/100)  as PRICE, PERSENTCUT, TYPECUT,NEW_ROUND from  " + DBN + ".TRANS_HEADER WHERE IDCUT='' AND CUT='N' AND WIN='' AND CUST_ID like '%" & CStr(CUST_ID).Replace("\", "\\").Replace("'", "''") & "%'   GROUP BY id,TYPECUT,NEW_ROUND order by id")
 
         End If
 
