@@ -64,9 +64,9 @@ Partial Public Class FrmTOPkeep
             ElseIf dsQUERY.Tables(0).Rows(i)("btype") = "L3tod" Then
                 L3tod.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text = CDec(L3tod.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text) - CDec(dsQUERY.Tables(0).Rows(i)("bet"))
             ElseIf dsQUERY.Tables(0).Rows(i)("btype") = "Lrundown" Then
-                LrunUp.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text = CDec(LrunUp.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text) - CDec(dsQUERY.Tables(0).Rows(i)("bet"))
-            ElseIf dsQUERY.Tables(0).Rows(i)("btype") = "Lrunup" Then
                 LrunDown.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text = CDec(LrunDown.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text) - CDec(dsQUERY.Tables(0).Rows(i)("bet"))
+            ElseIf dsQUERY.Tables(0).Rows(i)("btype") = "Lrunup" Then
+                LrunUp.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text = CDec(LrunUp.Items(CInt(dsQUERY.Tables(0).Rows(i)("keepcount"))).SubItems(1).Text) - CDec(dsQUERY.Tables(0).Rows(i)("bet"))
             End If
         Next
     End Sub
