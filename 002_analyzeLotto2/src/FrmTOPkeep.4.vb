@@ -36,7 +36,7 @@ Partial Public Class FrmTOPkeep
                 ' For OO rows with KP2U2 "BO", the stake comes from BN instead of BT, and the
                 ' reversed number gets nothing added.
                 If dt.Tables("Data").Rows(i).Item("KP2U").ToString = "OO" And dt.Tables("Data").Rows(i).Item("KP2U2").ToString = "BO" Then
-                    bath12 = dt.Tables("Data").Rows(i).Item("BN")
+                    bath12 = bath34
                     bath34 = 0
                 End If
 
