@@ -189,6 +189,7 @@ Partial Public Class FrmTOPkeep
             ' the Thai header.
             sSavedFile = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
             sSavedFile.AutoFlush = True
+            Try
 
             Dim Ss As String = ""
             sSavedFile.WriteLine("เลข,รายการขาย,บน,ล่าง,โต๊ด,หมายเหตุ")
@@ -206,9 +207,9 @@ Partial Public Class FrmTOPkeep
                 _2upS = Num(index)(1)
                 _2downS = Num(index)(2)
                 _2todS = Num(index)(3)
-                ssstotal += CDec(_2upS)
-                ssstotalUP += CDec(_2downS)
-                ssstotalTOD += CDec(_2todS)
+                ssstotal += If(_2upS = "", 0D, CDec(_2upS))
+                ssstotalUP += If(_2downS = "", 0D, CDec(_2downS))
+                ssstotalTOD += If(_2todS = "", 0D, CDec(_2todS))
                 If _2upS = "" Then _2upS = ""
                 If _2downS = "" Then _2downS = ""
                 If _2todS = "" Then _2todS = ""
@@ -224,7 +225,9 @@ Partial Public Class FrmTOPkeep
             sSavedFile.WriteLine("," & ssstotal & "," & ssstotalUP & "," & ssstotalTOD & "," & ssstotal + ssstotalUP + ssstotalTOD)
             ' The writer is closed before Process.Start, so the file is released when the
             ' associated program opens it.
-            sSavedFile.Close()
+            Finally
+                sSavedFile.Close()
+            End Try
             If MessageBox.Show("ตรวจสอบ เลือกเลข" & vbCrLf & vbCrLf & "ข้อความจะถูกส่งไปยังเครื่องพิมพ์ เพื่อพิมพ์ออกมา." & vbCrLf & vbCrLf & "คุณยังไม่ได้พิมพ์จริง!", "  การแจ้งเตือน   ", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 Process.Start(SaveFileDialog1.FileName)
             End If
@@ -252,7 +255,10 @@ Partial Public Class FrmTOPkeep
             Sort(LrunUp)
             Sort(LrunDown)
 
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
 End Class
