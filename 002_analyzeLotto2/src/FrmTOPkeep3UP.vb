@@ -101,10 +101,11 @@ Partial Public Class FrmTOPkeep
                             Dim _chin As String = data_le.Tables("v_lotto").Rows(i).Item("TOP3UP")
                             Dim ii As Integer = 0
                             While ii < 1000
-                                ' Format pads to four digits, and CInt later drops the extra zero,
-                                ' so "0042" still lands on item 42. A nonzero digit matches 271
-                                ' numbers, every one from 000 to 999 that contains it.
-                                If Format(ii, "0000").ToString().IndexOf(_chin) <> -1 Then
+                                ' The test pads to three digits, so any digit, zero too, matches
+                                ' the 271 numbers from 000 to 999 that contain it. The list keeps
+                                ' four digits, and CInt later drops the extra zero, so "0042"
+                                ' still lands on item 42.
+                                If Format(ii, "000").ToString().IndexOf(_chin) <> -1 Then
                                     Dim pp3bt As Boolean = False
                                     For j = 0 To arryTOP4UP.Count - 1
                                         If arryTOP4UP.Item(j) = Format(ii, "0000").ToString Then
