@@ -120,9 +120,9 @@ Partial Public Class FrmTOPwin
         Dim refsend = ""
         ' Any non-empty winMode switches to copy mode, whatever its value.
         If winMode <> "" Then
-            ' winCid is escaped for SQL but is still used as a REGEXP pattern, so it can match
-            ' more than one cid. Only the lowest matching cid supplies tab and sube.
-            dsp = connect("select cid,tab,sube from mailserver where cid REGEXP '" & MySqlHelper.EscapeString(winCid) & "' group by cid order by cid asc")
+            ' winCid is escaped for SQL and compared exactly, so only its own cid supplies
+            ' tab and sube.
+            dsp = connect("select cid,tab,sube from mailserver where cid = '" & MySqlHelper.EscapeString(winCid) & "' group by cid order by cid asc")
             ' If nothing matches, RefNo, tabs and refsend stay "" and the copy label still prints.
             If Not dsp.Tables(0).Rows.Count = 0 Then
                 RefNo = winCid
