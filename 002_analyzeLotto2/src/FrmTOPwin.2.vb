@@ -19,13 +19,15 @@ Partial Public Class FrmTOPwin
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' F1 prints and Escape closes the form. Other keys get no handling here.
+        ' F1 prints and Escape closes the form. Other keys go on to the base handling.
         If keyData = Keys.F1 Then
             PrintALL()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
@@ -147,15 +149,15 @@ Partial Public Class FrmTOPwin
                     .Items.Add(a + 1)
                 End With
                 With L3up
-                    .Items.Add(Format(a, "00"))
+                    .Items.Add(Format(a, "000"))
                     .Items(a).SubItems.Add(My.Resources.Zero)
                 End With
                 With L3down
-                    .Items.Add(Format(a, "00"))
+                    .Items.Add(Format(a, "000"))
                     .Items(a).SubItems.Add(My.Resources.Zero)
                 End With
                 With L3tod
-                    .Items.Add(Format(a, "00"))
+                    .Items.Add(Format(a, "000"))
                     .Items(a).SubItems.Add(My.Resources.Zero)
                 End With
                 With L2up
