@@ -34,7 +34,7 @@ Partial Public Class FrmTOPwin
                     ' For these rows the lop_2todp amount is the main stake. The second stake is
                     ' zeroed, so the reversed number gets nothing extra.
                     If .Tables("result_number").Rows(Row)(LottoModule.case_type2).ToString = LottoModule.bHead And .Tables("result_number").Rows(Row)("lqrun_v2").ToString = "กลับ" Then
-                        gan_val2up = .Tables("result_number").Rows(Row)("lop_2todp")
+                        gan_val2up = gan_val2tod
                         gan_val2tod = 0
                     End If
                     ' The reversed key swaps the digits, so "37" gives "73". It is built only when
