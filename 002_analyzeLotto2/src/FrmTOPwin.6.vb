@@ -35,7 +35,7 @@ Partial Public Class FrmTOPwin
                         If IsNumeric(.Tables(tb_Lotto).Rows(i)(fpd)) And .Tables(tb_Lotto).Rows(i)(Cmm).ToString = W3 Then
                             L3down.Items(CInt(row_vl)).SubItems(1).Text = CDec(L3down.Items(CInt(row_vl)).SubItems(1).Text) + row_B
                         End If
-                        If .Tables(tb_Lotto).Rows(i)(Cmm).ToString = W3d And row_C <> 0 Then
+                        If IsNumeric(row_vl) And .Tables(tb_Lotto).Rows(i)(Cmm).ToString = W3d And row_C <> 0 Then
                             Dim Pri_Num As Decimal = 0
                             Dim boll_3d As Boolean = False
                             Dim f1 As String = row_vl(0)
@@ -75,7 +75,7 @@ Partial Public Class FrmTOPwin
                                 L3down.Items(CInt(ar_list(k))).SubItems(1).Text = CDec(L3down.Items(CInt(ar_list(k))).SubItems(1).Text) + row_C
                             Next
                         End If
-                        If .Tables(tb_Lotto).Rows(i)(Cmm).ToString = W3 And row_C <> 0 Then L3down.Items(CInt(row_vl)).SubItems(1).Text = CDec(L3down.Items(CInt(row_vl)).SubItems(1).Text) + row_C
+                        If IsNumeric(row_vl) And .Tables(tb_Lotto).Rows(i)(Cmm).ToString = W3 And row_C <> 0 Then L3down.Items(CInt(row_vl)).SubItems(1).Text = CDec(L3down.Items(CInt(row_vl)).SubItems(1).Text) + row_C
                     End If
                 End If
             Next
