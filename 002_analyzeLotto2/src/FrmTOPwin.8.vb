@@ -220,45 +220,45 @@ Partial Public Class FrmTOPwin
         Dim TRUNSUM As Decimal = 0
         Dim TRUNDownSUM As Decimal = 0
         For idx = 0 To L2up.Items.Count - 1
-            ' Rows with an empty first column are skipped. CInt rounds the stake in the second
-            ' column to a whole number and throws on text that is not numeric.
+            ' Rows with an empty first column are skipped. CDec reads the stake in the second
+            ' column as a decimal and throws on text that is not numeric.
             If L2up.Items(idx).SubItems(0).Text <> "" Then
-                T2UPSUM = Decimal.Add(T2UPSUM, CInt(L2up.Items(idx).SubItems(1).Text))
+                T2UPSUM = Decimal.Add(T2UPSUM, CDec(L2up.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To L2down.Items.Count - 1
             If L2down.Items(idx).SubItems(0).Text <> "" Then
-                T2DownSUM = Decimal.Add(T2DownSUM, CInt(L2down.Items(idx).SubItems(1).Text))
+                T2DownSUM = Decimal.Add(T2DownSUM, CDec(L2down.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To L3up.Items.Count - 1
             If L3up.Items(idx).SubItems(0).Text <> "" Then
-                T3UPSUM = Decimal.Add(T3UPSUM, CInt(L3up.Items(idx).SubItems(1).Text))
+                T3UPSUM = Decimal.Add(T3UPSUM, CDec(L3up.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To L3down.Items.Count - 1
             If L3down.Items(idx).SubItems(0).Text <> "" Then
-                T3DownSUM = Decimal.Add(T3DownSUM, CInt(L3down.Items(idx).SubItems(1).Text))
+                T3DownSUM = Decimal.Add(T3DownSUM, CDec(L3down.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To L2tod.Items.Count - 1
             If L2tod.Items(idx).SubItems(0).Text <> "" Then
-                T2SumReturn = Decimal.Add(T2SumReturn, CInt(L2tod.Items(idx).SubItems(1).Text))
+                T2SumReturn = Decimal.Add(T2SumReturn, CDec(L2tod.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To L3tod.Items.Count - 1
             If L3tod.Items(idx).SubItems(0).Text <> "" Then
-                T3SumReturn = Decimal.Add(T3SumReturn, CInt(L3tod.Items(idx).SubItems(1).Text))
+                T3SumReturn = Decimal.Add(T3SumReturn, CDec(L3tod.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(idx).SubItems(0).Text <> "" Then
-                TRUNSUM = Decimal.Add(TRUNSUM, CInt(LrunUp.Items(idx).SubItems(1).Text))
+                TRUNSUM = Decimal.Add(TRUNSUM, CDec(LrunUp.Items(idx).SubItems(1).Text))
             End If
         Next
         For idx = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(idx).SubItems(0).Text <> "" Then
-                TRUNDownSUM = Decimal.Add(TRUNDownSUM, CInt(LrunDown.Items(idx).SubItems(1).Text))
+                TRUNDownSUM = Decimal.Add(TRUNDownSUM, CDec(LrunDown.Items(idx).SubItems(1).Text))
             End If
         Next
         T2Up.Text = T2UPSUM
