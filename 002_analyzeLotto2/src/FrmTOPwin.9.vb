@@ -148,7 +148,7 @@ Partial Public Class FrmTOPwin
 
             Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -160,7 +160,7 @@ Partial Public Class FrmTOPwin
 
             Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep3Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -172,7 +172,7 @@ Partial Public Class FrmTOPwin
 
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -184,7 +184,7 @@ Partial Public Class FrmTOPwin
 
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -196,7 +196,7 @@ Partial Public Class FrmTOPwin
 
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -208,7 +208,7 @@ Partial Public Class FrmTOPwin
 
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -220,7 +220,7 @@ Partial Public Class FrmTOPwin
 
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
