@@ -11,7 +11,7 @@ Partial Public Class FrmTOPwinSend
     ''' </summary>
     Sub loadอั้น()
         ' Rows(0) assumes the row exists. An empty result throws here.
-        Dim dshuay As DataSet = connect("select outis_run,outis_run1,outis_run2,outis_run3,outis_run4 from tb_otheroutis where outis_id=1")
+        Dim dshuay As DataSet = connect("select outis_run,outis_run1,outis_run2,outis_run3,outis_run4,outis_run5,outis_run6,outis_run7 from tb_otheroutis where outis_id=1")
         If dshuay.Tables(0).Rows(0).Item("outis_run") = "1" Then
             ' Halves and rounds to a whole number, then strips the grouping comma so the text
             ' still parses, e.g. 9000 / 2 = "4,500" becomes "4500".
