@@ -40,7 +40,7 @@ Partial Public Class FrmTOPwinSend
                     If .Tables("DataIxvoNo").Rows(j)("send_data").ToString = "2" And .Tables("DataIxvoNo").Rows(j)("type_number").ToString = "digit" Then
                         ' For these rows the stake comes from numlast_top, and Xy is zeroed so the
                         ' reversed number gets nothing.
-                        Xv = .Tables("DataIxvoNo").Rows(j)("numlast_top")
+                        Xv = Xy
                         Xy = Decimal.Zero
                     End If
 
