@@ -160,7 +160,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -170,7 +170,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep3Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -179,7 +179,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -189,7 +189,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -198,7 +198,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -207,7 +207,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -216,7 +216,7 @@ Partial Public Class FrmTOPwin_CUST
         If e.KeyCode = Keys.Right Then
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -245,7 +245,7 @@ Partial Public Class FrmTOPwin_CUST
         mysql = mysql & "no2tod = '" & SqlText(Keep2tod.Text) & "',"
         mysql = mysql & "no3tod = '" & SqlText(Keep3tod.Text) & "',"
         mysql = mysql & "norunup = '" & SqlText(KeepRunUp.Text) & "',"
-        mysql = mysql & "norundown = '" & SqlText(KeepRunDown.Text) & "',"
+        mysql = mysql & "norundown = '" & SqlText(KeepRunDown.Text) & "'"
         ' Totals and colors are refreshed only after the new amounts are written.
         connect(mysql)
         ResetColor()
