@@ -150,12 +150,12 @@ Partial Public Class FrmTOPwin_CUST
                     ' on every row.
                     data_local.Data_SEND_ALL.AddData_SEND_ALLRow("", Allrec(inx)(0), Allrec(inx)(1), Allrec(inx)(2), Allrec(inx)(5), Allrec(inx)(6), Allrec(inx)(3), Allrec(inx)(4), Allrec(inx)(7), Allrec(inx)(8), Allrec(inx)(9), Allrec(inx)(10),
                                                                    Allrec(inx)(11), Allrec(inx)(12), Allrec(inx)(13), Allrec(inx)(14), Allrec(inx)(15), Allrec(inx)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text,
-                                                                   T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, "", "", "", "", Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "dd:mm:ss"), T1.Text, TRUN.Text)
+                                                                   T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, "", "", "", "", Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), T1.Text, TRUN.Text)
             Else
 
                 data_local.Data_SEND_ALL.AddData_SEND_ALLRow("ลูกค้า-" & CusCode, Allrec(inx)(0), Allrec(inx)(1), Allrec(inx)(2), Allrec(inx)(5), Allrec(inx)(6), Allrec(inx)(3), Allrec(inx)(4), Allrec(inx)(7), Allrec(inx)(8), Allrec(inx)(9), Allrec(inx)(10),
                                                                    Allrec(inx)(11), Allrec(inx)(12), Allrec(inx)(13), Allrec(inx)(14), Allrec(inx)(15), Allrec(inx)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text,
-                                                                   T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, CusID, CusCode, "", CusName, Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "dd:mm:ss"), T1.Text, TRUN.Text)
+                                                                   T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, CusID, CusCode, "", CusName, Format(Date.Now, "dd/MM/yyyy"), Format(Date.Now, "HH:mm:ss"), T1.Text, TRUN.Text)
             End If
         Next
 
