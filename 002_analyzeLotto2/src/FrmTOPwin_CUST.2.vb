@@ -7,9 +7,12 @@ Partial Public Class FrmTOPwin_CUST
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If keyData = Keys.F1 Then
             PrintALL()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #Region "event"
 
@@ -23,27 +26,27 @@ Partial Public Class FrmTOPwin_CUST
         mouse.Handled = True
         ' A positive Delta is a wheel-up notch. Each notch sends ten keystrokes in one direction.
         If e.Delta > 0 Then
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
-            SendKeys.Send("ENTER")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
+            SendKeys.Send("{UP}")
         Else
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
-            SendKeys.Send("DOWN")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
+            SendKeys.Send("{DOWN}")
         End If
     End Sub
     Private Sub FrmTOPwin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
