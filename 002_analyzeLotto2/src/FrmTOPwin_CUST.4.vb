@@ -30,7 +30,7 @@ Partial Public Class FrmTOPwin_CUST
             If dt.Tables(0).Rows(i1)("num_lotto").ToString.Length <> 2 Then
                 'ດຶ່ງເພາະ 2 ໂຕ ໜ້າ ຫັ້ນເອງ ຖ້າດຶ່ງ 2 ໂຕ ກຳວ່າງເຮັດຫັ້ນແລ້ວ
             Else
-                If dt.Tables(0).Rows(i1)("win_type").ToString <> "F3" Then Continue For
+                If dt.Tables(0).Rows(i1)("win_type").ToString <> "F3" And dt.Tables(0).Rows(i1)("win_type").ToString <> "ບ" Then Continue For
                 If dt.Tables(0).Rows(i1)("win_type").ToString = "ບ" Then
                     If IsNumeric(stt) Then L2up.Items(CInt(stt)).SubItems(1).Text += ext_betun
                 Else
