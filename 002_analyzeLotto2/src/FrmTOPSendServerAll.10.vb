@@ -241,7 +241,7 @@ Partial Public Class FrmTOPSendServerAll
         If e.KeyCode = Keys.Right Then
             Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep3Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
