@@ -91,9 +91,9 @@ Partial Public Class FrmTOPSendServer
 
             ' These totals are running sums, so each row carries the totals up to and including
             ' itself, not the grand totals.
-            tong3up = Decimal.Add(tong3up, CDec(n1))
-            tong3tod = Decimal.Add(tong3tod, CDec(n2))
-            tong3down = Decimal.Add(tong3down, CDec(n3))
+            tong3up = Decimal.Add(tong3up, If(n1 = "", 0D, CDec(n1)))
+            tong3tod = Decimal.Add(tong3tod, If(n2 = "", 0D, CDec(n2)))
+            tong3down = Decimal.Add(tong3down, If(n3 = "", 0D, CDec(n3)))
 
             If n1 = "" Then n1 = ""
             If n2 = "" Then n2 = ""
