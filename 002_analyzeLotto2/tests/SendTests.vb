@@ -61,6 +61,62 @@ Public Class FrmTOPSendServerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SpreadingAnAnyOrderBetOfThreeEqualDigitsMovesItWholeToTheStraightNumberAndRetotals()
+        Using db As New TestDatabase(), closer As New DialogCloser(), frm As New FrmTOPSendServer
+            Dim ask = analyze_Lotto2.My.MyProject.Forms.Formถามส่งออก
+            Dim askedBefore = {ask.CheckBox1.Checked, ask.CheckBox2.Checked}
+            ask.CheckBox1.Checked = True
+            ask.CheckBox2.Checked = False
+            frm.L3tod.Items.Add(New ListViewItem({"111", "90"}))
+            frm.L3up.Items.Add(New ListViewItem({"111", "0"}))
+            Try
+                frm.กระจายเลข("1")
+
+                Assert.Equal({"90", "0", "90", "0"}, {frm.L3up.Items(0).SubItems(1).Text, frm.L3tod.Items(0).SubItems(1).Text, frm.T3Up.Text, frm.T3tod.Text})
+            Finally
+                ask.CheckBox1.Checked = askedBefore(0)
+                ask.CheckBox2.Checked = askedBefore(1)
+            End Try
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' FrmTOPSendServerAll, the send-out screen of all customers: F12 exports each number's amounts
+''' to a file.
+''' </summary>
+Public Class FrmTOPSendServerAllTests
+
+    <Fact>
+    Public Sub F12WritesEachNumbersAmountsAndTheirSums()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "tests-send-" & Guid.NewGuid().ToString("N") & ".xml")
+        ' The export ends with a message box.
+        Using closer As New DialogCloser(), frm As New FrmTOPSendServerAll
+            frm.L2up.Items.Add(New ListViewItem({"12", "500"}))
+            frm.L3up.Items.Add(New ListViewItem({"123", "90"}))
+            frm.L2down.Items.Add(New ListViewItem({"12", "40"}))
+            frm.L2tod.Items.Add(New ListViewItem({"21", "15"}))
+            frm.SaveFileDialog1.FileName = file
+            FrmTOPSendTests.AcceptTheFileDialogOnceShown()
+
+            GetType(FrmTOPSendServerAll).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {New Message(), Keys.F12})
+        End Using
+
+        Try
+            ' Numbers 0-9 come first, then 00-99, then 000-999, and the sums of up, down and tod last.
+            Dim lines = IO.File.ReadAllLines(file)
+            Assert.Equal(5, lines.Length)
+            Assert.StartsWith("<diger number=""12"" single=""500"" L2=""40""", lines(1))
+            Assert.StartsWith("<diger number=""21"" single="""" L2=""""", lines(2))
+            Assert.StartsWith("<diger number=""123"" single=""90"" L2=""""", lines(3))
+            Assert.StartsWith("<balance number=""590"" L2=""40""", lines(4))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -135,7 +191,7 @@ Public Class FrmTOPSendTests
     ''' The F2 export asks for a file name (SaveFileDialog); the name set on it is accepted once the
     ''' dialog shows.
     ''' </summary>
-    Private Shared Sub AcceptTheFileDialogOnceShown()
+    Friend Shared Sub AcceptTheFileDialogOnceShown()
         Dim accepter As New Threading.Thread(
             Sub()
                 For attempt = 1 To 100
