@@ -209,6 +209,32 @@ Public Class FrmTOPSendTests
 End Class
 
 ''' <summary>
+''' FrmTOPSendServerView, the send-out view that FrmLottoSP4_server opens: F2 exports each number's
+''' amounts to a file with their totals.
+''' </summary>
+Public Class FrmTOPSendServerViewTests
+
+    <Fact>
+    Public Sub F2WithNoBetsWritesTheHeadingAndZeroTotals()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "tests-send-view-" & Guid.NewGuid().ToString("N") & ".csv")
+        ' The export ends with a message box.
+        Using closer As New DialogCloser(), frm As New FrmTOPSendServerView
+            frm.SaveFileDialog1.FileName = file
+            FrmTOPSendTests.AcceptTheFileDialogOnceShown()
+
+            GetType(FrmTOPSendServerView).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {New Message(), Keys.F2})
+        End Using
+
+        Try
+            Assert.Equal({"เลข,  บน,  โต๊ด,  ล่าง", "รวม,  0,  0,  0,  0"}, IO.File.ReadAllLines(file))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+End Class
+
+''' <summary>
 ''' FrmTOPwin_KEEP_OLD, the profit and loss summary that FrmLottoSP4_server and
 ''' FrmLottoSP4_LAO_server open: it shows the payout rate and share of each bet kind, pays half the
 ''' rate on a kind that setting marks as restricted, and F1 prints it.
