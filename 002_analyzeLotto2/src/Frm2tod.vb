@@ -151,7 +151,7 @@ Public Class Frm2tod
     Public Sub ยอดส่งออก()
         PanelEx1.Text = "กรุณารอสักครู่ "
         PanelEx1.Visible = True
-        Label1.Text = "เก็บไว้ เกิน " & Format(keep, "0,000.00") & " บาท"
+        Label1.Text = "เก็บไว้ เกิน " & Format(keep, "#,##0.00") & " บาท"
 
         ListViewEx1.BeginUpdate()
         ListViewEx1.Items.Clear()
