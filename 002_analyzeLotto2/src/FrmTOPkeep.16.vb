@@ -88,51 +88,51 @@ Partial Public Class FrmTOPkeep
                 ' The stripped text is written back, so after this the list shows plain amounts
                 ' without the suffix.
                 L2up.Items(n).SubItems(1).Text = L2up.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                ' CInt rounds a fractional amount, and it throws above the Int32 range or when the
-                ' text is still not numeric after the " ฿" suffix is removed.
-                s2up += CInt(L2up.Items(n).SubItems(1).Text)
+                ' CDec keeps a fractional amount, and it throws when the text is still not numeric
+                ' after the " ฿" suffix is removed.
+                s2up += CDec(L2up.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items(n).SubItems(0).Text <> "" Then
                 L2down.Items(n).SubItems(1).Text = L2down.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                s2down += CInt(L2down.Items(n).SubItems(1).Text)
+                s2down += CDec(L2down.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(n).SubItems(0).Text <> "" Then
                 L3up.Items(n).SubItems(1).Text = L3up.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                s3up += CInt(L3up.Items(n).SubItems(1).Text)
+                s3up += CDec(L3up.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items(n).SubItems(0).Text <> "" Then
                 L3down.Items(n).SubItems(1).Text = L3down.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                s3down += CInt(L3down.Items(n).SubItems(1).Text)
+                s3down += CDec(L3down.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(n).SubItems(0).Text <> "" Then
                 L2tod.Items(n).SubItems(1).Text = L2tod.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                s2tod += CInt(L2tod.Items(n).SubItems(1).Text)
+                s2tod += CDec(L2tod.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(n).SubItems(0).Text <> "" Then
                 L3tod.Items(n).SubItems(1).Text = L3tod.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                s3tod += CInt(L3tod.Items(n).SubItems(1).Text)
+                s3tod += CDec(L3tod.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(n).SubItems(0).Text <> "" Then
                 LrunUp.Items(n).SubItems(1).Text = LrunUp.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                SrunUp += CInt(LrunUp.Items(n).SubItems(1).Text)
+                SrunUp += CDec(LrunUp.Items(n).SubItems(1).Text)
             End If
         Next
         For n As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(n).SubItems(0).Text <> "" Then
                 LrunDown.Items(n).SubItems(1).Text = LrunDown.Items(n).SubItems(1).Text.Replace(" ฿", "")
-                SrunDown += CInt(LrunDown.Items(n).SubItems(1).Text)
+                SrunDown += CDec(LrunDown.Items(n).SubItems(1).Text)
             End If
         Next
         T2Up.Text = Format(s2up, "#,##0")
