@@ -177,52 +177,52 @@ Partial Public Class FrmTOPwinSend
         sRunUp = 0
         sRunDown = 0
         ' Rows with an empty first column are skipped. The stake is read from the second column,
-        ' which must be numeric text. CInt rounds any fraction to a whole number.
+        ' which must be numeric text. CDec keeps any fraction.
         For i1 = 0 To L2up.Items.Count - 1
             If L2up.Items(i1).SubItems(0).Text <> "" Then
-                s2Up = s2Up + CInt(L2up.Items(i1).SubItems(1).Text)
+                s2Up = s2Up + CDec(L2up.Items(i1).SubItems(1).Text)
             End If
         Next
 
         For i2 = 0 To L2down.Items.Count - 1
             If L2down.Items(i2).SubItems(0).Text <> "" Then
-                s2Down = s2Down + CInt(L2down.Items(i2).SubItems(1).Text)
+                s2Down = s2Down + CDec(L2down.Items(i2).SubItems(1).Text)
             End If
         Next
 
         For i3 = 0 To L3up.Items.Count - 1
             If L3up.Items(i3).SubItems(0).Text <> "" Then
-                s3Up = s3Up + CInt(L3up.Items(i3).SubItems(1).Text)
+                s3Up = s3Up + CDec(L3up.Items(i3).SubItems(1).Text)
             End If
         Next
 
         For i4 = 0 To L3down.Items.Count - 1
             If L3down.Items(i4).SubItems(0).Text <> "" Then
-                s3Down = s3Down + CInt(L3down.Items(i4).SubItems(1).Text)
+                s3Down = s3Down + CDec(L3down.Items(i4).SubItems(1).Text)
             End If
         Next
 
         For i5 = 0 To L2tod.Items.Count - 1
             If L2tod.Items(i5).SubItems(0).Text <> "" Then
-                s2Tod = s2Tod + CInt(L2tod.Items(i5).SubItems(1).Text)
+                s2Tod = s2Tod + CDec(L2tod.Items(i5).SubItems(1).Text)
             End If
         Next
 
         For i6 = 0 To L3tod.Items.Count - 1
             If L3tod.Items(i6).SubItems(0).Text <> "" Then
-                s3Tod = s3Tod + CInt(L3tod.Items(i6).SubItems(1).Text)
+                s3Tod = s3Tod + CDec(L3tod.Items(i6).SubItems(1).Text)
             End If
         Next
 
         For i7 = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(i7).SubItems(0).Text <> "" Then
-                sRunUp = sRunUp + CInt(LrunUp.Items(i7).SubItems(1).Text)
+                sRunUp = sRunUp + CDec(LrunUp.Items(i7).SubItems(1).Text)
             End If
         Next
 
         For i8 = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(i8).SubItems(0).Text <> "" Then
-                sRunDown = sRunDown + CInt(LrunDown.Items(i8).SubItems(1).Text)
+                sRunDown = sRunDown + CDec(LrunDown.Items(i8).SubItems(1).Text)
             End If
         Next
         T2Up.Text = s2Up
