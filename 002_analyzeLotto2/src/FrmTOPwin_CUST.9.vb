@@ -208,52 +208,52 @@ Partial Public Class FrmTOPwin_CUST
 
 
         For y As Integer = 0 To L2up.Items.Count - 1
-            ' A row with an empty first column adds nothing. Column 1 must be numeric, or CInt
+            ' A row with an empty first column adds nothing. Column 1 must be numeric, or CDec
             ' throws.
             If Not L2up.Items(y).SubItems(0).Text = "" Then
-                R2up_T = R2up_T + CInt(L2up.Items(y).SubItems(1).Text)
+                R2up_T = R2up_T + CDec(L2up.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To L2down.Items.Count - 1
             If Not L2down.Items(y).SubItems(0).Text = "" Then
-                R2down_T = R2down_T + CInt(L2down.Items(y).SubItems(1).Text)
+                R2down_T = R2down_T + CDec(L2down.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To L3up.Items.Count - 1
             If Not L3up.Items(y).SubItems(0).Text = "" Then
-                R3Up_T = R3Up_T + CInt(L3up.Items(y).SubItems(1).Text)
+                R3Up_T = R3Up_T + CDec(L3up.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To L3down.Items.Count - 1
             If Not L3down.Items(y).SubItems(0).Text = "" Then
-                R3Down_T = R3Down_T + CInt(L3down.Items(y).SubItems(1).Text)
+                R3Down_T = R3Down_T + CDec(L3down.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To L2tod.Items.Count - 1
             If Not L2tod.Items(y).SubItems(0).Text = "" Then
-                R2up_H = R2up_H + CInt(L2tod.Items(y).SubItems(1).Text)
+                R2up_H = R2up_H + CDec(L2tod.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To L3tod.Items.Count - 1
             If Not L3tod.Items(y).SubItems(0).Text = "" Then
-                R3Down_H = R3Down_H + CInt(L3tod.Items(y).SubItems(1).Text)
+                R3Down_H = R3Down_H + CDec(L3tod.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To LrunUp.Items.Count - 1
             If Not LrunUp.Items(y).SubItems(0).Text = "" Then
-                RU_H = RU_H + CInt(LrunUp.Items(y).SubItems(1).Text)
+                RU_H = RU_H + CDec(LrunUp.Items(y).SubItems(1).Text)
             End If
         Next
 
         For y As Integer = 0 To LrunDown.Items.Count - 1
             If Not LrunDown.Items(y).SubItems(0).Text = "" Then
-                RD_T = RD_T + CInt(LrunDown.Items(y).SubItems(1).Text)
+                RD_T = RD_T + CDec(LrunDown.Items(y).SubItems(1).Text)
             End If
         Next
 
