@@ -2,15 +2,18 @@ Partial Public Class FrmTOPwinSend
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' F1 prints and Escape closes. The function always returns False, so the key still goes on to
-    ''' the focused control.
+    ''' F1 prints and Escape closes; both are reported as handled. Other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As Keys) As Boolean
         If keyData = Keys.F1 Then 'พิมพ์
             PrintALL()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Lno_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         ' Marking the wheel event handled stops the list's own scrolling. The wheel instead sends
