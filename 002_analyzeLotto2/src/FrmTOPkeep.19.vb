@@ -88,7 +88,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -98,7 +98,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep3Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -108,7 +108,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -118,7 +118,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -128,7 +128,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -138,7 +138,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -148,7 +148,7 @@ Partial Public Class FrmTOPkeep
         If e.KeyCode = Keys.Right Then
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
