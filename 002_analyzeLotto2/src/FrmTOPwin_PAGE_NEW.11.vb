@@ -324,7 +324,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -333,7 +333,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep3Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -342,7 +342,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -351,7 +351,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -361,7 +361,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -371,7 +371,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If

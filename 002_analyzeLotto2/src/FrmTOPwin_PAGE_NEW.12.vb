@@ -10,7 +10,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If e.KeyCode = Keys.Right Then
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             ' Moving focus away raises LostFocus, which saves the values.
             Lno.Focus()
