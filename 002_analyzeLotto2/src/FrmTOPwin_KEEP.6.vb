@@ -10,12 +10,12 @@ Partial Public Class FrmTOPwin_KEEP
             If i <= 99 Then
                 ' Lno is 1-based: row 0 shows 1 and row 999 shows 1000.
                 Me.Lno.Items.Add(i + 1)
-                ' Format "00" pads to two digits: 5 becomes "05", while 123 stays "123".
-                Me.L3up.Items.Add(Format(i, "00"))
+                ' Format "000" pads the three-digit labels to three digits: 5 becomes "005".
+                Me.L3up.Items.Add(Format(i, "000"))
                 Me.L3up.Items(i).SubItems.Add("")
-                Me.L3down.Items.Add(Format(i, "00"))
+                Me.L3down.Items.Add(Format(i, "000"))
                 Me.L3down.Items(i).SubItems.Add("")
-                Me.L3tod.Items.Add(Format(i, "00"))
+                Me.L3tod.Items.Add(Format(i, "000"))
                 Me.L3tod.Items(i).SubItems.Add("")
 
                 Dim w1 As Integer = Me.L2up.Items.Count
