@@ -16,17 +16,19 @@ Partial Public Class FrmTOPwin_KEEP
     Private ReadOnly LottoName As String = NameOf(LottoName)
 
     ''' <summary>
-    ''' Every key falls through to the default return value of False, so F1 and Escape are still
-    ''' passed on to the focused control after being handled here.
+    ''' F1 and Escape are reported as handled; other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' ปุ่มลัดใน From
         If keyData = Keys.F1 Then
             Call print()
+            Return True
         ElseIf keyData = Keys.Escape Then
             'esc ปิดฟอร์ม
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Lno_MouseWheel(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
