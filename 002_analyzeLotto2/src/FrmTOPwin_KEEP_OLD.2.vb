@@ -11,10 +11,13 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         ' field has focus.
         If keyData = Keys.F1 Then
             Call print()
+            Return True
         ElseIf keyData = Keys.Escape Then
 
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
