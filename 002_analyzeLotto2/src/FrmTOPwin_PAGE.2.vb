@@ -5,15 +5,18 @@ Partial Public Class FrmTOPwin_PAGE
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' F1 prints and Escape closes. The function has no Return, so it always gives False and the
-    ''' key is never reported as handled.
+    ''' F1 prints and Escape closes; both are reported as handled. Other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = (Keys.F1) Then
             Call PrintALL()
+            Return True
         ElseIf keyData = (Keys.Escape) Then
             Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         ' Wheel events arrive as HandledMouseEventArgs. Setting Handled stops the control's own
