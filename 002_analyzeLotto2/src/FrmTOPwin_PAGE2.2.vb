@@ -9,15 +9,17 @@ Partial Public Class FrmTOPwin_PAGE2
     Private ReadOnly SKS As String = "{UP}"
 
     ''' <summary>
-    ''' No value is returned, so the function gives False and every key still goes on to normal
-    ''' processing.
+    ''' F1 and Escape are reported as handled; every other key goes on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = System.Windows.Forms.Keys.F1 Then
             PrintALL()
+            Return True
         ElseIf keyData = System.Windows.Forms.Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
