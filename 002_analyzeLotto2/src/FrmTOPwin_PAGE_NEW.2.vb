@@ -6,17 +6,19 @@ Partial Public Class FrmTOPwin_PAGE_NEW
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' With no Return the result is False, so F1 and Escape still pass on to normal key handling
-    ''' after their action.
+    ''' F1 and Escape are reported as handled after their action; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
 
         If keyData = Keys.F1 Then
             PrintALL()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
