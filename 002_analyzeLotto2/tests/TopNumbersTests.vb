@@ -316,3 +316,30 @@ Public Class FrmImportExcelDatalineTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The keep screen (FrmTOPkeep, which the entry screens open from their menus): its totals add the
+''' kept amount of each number as it stands, half baht included.
+''' </summary>
+Public Class FrmTOPkeepTests
+
+    <Fact>
+    Public Sub TheTotalsAddHalfBahtAmountsAsTheyStand()
+        Using frm As New FrmTOPkeep()
+            frm.Run()
+            frm.LoadSettings()
+            For Each list In {frm.L2up, frm.L2down, frm.L3up, frm.L3down, frm.L2tod, frm.L3tod, frm.LrunUp, frm.LrunDown}
+                For Each item As ListViewItem In list.Items
+                    item.SubItems(1).Text = "0"
+                Next
+            Next
+            frm.L2up.Items(12).SubItems(1).Text = "2.5"
+            frm.L2up.Items(21).SubItems(1).Text = "2.5"
+
+            frm.SumALL()
+
+            Assert.Equal({"5", "5"}, {frm.T2Up.Text, frm.T1.Text})
+        End Using
+    End Sub
+
+End Class
