@@ -46,7 +46,7 @@ Partial Public Class FrmLottoSP4_server
             loadcust()
             TextBoxX1.Text = ""
             TextBoxX1.Focus()
-            SendKeys.SendWait("{absdown}")
+            SendKeys.SendWait("{DOWN}")
             PanelEx3.Visible = False
             Cursor = Cursors.Default
         End If
@@ -98,7 +98,7 @@ Partial Public Class FrmLottoSP4_server
             loadcust()
             TextBoxX1.Text = ""
             TextBoxX1.Focus()
-            SendKeys.SendWait("{absdown}")
+            SendKeys.SendWait("{DOWN}")
             PanelEx3.Visible = False
             Cursor = Cursors.Default
         End If
@@ -148,7 +148,7 @@ Partial Public Class FrmLottoSP4_server
             loadcust()
             TextBoxX1.Text = ""
             TextBoxX1.Focus()
-            SendKeys.SendWait("{absdown}")
+            SendKeys.SendWait("{DOWN}")
             PanelEx3.Visible = False
             Cursor = Cursors.Default
             PanelEx3.Visible = False
