@@ -271,8 +271,9 @@ Public Class FrmSettings3
     End Sub
 
     Private Sub ButtonX5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
-        Dim F As New FormTestSound
-        F.ShowDialog()
+        Using F As New FormTestSound
+            F.ShowDialog()
+        End Using
 
     End Sub
 
