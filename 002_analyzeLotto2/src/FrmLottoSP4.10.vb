@@ -21,6 +21,7 @@ Partial Public Class FrmLottoSP4
     Private Sub CancelThread()
         Try
             t.Abort()
+            t.Join()
         Catch
 
         End Try

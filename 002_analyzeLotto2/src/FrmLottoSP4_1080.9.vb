@@ -21,10 +21,11 @@ Partial Public Class FrmLottoSP4_1080
     Private Sub CancelThread()
         If Not t Is Nothing Then
             tc = True
-            ' Join(0) does not wait. If the thread is still running it is aborted, and tc is set
-            ' before that check.
+            ' Join(0) does not wait. If the thread is still running it is aborted and waited for,
+            ' and tc is set before that check.
             If Not t.Join(0) Then
                 t.Abort()
+                t.Join()
             End If
         End If
     End Sub

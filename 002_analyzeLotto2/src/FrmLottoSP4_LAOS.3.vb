@@ -295,6 +295,7 @@ Partial Public Class FrmLottoSP4_LAOS
             tc = True
             If Not t.Join(0) Then
                 t.Abort()
+                t.Join()
             End If
         End If
     End Sub

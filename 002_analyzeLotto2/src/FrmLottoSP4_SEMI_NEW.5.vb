@@ -46,6 +46,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
             tc = True
             If Not t.Join(0) Then
                 t.Abort()
+                t.Join()
             End If
         End If
     End Sub
