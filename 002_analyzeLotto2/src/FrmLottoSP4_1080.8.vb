@@ -112,8 +112,8 @@ Partial Public Class FrmLottoSP4_1080
                     pUP_OR_DOWN = LottoModule.data_local.DataInDB.Rows(ii)("USERID").ToString()
                     pUPDOWN = LottoModule.data_local.DataInDB.Rows(ii)("BOOK_DOC").ToString()
                     sBORDER = LottoModule.data_local.DataInDB.Rows(ii)("UP_DOWN_MODE").ToString()
-                    ' An empty number ends the whole run, so no row after it is counted.
-                    If pNUM = "" Then Exit Sub
+                    ' An empty number skips only this row; the run goes on.
+                    If pNUM = "" Then Continue For
 
                     ' Empty amounts become 0 so that the conversions below do not throw and drop
                     ' the row.
@@ -311,7 +311,7 @@ Partial Public Class FrmLottoSP4_1080
                     pUP_OR_DOWN = LottoModule.data_local.DataInDB.Rows(ii)("USERID").ToString()
                     pUPDOWN = LottoModule.data_local.DataInDB.Rows(ii)("BOOK_DOC").ToString()
                     sBORDER = LottoModule.data_local.DataInDB.Rows(ii)("UP_DOWN_MODE").ToString()
-                    If pNUM = "" Then Exit Sub
+                    If pNUM = "" Then Continue For
 
                     If pMODE = "" Then
                         pMODE = 0
@@ -466,7 +466,7 @@ Partial Public Class FrmLottoSP4_1080
                     pUPDOWN = LottoModule.data_local.DataInDB.Rows(ii)("BOOK_DOC").ToString()
                     sBORDER = LottoModule.data_local.DataInDB.Rows(ii)("UP_DOWN_MODE").ToString()
 
-                    If pNUM = "" Then Exit Sub
+                    If pNUM = "" Then Continue For
 
                     If pMODE = "" Then
                         pMODE = 0
@@ -589,7 +589,7 @@ Partial Public Class FrmLottoSP4_1080
                     pUPDOWN = LottoModule.data_local.DataInDB.Rows(ii)("BOOK_DOC").ToString()
                     sBORDER = LottoModule.data_local.DataInDB.Rows(ii)("UP_DOWN_MODE").ToString()
 
-                    If pNUM = "" Then Exit Sub
+                    If pNUM = "" Then Continue For
 
                     If pMODE = "" Then
                         pMODE = 0

@@ -86,9 +86,8 @@ Partial Public Class FrmLottoSP4_LAO_server
                         Plate = data_local.DataInDB.Rows(I).Item("PLATE").ToString
                         [TYPE] = data_local.DataInDB.Rows(I).Item("TYPE").ToString
 
-                        ' An empty MODE ends the whole run, not just this row, so the totals stay
-                        ' as far as they got.
-                        If NUM1 = "" Then Exit Sub
+                        ' An empty MODE skips only this row; the run goes on.
+                        If NUM1 = "" Then Continue For
                         If NUM2 = "" Then NUM2 = 0
                         If PAY2 = "" Then PAY2 = 0
 
@@ -120,7 +119,7 @@ Partial Public Class FrmLottoSP4_LAO_server
                         Plate = data_local.DataInDB.Rows(I).Item("PLATE").ToString
                         [TYPE] = data_local.DataInDB.Rows(I).Item("TYPE").ToString
 
-                        If NUM1 = "" Then Exit Sub
+                        If NUM1 = "" Then Continue For
                         If NUM2 = "" Then NUM2 = 0
                         If PAY2 = "" Then PAY2 = 0
 
@@ -145,7 +144,7 @@ Partial Public Class FrmLottoSP4_LAO_server
                         Plate = data_local.DataInDB.Rows(I).Item("PLATE").ToString
                         [TYPE] = data_local.DataInDB.Rows(I).Item("TYPE").ToString
 
-                        If NUM1 = "" Then Exit Sub
+                        If NUM1 = "" Then Continue For
                         If NUM2 = "" Then NUM2 = 0
                         If PAY2 = "" Then PAY2 = 0
 

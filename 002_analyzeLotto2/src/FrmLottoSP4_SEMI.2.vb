@@ -69,9 +69,8 @@ Partial Public Class FrmLottoSP4_SEMI
                         ssPage = data_local.DataInDBsemi.Rows(i)(c_page).ToString
                         tranType = data_local.DataInDBsemi.Rows(i)(c_typeLotto).ToString
 
-                        ' An empty number ends the whole pass, not just this row, so rows
-                        ' after it are not counted.
-                        If num = "" Then Exit Sub
+                        ' An empty number skips only this row; the pass goes on.
+                        If num = "" Then Continue For
                         ' amt and priceAmt are Object. Blank text becomes the number 0;
                         ' otherwise they stay text, and the arithmetic below depends on
                         ' late-bound conversion of that text.
@@ -218,7 +217,7 @@ Partial Public Class FrmLottoSP4_SEMI
                         ssPage = data_local.DataInDBsemi.Rows(i)(c_page).ToString
                         tranType = data_local.DataInDBsemi.Rows(i)(c_typeLotto).ToString
 
-                        If num = "" Then Exit Sub
+                        If num = "" Then Continue For
                         If amt = "" Then amt = 0
                         If priceAmt = "" Then priceAmt = 0
 
@@ -321,7 +320,7 @@ Partial Public Class FrmLottoSP4_SEMI
                         ssPage = data_local.DataInDBsemi.Rows(i)(c_page).ToString
                         tranType = data_local.DataInDBsemi.Rows(i)(c_typeLotto).ToString
 
-                        If num = "" Then Exit Sub
+                        If num = "" Then Continue For
                         If amt = "" Then amt = 0
                         If priceAmt = "" Then priceAmt = 0
 
@@ -416,7 +415,7 @@ Partial Public Class FrmLottoSP4_SEMI
                         ssPage = data_local.DataInDBsemi.Rows(i)(c_page).ToString
                         tranType = data_local.DataInDBsemi.Rows(i)(c_typeLotto).ToString
 
-                        If num = "" Then Exit Sub
+                        If num = "" Then Continue For
                         If amt = "" Then amt = 0
                         If priceAmt = "" Then priceAmt = 0
 

@@ -103,11 +103,10 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
 
                         mach_mode = data_local.DataInDB_SEMI_NEWW.Rows(i).Item("CC").ToString
-                        ' An empty CB ends the whole pass, not only this row. nn sits at the end
-                        ' of the method, so no later row is totalled. The same holds in every
-                        ' section.
+                        ' An empty CB skips only this row; the pass goes on. The same holds in
+                        ' every section.
                         If NUM = "" Then
-                            GoTo nn
+                            Continue For
                         End If
                         ' Empty stake cells count as 0. Any other text must convert to a number
                         ' when it is added; otherwise the row's Catch skips the rest of the row,
@@ -296,7 +295,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
                         mach_mode = data_local.DataInDB_SEMI_NEWW.Rows(i).Item("CC").ToString
                         If NUM = "" Then
-                            GoTo nn
+                            Continue For
                         End If
                         If pay_bath = "" Then pay_bath = 0
                         If pay_back = "" Then pay_back = 0
@@ -438,7 +437,7 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
 
                         mach_mode = data_local.DataInDB_SEMI_NEWW.Rows(i).Item("CC").ToString
                         If NUM = "" Then
-                            GoTo nn
+                            Continue For
                         End If
                         If pay_bath = "" Then pay_bath = 0
                         If pay_back = "" Then pay_back = 0
@@ -560,7 +559,7 @@ nn2:
 
                         mach_mode = data_local.DataInDB_SEMI_NEWW.Rows(i).Item("CC").ToString
                         If NUM = "" Then
-                            GoTo nn
+                            Continue For
                         End If
 
                         If pay_bath = "" Then pay_bath = 0
@@ -789,7 +788,6 @@ L555:
         Catch ex As Exception
 
         End Try
-nn:
     End Sub
 
 End Class
