@@ -229,6 +229,28 @@ Public Class MainJobsTests
     End Sub
 
     <Fact>
+    Public Sub AGroupPickedForEditIsTheOneRenamedWhicheverRowIsSelectedAtSave()
+        Dim groups As New FrmSETGroup()
+        groups.Show()
+        For Each name As String In {"กลุ่ม A", "กลุ่ม B"}
+            groups.TextBox1.Text = name
+            Using New DialogCloser()
+                groups.Button1.PerformClick()
+            End Using
+        Next
+        groups.ListView1.Items(0).Selected = True
+        Raise(groups, "แกไขToolStripMenuItem_Click")
+        groups.ListView1.Items(0).Selected = False
+        groups.ListView1.Items(1).Selected = True
+        groups.TextBox1.Text = "กลุ่ม C"
+        Using New DialogCloser()
+            groups.Button1.PerformClick()
+        End Using
+        Assert.Equal({"กลุ่ม C", "กลุ่ม B"}, Column("SELECT name FROM type_group ORDER BY id"))
+        groups.Close()
+    End Sub
+
+    <Fact>
     Public Sub AClosedPeriodShowsItsNextDateUntilItIsOpenedAgain()
         Dim f = analyze_Lotto2.My.MyProject.Forms.FormRound
         f.Show()
