@@ -160,7 +160,9 @@ Public Class FrmRestoreAuto
         Aconn.Close()
         '====================DELETE DATABASE =====================
         Try
-            ' If the delete fails, the method returns before copying.
+            ' The backup is opened before the delete, so a missing or unreadable backup, or a
+            ' failed delete, leaves the working database in place.
+            File.OpenRead(TextBox1.Text & "\" & ListView1.SelectedItems(0).SubItems(1).Text).Close()
             File.Delete(DBPATH)
         Catch
             MsgBox("เกิดความผิดพลาด")
@@ -178,11 +180,12 @@ Public Class FrmRestoreAuto
     End Sub
     '=========================== DELETE BUTTON ======================
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        ' Files that cannot be deleted are skipped silently.
+        ' A file that cannot be deleted is reported and skipped.
         For i = 0 To ListView1.SelectedItems.Count - 1
             Try
                 File.Delete(TextBox1.Text & "\" & ListView1.SelectedItems(i).SubItems(1).Text)
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
         Next
