@@ -118,7 +118,7 @@ lbnxt:
 
     Sub Load3Tod() '3 บน
 
-        PanelEx1.Text = "เลข 2 ตัวบน"
+        PanelEx1.Text = "เลข 3 ตัวบน"
         With data_local
             For i As Integer = 0 To .Tables(0).Rows.Count - 1
                 Dim num As String = .Tables(0).Rows(i).Item(1)
