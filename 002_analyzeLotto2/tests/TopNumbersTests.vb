@@ -253,6 +253,7 @@ End Class
 ''' <summary>
 ''' The keep limits of the top-numbers screen (FrmTOP, which FrmLottoSP4_server opens from its
 ''' menu): a limit typed in and left is saved, and the screen shows it again the next time it opens.
+''' Its cloud list writes each number's amount to a file for upload.
 ''' </summary>
 Public Class FrmTOPTests
 
@@ -276,6 +277,26 @@ Public Class FrmTOPTests
                 Assert.Equal({"500", "0", "2.5"}, {again.Keep2Up.Text, again.Keep3Up.Text, again.KeepRunDown.Text})
                 again.Close()
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCloudListWritesEachAmountWhole()
+        ' F1's cloud list writes every list's amounts to list.txt and opens the upload dialog,
+        ' closed here once it shows.
+        Dim upload = analyze_Lotto2.My.MyProject.Forms.FormUploadFiles
+        Dim closeUpload As EventHandler = Sub(s, e) upload.Close()
+        AddHandler upload.Shown, closeUpload
+        Using folder As New ProgramFolder(), frm As New FrmTOP()
+            Try
+                frm.L2up.Items.Add(New ListViewItem({"12", "10.00"}))
+
+                frm.พิมพ์ส่งCloud(Nothing, 0)
+
+                Assert.Contains("12 = 10.00 ºÒ·", IO.File.ReadAllText(folder.Name & "list.txt"))
+            Finally
+                RemoveHandler upload.Shown, closeUpload
+            End Try
         End Using
     End Sub
 
