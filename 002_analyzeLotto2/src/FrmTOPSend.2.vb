@@ -12,14 +12,14 @@ Partial Public Class FrmTOPSend
             If i <= 99 Then
                 Lno.Items.Add(i + 1)
 
-                ' Under 100 this gives two digits (5 shows as "05"); from 100 on it gives three.
-                L3up.Items.Add(Format((i), "00"))
+                ' The three-digit lists pad to three digits, so 5 shows as "005".
+                L3up.Items.Add(Format((i), "000"))
                 L3up.Items(i).SubItems.Add("1")
 
-                L3down.Items.Add(Format((i), "00"))
+                L3down.Items.Add(Format((i), "000"))
                 L3down.Items(i).SubItems.Add("1")
 
-                L3tod.Items.Add(Format((i), "00"))
+                L3tod.Items.Add(Format((i), "000"))
                 L3tod.Items(i).SubItems.Add("1")
 
                 Dim Lastindex2up As Integer = L2up.Items.Count
