@@ -66,9 +66,10 @@ Partial Public Class FrmTOP
 
             If Me.Width > หน้าต่าง_W Then
                 x = PanelEx2.Location
-                ' Half the extra width is added to X. For example, a width of 1200 against 1000
-                ' adds 100. The Double result is rounded into an Integer.
-                wx = x.X + (Me.Width - หน้าต่าง_W) / 2
+                ' Half the extra width is added to the base X of 1, so repeated size events
+                ' leave the panel in one place. For example, a width of 1200 against 1000 gives
+                ' 101. The Double result is rounded into an Integer.
+                wx = wx + (Me.Width - หน้าต่าง_W) / 2
             End If
 
             PanelEx2.Location = New Point(wx, y)
