@@ -142,7 +142,7 @@ Partial Public Class FrmTOPกระจาย
 
             For ii = 0 To ReturnNUMBER.Count - 1
 
-                Dim GID = Format(Date.Now, "YYMMdd_HHmmss" & RANDOM_ALL())
+                Dim GID = Format(Date.Now, "yyMMdd_HHmmss" & RANDOM_ALL())
 
                 PanelEx3.Text = "...กำลังกระจาย.." & ii + 1 & "/" & ReturnNUMBER.Count
 
@@ -150,7 +150,7 @@ Partial Public Class FrmTOPกระจาย
                 ' The offsetting entry stores the grouped stake negated. A stake of 10 is written
                 ' as -10.
                 Dim sg As String = String.Format("INSERT INTO `datadone`(`ตัวเลข`,`แทง`,`รูป`,`ยอดแทง`,`num1`,`num2`,`num3`,`type`,id_datadone,time_now,`id`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','1')",
-                                                ReturnNUMBER(ii)(0), CDec(ReturnNUMBER(ii)(1)) * -1, "+", CDec(ReturnNUMBER(ii)(1)) * -1, "-", "เท็จ", GID, "จริง", iduser)
+                                                ReturnNUMBER(ii)(0), CDec(ReturnNUMBER(ii)(1)) * -1, "+", CDec(ReturnNUMBER(ii)(1)) * -1, "-", "เท็จ", "จริง", "", iduser, GID)
                 connect(sg)
 
                 data_local.DataInDB.AddDataInDBRow(ReturnNUMBER(ii)(0), CDec(ReturnNUMBER(ii)(1)) * -1, "+", CDec(ReturnNUMBER(ii)(1)) * -1, "-", "เท็จ", "จริง", iduser, GID, "", "1")
@@ -159,14 +159,14 @@ Partial Public Class FrmTOPกระจาย
 
             For ii = 0 To Return3ตรง.Count - 1
 
-                Dim GID = Format(Date.Now, "YYMMdd_HHmmss" & Format(Date.Now.Millisecond + 1, "00") & RANDOM_ALL())
+                Dim GID = Format(Date.Now, "yyMMdd_HHmmss" & Format(Date.Now.Millisecond + 1, "00") & RANDOM_ALL())
 
                 PanelEx3.Text = "...กำลังคำนวณ.." & ii + 1 & "/" & Return3ตรง.Count
 
                 ' The combined entry carries six times the grouped stake. A stake of 10 is written
                 ' as 60.
                 Dim sg As String = String.Format("INSERT INTO `datadone`(`ตัวเลข`,`แทง`,`รูป`,`ยอดแทง`,`num1`,`num2`,`num3`,`type`,id_datadone,time_now,`id`) VALUES ('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','1')",
-                                                Return3ตรง(ii)(0), CDec(Return3ตรง(ii)(1)) * 6, "", "", "", "เท็จ", GID, "จริง", iduser)
+                                                Return3ตรง(ii)(0), CDec(Return3ตรง(ii)(1)) * 6, "", "", "", "เท็จ", "จริง", "", iduser, GID)
                 connect(sg)
 
                 data_local.DataInDB.AddDataInDBRow(Return3ตรง(ii)(0), CDec(Return3ตรง(ii)(1)) * 6, "", "", "", "เท็จ", "จริง", iduser, GID, "", "1")
