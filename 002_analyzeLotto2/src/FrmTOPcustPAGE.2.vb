@@ -6,13 +6,14 @@ Partial Public Class FrmTOPcustPAGE
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' The function returns the Boolean default False, so F1 and Escape are still passed on for
-        ' normal key handling after acting here.
         If keyData = Keys.F1 Then
             PrintALL()
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
