@@ -238,34 +238,33 @@ EndLoop:
 
         For i As Integer = 0 To L2up.Items.Count - 1
             If L2up.Items(i).SubItems(0).Text <> "" Then
-                ' Each row passes through CInt before being added, so fractional shares are
-                ' rounded per row. Rows whose first column is empty are skipped.
-                Sum2Up += CInt(L2up.Items(i).SubItems(1).Text)
+                ' Rows whose first column is empty are skipped.
+                Sum2Up += CDec(L2up.Items(i).SubItems(1).Text)
             End If
         Next
         For i As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(i).SubItems(0).Text <> "" Then
-                Sum3Up += CInt(L3up.Items(i).SubItems(1).Text)
+                Sum3Up += CDec(L3up.Items(i).SubItems(1).Text)
             End If
         Next
         For i As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(i).SubItems(0).Text <> "" Then
-                Sum2tod += CInt(L2tod.Items(i).SubItems(1).Text)
+                Sum2tod += CDec(L2tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(i).SubItems(0).Text <> "" Then
-                Sum3tod += CInt(L3tod.Items(i).SubItems(1).Text)
+                Sum3tod += CDec(L3tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(i).SubItems(0).Text <> "" Then
-                SumRunUp += CInt(LrunUp.Items(i).SubItems(1).Text)
+                SumRunUp += CDec(LrunUp.Items(i).SubItems(1).Text)
             End If
         Next
         For i As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(i).SubItems(0).Text <> "" Then
-                SumRunDown += CInt(LrunDown.Items(i).SubItems(1).Text)
+                SumRunDown += CDec(LrunDown.Items(i).SubItems(1).Text)
             End If
         Next
         T2Up.Text = Sum2Up

@@ -114,10 +114,7 @@ Partial Public Class FrmTOPcustPAGE
         For line As Integer = 0 To L2up.Items.Count - 1
             ' Rows with no number are left out of the sum and are never highlighted.
             If L2up.Items(line).SubItems(0).Text <> "" Then
-                ' CInt rounds a fractional total to a whole number, with halves going to even:
-                ' "12.5" adds 12 and "13.5" adds 14. The subtotal can therefore differ from the
-                ' exact sum of the costs.
-                Sum2Up += CInt(L2up.Items(line).SubItems(1).Text)
+                Sum2Up += CDec(L2up.Items(line).SubItems(1).Text)
                 ' The limit box must hold a number or CDec throws. The test is strictly greater,
                 ' so a total equal to the limit stays unhighlighted.
                 If CInt(L2up.Items(line).SubItems(1).Text) > CDec(Keep2Up.Text) Then
@@ -134,7 +131,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items(line).SubItems(0).Text <> "" Then
-                Sum2Down += CInt(L2down.Items(line).SubItems(1).Text)
+                Sum2Down += CDec(L2down.Items(line).SubItems(1).Text)
                 If CInt(L2down.Items(line).SubItems(1).Text) > CDec(Keep2Down.Text) Then
                     L2down.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -148,7 +145,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(line).SubItems(0).Text <> "" Then
-                Sum3Up += CInt(L3up.Items(line).SubItems(1).Text)
+                Sum3Up += CDec(L3up.Items(line).SubItems(1).Text)
                 If CInt(L3up.Items(line).SubItems(1).Text) > CDec(Keep3Up.Text) Then
                     L3up.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -162,7 +159,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items(line).SubItems(0).Text <> "" Then
-                Sum3Down += CInt(L3down.Items(line).SubItems(1).Text)
+                Sum3Down += CDec(L3down.Items(line).SubItems(1).Text)
                 If CInt(L3down.Items(line).SubItems(1).Text) > CDec(Keep3Down.Text) Then
                     L3down.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -176,7 +173,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(line).SubItems(0).Text <> "" Then
-                Sum2Tod += CInt(L2tod.Items(line).SubItems(1).Text)
+                Sum2Tod += CDec(L2tod.Items(line).SubItems(1).Text)
                 If CInt(L2tod.Items(line).SubItems(1).Text) > CDec(Keep2tod.Text) Then
                     L2tod.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -190,7 +187,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(line).SubItems(0).Text <> "" Then
-                Sum3Tod += CInt(L3tod.Items(line).SubItems(1).Text)
+                Sum3Tod += CDec(L3tod.Items(line).SubItems(1).Text)
                 If CInt(L3tod.Items(line).SubItems(1).Text) > CDec(Keep3tod.Text) Then
                     L3tod.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -204,7 +201,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(line).SubItems(0).Text <> "" Then
-                RunUp += CInt(LrunUp.Items(line).SubItems(1).Text)
+                RunUp += CDec(LrunUp.Items(line).SubItems(1).Text)
                 If CInt(LrunUp.Items(line).SubItems(1).Text) > CDec(KeepRunUp.Text) Then
                     LrunUp.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
@@ -218,7 +215,7 @@ Partial Public Class FrmTOPcustPAGE
 
         For line As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(line).SubItems(0).Text <> "" Then
-                RunDown += CInt(LrunDown.Items(line).SubItems(1).Text)
+                RunDown += CDec(LrunDown.Items(line).SubItems(1).Text)
                 If CInt(LrunDown.Items(line).SubItems(1).Text) > CDec(KeepRunDown.Text) Then
                     LrunDown.Items(line).SubItems(0).ForeColor = _
                     Color.FromArgb(CByte(LottoModule.Color2_R), CByte(LottoModule.Color2_G), CByte(LottoModule.Color2_B))
