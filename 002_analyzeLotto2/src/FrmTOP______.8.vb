@@ -2,7 +2,7 @@ Partial Public Class FrmTOPกระจาย
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub B2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
-        If CDec(T3Up.Text) = 0 Then
+        If T3Up.Text.Trim() = "" OrElse CDec(T3Up.Text) = 0 Then
             MessageBox.Show("กรุณาระบุ  ยอดแทง ", "ยอดแทง", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

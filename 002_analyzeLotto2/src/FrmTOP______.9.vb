@@ -3,8 +3,8 @@ Partial Public Class FrmTOPกระจาย
     Dim JB As String
 
     Private Sub B22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        ' A zero threshold is refused before anything is cleared or written.
-        If CDec(T3Up.Text) = 0 Then
+        ' A zero or empty threshold is refused before anything is cleared or written.
+        If T3Up.Text.Trim() = "" OrElse CDec(T3Up.Text) = 0 Then
             MessageBox.Show("เงื่อนไขการวิเคราะห์ยอดการซื้อไม่ได้", "ไม่สามารถรันผลการวิเคราะห์ยอดการซื้อได้", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If

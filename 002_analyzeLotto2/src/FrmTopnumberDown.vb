@@ -14,7 +14,7 @@ Partial Public Class FrmTOPกระจาย
 
     Private Sub B8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX7.Click
         ''กระจาย 
-        If Not IsNumeric(TrunDown.Text) OrElse CDec(TrunDown.Text) = 0 Then
+        If TrunDown.Text.Trim() = "" OrElse CDec(TrunDown.Text) = 0 Then
             MessageBox.Show("ยังไม่ได้คำณวน", "คำเตือน!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
