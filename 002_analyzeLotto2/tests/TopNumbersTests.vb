@@ -303,6 +303,62 @@ Public Class FrmTOPTests
 End Class
 
 ''' <summary>
+''' The spreading screen (FrmTOPกระจาย, which FrmLottoSP4_server opens from its menu): its F9 button
+''' spreads the two-digit endings whose ten three-digit top numbers all carry a total, its F2 button
+''' the numbers staked in all six orders; each keeps the rows it writes in data_local's DataInDB too.
+''' </summary>
+Public Class FrmTOPกระจายTests
+
+    <Fact>
+    Public Sub AnEndingWhoseTenNumbersAllCarryATotalIsSpreadAtTheSmallest()
+        ' The ten are booked back at the smallest of their totals, the ending at ten times that.
+        Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmTOPกระจาย()
+            f.Show()
+            ' Its counting starts on a timer, over tables of bets; the lists are built here by Run alone.
+            f.Timer1.Enabled = False
+            f.BginEditALL()
+            f.Run()
+            f.EndEditALL()
+            For Each n In {7, 107, 207, 307, 407, 507, 607, 707, 807, 907}
+                f.L3up.Items(n).SubItems(1).Text = If(n = 507, "30", "50")
+            Next
+            f.T3Up.Text = "530"
+            LottoModule.data_local.DataInDB.Clear()
+
+            f.ButtonX3.PerformClick()
+
+            Assert.Equal({"007|-30", "107|-30", "207|-30", "307|-30", "407|-30", "507|-30", "607|-30", "707|-30", "807|-30", "907|-30", "07|300"},
+                         LottoModule.data_local.DataInDB.Rows.Cast(Of DataRow).Select(Function(r) r("N1") & "|" & r("Price1")).ToArray())
+            LottoModule.data_local.DataInDB.Clear()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANumberStakedInAllSixOrdersIsBookedBackAndOpenedAsOne()
+        ' The number is booked back at the smallest of the six totals, and opened at six times that.
+        Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmTOPกระจาย()
+            f.Show()
+            f.Timer1.Enabled = False
+            ' After counting, the list keeps only the numbers that carry a total.
+            For Each n In {"123", "132", "213", "231", "312", "321"}
+                f.L3up.Items.Add(n).SubItems.Add(If(n = "231", "10", "20"))
+            Next
+            f.T3Up.Text = "110"
+            LottoModule.data_local.DataInDB.Clear()
+
+            f.ButtonX2.PerformClick()
+
+            Dim rows = LottoModule.data_local.DataInDB.Rows.Cast(Of DataRow).ToArray()
+            Assert.Equal({"123|-10", "123|60"}, rows.Select(Function(r) r("N1") & "|" & r("Price1")).ToArray())
+            ' Each row's key begins with the date, two-digit year first.
+            Assert.All(rows, Sub(r) Assert.StartsWith(Date.Now.ToString("yyMMdd_"), CStr(r("C_time"))))
+            LottoModule.data_local.DataInDB.Clear()
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
 ''' The LINE text import (frmImportExcelDataline, which FrmLottoSP4 opens): in code mode a pasted
 ''' line "sheet|number/amount/kind,...=count" lists its bets, and saving puts them in LOTTO_SELL under
 ''' the chosen dealer and page.
