@@ -104,15 +104,14 @@ Partial Public Class FrmTOP_OLD_UN
     Private Sub TextBoxX1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxX1.TextChanged
 
     End Sub
-    Dim หน้าต่าง_W As Integer
+    Dim หน้าต่าง_W As Integer = 991
     Private Sub FrmREEE_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If IS_LOADed = False Then Exit Sub
         Dim marginX As Integer = 1, marginY As Integer = PanelEx2.Location.Y
-        ' The panel moves right by half the extra width, relative to where it sits now. With a
-        ' base width of 800 and a window 1000 wide, it moves 100 pixels. A window no wider than
-        ' the base puts it at X = 1.
+        ' The panel goes to X = 1 plus half the extra width. With a base width of 800 and a
+        ' window 1000 wide, X is 101. A window no wider than the base puts it at X = 1.
         If Me.Width > หน้าต่าง_W Then
-            marginX = PanelEx2.Location.X + CInt((Me.Width - หน้าต่าง_W) / 2)
+            marginX = marginX + CInt((Me.Width - หน้าต่าง_W) / 2)
         End If
         PanelEx2.Location = New System.Drawing.Point(marginX, marginY)
     End Sub
