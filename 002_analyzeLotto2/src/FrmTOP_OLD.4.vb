@@ -62,8 +62,8 @@ Partial Public Class FrmTOP_OLD
             For i As Integer = 0 To L3up.Items.Count - 1
 
 
-                ' This loop has no blank check, so every row in L3up must hold a number.
-                If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then
+                ' Blank rows are skipped without ending the loop.
+                If L3up.Items(i).SubItems(1).Text = "" OrElse CDec(L3up.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowLine.RichTextBox1.Text &= L3up.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3up.Items(i).SubItems(1).Text & " C" & vbCrLf
                     FormShowLine.RichTextBox2.Text &= L3up.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3up.Items(i).SubItems(1).Text & " P" & vbCrLf
@@ -108,8 +108,8 @@ Partial Public Class FrmTOP_OLD
             For i As Integer = 0 To L3down.Items.Count - 1
 
 
-                ' Every row in L3down must hold a number, because there is no blank check.
-                If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
+                ' Blank rows are skipped without ending the loop.
+                If L3down.Items(i).SubItems(1).Text = "" OrElse CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowLine.RichTextBox1.Text &= L3down.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3down.Items(i).SubItems(1).Text & " C" & vbCrLf
                     FormShowLine.RichTextBox2.Text &= L3down.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3down.Items(i).SubItems(1).Text & " P" & vbCrLf
@@ -140,8 +140,8 @@ Partial Public Class FrmTOP_OLD
             For i As Integer = 0 To L3tod.Items.Count - 1
 
 
-                ' Every row in L3tod must hold a number, because there is no blank check.
-                If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
+                ' Blank rows are skipped without ending the loop.
+                If L3tod.Items(i).SubItems(1).Text = "" OrElse CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowLine.RichTextBox1.Text &= L3tod.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3tod.Items(i).SubItems(1).Text & " CH" & vbCrLf
                     FormShowLine.RichTextBox2.Text &= L3tod.Items(i).SubItems(0).Text.Replace("3ตัว", "") & " ~ " & L3tod.Items(i).SubItems(1).Text & " P" & vbCrLf
