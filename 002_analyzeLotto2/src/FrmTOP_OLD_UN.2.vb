@@ -21,9 +21,8 @@ Partial Class FrmTOP_OLD_UN
         End If
         If ประเภทเลข = "3up" Or ประเภทเลข = "5OF5" Then
             For i As Int32 = 0 To L3up.Items.Count - 1
-                ' The three-digit loops have no blank check, so every row's count here must parse
-                ' as a number or CDec throws.
-                If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
+                ' The three-digit loops skip blank rows without ending.
+                If L3up.Items(i).SubItems(1).Text = "" OrElse CDec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
                 FormShowCloud.RichTextBox1.Text &= L3up.Items(i).SubItems(0).Text.Replace("<Foreground =Red>", "") & ")  " & L3up.Items(i).SubItems(1).Text & " รอบ" & vbCrLf
             Next
         End If
@@ -36,7 +35,7 @@ Partial Class FrmTOP_OLD_UN
         End If
         If ประเภทเลข = "3down" Or ประเภทเลข = "5OF5" Then
             For i As Int32 = 0 To L3down.Items.Count - 1
-                If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
+                If L3down.Items(i).SubItems(1).Text = "" OrElse CDec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
                 FormShowCloud.RichTextBox1.Text &= L3down.Items(i).SubItems(0).Text.Replace("<Foreground =Red>", "") & ")  " & L3down.Items(i).SubItems(1).Text & " รอบตลอดว่าง" & vbCrLf
             Next
         End If
@@ -49,7 +48,7 @@ Partial Class FrmTOP_OLD_UN
         End If
         If ประเภทเลข = "3tod" Or ประเภทเลข = "5OF5" Then
             For i As Int32 = 0 To L3tod.Items.Count - 1
-                If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
+                If L3tod.Items(i).SubItems(1).Text = "" OrElse CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
                 FormShowCloud.RichTextBox1.Text &= L3tod.Items(i).SubItems(0).Text.Replace("<Foreground =Red>", "") & ")  " & L3tod.Items(i).SubItems(1).Text & " รอบเลขโต๊ด" & vbCrLf
             Next
         End If

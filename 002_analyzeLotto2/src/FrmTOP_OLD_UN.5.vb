@@ -65,9 +65,8 @@ Partial Public Class FrmTOP_OLD_UN
                 i += 1
             End While
             For zz As Integer = 0 To L3up.Items.Count - 1
-                ' Unlike the two-digit lists, there is no blank-row stop here, so every row's
-                ' amount must convert.
-                If CDec(L3up.Items.Item(zz).SubItems(1).Text) = 0 Then
+                ' Unlike the two-digit lists, a blank row is skipped here without ending the list.
+                If L3up.Items.Item(zz).SubItems(1).Text = "" OrElse CDec(L3up.Items.Item(zz).SubItems(1).Text) = 0 Then
                     Continue For
                 End If
                 ArrayNum(CInt(L3up.Items.Item(zz).SubItems.Item(0).Text.Replace("โต๊ด", ""))) = CDec(L3up.Items.Item(zz).SubItems.Item(1).Text)
@@ -122,7 +121,7 @@ Partial Public Class FrmTOP_OLD_UN
             End While
 
             For zz As Integer = 0 To L3down.Items.Count - 1
-                If CDec(L3down.Items.Item(zz).SubItems(1).Text) = 0 Then
+                If L3down.Items.Item(zz).SubItems(1).Text = "" OrElse CDec(L3down.Items.Item(zz).SubItems(1).Text) = 0 Then
 
                     Continue For
                 End If
@@ -173,7 +172,7 @@ Partial Public Class FrmTOP_OLD_UN
                 i += 1
             End While
             For zz As Integer = 0 To L3tod.Items.Count - 1
-                If CDec(L3tod.Items.Item(zz).SubItems(1).Text) = 0 Then
+                If L3tod.Items.Item(zz).SubItems(1).Text = "" OrElse CDec(L3tod.Items.Item(zz).SubItems(1).Text) = 0 Then
                     Continue For
                 End If
                 ArrayNum(CInt(L3tod.Items.Item(zz).SubItems.Item(0).Text.Replace("โต๊ด", ""))) = CDec(L3tod.Items.Item(zz).SubItems.Item(1).Text)

@@ -120,7 +120,7 @@ Partial Public Class FrmTOP_OLD_UN
         i = 0
         For vs = 0 To L3up.Items.Count - 1
 
-            If CDec(L3up.Items(vs).SubItems(1).Text) = 0 Then
+            If L3up.Items(vs).SubItems(1).Text = "" OrElse CDec(L3up.Items(vs).SubItems(1).Text) = 0 Then
             Else
                 inPrice = inPrice + Cdec2(L3up.Items(vs).SubItems(1).Text, False)
                 inLeft = Math.Ceiling(inPrice * inPerPrice / 100)
@@ -165,7 +165,7 @@ Partial Public Class FrmTOP_OLD_UN
         i = 0
         For vs = 0 To L3down.Items.Count - 1
 
-            If CDec(L3down.Items(vs).SubItems(1).Text) = 0 Then
+            If L3down.Items(vs).SubItems(1).Text = "" OrElse CDec(L3down.Items(vs).SubItems(1).Text) = 0 Then
             Else
                 inPrice = inPrice + Cdec2(L3down.Items(vs).SubItems(1).Text, False)
                 inLeft = Math.Ceiling(inPrice * inPerPrice / 100)
@@ -205,7 +205,7 @@ Partial Public Class FrmTOP_OLD_UN
         i = 0
         For vs = 0 To L3tod.Items.Count - 1
 
-            If CDec(L3tod.Items(vs).SubItems(1).Text) = 0 Then
+            If L3tod.Items(vs).SubItems(1).Text = "" OrElse CDec(L3tod.Items(vs).SubItems(1).Text) = 0 Then
             Else
                 inPrice = inPrice + Cdec2(L3tod.Items(vs).SubItems(1).Text, False)
                 inLeft = Math.Ceiling(inPrice * inPerPrice / 100)
