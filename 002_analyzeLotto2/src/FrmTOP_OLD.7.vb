@@ -108,7 +108,7 @@ Partial Public Class FrmTOP_OLD
         mypay = 0
         STEPNO = 0
         For i = 0 To L3up.Items.Count - 1
-            If Cdec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
+            If L3up.Items(i).SubItems(1).Text = "" OrElse Cdec(L3up.Items(i).SubItems(1).Text) = 0 Then Continue For
             pay = pay + Cdec2(L3up.Items(i).SubItems(1).Text, False)
             mypay = Math.Ceiling((pay * A) / 100)
             ' STEPNO counts only the rows that were added, since zero amounts skip past it.
@@ -142,7 +142,7 @@ Partial Public Class FrmTOP_OLD
         mypay = 0
         STEPNO = 0
         For i = 0 To L3down.Items.Count - 1
-            If Cdec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
+            If L3down.Items(i).SubItems(1).Text = "" OrElse Cdec(L3down.Items(i).SubItems(1).Text) = 0 Then Continue For
             pay = pay + Cdec2(L3down.Items(i).SubItems(1).Text, False)
             mypay = Math.Ceiling((pay * A) / 100)
             STEPNO = STEPNO + 1
@@ -173,7 +173,7 @@ Partial Public Class FrmTOP_OLD
         mypay = 0
         STEPNO = 0
         For i = 0 To L3tod.Items.Count - 1
-            If Cdec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
+            If L3tod.Items(i).SubItems(1).Text = "" OrElse Cdec(L3tod.Items(i).SubItems(1).Text) = 0 Then Continue For
             pay = pay + Cdec2(L3tod.Items(i).SubItems(1).Text, False)
             mypay = Math.Ceiling((pay * A) / 100)
             STEPNO = STEPNO + 1
