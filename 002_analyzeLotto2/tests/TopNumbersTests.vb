@@ -420,3 +420,62 @@ Public Class FrmTOPkeepTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The top-number screens that FrmLottoSP4's menus open (FrmTOP_OLD, FrmTOP_OLD_UN): their lists
+''' of numbers 000 to 999 with the amounts, built without showing the form (its Load reads the
+''' database), and the reports made from them.
+''' </summary>
+Public Class FrmTOP_OLDTests
+
+    <Fact>
+    Public Sub TheThreeDigitLimitReportListsTheAmountsAndPassesOverNumbersLeftBlank()
+        ' A message box raised while the preview shows (its modal loop runs whatever else is
+        ' pending) would otherwise keep the preview from returning.
+        Using closer As New DialogCloser(), f As New FrmTOP_OLD()
+            ' Every number starts with a blank amount; only 123 was played.
+            f.BginEditALL()
+            f.Run()
+            f.EndEditALL()
+            f.L3up.Items(123).SubItems(1).Text = "50"
+            f.T3Up.Text = "100"
+
+            PrintPreview.ClosePrintPreviewOnceShown()
+            f.พิมพ์ส่ง1000("3ตัวบน", "")
+
+            Dim rows = data_local.DataReport3.Rows.Cast(Of DataRow).ToList()
+            Assert.Equal(1000, rows.Count)
+            Assert.Equal({"123", "0,050"}, {CStr(rows(123)(1)), CStr(rows(123)(2))})
+            Assert.Equal("0,000", CStr(rows(124)(2)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheThreeDigitTodTallySplitsALongTodNumberButNotALongBkOne()
+        ' The entries as the screen reads them from data_local, which has no table of that name of
+        ' its own. The table stays; its rows go after the test.
+        Dim table = data_local.Tables("tb1")
+        If table Is Nothing Then
+            table = data_local.Tables.Add("tb1")
+            For Each column In {"num3d", "d1", "t1", "type", "layer"}
+                table.Columns.Add(column)
+            Next
+        End If
+        table.Rows.Add("1234", "100", "", "TD", "L3")
+        table.Rows.Add("1234", "100", "", "BK", "L33")
+        Try
+            Using f As New FrmTOP_OLD_UN()
+                f.Run()
+                f.clear_data()
+                f.LOAD_SEMI_3Tod()
+
+                ' 1234 holds the sets 123, 124, 134 and 234: the TD row's 100 gives each 25.
+                Dim amount = Function(number As String) f.L3tod.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
+                Assert.Equal({"25", "25", "25", "25", "0"}, {amount("123"), amount("124"), amount("134"), amount("234"), amount("345")})
+            End Using
+        Finally
+            table.Rows.Clear()
+        End Try
+    End Sub
+
+End Class
