@@ -10,9 +10,7 @@ Partial Public Class FrmTOPSendServerView
         If e.KeyCode = Keys.Right Then
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            ' Focusing the box that already has focus changes nothing, and the key is not marked
-            ' handled, so Left still moves the caret inside the box.
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             ' Enter from any box goes straight to the number list.
             Lno.Focus()
@@ -23,7 +21,7 @@ Partial Public Class FrmTOPSendServerView
         If e.KeyCode = Keys.Right Then
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -33,7 +31,7 @@ Partial Public Class FrmTOPSendServerView
         If e.KeyCode = Keys.Right Then
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -43,7 +41,7 @@ Partial Public Class FrmTOPSendServerView
         If e.KeyCode = Keys.Right Then
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -54,7 +52,7 @@ Partial Public Class FrmTOPSendServerView
             ' The chain ends here by handing focus to Keep2Up.
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
