@@ -132,7 +132,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -150,7 +150,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -159,7 +159,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -168,7 +168,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -177,7 +177,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             KeepRunDown.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
@@ -186,7 +186,7 @@ Partial Public Class FrmTOPcust
         If e.KeyCode = Keys.Right Then
             Keep2Up.Focus()
         ElseIf e.KeyCode = Keys.Left Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             Lno.Focus()
         End If
