@@ -120,43 +120,43 @@ Partial Public Class Frm_สู้รวม
 
     Private Sub Keep3Up_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keep3Up.KeyDown
         If e.KeyCode = Keys.Right Then Keep2Down.Focus()
-        If e.KeyCode = Keys.Left Then Keep3Up.Focus()
+        If e.KeyCode = Keys.Left Then Keep2Up.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub Keep2Down_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keep2Down.KeyDown
         If e.KeyCode = Keys.Right Then Keep3Down.Focus()
-        If e.KeyCode = Keys.Left Then Keep3Down.Focus()
+        If e.KeyCode = Keys.Left Then Keep3Up.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub Keep3Down_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keep3Down.KeyDown
         If e.KeyCode = Keys.Right Then Keep2tod.Focus()
-        If e.KeyCode = Keys.Left Then Keep3Down.Focus()
+        If e.KeyCode = Keys.Left Then Keep2Down.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub Keep2tod_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keep2tod.KeyDown
         If e.KeyCode = Keys.Right Then Keep3tod.Focus()
-        If e.KeyCode = Keys.Left Then Keep2tod.Focus()
+        If e.KeyCode = Keys.Left Then Keep3Down.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub Keep3tod_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keep3tod.KeyDown
         If e.KeyCode = Keys.Right Then KeepRunUp.Focus()
-        If e.KeyCode = Keys.Left Then Keep3tod.Focus()
+        If e.KeyCode = Keys.Left Then Keep2tod.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub KeepRunUp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeepRunUp.KeyDown
         If e.KeyCode = Keys.Right Then KeepRunDown.Focus()
-        If e.KeyCode = Keys.Left Then KeepRunUp.Focus()
+        If e.KeyCode = Keys.Left Then Keep3tod.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
     Private Sub KeepRunDown_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeepRunDown.KeyDown
         If e.KeyCode = Keys.Right Then Keep2Up.Focus()
-        If e.KeyCode = Keys.Left Then KeepRunDown.Focus()
+        If e.KeyCode = Keys.Left Then KeepRunUp.Focus()
         If e.KeyCode = Keys.Enter Then Lno.Focus()
     End Sub
 
