@@ -263,7 +263,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             Keep2Down.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            Keep3Up.Focus()
+            Keep2Up.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
@@ -285,7 +285,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             Keep2tod.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            Keep3Down.Focus()
+            Keep2Down.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
@@ -296,7 +296,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             Keep3tod.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            Keep2tod.Focus()
+            Keep3Down.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
@@ -307,7 +307,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             KeepRunUp.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            Keep3tod.Focus()
+            Keep2tod.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
@@ -318,7 +318,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             KeepRunDown.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            KeepRunUp.Focus()
+            Keep3tod.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
@@ -329,7 +329,7 @@ Partial Public Class FrmTOP_OLD
         If (e.KeyCode = Keys.Right) Then
             Keep2Up.Focus()
         ElseIf (e.KeyCode = Keys.Left) Then
-            KeepRunDown.Focus()
+            KeepRunUp.Focus()
         ElseIf (e.KeyCode = Keys.Enter) Then
             Lno.Focus()
 
