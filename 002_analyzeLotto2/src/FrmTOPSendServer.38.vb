@@ -266,9 +266,10 @@ ifFinded:
         Dim y As Integer = PanelEx2.Location.Y
 
         If Me.Width > หน้าต่าง_W Then
-            ' When the window is wider than หน้าต่าง_W, the panel moves right by half the extra
-            ' width. For example, 1200 against 1000 moves it 100 pixels.
-            x = PanelEx2.Location.X + CInt((Me.Width - หน้าต่าง_W) / 2)
+            ' When the window is wider than หน้าต่าง_W, the panel sits half the extra width right
+            ' of X = 1, so repeated size events leave it in one place. For example, 1200 against
+            ' 1000 puts it at 101.
+            x = x + CInt((Me.Width - หน้าต่าง_W) / 2)
         End If
         PanelEx2.Location = New Point(x, y)
     End Sub
