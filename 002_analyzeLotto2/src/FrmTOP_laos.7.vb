@@ -160,12 +160,13 @@ Partial Public Class FrmTOP_laos
         If IS_LOADed = True Then
             Dim zz As Integer = 1
             Dim Y As Integer = PanelEx2.Location.Y
-            ' The panel moves right by half the extra width. Example: width 1200, หน้าต่าง_W 1000,
-            ' panel X 10 gives 10 + 100 = 110. When the form is no wider, X becomes 1.
+            ' The panel sits half the extra width right of X = 1, so repeated size events leave it
+            ' in one place. Example: width 1200, หน้าต่าง_W 1000 gives 1 + 100 = 101. When the
+            ' form is no wider, X becomes 1.
             If Me.Width > หน้าต่าง_W Then
                 ' The sum is a Decimal converted to Integer, so .5 rounds to even. An odd
                 ' difference of 201 adds 100.
-                zz = PanelEx2.Location.X + CDec((Me.Width - หน้าต่าง_W) / 2)
+                zz = zz + CDec((Me.Width - หน้าต่าง_W) / 2)
             End If
 
             PanelEx2.Location = New Point(zz, Y)
