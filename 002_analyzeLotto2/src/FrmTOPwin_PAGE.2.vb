@@ -24,9 +24,9 @@ Partial Public Class FrmTOPwin_PAGE
         Dim realE = CType(e, HandledMouseEventArgs)
         realE.Handled = True
 
-        ' Each wheel event moves ten rows. Rolling away from the user (positive Delta) sends Down,
-        ' and rolling toward the user sends Up.
-        If e.Delta > 0 Then
+        ' Each wheel event moves ten rows. Rolling toward the user (negative Delta) sends Down,
+        ' and rolling away from the user sends Up.
+        If e.Delta < 0 Then
             SendKeys.Send("{DOWN}")
             SendKeys.Send("{DOWN}")
             SendKeys.Send("{DOWN}")
