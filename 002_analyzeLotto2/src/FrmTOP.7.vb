@@ -70,6 +70,7 @@ Partial Public Class FrmTOP
         End If
         If ประเภทเลข = className3 Or ประเภทเลข = className7 Then
             For i As Integer = 0 To L3up.Items.Count - 1
+                If L3up.Items(i).SubItems(1).Text = "" Then Exit For
                 If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowCloud.RichTextBox1.Text += L3up.Items(i).SubItems(0).Text.Replace("2¿è¹", "") + " = " + L3up.Items(i).SubItems(1).Text + " ºÒ·" + vbNewLine
@@ -88,6 +89,7 @@ Partial Public Class FrmTOP
 
         If ประเภทเลข = className3b Or ประเภทเลข = className7 Then
             For i As Integer = 0 To L3down.Items.Count - 1
+                If L3down.Items(i).SubItems(1).Text = "" Then Exit For
                 If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowCloud.RichTextBox1.Text += L3down.Items(i).SubItems(0).Text.Replace("2¿è¹", "") + " = " + L3down.Items(i).SubItems(1).Text + " ºÒ·" + vbNewLine
@@ -106,6 +108,7 @@ Partial Public Class FrmTOP
         End If
         If ประเภทเลข = className3tod Or ประเภทเลข = className7 Then
             For i As Integer = 0 To L3tod.Items.Count - 1
+                If L3tod.Items(i).SubItems(1).Text = "" Then Exit For
                 If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
                 Else
                     FormShowCloud.RichTextBox1.Text += L3tod.Items(i).SubItems(0).Text.Replace("2¿è¹", "") + " = " + L3tod.Items(i).SubItems(1).Text + " ºÒ·" + vbNewLine

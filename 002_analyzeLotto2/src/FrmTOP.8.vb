@@ -56,6 +56,9 @@ Partial Public Class FrmTOP
         '/////////////////////////////////////////////////////////////////////////////////////
         If ประเภทเลข = "2บ" Or ประเภทเลข = "ร" Then
             For i As Integer = 0 To L3up.Items.Count - 1
+                If L3up.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then
                     Continue For
                 End If
@@ -95,6 +98,9 @@ Partial Public Class FrmTOP
         '///////////////////////////////////////////////////////////////////////////////////////
         If ประเภทเลข = "3ล" Or ประเภทเลข = "ร" Then
             For i As Integer = 0 To L3down.Items.Count - 1
+                If L3down.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
                     Continue For
                 End If
@@ -122,6 +128,9 @@ Partial Public Class FrmTOP
         '/////////////////////////////////////////////////////////////////////////////////////////
         If ประเภทเลข = "3ต" Or ประเภทเลข = "ร" Then
             For i As Integer = 0 To L3tod.Items.Count - 1
+                If L3tod.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
                     Continue For
                 End If
