@@ -6,18 +6,23 @@ Public Class CUST_Frm2Down
 
 
     ''' <summary>
-    ''' Returns False in every case, so keys still go on to normal processing after these actions.
+    ''' F1, F2 and Escape are reported as handled after their actions; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             ' F2 runs the same action as the hide-empty-rows button.
             Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             F4()
+            Return True
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
