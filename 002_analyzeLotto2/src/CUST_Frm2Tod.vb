@@ -7,12 +7,16 @@ Public Class CUST_Frm2Tod
         If keyData = Keys.F1 Then
             ' พิมพ์
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             'ปิด
             F4()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
