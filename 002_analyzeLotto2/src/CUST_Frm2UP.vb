@@ -9,18 +9,22 @@ Public Class CUST_Frm2UP
     Private keep As Decimal = 0
 
     ''' <summary>
-    ''' No value is returned, so the function returns False. Keys are still passed on after F1
-    ''' (print preview), F2 (drop empty rows) or Escape (close) have run.
+    ''' F1 (print preview), F2 (drop empty rows) and Escape (close) are reported as handled after
+    ''' they have run; other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, _
         ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If (keyData = Keys.F1) Then
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf (keyData = Keys.F2) Then
             Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             F4()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
