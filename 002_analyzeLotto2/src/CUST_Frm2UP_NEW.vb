@@ -15,17 +15,21 @@ Public Class CUST_Frm2UP_NEW
     Public PrintOnly As Boolean = False
 
     ''' <summary>
-    ''' F1 opens the print preview, F2 hides empty rows and columns, Escape closes. The function
-    ''' never sets a return value, so it returns False and the key still goes on to normal handling.
+    ''' F1 opens the print preview, F2 hides empty rows and columns, Escape closes; each is reported
+    ''' as handled. Other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             F4()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
