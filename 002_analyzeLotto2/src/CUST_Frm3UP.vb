@@ -13,16 +13,20 @@ Public Class CUST_Frm3UP
     Dim pay, per, keep As Decimal
 
     ''' <summary>
-    ''' Nothing is returned, so the result is False and each key also goes on to normal handling.
+    ''' F1, F2 and Escape are reported as handled; other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             Call Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             Call Button1_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             Call F4()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.ListViewEx1.Items.Clear()
