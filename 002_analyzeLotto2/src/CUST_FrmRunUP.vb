@@ -9,15 +9,18 @@ Public Class CUST_FrmRunUP
     Private per As Decimal = 0
     Private keep As Decimal = 0
     ''' <summary>
-    ''' F1 prints and Esc closes. The function always returns False, so the key still goes on to
-    ''' normal handling.
+    ''' F1 prints and Esc closes; both are reported as handled. Other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If keyData = Keys.F1 Then
             Button3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.Escape Then
             Call F4()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ListViewEx1.Items.Clear()
