@@ -8,25 +8,32 @@ Public Class Frm2BACK_CUT
     Dim SETONLY As DataSet = Nothing
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' The function has no Return, so it returns False and each key still goes on to normal
+        ' Each key below is reported as handled after its action; other keys go on to the base
         ' handling.
         If keyData = Keys.F1 Then
             CUT()
+            Return True
 
         ElseIf keyData = Keys.F2 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F3 Then
             เรียงเงิน()
+            Return True
 
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         ElseIf keyData = Keys.F4 Then
             ปัดขึ้น()
+            Return True
 
         ElseIf keyData = Keys.F5 Then
             ปัดลง()
+            Return True
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
