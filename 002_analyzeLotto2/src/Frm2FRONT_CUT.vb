@@ -9,25 +9,32 @@ Public Class Frm2FRONT_CUT
     Dim keep As Decimal = 0
     Dim SETONLY As DataSet = Nothing
     ''' <summary>
-    ''' Every path returns False, so the key still goes on to the focused control after the shortcut
-    ''' runs. F4 and F5 round up and down, matching the two rounding buttons.
+    ''' A shortcut is reported as handled after it runs; other keys go on to the base handling. F4
+    ''' and F5 round up and down, matching the two rounding buttons.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
 
         If keyData = Keys.F1 Then
             CUT()
+            Return True
         ElseIf keyData = Keys.F2 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F3 Then
             เรียงเงิน()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         ElseIf keyData = Keys.F4 Then
             ปัดขึ้น()
+            Return True
         ElseIf keyData = Keys.F5 Then
             ปัดลง()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, _
