@@ -1,23 +1,29 @@
 Public Class Frm3TOD_CUT
 
     ''' <summary>
-    ''' No value is ever returned, so the result is False and the key also goes on to the focused
-    ''' control.
+    ''' Each handled key is reported as handled; other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             CUT()
+            Return True
         ElseIf keyData = Keys.F2 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F3 Then
             เรียงเงิน()
+            Return True
         ElseIf keyData = Keys.F4 Then
             ปัดขึ้น()
+            Return True
         ElseIf keyData = Keys.F5 Then
             ปัดลง()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
