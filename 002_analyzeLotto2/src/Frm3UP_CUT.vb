@@ -10,25 +10,31 @@ Public Class Frm3UP_CUT
     Dim SETONLY As DataSet = Nothing
 
     ''' <summary>
-    ''' The Function never sets a return value, so it returns False and each key still gets its
-    ''' normal handling after the shortcut runs.
+    ''' Each shortcut is reported as handled after it runs; other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
 
             CUT()
+            Return True
 
         ElseIf keyData = Keys.F2 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F3 Then
             เรียงเงิน()
+            Return True
         ElseIf keyData = Keys.F4 Then
             ปัดขึ้น()
+            Return True
         ElseIf keyData = Keys.F5 Then
             ปัดลง()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
