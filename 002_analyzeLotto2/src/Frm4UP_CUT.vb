@@ -8,17 +8,24 @@ Public Class Frm4UP_CUT
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             CUT()
+            Return True
         ElseIf keyData = Keys.F2 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F3 Then
             เรียงเงิน()
+            Return True
         ElseIf keyData = Keys.F4 Then
             ปัดขึ้น()
+            Return True
         ElseIf keyData = Keys.F5 Then
             ปัดลง()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
