@@ -19,20 +19,26 @@ Public Class Frm2Back
         ' BEGIN: Slightly modified code from MSDN article on overriding
         ' ProcessCmdKey to handle the shortcut key requirement
         If keyData = (Keys.F1) Then
-            ' No return value is set, so the function returns False and each key still goes on to
-            ' normal handling after its action.
+            ' Each key is reported as handled after its action; other keys go on to the base
+            ' handling.
             F1()
+            Return True
         ElseIf keyData = (Keys.F2) Then
             F2()
+            Return True
         ElseIf keyData = (Keys.F3) Then
             F3()
+            Return True
         ElseIf keyData = (Keys.F4) Then
             F4()
+            Return True
         ElseIf keyData = (Keys.Escape) Then
             cc()
+            Return True
         End If
         ' END: Slightly modified code from MSDN article on overriding
         ' ProcessCmdKey to handle the shortcut key requirement
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
