@@ -33,21 +33,27 @@ Public Class Frm2Down
     Private keep As Decimal = 0
 
     ''' <summary>
-    ''' F1 sorts by number, F2 by amount, F3 prints, F4 opens the grid and Escape closes. Nothing is
-    ''' returned, so the result is False and the key also goes on to normal handling.
+    ''' F1 sorts by number, F2 by amount, F3 prints, F4 opens the grid and Escape closes; each is
+    ''' reported as handled. Other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If (keyData = Keys.F1) Then
             F1()
+            Return True
         ElseIf (keyData = Keys.F2) Then
             F2()
+            Return True
         ElseIf (keyData = Keys.F3) Then
             F3()
+            Return True
         ElseIf (keyData = Keys.F4) Then
             F4()
+            Return True
         ElseIf (keyData = Keys.Escape) Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
