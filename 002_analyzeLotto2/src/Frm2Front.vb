@@ -28,22 +28,28 @@ Public Class Frm2Front
     Public MODE_TEXT As Object = ""
 
     ''' <summary>
-    ''' The F-keys and Esc mirror the buttons. The function returns its default False, so the key
-    ''' still goes on to normal handling.
+    ''' The F-keys and Esc mirror the buttons and are reported as handled; other keys go on to the
+    ''' base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
