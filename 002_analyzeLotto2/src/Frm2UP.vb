@@ -22,26 +22,32 @@ Public Class Frm2UP
     ''' </summary>
     Private pay As Decimal, per As Decimal, keep As Decimal
     ''' <summary>
-    ''' This function never sets a return value, so it returns False and each key also goes on to
-    ''' normal handling. Escape closes the form.
+    ''' F1 to F4 and Escape are reported as handled; other keys go on to the base handling. Escape
+    ''' closes the form.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
 
         ElseIf keyData = Keys.F4 Then
 
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         ElseIf keyData = Keys.F4 Then
 
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
    
     ''' <summary>
