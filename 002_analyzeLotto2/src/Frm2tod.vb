@@ -7,21 +7,27 @@ Public Class Frm2tod
     Public PrintOnly As Boolean = False
 
     ''' <summary>
-    ''' The function never sets a return value, so it returns False and the key is still passed on
-    ''' after the action runs.
+    ''' Each handled key is reported as handled after its action runs; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             F5()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
