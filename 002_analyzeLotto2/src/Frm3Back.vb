@@ -21,23 +21,29 @@ Public Class Frm3Back
     Public MODE_TEXT = ""
 
     ''' <summary>
-    ''' The Function has no Return, so it always returns False and every key still goes on to normal
-    ''' handling after the F-key action.
+    ''' Each F-key and Esc is reported as handled after its action; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             ' F1 and Button1 sort by number, F2 and Button2 sort by stake, F3 and Button3 print,
             ' F4 and Button5 open the grid, and Esc closes the form.
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ListViewEx1.Items.Clear()
