@@ -7,21 +7,27 @@ Public Class Frm3Down
     Public PrintOnly As Boolean = False
 
     ''' <summary>
-    ''' Nothing is returned, so the result is False and the key still reaches the focused control
-    ''' after the handler runs.
+    ''' Each handled key is reported as handled after its handler runs; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
