@@ -20,21 +20,27 @@ Public Partial Class Frm3UP
     Public MODE = "ยอดส่งออก"
     Public GETCOM As String = ""
     ''' <summary>
-    ''' This Function has no Return, so it always returns False. F1–F4 and Escape run their action,
-    ''' but the key is still passed on to the focused control.
+    ''' F1–F4 and Escape run their action and are reported as handled; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Frm3UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ListViewEx1.Items.Clear()
