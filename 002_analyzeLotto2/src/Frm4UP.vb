@@ -21,23 +21,29 @@ Public Class Frm4UP
     Public MODE_TEXT = ""
 
     ''' <summary>
-    ''' The function has no Return, so it returns False and the key still goes on to the focused
-    ''' control after its action runs.
+    ''' Each handled key is reported as handled after its action runs; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
 
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
 
     End Function
