@@ -10,8 +10,8 @@ Public Class Frm4UP_CUT_TOTAL
     Private keep As Decimal = 0
     Public MODE_TEXT = ""
     ''' <summary>
-    ''' The function never sets a return value, so it returns False and the keys are not marked
-    ''' handled. F1–F4 and Escape still run their actions and then also reach normal key processing.
+    ''' F1–F4 and Escape run their actions and are marked handled; other keys go on to the base
+    ''' handling.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey( _
     ByRef msg As Message, _
@@ -20,15 +20,21 @@ Public Class Frm4UP_CUT_TOTAL
 
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
