@@ -12,29 +12,35 @@ Public Class Frm4tod
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, _
      ByVal keyData As Keys) As Boolean
 
-        ' The function has no Return, so it yields False. F1–F4 and Escape run their action and
-        ' the key is still passed on to normal processing.
+        ' F1–F4 and Escape run their action and are reported as handled; other keys go on to the
+        ' base handling.
         If keyData = Keys.F1 Then
 
             F1()
+            Return True
 
         ElseIf keyData = Keys.F2 Then
 
             F2()
+            Return True
 
         ElseIf keyData = Keys.F3 Then
 
             F3()
+            Return True
 
         ElseIf keyData = Keys.F4 Then
 
             F4()
+            Return True
 
         ElseIf keyData = Keys.Escape Then
 
             cc()
+            Return True
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
