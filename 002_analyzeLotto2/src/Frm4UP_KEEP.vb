@@ -9,13 +9,18 @@ Public Class Frm4UP_KEEP
 
         If keyData = Keys.F1 Then
             เรียงเลข()
+            Return True
         ElseIf keyData = Keys.F2 Then
             เรียงเงิน()
+            Return True
         ElseIf keyData = Keys.F3 Then
             พิมพ์()
+            Return True
         ElseIf keyData = Keys.Escape Then
             cc()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
