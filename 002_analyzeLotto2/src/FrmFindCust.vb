@@ -7,14 +7,16 @@ Public Class FrmFindCust
     Public CUST_Search As Object = ""
 
     ''' <summary>
-    ''' Returns False, so Escape and every other key still get normal handling.
+    ''' Escape is reported as handled; every other key goes on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
         If keyData = (Keys.Escape) Then
             Me.ButtonX2_Click(Nothing, Nothing)
+            Return True
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function 'ProcessCmdKey
 
