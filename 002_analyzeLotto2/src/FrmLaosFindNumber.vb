@@ -9,11 +9,15 @@ Public Class FrmLaosFindNumber
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         ElseIf keyData = Keys.F1 Then
             ButtonX2_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             SortNum(ListView1)
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
     Private Sub FrmBalance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
