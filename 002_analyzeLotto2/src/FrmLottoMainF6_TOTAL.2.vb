@@ -5,18 +5,20 @@ Partial Public Class FrmLottoMainF6_TOTAL
 
 
     ''' <summary>
-    ''' Escape closes the form and F1 prints the summary, whichever control has focus. The function
-    ''' never sets a return value, so it returns False for every key, including Escape and F1, and
-    ''' no key is marked as handled here.
+    ''' Escape closes the form and F1 prints the summary, whichever control has focus; both are
+    ''' marked as handled here, and other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
         If keyData = Keys.F1 Then
             printF6()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
