@@ -4,52 +4,65 @@ Partial Public Class FrmLottoMain
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' Returns False on every path, because no value is ever assigned, so each key still reaches
-    ''' the focused control after the shortcut runs. Only Escape and F1 are handled while Mode is
-    ''' set; every other shortcut needs Mode to be "".
+    ''' A shortcut is reported as handled after it runs; the arrow keys and every other key go on to
+    ''' the base handling. Only Escape and F1 are handled while Mode is set; every other shortcut
+    ''' needs Mode to be "".
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape And Mode <> "" Then
             ' Escape with a pending mode goes to confirm-and-save rather than closing the form.
             chkADDEDIT()
+            Return True
         ElseIf keyData = Keys.Escape And Mode = "" Then
             Me.Close()
+            Return True
         ElseIf keyData = Keys.F2 And Mode = "" Then
             DoEdit()
+            Return True
         ElseIf keyData = Keys.F3 And Mode = "" Then
             DoDel()
+            Return True
 
         ElseIf keyData = Keys.F4 And Mode = "" Then
             DoSearch()
+            Return True
         ElseIf keyData = Keys.F5 And Mode = "" Then
             F5()
+            Return True
 
 
         ElseIf keyData = Keys.F6 And Mode = "" Then
             F6()
+            Return True
 
 
         ElseIf keyData = Keys.F7 And Mode = "" Then
             Dim winForm As New FrmWin
             winForm.ShowDialog()
+            Return True
         ElseIf keyData = Keys.F8 And Mode = "" Then
             Dim accountForm As New FrmAccount
             accountForm.ShowDialog()
+            Return True
 
         ElseIf keyData = Keys.F9 And Mode = "" Then
             F9()
+            Return True
         ElseIf keyData = Keys.F10 And Mode = "" Then
             AUTOGET()
+            Return True
         ElseIf keyData = Keys.F11 And Mode = "" Then
             RESUMPAGE()
+            Return True
         ElseIf keyData = Keys.F12 And Mode = "" Then
             ' The click handler is called with Nothing for sender and args, so it must not use
             ' either.
             ButtonX13_Click(Nothing, Nothing)
+            Return True
         ElseIf (keyData = Keys.Left Or keyData = Keys.Up) And Mode = "" Then
             ' CurrentRows counts from 1, and 0 means no row is shown, so arrow keys do nothing
             ' until a row has been picked.
-            If CurrentRows = 0 Then Exit Function
+            If CurrentRows = 0 Then Return MyBase.ProcessCmdKey(msg, keyData)
             If CurrentRows = 1 Then
             Else
                 CurrentRows = CurrentRows - 1
@@ -57,7 +70,7 @@ Partial Public Class FrmLottoMain
             End If
 
         ElseIf (keyData = Keys.Right Or keyData = Keys.Down) And Mode = "" Then
-            If CurrentRows = 0 Then Exit Function
+            If CurrentRows = 0 Then Return MyBase.ProcessCmdKey(msg, keyData)
             ' The upper bound is read from Labelof2's text, so that label must always hold a
             ' number when a row is shown.
             If CurrentRows = CDec(Labelof2.Text) Then
@@ -70,7 +83,9 @@ Partial Public Class FrmLottoMain
             ' F1 is not gated on Mode, so adding can start even while an edit or ALL mode is
             ' pending.
             DoAdd()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     ''' <summary>
