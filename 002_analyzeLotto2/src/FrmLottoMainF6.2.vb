@@ -12,6 +12,7 @@ Partial Public Class FrmLottoMainF6
     If keyData = Keys.Escape Then
       If DataGridView2.Focused = False Then
         Me.Close()
+        Return True
       Else
         DataGridView1.Focus()
       End If
@@ -19,6 +20,7 @@ Partial Public Class FrmLottoMainF6
 
     ElseIf keyData = Keys.F1 Then
       SumALL()
+      Return True
 
 
     ElseIf keyData = Keys.F2 Then
@@ -28,42 +30,53 @@ Partial Public Class FrmLottoMainF6
 
     ElseIf keyData = Keys.F3 Then
       KEEP()
+      Return True
 
     ElseIf keyData = Keys.F4 Then
       PAY()
+      Return True
 
 
     ElseIf keyData = Keys.F5 Then
       printF6()
+      Return True
 
 
     ElseIf keyData = Keys.F6 Then
       ALLL()
+      Return True
 
 
     ElseIf keyData = Keys.F7 Then
       KEEP2()
+      Return True
 
     ElseIf keyData = Keys.F8 Then
       PAY2()
+      Return True
 
 
     ElseIf keyData = Keys.F9 Then
       ALLL2()
+      Return True
 
 
     ElseIf keyData = Keys.F10 Then
       ' F10 to F12 call click handlers with Nothing as sender and event args, so those handlers
       ' must not read either one.
       ButtonX10_Click(Nothing, Nothing)
+      Return True
 
     ElseIf keyData = Keys.F11 Then
       ButtonX11_Click(Nothing, Nothing)
+      Return True
 
     ElseIf keyData = Keys.F12 Then
       ButtonF12_Click(Nothing, Nothing)
+      Return True
 
     End If
+    Return MyBase.ProcessCmdKey(msg, keyData)
   End Function
 
   Private Sub FrmLottoMainF5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
