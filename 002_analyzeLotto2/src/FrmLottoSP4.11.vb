@@ -7,8 +7,9 @@ Partial Public Class FrmLottoSP4
 
 
     ''' <summary>
-    ''' Every path falls through without a Return, so the result is always False and each shortcut
-    ''' still reaches the focused control after its handler runs.
+    ''' A shortcut is reported as handled after its handler runs. Alt+F4 (whose close ISCLICK then
+    ''' cancels), Home, Insert and Escape (which move focus), Ctrl+F (which starts a timer) and every
+    ''' other key go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -17,85 +18,120 @@ Partial Public Class FrmLottoSP4
         ISCLICK = False
         If keyData = (Keys.Z Or Keys.Control) Then
             ButtonX2_Click_1(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.F1 Or Keys.Shift) Then
             SF1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F2 Or Keys.Shift) Then
             SF2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F3 Or Keys.Shift) Then
             SF3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F4 Or Keys.Shift) Then
             SF4_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F5 Or Keys.Shift) Then
             SF5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F6 Or Keys.Shift) Then
             SF6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F7 Or Keys.Shift) Then
             SF7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F8 Or Keys.Shift) Then
             SF8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F9 Or Keys.Shift) Then
             SF9_Click(Nothing, Nothing)
+            Return True
         End If
 
         ' keyData holds a single combination, so the Shift, Alt, plain and other chains never fire
         ' together even though they are separate If blocks.
         If keyData = (Keys.F1 Or Keys.Alt) Then
             ALT_F1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F2 Or Keys.Alt) Then
             ALT_F2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F3 Or Keys.Alt) Then
             ALT_F3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F4 Or Keys.Alt) Then
             ALT_F4_Click(Nothing, Nothing)
             ISCLICK = True
         ElseIf keyData = (Keys.F5 Or Keys.Alt) Then
             ALT_F5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F6 Or Keys.Alt) Then
             ALT_F6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F7 Or Keys.Alt) Then
             ALT_F7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F8 Or Keys.Alt) Then
             ALT_F8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F9 Or Keys.Alt) Then
             ALT_F9_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.F1) Then
             F1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F2) Then
             F2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F3) Then
             F3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F4) Then
             F4_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F5) Then
             F5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F6) Then
             F6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F7) Then
             F7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F8) Then
             F8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F9) Then
             F9_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F12) Then
             เมนToolStripMenuItem.ShowDropDown()
+            Return True
         ElseIf keyData = (Keys.F10) Then
             ButtonF10_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F11) Then
             ButtonF11_Click(Nothing, Nothing)
+            Return True
         End If
 
         If keyData = (Keys.S Or Keys.Alt) Then
             ยอดรวมอนดบสงสดToolStripMenuItem_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.X Or Keys.Alt) Then
             Me.Close()
+            Return True
         ElseIf keyData = (Keys.G Or Keys.Alt) Then
             Button22_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Q Or Keys.Alt) Then
             Button18_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F Or Keys.Alt) Then
             Button20_Click(Nothing, Nothing)
+            Return True
         End If
 
         If keyData = (Keys.Home) Then
@@ -104,6 +140,7 @@ Partial Public Class FrmLottoSP4
         End If
         If keyData = (Keys.A Or Keys.Alt) Then
             ButtonShowkey_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.Insert) Then
             Me.TextBoxX2.Focus()
@@ -117,6 +154,7 @@ Partial Public Class FrmLottoSP4
             Else
                 ButtonX3_Click(Nothing, Nothing)
             End If
+            Return True
         End If
         ' Escape moves focus between the two text boxes. If focus is anywhere other than
         ' TextBoxX2, it goes to TextBoxX2.
@@ -137,21 +175,27 @@ Partial Public Class FrmLottoSP4
         If keyData = (Keys.X Or Keys.Control) Then
 
             ปักเลข()
+            Return True
 
         End If
 
         If keyData = (Keys.C Or Keys.Alt) Then
             Button24_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.L Or Keys.Alt) Then
             Button23_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.U Or Keys.Alt) Then
             ButtonShowUn_Click(Nothing, Nothing)
+            Return True
         End If
         If keyData = (Keys.W Or Keys.Alt) Then
             Button25_Click(Nothing, Nothing)
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     ''' <summary>
