@@ -16,8 +16,9 @@ Partial Public Class FrmLottoSP4_1080
 
     ''' <summary>
     ''' The If chains are independent, so Ctrl+Z is tested apart from the function-key chains below.
-    ''' No Return is reached, so the function returns False and the key still goes on to normal
-    ''' processing.
+    ''' A shortcut is reported as handled after it runs. Alt+F4 (whose close ISCLICK then cancels),
+    ''' Home, Insert, End and PageDown (which move focus), Ctrl+F (which starts a timer) and every
+    ''' other key go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Cleared on every key. It is set again only by Alt+F4 below.
@@ -26,84 +27,113 @@ Partial Public Class FrmLottoSP4_1080
 
         If keyData = (Keys.Control Or Keys.Z) Then
             ButtonX2_Click_1(Nothing, Nothing)
+            Return True
         End If
 
 
         If keyData = (Keys.Shift Or Keys.F1) Then
             SF1_Click(Nothing, Nothing)
+            Return True
 
         ElseIf keyData = (Keys.Shift Or Keys.F2) Then
             SF2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F3) Then
             SF3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F4) Then
             SF4_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F5) Then
             SF5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F6) Then
             SF6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F7) Then
             SF7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Shift Or Keys.F8) Then
             SF8_Click(Nothing, Nothing)
+            Return True
 
         ElseIf keyData = (Keys.Shift Or Keys.F9) Then
             SF9_Click(Nothing, Nothing)
+            Return True
 
         End If
 
         If keyData = (Keys.Alt Or Keys.F1) Then
             ALT_F1_Click(Nothing, Nothing)
+            Return True
 
         ElseIf keyData = (Keys.Alt Or Keys.F2) Then
             ALT_F2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F3) Then
             ALT_F3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F4) Then
             ALT_F4_Click(Nothing, Nothing)
             ' Set after the handler runs, so the flag reads False during ALT_F4_Click itself.
             ISCLICK = True
         ElseIf keyData = (Keys.Alt Or Keys.F5) Then
             ALT_F5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F6) Then
             ALT_F6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F7) Then
             ALT_F7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F8) Then
             ALT_F8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F9) Then
 
             ALT_F9_Click(Nothing, Nothing)
+            Return True
 
         End If
 
         If keyData = (Keys.F1) Then
             F1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F2) Then
             F2_Click(Nothing, Nothing)
+            Return True
 
 
         ElseIf keyData = (Keys.F3) Then
             F3_Click(Nothing, Nothing)
+            Return True
 
         ElseIf keyData = (Keys.F4) Then
             F4_Click(Nothing, Nothing)
+            Return True
 
 
         ElseIf keyData = (Keys.F5) Then
             F5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F6) Then
             F6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F7) Then
             F7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F8) Then
             F8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F9) Then
             F9_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.F12) Then
             เมนToolStripMenuItem.ShowDropDown()
+            Return True
         ElseIf keyData = (Keys.F10) Then
             F10_Click(Nothing, Nothing)
+            Return True
 
 
         End If
@@ -111,15 +141,20 @@ Partial Public Class FrmLottoSP4_1080
 
         If keyData = (Keys.Alt Or Keys.S) Then
             ยอดรวมอนดบสงสดToolStripMenuItem_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.X) Then
             ' Alt+X closes this form directly rather than going through a menu handler.
             Me.Close()
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.G) Then
             Button22_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.Q) Then
             Button18_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F) Then
             Button20_Click(Nothing, Nothing)
+            Return True
         End If
 
 
@@ -130,6 +165,7 @@ Partial Public Class FrmLottoSP4_1080
 
         If keyData = (Keys.Alt Or Keys.A) Then
             ButtonShowkey_Click(Nothing, Nothing)
+            Return True
         End If
 
         If keyData = (Keys.Insert) Then
@@ -158,6 +194,7 @@ Partial Public Class FrmLottoSP4_1080
 
             ' With the panel closed, entry returns to the grid at its last row.
             GOTO_LAST_ROW(True)
+            Return True
 
         End If
 
@@ -166,6 +203,7 @@ Partial Public Class FrmLottoSP4_1080
         If keyData = (Keys.F Or Keys.Control) Then
             TimerFind.Enabled = True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
