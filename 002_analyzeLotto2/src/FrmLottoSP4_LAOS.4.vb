@@ -171,40 +171,53 @@ Partial Public Class FrmLottoSP4_LAOS
     End Sub
     ''' <summary>
     ''' Function keys and shortcuts call the button handlers with Nothing, so those handlers must
-    ''' not use sender or e. No return value is set, so the result is False and every key still
-    ''' reaches the focused control.
+    ''' not use sender or e. A shortcut is reported as handled after it runs; Home, Insert and Ctrl+F,
+    ''' which move focus or start a timer, and every other key go on to the base handling.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ISCLICK = False
         If keyData = Keys.F1 Then
             F1_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F4 Then
             F4_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F5 Then
             F5_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F6 Then
             F6_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F7 Then
             F7_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F8 Then
             F8_Click(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F10 Then
             F10_Click(Nothing, Nothing)
+            Return True
 
         ElseIf keyData = (Keys.Alt Or Keys.X) Then
             Me.Close()
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.G) Then
             Button22_Click_1(Nothing, Nothing)
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.Q) Then
             ' Focus moves to TextBoxX1 before the form closes.
             TextBoxX1.Focus()
             Me.Close()
+            Return True
         ElseIf keyData = (Keys.Alt Or Keys.F) Then
             Button20_Click(Nothing, Nothing)
+            Return True
         End If
 
 
@@ -220,6 +233,7 @@ Partial Public Class FrmLottoSP4_LAOS
         If keyData = (Keys.Control Or Keys.F) Then
             TimerFind.Enabled = True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Sub SUM()
         ' Does nothing unless keychange was set. Clearing the flag first means repeated selection
