@@ -189,43 +189,43 @@ Partial Public Class FrmTOPwin_KEEP
         ' blank are left out of the sum.
         For rowiup As Integer = 0 To L2up.Items.Count - 1
             If L2up.Items(rowiup).SubItems(0).Text <> "" Then
-                cTOT2u += CInt(L2up.Items(rowiup).SubItems(1).Text)
+                cTOT2u += CDec(L2up.Items(rowiup).SubItems(1).Text)
             End If
         Next
         For rowidown As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items(rowidown).SubItems(0).Text <> "" Then
-                cTOT2d += CInt(L2down.Items(rowidown).SubItems(1).Text)
+                cTOT2d += CDec(L2down.Items(rowidown).SubItems(1).Text)
             End If
         Next
 
         For rowi3up As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(rowi3up).SubItems(0).Text <> "" Then
-                cTOT3u += CInt(L3up.Items(rowi3up).SubItems(1).Text)
+                cTOT3u += CDec(L3up.Items(rowi3up).SubItems(1).Text)
             End If
         Next
         For rowi3down As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items(rowi3down).SubItems(0).Text <> "" Then
-                cTOT3d += CInt(L3down.Items(rowi3down).SubItems(1).Text)
+                cTOT3d += CDec(L3down.Items(rowi3down).SubItems(1).Text)
             End If
         Next
         For rowi2tod As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(rowi2tod).SubItems(0).Text <> "" Then
-                cTOT2td += CInt(L2tod.Items(rowi2tod).SubItems(1).Text)
+                cTOT2td += CDec(L2tod.Items(rowi2tod).SubItems(1).Text)
             End If
         Next
         For rowi3tod As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(rowi3tod).SubItems(0).Text <> "" Then
-                cTOT3td += CInt(L3tod.Items(rowi3tod).SubItems(1).Text)
+                cTOT3td += CDec(L3tod.Items(rowi3tod).SubItems(1).Text)
             End If
         Next
         For rowirunU As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(rowirunU).SubItems(0).Text <> "" Then
-                cTOTrunU += CInt(LrunUp.Items(rowirunU).SubItems(1).Text)
+                cTOTrunU += CDec(LrunUp.Items(rowirunU).SubItems(1).Text)
             End If
         Next
         For rowirunD As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(rowirunD).SubItems(0).Text <> "" Then
-                cTOTrunD += CInt(LrunDown.Items(rowirunD).SubItems(1).Text)
+                cTOTrunD += CDec(LrunDown.Items(rowirunD).SubItems(1).Text)
             End If
         Next
         T2Up.Text = cTOT2u

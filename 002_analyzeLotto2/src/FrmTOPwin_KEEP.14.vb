@@ -25,53 +25,52 @@ Partial Public Class FrmTOPwin_KEEP
         For B = 0 To L2up.Items.Count - 1
             ' Rows with an empty number column are left out of the total.
             If L2up.Items(B).SubItems(0).Text <> "" Then
-                ' CInt rounds a fractional amount to the nearest whole number, with halves going
-                ' to the even number, before it is added. Text that is not numeric throws an
+                ' CDec keeps a fractional amount. Text that is not numeric throws an
                 ' InvalidCastException.
-                buy2u = buy2u + CInt(L2up.Items(B).SubItems(1).Text)
+                buy2u = buy2u + CDec(L2up.Items(B).SubItems(1).Text)
             End If
         Next
 
         For B = 0 To L2down.Items.Count - 1
             If L2down.Items(B).SubItems(0).Text <> "" Then
-                buy2d = buy2d + CInt(L2down.Items(B).SubItems(1).Text)
+                buy2d = buy2d + CDec(L2down.Items(B).SubItems(1).Text)
             End If
         Next
 
         For B = 0 To L3up.Items.Count - 1
             If L3up.Items(B).SubItems(0).Text <> "" Then
-                buy3u = buy3u + CInt(L3up.Items(B).SubItems(1).Text)
+                buy3u = buy3u + CDec(L3up.Items(B).SubItems(1).Text)
             End If
         Next
 
         For B = 0 To L3down.Items.Count - 1
             If L3down.Items(B).SubItems(0).Text <> "" Then
-                buy3d = buy3d + CInt(L3down.Items(B).SubItems(1).Text)
+                buy3d = buy3d + CDec(L3down.Items(B).SubItems(1).Text)
             End If
         Next
 
         For B = 0 To L2tod.Items.Count - 1
             If L2tod.Items(B).SubItems(0).Text <> "" Then
-                buy2t = buy2t + CInt(L2tod.Items(B).SubItems(1).Text)
+                buy2t = buy2t + CDec(L2tod.Items(B).SubItems(1).Text)
             End If
         Next
       
         For B = 0 To L3tod.Items.Count - 1
             If L3tod.Items(B).SubItems(0).Text <> "" Then
-                buy3t = buy3t + CInt(L3tod.Items(B).SubItems(1).Text)
+                buy3t = buy3t + CDec(L3tod.Items(B).SubItems(1).Text)
             End If
         Next
 
 
         For B = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(B).SubItems(0).Text <> "" Then
-                buy4u = buy4u + CInt(LrunUp.Items(B).SubItems(1).Text)
+                buy4u = buy4u + CDec(LrunUp.Items(B).SubItems(1).Text)
             End If
         Next
 
         For B = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(B).SubItems(0).Text <> "" Then
-                buy4d = buy4d + CInt(LrunDown.Items(B).SubItems(1).Text)
+                buy4d = buy4d + CDec(LrunDown.Items(B).SubItems(1).Text)
             End If
         Next
 
