@@ -210,17 +210,17 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         Dim LrunUp1 As Decimal = 0
         Dim LrunDown1 As Decimal = 0
         ' Only surviving items with a non-empty first column are counted, and the second column is
-        ' the stake. CInt throws on non-numeric text and rounds fractional amounts half to even.
+        ' the stake. CDec throws on non-numeric text.
         For i = 0 To L2up.Items.Count - 1
             If L2up.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L2Up1 += CInt(L2up.Items.Item(i).SubItems.Item(1).Text)
+                L2Up1 += CDec(L2up.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
 
         For i = 0 To L2down.Items.Count - 1
             If L2down.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L2Down1 += CInt(L2down.Items.Item(i).SubItems.Item(1).Text)
+                L2Down1 += CDec(L2down.Items.Item(i).SubItems.Item(1).Text)
 
 
             End If
@@ -228,28 +228,28 @@ Partial Public Class FrmTOPwin_KEEP_OLD
 
         For i = 0 To L3up.Items.Count - 1
             If L3up.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L3Up1 += CInt(L3up.Items.Item(i).SubItems.Item(1).Text)
+                L3Up1 += CDec(L3up.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
 
         For i = 0 To L3down.Items.Count - 1
             If L3down.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L3Down1 += CInt(L3down.Items.Item(i).SubItems.Item(1).Text)
+                L3Down1 += CDec(L3down.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
 
         For i = 0 To L2tod.Items.Count - 1
             If L2tod.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L2tod1 += CInt(L2tod.Items.Item(i).SubItems.Item(1).Text)
+                L2tod1 += CDec(L2tod.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
 
         For i = 0 To L3tod.Items.Count - 1
             If L3tod.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                L3tod1 += CInt(L3tod.Items.Item(i).SubItems.Item(1).Text)
+                L3tod1 += CDec(L3tod.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
@@ -257,14 +257,14 @@ Partial Public Class FrmTOPwin_KEEP_OLD
 
         For i = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                LrunUp1 += CInt(LrunUp.Items.Item(i).SubItems.Item(1).Text)
+                LrunUp1 += CDec(LrunUp.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next
 
         For i = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items.Item(i).SubItems.Item(0).Text <> "" Then
-                LrunDown1 += CInt(LrunDown.Items.Item(i).SubItems.Item(1).Text)
+                LrunDown1 += CDec(LrunDown.Items.Item(i).SubItems.Item(1).Text)
 
             End If
         Next

@@ -117,45 +117,45 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         Dim SumBuyLoRunDown As Decimal = 0
 
         ' Rows with an empty number column are skipped. A filled row whose amount text is not
-        ' numeric throws. CInt rounds each amount to a whole number before it is added.
+        ' numeric throws.
         For index = 0 To L2up.Items.Count - 1
             If L2up.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo2Up += CInt(L2up.Items(index).SubItems(1).Text)
+                SumBuyLo2Up += CDec(L2up.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To L2down.Items.Count - 1
             If L2down.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo2Down += CInt(L2down.Items(index).SubItems(1).Text)
+                SumBuyLo2Down += CDec(L2down.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To L3up.Items.Count - 1
             If L3up.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo3Up += CInt(L3up.Items(index).SubItems(1).Text)
+                SumBuyLo3Up += CDec(L3up.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To L3down.Items.Count - 1
             If L3down.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo3Down += CInt(L3down.Items(index).SubItems(1).Text)
+                SumBuyLo3Down += CDec(L3down.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To L2tod.Items.Count - 1
             If L2tod.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo2Tod += CInt(L2tod.Items(index).SubItems(1).Text)
+                SumBuyLo2Tod += CDec(L2tod.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To L3tod.Items.Count - 1
             If L3tod.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLo3Tod += CInt(L3tod.Items(index).SubItems(1).Text)
+                SumBuyLo3Tod += CDec(L3tod.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLoRunUp += CInt(LrunUp.Items(index).SubItems(1).Text)
+                SumBuyLoRunUp += CDec(LrunUp.Items(index).SubItems(1).Text)
             End If
         Next
         For index = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(index).SubItems(0).Text <> "" Then
-                SumBuyLoRunDown += CInt(LrunDown.Items(index).SubItems(1).Text)
+                SumBuyLoRunDown += CDec(LrunDown.Items(index).SubItems(1).Text)
             End If
         Next
 
