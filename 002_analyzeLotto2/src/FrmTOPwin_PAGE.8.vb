@@ -194,47 +194,47 @@ Partial Public Class FrmTOPwin_PAGE
         SumL3tod = 0
         SumTrunUp = 0
         SumTrunDown = 0
-        ' Only rows with text in the first column count. The second column must parse as an
-        ' Integer, or CInt throws.
+        ' Only rows with text in the first column count. The second column must parse as a
+        ' number, or CDec throws.
         For i = 0 To L2up.Items.Count - 1
             If L2up.Items(i).SubItems(0).Text <> "" Then
-                SumL2up = SumL2up + CInt(L2up.Items(i).SubItems(1).Text)
+                SumL2up = SumL2up + CDec(L2up.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L2down.Items.Count - 1
             If L2down.Items(i).SubItems(0).Text <> "" Then
-                SumL2down = SumL2down + CInt(L2down.Items(i).SubItems(1).Text)
+                SumL2down = SumL2down + CDec(L2down.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3up.Items.Count - 1
             If L3up.Items(i).SubItems(0).Text <> "" Then
-                SumL3up = SumL3up + CInt(L3up.Items(i).SubItems(1).Text)
+                SumL3up = SumL3up + CDec(L3up.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3down.Items.Count - 1
             If L3down.Items(i).SubItems(0).Text <> "" Then
-                SumL3down = SumL3down + CInt(L3down.Items(i).SubItems(1).Text)
+                SumL3down = SumL3down + CDec(L3down.Items(i).SubItems(1).Text)
             End If
         Next
 
         For i = 0 To L2tod.Items.Count - 1
             If L2tod.Items(i).SubItems(0).Text <> "" Then
-                SumL2tod = SumL2tod + CInt(L2tod.Items(i).SubItems(1).Text)
+                SumL2tod = SumL2tod + CDec(L2tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3tod.Items.Count - 1
             If L3tod.Items(i).SubItems(0).Text <> "" Then
-                SumL3tod = SumL3tod + CInt(L3tod.Items(i).SubItems(1).Text)
+                SumL3tod = SumL3tod + CDec(L3tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(i).SubItems(0).Text <> "" Then
-                SumTrunUp = SumTrunUp + CInt(LrunUp.Items(i).SubItems(1).Text)
+                SumTrunUp = SumTrunUp + CDec(LrunUp.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(i).SubItems(0).Text <> "" Then
-                SumTrunDown = SumTrunDown + CInt(LrunDown.Items(i).SubItems(1).Text)
+                SumTrunDown = SumTrunDown + CDec(LrunDown.Items(i).SubItems(1).Text)
             End If
         Next
         T2Up.Text = SumL2up

@@ -31,10 +31,9 @@ Partial Public Class FrmTOPwin_PAGE
             ' Rows with an empty number column are skipped for both the total and the highlight,
             ' and their stake column is never read.
             If L2up.Items(i).SubItems(0).Text <> "" Then
-                ' CInt throws on an empty or non-numeric stake, so every row that has a number
-                ' must carry a numeric stake. Stakes with decimals are rounded to whole units
-                ' before they are added, so 12.5 adds 12.
-                sum2Up += CInt(L2up.Items(i).SubItems(1).Text)
+                ' CDec throws on an empty or non-numeric stake, so every row that has a number
+                ' must carry a numeric stake.
+                sum2Up += CDec(L2up.Items(i).SubItems(1).Text)
                 ' The stake is rounded by CInt before the comparison, while the kept amount keeps
                 ' its decimals, so a stake of 100.4 becomes 100 and is not flagged against a kept
                 ' 100. A blank or non-numeric kept amount makes CDec throw and stops the whole
@@ -48,7 +47,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To L2down.Items.Count - 1
             If L2down.Items(i).SubItems(0).Text <> "" Then
-                sum2Down += CInt(L2down.Items(i).SubItems(1).Text)
+                sum2Down += CDec(L2down.Items(i).SubItems(1).Text)
                 If CInt(L2down.Items(i).SubItems(1).Text) > CDec(Keep2Down.Text) Then
                     L2down.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2down.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -57,7 +56,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To L3up.Items.Count - 1
             If L3up.Items(i).SubItems(0).Text <> "" Then
-                sum3Up += CInt(L3up.Items(i).SubItems(1).Text)
+                sum3Up += CDec(L3up.Items(i).SubItems(1).Text)
                 If CInt(L3up.Items(i).SubItems(1).Text) > CDec(Keep3Up.Text) Then
                     L3up.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3up.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -66,7 +65,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To L3down.Items.Count - 1
             If L3down.Items(i).SubItems(0).Text <> "" Then
-                sum3Down += CInt(L3down.Items(i).SubItems(1).Text)
+                sum3Down += CDec(L3down.Items(i).SubItems(1).Text)
                 If CInt(L3down.Items(i).SubItems(1).Text) > CDec(Keep3Down.Text) Then
                     L3down.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3down.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -76,7 +75,7 @@ Partial Public Class FrmTOPwin_PAGE
 
         For i = 0 To L2tod.Items.Count - 1
             If L2tod.Items(i).SubItems(0).Text <> "" Then
-                sum2Tod += CInt(L2tod.Items(i).SubItems(1).Text)
+                sum2Tod += CDec(L2tod.Items(i).SubItems(1).Text)
                 If CInt(L2tod.Items(i).SubItems(1).Text) > CDec(Keep2tod.Text) Then
                     L2tod.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2tod.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -85,7 +84,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To L3tod.Items.Count - 1
             If L3tod.Items(i).SubItems(0).Text <> "" Then
-                sum3Tod += CInt(L3tod.Items(i).SubItems(1).Text)
+                sum3Tod += CDec(L3tod.Items(i).SubItems(1).Text)
                 If CInt(L3tod.Items(i).SubItems(1).Text) > CDec(Keep3tod.Text) Then
                     L3tod.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3tod.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -94,7 +93,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(i).SubItems(0).Text <> "" Then
-                sumRunUp += CInt(LrunUp.Items(i).SubItems(1).Text)
+                sumRunUp += CDec(LrunUp.Items(i).SubItems(1).Text)
                 If CInt(LrunUp.Items(i).SubItems(1).Text) > CDec(KeepRunUp.Text) Then
                     LrunUp.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunUp.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -103,7 +102,7 @@ Partial Public Class FrmTOPwin_PAGE
         Next
         For i = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(i).SubItems(0).Text <> "" Then
-                sumRunDown += CInt(LrunDown.Items(i).SubItems(1).Text)
+                sumRunDown += CDec(LrunDown.Items(i).SubItems(1).Text)
                 If CInt(LrunDown.Items(i).SubItems(1).Text) > CDec(KeepRunDown.Text) Then
                     LrunDown.Items(i).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunDown.Items(i).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
