@@ -192,51 +192,51 @@ Partial Public Class FrmTOPwin_PAGE2
 
         For k = 0 To L2up.Items.Count - 1
             ' Column 0 is the bet number and rows with a blank number are skipped. Column 1 is the
-            ' stake and must parse as an integer, or CInt throws.
+            ' stake and must parse as a number, or CDec throws.
             If L2up.Items(k).SubItems(0).Text <> "" Then
-                sumTwoUp = CDec(sumTwoUp) + CInt(L2up.Items(k).SubItems(1).Text)
+                sumTwoUp = CDec(sumTwoUp) + CDec(L2up.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To L2down.Items.Count - 1
             If L2down.Items(k).SubItems(0).Text <> "" Then
-                sumTwoDown = CDec(sumTwoDown) + CInt(L2down.Items(k).SubItems(1).Text)
+                sumTwoDown = CDec(sumTwoDown) + CDec(L2down.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To L3up.Items.Count - 1
             If L3up.Items(k).SubItems(0).Text <> "" Then
-                sumThreeUp = CDec(sumThreeUp) + CInt(L3up.Items(k).SubItems(1).Text)
+                sumThreeUp = CDec(sumThreeUp) + CDec(L3up.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To L3down.Items.Count - 1
             If L3down.Items(k).SubItems(0).Text <> "" Then
-                sumThreeDown = CDec(sumThreeDown) + CInt(L3down.Items(k).SubItems(1).Text)
+                sumThreeDown = CDec(sumThreeDown) + CDec(L3down.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To L2tod.Items.Count - 1
             If L2tod.Items(k).SubItems(0).Text <> "" Then
-                sumThreeTodUp = CDec(sumThreeTodUp) + CInt(L2tod.Items(k).SubItems(1).Text)
+                sumThreeTodUp = CDec(sumThreeTodUp) + CDec(L2tod.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To L3tod.Items.Count - 1
             If L3tod.Items(k).SubItems(0).Text <> "" Then
-                sumThreeTodDown = CDec(sumThreeTodDown) + CInt(L3tod.Items(k).SubItems(1).Text)
+                sumThreeTodDown = CDec(sumThreeTodDown) + CDec(L3tod.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(k).SubItems(0).Text <> "" Then
-                sumRunUp = CDec(sumRunUp) + CInt(LrunUp.Items(k).SubItems(1).Text)
+                sumRunUp = CDec(sumRunUp) + CDec(LrunUp.Items(k).SubItems(1).Text)
             End If
         Next k
 
         For k = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(k).SubItems(0).Text <> "" Then
-                sumRunDown = CDec(sumRunDown) + CInt(LrunDown.Items(k).SubItems(1).Text)
+                sumRunDown = CDec(sumRunDown) + CDec(LrunDown.Items(k).SubItems(1).Text)
             End If
         Next k
 

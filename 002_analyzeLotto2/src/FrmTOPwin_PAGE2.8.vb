@@ -16,8 +16,7 @@ Partial Public Class FrmTOPwin_PAGE2
         ' The panel caption is set again on every call.
         PanelEx1.Text = "TOP:"
 
-        ' Each amount is an Integer, but the running totals are Decimal so that adding many rows
-        ' cannot overflow Integer.
+        ' The running totals are Decimal, as the amounts are.
         Dim sumL2u, sumL2d, sumL3u, sumL3d, sumL2tod, sumL3tod, sumRunU, sumRunD As Decimal
         sumL2u = 0
         sumL2d = 0
@@ -31,9 +30,9 @@ Partial Public Class FrmTOPwin_PAGE2
         For j = 0 To L2up.Items.Count - 1
             ' A row with a blank number is skipped entirely, even if it has an amount.
             If L2up.Items(j).SubItems(0).Text <> "" Then
-                ' Column 1 must hold a number whenever column 0 is filled, or CInt throws and the
-                ' whole call stops. Fractions round to even, so "2.5" adds 2 and "3.5" adds 4.
-                sumL2u = sumL2u + CInt(L2up.Items(j).SubItems(1).Text)
+                ' Column 1 must hold a number whenever column 0 is filled, or CDec throws and the
+                ' whole call stops.
+                sumL2u = sumL2u + CDec(L2up.Items(j).SubItems(1).Text)
                 ' Highlighting never clears here, so a row stays marked after its amount or limit
                 ' drops until ResetColor runs. Only amounts strictly above the limit are marked:
                 ' with a limit of 500, 500 stays plain and 501 is marked. An empty or non-numeric
@@ -50,7 +49,7 @@ Partial Public Class FrmTOPwin_PAGE2
         'L2UP----------------------------------------------------------------
         For j = 0 To L2down.Items.Count - 1
             If L2down.Items(j).SubItems(0).Text <> "" Then
-                sumL2d = sumL2d + CInt(L2down.Items(j).SubItems(1).Text)
+                sumL2d = sumL2d + CDec(L2down.Items(j).SubItems(1).Text)
                 If CInt(L2down.Items(j).SubItems(1).Text) > CDec(Keep2Down.Text) Then
                     L2down.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2down.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -65,7 +64,7 @@ Partial Public Class FrmTOPwin_PAGE2
         For j = 0 To L3up.Items.Count - 1
             If L3up.Items(j).SubItems(0).Text <> "" Then
 
-                sumL3u = sumL3u + CInt(L3up.Items(j).SubItems(1).Text)
+                sumL3u = sumL3u + CDec(L3up.Items(j).SubItems(1).Text)
                 If CInt(L3up.Items(j).SubItems(1).Text) > CDec(Keep3Up.Text) Then
                     L3up.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3up.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -78,7 +77,7 @@ Partial Public Class FrmTOPwin_PAGE2
 
             If L3down.Items(j).SubItems(0).Text <> "" Then
 
-                sumL3d = sumL3d + CInt(L3down.Items(j).SubItems(1).Text)
+                sumL3d = sumL3d + CDec(L3down.Items(j).SubItems(1).Text)
                 If CInt(L3down.Items(j).SubItems(1).Text) > CDec(Keep3Down.Text) Then
                     L3down.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3down.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -89,7 +88,7 @@ Partial Public Class FrmTOPwin_PAGE2
         'L3Down-------------------------------------------------------------
         For j = 0 To L2tod.Items.Count - 1
             If L2tod.Items(j).SubItems(0).Text <> "" Then
-                sumL2tod = sumL2tod + CInt(L2tod.Items(j).SubItems(1).Text)
+                sumL2tod = sumL2tod + CDec(L2tod.Items(j).SubItems(1).Text)
                 If CInt(L2tod.Items(j).SubItems(1).Text) > CDec(Keep2tod.Text) Then
                     L2tod.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L2tod.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -99,7 +98,7 @@ Partial Public Class FrmTOPwin_PAGE2
         For j = 0 To L3tod.Items.Count - 1
             If L3tod.Items(j).SubItems(0).Text <> "" Then
 
-                sumL3tod = sumL3tod + CInt(L3tod.Items(j).SubItems(1).Text)
+                sumL3tod = sumL3tod + CDec(L3tod.Items(j).SubItems(1).Text)
                 If CInt(L3tod.Items(j).SubItems(1).Text) > CDec(Keep3tod.Text) Then
                     L3tod.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     L3tod.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -110,7 +109,7 @@ Partial Public Class FrmTOPwin_PAGE2
         For j = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(j).SubItems(0).Text <> "" Then
 
-                sumRunU = sumRunU + CInt(LrunUp.Items(j).SubItems(1).Text)
+                sumRunU = sumRunU + CDec(LrunUp.Items(j).SubItems(1).Text)
                 If CInt(LrunUp.Items(j).SubItems(1).Text) > CDec(KeepRunUp.Text) Then
                     LrunUp.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunUp.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
@@ -121,7 +120,7 @@ Partial Public Class FrmTOPwin_PAGE2
         For j = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(j).SubItems(0).Text <> "" Then
 
-                sumRunD = sumRunD + CInt(LrunDown.Items(j).SubItems(1).Text)
+                sumRunD = sumRunD + CDec(LrunDown.Items(j).SubItems(1).Text)
                 If CInt(LrunDown.Items(j).SubItems(1).Text) > CDec(KeepRunDown.Text) Then
                     LrunDown.Items(j).SubItems(0).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))
                     LrunDown.Items(j).SubItems(1).ForeColor = Color.FromArgb(CByte(Color2_R), CByte(Color2_G), CByte(Color2_B))

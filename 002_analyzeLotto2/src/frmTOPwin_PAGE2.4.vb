@@ -33,7 +33,7 @@ Partial Public Class FrmTOPwin_PAGE2
                     ' reversed stake is zeroed so the same money is not added a second time
                     ' through _2la.
                     If data_local.Tables(0).Rows(i).Item("typelotto_id").ToString = "424" And data_local.Tables(0).Rows(i).Item("playtype_id").ToString = "966" Then
-                        mny_2_top = data_local.Tables(0).Rows(i).Item("mb_r2")
+                        mny_2_top = mny_2_low
                         mny_2_low = 0
                     End If
                     ' The reversed number is built only for a plain number that has a reversed
