@@ -232,18 +232,18 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To L2up.Items.Count - 1
 
             ' Rows with an empty first column are skipped. Cleared rows are still summed, so the
-            ' cleared text must convert with CInt. Any amount that CInt cannot convert throws and
+            ' cleared text must convert with CDec. Any amount that CDec cannot convert throws and
             ' stops the whole update.
             If L2up.Items(index).SubItems(0).Text <> "" Then
 
-                SUM2UP += CInt(L2up.Items(index).SubItems(1).Text)
+                SUM2UP += CDec(L2up.Items(index).SubItems(1).Text)
             End If
         Next
 
         For index As Integer = 0 To L2down.Items.Count - 1
 
             If L2down.Items(index).SubItems(0).Text <> "" Then
-                SUM2DOWN += CInt(L2down.Items(index).SubItems(1).Text)
+                SUM2DOWN += CDec(L2down.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -251,7 +251,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To L3up.Items.Count - 1
 
             If L3up.Items(index).SubItems(0).Text <> "" Then
-                SUM3UP += CInt(L3up.Items(index).SubItems(1).Text)
+                SUM3UP += CDec(L3up.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -259,7 +259,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To L3down.Items.Count - 1
 
             If L3down.Items(index).SubItems(0).Text <> "" Then
-                SUM3DOWN += CInt(L3down.Items(index).SubItems(1).Text)
+                SUM3DOWN += CDec(L3down.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -267,14 +267,14 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To L2tod.Items.Count - 1
 
             If L2tod.Items(index).SubItems(0).Text <> "" Then
-                SUM2TOD += CInt(L2tod.Items(index).SubItems(1).Text)
+                SUM2TOD += CDec(L2tod.Items(index).SubItems(1).Text)
 
             End If
         Next
         For index As Integer = 0 To L3tod.Items.Count - 1
 
             If L3tod.Items(index).SubItems(0).Text <> "" Then
-                SUM3TOD += CInt(L3tod.Items(index).SubItems(1).Text)
+                SUM3TOD += CDec(L3tod.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -282,7 +282,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To LrunUp.Items.Count - 1
 
             If LrunUp.Items(index).SubItems(0).Text <> "" Then
-                SUMRUNUP += CInt(LrunUp.Items(index).SubItems(1).Text)
+                SUMRUNUP += CDec(LrunUp.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -290,7 +290,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         For index As Integer = 0 To LrunDown.Items.Count - 1
 
             If LrunDown.Items(index).SubItems(0).Text <> "" Then
-                SUMRUNDOWN += CInt(LrunDown.Items(index).SubItems(1).Text)
+                SUMRUNDOWN += CDec(LrunDown.Items(index).SubItems(1).Text)
 
             End If
         Next
@@ -298,14 +298,14 @@ Partial Public Class FrmTOPwin_PAGE_NEW
             For index As Integer = 0 To L4tod.Items.Count - 1
 
                 If L4tod.Items(index).SubItems(0).Text <> "" Then
-                    SUM4TOD += CInt(L4tod.Items(index).SubItems(1).Text)
+                    SUM4TOD += CDec(L4tod.Items(index).SubItems(1).Text)
 
                 End If
             Next
             For index As Integer = 0 To L5tod.Items.Count - 1
 
                 If L5tod.Items(index).SubItems(0).Text <> "" Then
-                    SUM5TOD += CInt(L5tod.Items(index).SubItems(1).Text)
+                    SUM5TOD += CDec(L5tod.Items(index).SubItems(1).Text)
 
                 End If
             Next

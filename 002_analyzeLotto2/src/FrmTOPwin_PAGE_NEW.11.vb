@@ -31,47 +31,45 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
         For j As Integer = 0 To L2up.Items.Count - 1
             If L2up.Items.Item(j).SubItems(0).Text <> "" Then
-                ' CInt throws on text that is not numeric and rounds fractions to the nearest even
-                ' integer (2.5 becomes 2), so each stake counts as a whole number even though the
-                ' totals are Decimal.
-                Sum2Up += CInt(L2up.Items.Item(j).SubItems(1).Text)
+                ' CDec throws on text that is not numeric.
+                Sum2Up += CDec(L2up.Items.Item(j).SubItems(1).Text)
             End If
         Next
         For j As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items.Item(j).SubItems(0).Text <> "" Then
-                Sum2Down += CInt(L2down.Items.Item(j).SubItems(1).Text)
+                Sum2Down += CDec(L2down.Items.Item(j).SubItems(1).Text)
             End If
         Next
         For j As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items.Item(j).SubItems(0).Text <> "" Then
-                Sum3Up += CInt(L3up.Items.Item(j).SubItems(1).Text)
+                Sum3Up += CDec(L3up.Items.Item(j).SubItems(1).Text)
             End If
         Next
         For j As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items.Item(j).SubItems(0).Text <> "" Then
-                Sum3Down += CInt(L3down.Items.Item(j).SubItems(1).Text)
+                Sum3Down += CDec(L3down.Items.Item(j).SubItems(1).Text)
             End If
         Next
 
         For j As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items.Item(j).SubItems(0).Text <> "" Then
-                Sum2Tod += CInt(L2tod.Items.Item(j).SubItems(1).Text)
+                Sum2Tod += CDec(L2tod.Items.Item(j).SubItems(1).Text)
             End If
         Next
         For j As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items.Item(j).SubItems(0).Text <> "" Then
-                Sum3Tod += CInt(L3tod.Items.Item(j).SubItems(1).Text)
+                Sum3Tod += CDec(L3tod.Items.Item(j).SubItems(1).Text)
             End If
         Next
 
         For j As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items.Item(j).SubItems(0).Text <> "" Then
-                SumRunUp += CInt(LrunUp.Items.Item(j).SubItems(1).Text)
+                SumRunUp += CDec(LrunUp.Items.Item(j).SubItems(1).Text)
             End If
         Next
         For j As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items.Item(j).SubItems(0).Text <> "" Then
-                SumRunDown += CInt(LrunDown.Items.Item(j).SubItems(1).Text)
+                SumRunDown += CDec(LrunDown.Items.Item(j).SubItems(1).Text)
             End If
         Next
         ' L4tod and L5tod are summed only while this flag is True. Otherwise ToduP and TodDown
@@ -79,12 +77,12 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         If LottoModule.ดึง_45โต๊ด = True Then
             For j As Integer = 0 To L4tod.Items.Count - 1
                 If L4tod.Items.Item(j).SubItems(0).Text <> "" Then
-                    ToduP += CInt(L4tod.Items.Item(j).SubItems(1).Text)
+                    ToduP += CDec(L4tod.Items.Item(j).SubItems(1).Text)
                 End If
             Next
             For j As Integer = 0 To L5tod.Items.Count - 1
                 If L5tod.Items.Item(j).SubItems(0).Text <> "" Then
-                    TodDown += CInt(L5tod.Items.Item(j).SubItems(1).Text)
+                    TodDown += CDec(L5tod.Items.Item(j).SubItems(1).Text)
                 End If
             Next
         End If
