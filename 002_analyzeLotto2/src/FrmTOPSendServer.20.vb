@@ -52,7 +52,7 @@ Partial Public Class FrmTOPSendServer
                 ElseIf dset.Tables("RData2").Rows(j)("Pay10_Type").ToString = "3ตัว" And dset.Tables("RData2").Rows(j)("Pay_Type").ToString = "3 ตัวไม่อั้น" Then
                     ' For "3ตัว" rows of type "3 ตัวไม่อั้น", the Pay10 stake is counted on the
                     ' number itself, and its reversed number gets 0.
-                    temp_pay = dset.Tables("RData2").Rows(j)("Pay10")
+                    temp_pay = temp_pay10
                     temp_pay10 = 0
                 End If
                 ' A non-empty Pay10 also stakes the reversed number, so "37" puts Pay on item 37

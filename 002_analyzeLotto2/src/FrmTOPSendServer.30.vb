@@ -67,9 +67,8 @@ Partial Public Class FrmTOPSendServer
 
 
     ''' <summary>
-    ''' Totals column 1 of every category, skipping rows whose number column is empty. CInt rounds
-    ''' half to even, so amounts of 20 and 35.5 add up to 56, and 34.5 counts as 34. A non-numeric
-    ''' amount, or one outside Integer range, throws.
+    ''' Totals column 1 of every category, skipping rows whose number column is empty. A
+    ''' non-numeric amount throws.
     ''' </summary>
     Public Sub SumALLonly()
         PanelEx1.Text = Chr(3) & Chr(2) & Chr(0) & Chr(1)
@@ -84,42 +83,42 @@ Partial Public Class FrmTOPSendServer
         SumLRunDown = 0
         For cc As Integer = 0 To L2up.Items.Count - 1
             If L2up.Items(cc).SubItems(0).Text <> "" Then
-                SumL2Up = SumL2Up + CInt(L2up.Items(cc).SubItems(1).Text)
+                SumL2Up = SumL2Up + CDec(L2up.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To L2down.Items.Count - 1
             If L2down.Items(cc).SubItems(0).Text <> "" Then
-                SumL2down = SumL2down + CInt(L2down.Items(cc).SubItems(1).Text)
+                SumL2down = SumL2down + CDec(L2down.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To L3up.Items.Count - 1
             If L3up.Items(cc).SubItems(0).Text <> "" Then
-                SumL3Up = SumL3Up + CInt(L3up.Items(cc).SubItems(1).Text)
+                SumL3Up = SumL3Up + CDec(L3up.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To L3down.Items.Count - 1
             If L3down.Items(cc).SubItems(0).Text <> "" Then
-                SumL3down = SumL3down + CInt(L3down.Items(cc).SubItems(1).Text)
+                SumL3down = SumL3down + CDec(L3down.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To L2tod.Items.Count - 1
             If L2tod.Items(cc).SubItems(0).Text <> "" Then
-                SumL2tod = SumL2tod + CInt(L2tod.Items(cc).SubItems(1).Text)
+                SumL2tod = SumL2tod + CDec(L2tod.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To L3tod.Items.Count - 1
             If L3tod.Items(cc).SubItems(0).Text <> "" Then
-                SumL3tod = SumL3tod + CInt(L3tod.Items(cc).SubItems(1).Text)
+                SumL3tod = SumL3tod + CDec(L3tod.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(cc).SubItems(0).Text <> "" Then
-                SumLRunUp = SumLRunUp + CInt(LrunUp.Items(cc).SubItems(1).Text)
+                SumLRunUp = SumLRunUp + CDec(LrunUp.Items(cc).SubItems(1).Text)
             End If
         Next
         For cc As Integer = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(cc).SubItems(0).Text <> "" Then
-                SumLRunDown = SumLRunDown + CInt(LrunDown.Items(cc).SubItems(1).Text)
+                SumLRunDown = SumLRunDown + CDec(LrunDown.Items(cc).SubItems(1).Text)
             End If
         Next
 
