@@ -42,7 +42,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 ElseIf St1.Tables(MySQLClass.Data_local).Rows(i)("ct_upDown").ToString = MySQLClass.txt_upper And St1.Tables(MySQLClass.Data_local).Rows(i)("ct_type").ToString = "3_โต๊ด" Then
                     ' An upper row of type 3_โต๊ด counts its รูด amount as a straight bet here,
                     ' and its reversed amount is zeroed.
-                    TTop = St1.Tables(MySQLClass.Data_local).Rows(i)("รูด")
+                    TTop = Ttod
                     Ttod = 0
                 End If
                 ' A reversed number is only formed for plain numbers with a รูด entry. For

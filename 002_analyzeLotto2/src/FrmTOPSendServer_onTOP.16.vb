@@ -5,7 +5,7 @@ Partial Public Class FrmTOPSendServer_onTOP
 
     ''' <summary>
     ''' Rows whose number column is empty are skipped, but any other row needs a numeric amount,
-    ''' since CInt throws on empty or non-numeric text.
+    ''' since CDec throws on empty or non-numeric text.
     ''' </summary>
     Sub SumALLonly()
         PanelEx1.Text = "กำลังสรุปยอด..."
@@ -32,7 +32,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For i = 0 To L2up.Items.Count - 1
             If L2up.Items(i).SubItems(0).Text <> "" Then
 
-                p1 = p1 + CInt(L2up.Items(i).SubItems(1).Text)
+                p1 = p1 + CDec(L2up.Items(i).SubItems(1).Text)
 
             End If
         Next
@@ -41,7 +41,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For j = 0 To L2down.Items.Count - 1
             If L2down.Items(j).SubItems(0).Text <> "" Then
 
-                p2 = p2 + CInt(L2down.Items(j).SubItems(1).Text)
+                p2 = p2 + CDec(L2down.Items(j).SubItems(1).Text)
 
             End If
         Next
@@ -53,7 +53,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                 ' that amount out of p3.
                 Try
 
-                    p3 = p3 + CInt(L3up.Items(k).SubItems(1).Text)
+                    p3 = p3 + CDec(L3up.Items(k).SubItems(1).Text)
                 Catch ex As Exception
                     MessageBox.Show(L3up.Items(k).SubItems(0).Text)
                 End Try
@@ -66,7 +66,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For l = 0 To L3down.Items.Count - 1
             If L3down.Items(l).SubItems(0).Text <> "" Then
 
-                p4 = p4 + CInt(L3down.Items(l).SubItems(1).Text)
+                p4 = p4 + CDec(L3down.Items(l).SubItems(1).Text)
 
             End If
         Next
@@ -75,7 +75,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For m = 0 To L2tod.Items.Count - 1
             If L2tod.Items(m).SubItems(0).Text <> "" Then
 
-                p5 = p5 + CInt(L2tod.Items(m).SubItems(1).Text)
+                p5 = p5 + CDec(L2tod.Items(m).SubItems(1).Text)
 
             End If
         Next
@@ -84,7 +84,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For n = 0 To L3tod.Items.Count - 1
             If L3tod.Items(n).SubItems(0).Text <> "" Then
 
-                p6 = p6 + CInt(L3tod.Items(n).SubItems(1).Text)
+                p6 = p6 + CDec(L3tod.Items(n).SubItems(1).Text)
 
             End If
         Next
@@ -93,7 +93,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For o = 0 To LrunUp.Items.Count - 1
             If LrunUp.Items(o).SubItems(0).Text <> "" Then
 
-                p7 = p7 + CInt(LrunUp.Items(o).SubItems(1).Text)
+                p7 = p7 + CDec(LrunUp.Items(o).SubItems(1).Text)
 
             End If
         Next
@@ -102,7 +102,7 @@ Partial Public Class FrmTOPSendServer_onTOP
         For p = 0 To LrunDown.Items.Count - 1
             If LrunDown.Items(p).SubItems(0).Text <> "" Then
 
-                p8 = p8 + CInt(LrunDown.Items(p).SubItems(1).Text)
+                p8 = p8 + CDec(LrunDown.Items(p).SubItems(1).Text)
 
             End If
         Next
