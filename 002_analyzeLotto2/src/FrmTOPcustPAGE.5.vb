@@ -26,7 +26,7 @@ Partial Public Class FrmTOPcustPAGE
                     ' For this set form the stake comes from pay2 and counts as the straight
                     ' amount. p2 is zeroed, so the reversed number gets nothing.
                     If .Tables("listdata_Download").Rows(i)("head").ToString = "เหมา" And .Tables("listdata_Download").Rows(i)("cmd").ToString = "เหมาชุด" Then
-                        p1 = .Tables("listdata_Download").Rows(i)("pay2")
+                        p1 = p2
                         p2 = 0
                     End If
                     If .Tables("listdata_Download").Rows(i)("pay2").ToString <> "" And _
