@@ -118,7 +118,7 @@ Partial Public Class FrmTOPSendServerAll
     End Sub
 
     Public Sub Load2Tod()
-        Me.PanelEx1.Text = "3 ตัว ตรง/โต๊ด"
+        Me.PanelEx1.Text = "2 ตัว โต๊ด"
         With LottoModule.data_local
 
             For L As Integer = 0 To .Tables(tb_sendTohouse).Rows.Count - 1

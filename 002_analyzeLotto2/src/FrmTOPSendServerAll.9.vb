@@ -87,7 +87,7 @@ Partial Public Class FrmTOPSendServerAll
             ' the total.
             If L2up.Items(i).SubItems(0).Text <> "" Then
                 ' CInt rounds the amount to a whole number first, so a fractional amount is
-                ' compared and summed rounded. Example: an amount of 1500 with Keep2Up at 1000
+                ' compared and reduced rounded. Example: an amount of 1500 with Keep2Up at 1000
                 ' becomes 500 and is highlighted. An amount of 800, or exactly 1000, becomes 0.
                 ' The Keep box must hold a number or CDec throws.
                 If CInt(L2up.Items(i).SubItems(1).Text) > CDec(Keep2Up.Text) Then
@@ -100,7 +100,7 @@ Partial Public Class FrmTOPSendServerAll
                     ' passed on.
                     L2up.Items(i).SubItems(1).Text = 0
                 End If
-                sum_2up = sum_2up + CInt(L2up.Items(i).SubItems(1).Text)
+                sum_2up = sum_2up + CDec(L2up.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L2down.Items.Count - 1
@@ -112,7 +112,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     L2down.Items(i).SubItems(1).Text = 0
                 End If
-                sum_2Down = sum_2Down + CInt(L2down.Items(i).SubItems(1).Text)
+                sum_2Down = sum_2Down + CDec(L2down.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3up.Items.Count - 1
@@ -124,7 +124,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     L3up.Items(i).SubItems(1).Text = 0
                 End If
-                sum_3up = sum_3up + CInt(L3up.Items(i).SubItems(1).Text)
+                sum_3up = sum_3up + CDec(L3up.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3down.Items.Count - 1
@@ -136,7 +136,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     L3down.Items(i).SubItems(1).Text = 0
                 End If
-                sum_3Down = sum_3Down + CInt(L3down.Items(i).SubItems(1).Text)
+                sum_3Down = sum_3Down + CDec(L3down.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L2tod.Items.Count - 1
@@ -148,7 +148,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     L2tod.Items(i).SubItems(1).Text = 0
                 End If
-                sum_2tod = sum_2tod + CInt(L2tod.Items(i).SubItems(1).Text)
+                sum_2tod = sum_2tod + CDec(L2tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To L3tod.Items.Count - 1
@@ -160,7 +160,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     L3tod.Items(i).SubItems(1).Text = 0
                 End If
-                sum_3tod = sum_3tod + CInt(L3tod.Items(i).SubItems(1).Text)
+                sum_3tod = sum_3tod + CDec(L3tod.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To LrunUp.Items.Count - 1
@@ -172,7 +172,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     LrunUp.Items(i).SubItems(1).Text = 0
                 End If
-                sum_Runup = sum_Runup + CInt(LrunUp.Items(i).SubItems(1).Text)
+                sum_Runup = sum_Runup + CDec(LrunUp.Items(i).SubItems(1).Text)
             End If
         Next
         For i = 0 To LrunDown.Items.Count - 1
@@ -184,7 +184,7 @@ Partial Public Class FrmTOPSendServerAll
                 Else
                     LrunDown.Items(i).SubItems(1).Text = 0
                 End If
-                sum_RunDown = sum_RunDown + CInt(LrunDown.Items(i).SubItems(1).Text)
+                sum_RunDown = sum_RunDown + CDec(LrunDown.Items(i).SubItems(1).Text)
             End If
         Next
 
