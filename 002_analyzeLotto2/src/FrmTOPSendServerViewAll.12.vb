@@ -28,7 +28,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 If CInt(L2up.Items(J).SubItems(1).Text) > CDec(Keep2Up.Text) Then
                     ' Example: an amount of 150 with a keep of 100 writes 50 and highlights the
                     ' row, while 80 writes 0. A fractional keep leaves fractional text here, which
-                    ' CInt rounds when it is summed below, so 49.5 is counted as 50.
+                    ' is summed below as it stands.
                     L2up.Items(J).SubItems(1).Text = CInt(L2up.Items(J).SubItems(1).Text) - CDec(Keep2Up.Text)
                     ' Each Color2 component must be 0 to 255, or CByte throws. Only rows over the
                     ' limit are recolored, and rows at or under it keep their earlier color, so
@@ -41,7 +41,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 End If
                 ' The total reads back the text that was just written, so it matches what the rows
                 ' show.
-                v_sum2Up = v_sum2Up + CInt(L2up.Items(J).SubItems(1).Text)
+                v_sum2Up = v_sum2Up + CDec(L2up.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -57,7 +57,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     L2down.Items(J).SubItems(1).Text = 0
                 End If
-                v_sum2Down = v_sum2Down + CInt(L2down.Items(J).SubItems(1).Text)
+                v_sum2Down = v_sum2Down + CDec(L2down.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -71,7 +71,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     L3up.Items(J).SubItems(1).Text = 0
                 End If
-                v_sum3Up = v_sum3Up + CInt(L3up.Items(J).SubItems(1).Text)
+                v_sum3Up = v_sum3Up + CDec(L3up.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -85,7 +85,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     L3down.Items(J).SubItems(1).Text = 0
                 End If
-                v_sum3Down = v_sum3Down + CInt(L3down.Items(J).SubItems(1).Text)
+                v_sum3Down = v_sum3Down + CDec(L3down.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -99,7 +99,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     L2tod.Items(J).SubItems(1).Text = 0
                 End If
-                v_sum2ToD = v_sum2ToD + CInt(L2tod.Items(J).SubItems(1).Text)
+                v_sum2ToD = v_sum2ToD + CDec(L2tod.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -113,7 +113,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     L3tod.Items(J).SubItems(1).Text = 0
                 End If
-                v_sum3ToD = v_sum3ToD + CInt(L3tod.Items(J).SubItems(1).Text)
+                v_sum3ToD = v_sum3ToD + CDec(L3tod.Items(J).SubItems(1).Text)
             End If
 
         Next
@@ -129,7 +129,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     LrunUp.Items(J).SubItems(1).Text = 0
                 End If
-                v_sumTrunUp = v_sumTrunUp + CInt(LrunUp.Items(J).SubItems(1).Text)
+                v_sumTrunUp = v_sumTrunUp + CDec(LrunUp.Items(J).SubItems(1).Text)
             End If
         Next
         ''---------------------------------------Run DOWN
@@ -142,7 +142,7 @@ Partial Public Class FrmTOPSendServerViewAll
                 Else
                     LrunDown.Items(J).SubItems(1).Text = 0
                 End If
-                v_sumTrunDown = v_sumTrunDown + CInt(LrunDown.Items(J).SubItems(1).Text)
+                v_sumTrunDown = v_sumTrunDown + CDec(LrunDown.Items(J).SubItems(1).Text)
             End If
         Next
         '----------------------------

@@ -14,11 +14,11 @@ Partial Public Class FrmTOPSendServerViewAll
         For i As Integer = 0 To Num.Count - 1
             If CStr(Num(i)(0)) = NN Then
                 If Ntype = "3" Then
-                    Num(i)(1) = CDec(Num(i)(1)) + Nprice
+                    Num(i)(1) = If(CStr(Num(i)(1)) = "", 0D, CDec(Num(i)(1))) + Nprice
                 ElseIf Ntype = "2" Then
-                    Num(i)(2) = CDec(Num(i)(2)) + Nprice
+                    Num(i)(2) = If(CStr(Num(i)(2)) = "", 0D, CDec(Num(i)(2))) + Nprice
                 ElseIf Ntype = "STR" Then
-                    Num(i)(3) = CDec(Num(i)(3)) + Nprice
+                    Num(i)(3) = If(CStr(Num(i)(3)) = "", 0D, CDec(Num(i)(3))) + Nprice
                 End If
                 Return
             End If
