@@ -64,9 +64,10 @@ Partial Public Class FrmTOP
                 arr_send3up.Add(0)
             Next
 
-            ' This loop has no empty-amount stop, so every row's amount must be numeric text
-            ' or CDec throws.
             For i As Integer = 0 To L3up.Items.Count - 1
+                If L3up.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3up.Items(i).SubItems(1).Text) = 0 Then
 
                 Else
@@ -116,6 +117,9 @@ Partial Public Class FrmTOP
             Next
 
             For i As Integer = 0 To L3down.Items.Count - 1
+                If L3down.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3down.Items(i).SubItems(1).Text) = 0 Then
 
                 Else
@@ -162,6 +166,9 @@ Partial Public Class FrmTOP
 
 
             For i As Integer = 0 To L3tod.Items.Count - 1
+                If L3tod.Items(i).SubItems(1).Text = "" Then
+                    Exit For
+                End If
                 If CDec(L3tod.Items(i).SubItems(1).Text) = 0 Then
 
                 Else
