@@ -194,9 +194,11 @@ Public Class FrmTOPSendTests
     Friend Shared Sub AcceptTheFileDialogOnceShown()
         Dim accepter As New Threading.Thread(
             Sub()
-                For attempt = 1 To 100
+                For attempt = 1 To 300
                     Threading.Thread.Sleep(100)
-                    Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.AcceptButton IsNot Nothing AndAlso Not TypeOf f Is FrmTOPSend)
+                    ' Mono shows the file dialog as a CommonDialog.DialogForm; a message box that a
+                    ' timer raises meanwhile is not it.
+                    Dim dialog = Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
                     If dialog IsNot Nothing Then
                         dialog.BeginInvoke(New MethodInvoker(Sub() dialog.AcceptButton.PerformClick()))
                         Exit For
