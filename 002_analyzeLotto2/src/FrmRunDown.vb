@@ -13,22 +13,27 @@ Public Class FrmRunDown
 
 
     ''' <summary>
-    ''' F1 sorts by digit, F2 sorts by amount, F3 prints and Escape closes. The function returns
-    ''' False in every branch.
+    ''' F1 sorts by digit, F2 sorts by amount, F3 prints and Escape closes; these keys are reported
+    ''' as handled, and other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             Call F1()
+            Return True
 
         ElseIf keyData = Keys.F2 Then
             Call F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             Call F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
 
         ElseIf keyData = Keys.Escape Then
             Call F5()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
