@@ -12,20 +12,25 @@ Public Class FrmRunUP
     Dim pay, per, keep As Decimal
 
     ''' <summary>
-    ''' The function never sets a return value, so it returns False and keys still reach the focused
-    ''' control. F4 does nothing.
+    ''' F1, F2, F3 and Escape are reported as handled; other keys go on to the base handling. F4
+    ''' does nothing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F1 Then
             F1()
+            Return True
         ElseIf keyData = Keys.F2 Then
             F2()
+            Return True
         ElseIf keyData = Keys.F3 Then
             F3()
+            Return True
         ElseIf keyData = Keys.F4 Then
         ElseIf keyData = Keys.Escape Then
             F5()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Frm2UP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
