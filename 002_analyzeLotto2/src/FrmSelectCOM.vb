@@ -3,7 +3,8 @@ Public Class FrmSelectCOM
     Public CUST_ID = ""
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         ' Escape acts as Cancel, since the form has no control box.
-        If keyData = Keys.Escape Then Me.ButtonX2_Click(Nothing, Nothing)
+        If keyData = Keys.Escape Then Me.ButtonX2_Click(Nothing, Nothing) : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub FrmSelectCustCut_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Reset so a reused instance does not hand back an earlier result.
