@@ -10,9 +10,10 @@ Public Class FrmSelectCust
     ''' </summary>
     Dim programload As Boolean = True
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' Escape works like the cancel button. The function returns False, so the key is still
-        ' passed on to normal handling.
-        If keyData = System.Windows.Forms.Keys.Escape Then Call ButtonX2_Click(Nothing, Nothing)
+        ' Escape works like the cancel button and is reported as handled; other keys are passed on
+        ' to normal handling.
+        If keyData = System.Windows.Forms.Keys.Escape Then Call ButtonX2_Click(Nothing, Nothing) : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub FrmSelectCust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         programload = False
