@@ -10,9 +10,10 @@ Public Class FrmSettings
         If keyData = Keys.Escape Then
             save()
             Me.Close()
+            Return True
         End If
 
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Sub save()
         ' Moving focus raises LostFocus on the field being left, so KKK turns non-numeric text
