@@ -6,13 +6,15 @@ Public Class FrmSettings2_1
     Public Link_Group As String = ""
 
     ''' <summary>
-    ''' The function returns its default False, so every key, Escape included, still goes on to
-    ''' normal handling. Closing here runs FormClosing and therefore SAVE.
+    ''' Escape is reported as handled; every other key goes on to normal handling. Closing here
+    ''' runs FormClosing and therefore SAVE.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
