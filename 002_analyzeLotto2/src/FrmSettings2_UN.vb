@@ -1,16 +1,17 @@
 Public Class FrmSettings2_UN
 
     ''' <summary>
-    ''' Escape closes the form, which runs FormClosing and so saves. The function never sets a
-    ''' return value, so it returns False and the key still goes on to normal processing.
+    ''' Escape closes the form, which runs FormClosing and so saves, and is reported as handled;
+    ''' other keys go on to normal processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
 
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     ''' <summary>
     ''' Set this before the form is shown. Load uses it to choose the grid size, and LOAD_DATA and
