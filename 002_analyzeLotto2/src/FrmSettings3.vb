@@ -1,13 +1,15 @@
 Public Class FrmSettings3
 
     ''' <summary>
-    ''' Escape closes without saving. Returning False for every key lets other keys reach the
-    ''' focused control.
+    ''' Escape closes without saving and is reported as handled; other keys go on to the base
+    ''' handling and reach the focused control.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close() ' this will close the form
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Public Sub save()
 
