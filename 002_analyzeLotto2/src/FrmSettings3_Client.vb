@@ -2,8 +2,8 @@ Public Class FrmSettings3_Client
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Escape closes without saving, like the cancel button.
-        If keyData = Keys.Escape Then Me.Close()
-
+        If keyData = Keys.Escape Then Me.Close() : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Sub save()
         ' Each setting is saved and also copied to its global, so the in-memory value matches what
