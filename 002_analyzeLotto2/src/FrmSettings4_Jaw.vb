@@ -38,8 +38,9 @@ Partial Class FrmSettings4_Jaw
     ''' window even while one of the text boxes has focus.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' Only Escape is acted on. No return value is ever set, so the function returns False for
-        ' every key, Escape included.
-        If keyData = System.Windows.Forms.Keys.Escape Then Me.Close()
+        ' Only Escape is acted on, and it is reported as handled; every other key goes on to the
+        ' base handling.
+        If keyData = System.Windows.Forms.Keys.Escape Then Me.Close() : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
