@@ -81,7 +81,9 @@ Public Class FrmSettingsKeepLaos
         ' box.
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
