@@ -504,13 +504,15 @@ Public Class FrmSettingsLaos
     End Sub
 
     ''' <summary>
-    ''' Escape closes the form from any focused control. No value is assigned, so the function
-    ''' returns False, and every key, Escape included, carries on to normal handling.
+    ''' Escape closes the form from any focused control and is reported as handled; every other
+    ''' key carries on to normal handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
