@@ -245,7 +245,9 @@ Public Class FrmSettingsLaos2
         ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     ''' <summary>
     ''' isok is set before Close so it already holds True while the form is closing.
