@@ -16,8 +16,9 @@ Public Class FrmSettingsReport
         If keyData = Keys.Escape Then
             save()
             Me.Close()
+            Return True
         End If
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Sub save()
