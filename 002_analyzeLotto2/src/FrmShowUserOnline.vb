@@ -3,11 +3,12 @@ Public Class FrmShowUserOnline
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             ' Escape runs the Close button's handler; it ignores sender and e, so Nothing is fine.
-            ' Returning False lets the key continue through normal processing.
+            ' The key is then reported as handled; other keys continue through normal processing.
             ButtonX2_Click(Nothing, Nothing)
+            Return True
         End If
 
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub FrmShowUserOnline_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Stops the 15-second reload so no tick runs against a closing form.
