@@ -160,10 +160,10 @@ Partial Public Class FrmTOP
 
         ElseIf keyData = Keys.F3 Then 'save
             ' Keys F3 and F4 do nothing unless the login mode is ADMIN.
-            If program_login_mode <> "ADMIN" Then Exit Function
+            If program_login_mode <> "ADMIN" Then Return MyBase.ProcessCmdKey(msg, keyData)
             ButtonX2_Click(Nothing, Nothing)
         ElseIf keyData = Keys.F4 Then 'ปุ่มหาย
-            If program_login_mode <> "ADMIN" Then Exit Function
+            If program_login_mode <> "ADMIN" Then Return MyBase.ProcessCmdKey(msg, keyData)
             ' Focus lets the opened menu be driven from the keyboard.
             ButtonX6.Expanded = True
             ButtonX6.Focus()
@@ -175,7 +175,10 @@ Partial Public Class FrmTOP
         ElseIf keyData = Keys.Escape Then
             Me.Close()
 
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
 End Class
