@@ -14,8 +14,8 @@ Partial Public Class FrmTOPSendServerView
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' Handles F1 (pick and run a report), F2 (export totals to CSV) and Esc (close). The shown
-    ''' paths always return False, so these keys still go on to normal key processing.
+    ''' Handles F1 (pick and run a report), F2 (export totals to CSV) and Esc (close), and reports
+    ''' them as handled; other keys go on to normal key processing.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -163,7 +163,10 @@ Partial Public Class FrmTOPSendServerView
 
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
 End Class
