@@ -12,8 +12,8 @@ Partial Public Class FrmTOPSendServerViewAll
     Public KEEPID As String
 
     ''' <summary>
-    ''' F1 reports, F2 export, Escape closes, F3 and F4 re-sort all eight lists. Other keys fall
-    ''' through with no handling here.
+    ''' F1 reports, F2 export, Escape closes, F3 and F4 re-sort all eight lists; these keys are
+    ''' reported as handled. Other keys go on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
@@ -213,7 +213,10 @@ Partial Public Class FrmTOPSendServerViewAll
                 Sort(LrunUp)
                 Sort(LrunDown)
 
+            Case Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
         End Select
+        Return True
     End Function
 
 
