@@ -8,9 +8,8 @@ Partial Public Class FrmTOPSendServer_onTOP
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' While PanelEx1 is shown every key is ignored, and this function returns False on every
-        ' path, so no key is ever marked as consumed.
-        If PanelEx1.Visible = True Then Exit Function
+        ' While PanelEx1 is shown the form ignores every key and hands it on to the base handling.
+        If PanelEx1.Visible = True Then Return MyBase.ProcessCmdKey(msg, keyData)
         If keyData = Keys.F1 Then
             ตัดยอด()
         ElseIf keyData = Keys.F2 Then
@@ -49,7 +48,10 @@ Partial Public Class FrmTOPSendServer_onTOP
 
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
