@@ -11,8 +11,7 @@ Partial Public Class FrmTOPSend
         If keyData = Keys.F1 Then
             PrintALL()
         ElseIf keyData = Keys.F2 Then
-            ' Cancelling the dialog leaves the table as it was. Every path of this function
-            ' returns False.
+            ' Cancelling the dialog leaves the table as it was.
             If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Function
 
             ' The table is rebuilt on every export so amounts from an earlier export are not added
@@ -119,7 +118,10 @@ Partial Public Class FrmTOPSend
 
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
     End Function
 
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
