@@ -8,7 +8,9 @@ Partial Public Class FrmWin
         ' from any control.
         If keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
