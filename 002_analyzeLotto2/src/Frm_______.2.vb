@@ -12,9 +12,12 @@ Partial Public Class Frm_สู้รวม
             ' Both handlers are called with Nothing as sender and event arguments, so they must
             ' not read either.
             TextBoxESC_MouseClick(Nothing, Nothing)
+            Return True
         ElseIf keyData = Keys.F1 Then
             TextBoxXF1_MouseClick(Nothing, Nothing)
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
