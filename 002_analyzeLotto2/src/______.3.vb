@@ -35,7 +35,7 @@ Partial Public Class Frm_สู้รวม4
     ''' <summary>
     ''' Runs before the focused control sees the key, so these shortcuts fire whichever control has
     ''' focus. keyData carries the modifier bits too, so the equality tests match only the bare key:
-    ''' Shift+F1 or Ctrl+Escape fall through untouched.
+    ''' Shift+F1 or Ctrl+Escape go on to the base handling untouched.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -47,8 +47,11 @@ Partial Public Class Frm_สู้รวม4
             ButtonX3_Click(Nothing, Nothing)
         ElseIf keyData = Keys.F2 Then
             ButtonX2_Click(Nothing, Nothing)
+        Else
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
+        Return True
     End Function
 
 End Class
