@@ -8,13 +8,15 @@ Public Class frmImportExcelDataManual
 
 
     ''' <summary>
-    ''' Only Ctrl+V is intercepted, to run the clipboard paste; the function returns False for every
-    ''' key, including Ctrl+V.
+    ''' Only Ctrl+V is intercepted, to run the clipboard paste, and it is reported as handled; every
+    ''' other key goes on to the base handling.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If keyData = (Keys.Control Or Keys.V) Then
             ButtonX5_Click(Nothing, Nothing)
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         OpenFileDialog1.RestoreDirectory = True
