@@ -16,14 +16,14 @@ Public Class frmImportExcelDataManualAuto
     Dim A_CUST As DataSet = Nothing
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' Ctrl+V pastes again. The function returns False, so the keystroke is not consumed and
-        ' still reaches the focused control.
+        ' Ctrl+V pastes again and is reported as handled; other keys go on to the base handling.
         If keyData = (Keys.Control Or Keys.V) Then
 
             ButtonX5_Click(Nothing, Nothing)
-
+            Return True
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     ''' <summary>
     ''' Empty stakes are allowed. The number itself is never empty here, because ReadFromDataGrid
