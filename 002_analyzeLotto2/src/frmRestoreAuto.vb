@@ -3,8 +3,9 @@ Public Class FrmRestoreAuto
 
     '======================== CLOSE FORM ======================================
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' The function returns False in every case, so keys still go through normal processing.
-        If keyData = Keys.Escape Then Me.Close()
+        ' Escape is reported as handled; other keys still go through normal processing.
+        If keyData = Keys.Escape Then Me.Close() : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     '======================= SELECT DIR ========================================
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
