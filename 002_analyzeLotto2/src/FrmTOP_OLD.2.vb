@@ -39,6 +39,7 @@ Partial Public Class FrmTOP_OLD
             Else
                 พิมพ์แบบ3("")
             End If
+            Return True
 
         ElseIf keyData = Keys.F2 Then
             ' Cancelling the dialog leaves Num and the file untouched.
@@ -191,8 +192,11 @@ Partial Public Class FrmTOP_OLD
                 ' The file opens in whichever program is registered for its extension.
                 Process.Start(SaveFileDialog1.FileName)
             End If
+            Return True
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
