@@ -14,8 +14,8 @@ Partial Public Class FrmTOP_OLD_UN
 
     Dim Num As ArrayList
     ''' <summary>
-    ''' Handles F1 (print), F2 (export totals) and Escape (close). No branch sets a return value, so
-    ''' this always returns False and the key still goes on to normal processing.
+    ''' Handles F1 (print), F2 (export totals) and Escape (close), which go no further; other keys go
+    ''' on to normal processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
 
@@ -45,6 +45,7 @@ Partial Public Class FrmTOP_OLD_UN
                 Call พิมพ์แบบ3("")
 
             End If
+            Return True
 
         ElseIf keyData = Keys.F2 Then
 
@@ -171,12 +172,15 @@ Partial Public Class FrmTOP_OLD_UN
             If MessageBox.Show("Open File", "", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
             End If
+            Return True
 
         ElseIf keyData = Keys.Escape Then
             Me.Close()
+            Return True
 
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
 
     End Function
