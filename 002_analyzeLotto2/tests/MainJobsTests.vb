@@ -133,6 +133,8 @@ Public Class MainJobsTests
             f.ButtonX3.PerformClick()
         End Using
         Assert.Equal({"C8"}, Column("SELECT COM_ID FROM USERONLINE_CLIENT"))
+        ' Its refresh timer would otherwise go on querying after this test's database is gone.
+        f.Close()
 
         ' A machine taken off the list stays as offline under its whole name.
         f.ListView1.Items(0).Selected = True
