@@ -9,7 +9,13 @@ Friend Module PrintPreview
             Sub()
                 For attempt = 1 To 100
                     Threading.Thread.Sleep(100)
-                    Dim preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
+                    Dim preview As FrmPrint
+                    Try
+                        preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
+                    Catch ex As InvalidOperationException
+                        ' A form opened or closed while the list was read.
+                        Continue For
+                    End Try
                     If preview IsNot Nothing Then
                         preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
                         Exit For
@@ -194,13 +200,24 @@ Public Class FrmTOPSendTests
     Friend Shared Sub AcceptTheFileDialogOnceShown()
         Dim accepter As New Threading.Thread(
             Sub()
+                Dim seen = False
                 For attempt = 1 To 300
                     Threading.Thread.Sleep(100)
                     ' Mono shows the file dialog as a CommonDialog.DialogForm; a message box that a
                     ' timer raises meanwhile is not it.
-                    Dim dialog = Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
+                    Dim dialog As Form
+                    Try
+                        dialog = Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
+                    Catch ex As InvalidOperationException
+                        ' The dialog opened or closed while the list was read.
+                        Continue For
+                    End Try
+                    ' Save is pressed until the dialog is gone: a press before it has settled does
+                    ' nothing.
                     If dialog IsNot Nothing Then
+                        seen = True
                         dialog.BeginInvoke(New MethodInvoker(Sub() dialog.AcceptButton.PerformClick()))
+                    ElseIf seen Then
                         Exit For
                     End If
                 Next
