@@ -9,9 +9,15 @@ Friend NotInheritable Class WhenShown
     Public Shared Sub Act(ByVal isIt As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim worker As New Threading.Thread(
             Sub()
-                For i As Integer = 1 To 100
+                For i As Integer = 1 To 300
                     Threading.Thread.Sleep(100)
-                    Dim f = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(isIt)
+                    Dim f As Form
+                    Try
+                        f = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(isIt)
+                    Catch ex As InvalidOperationException
+                        ' A form opened or closed while the list was read.
+                        Continue For
+                    End Try
                     If f IsNot Nothing Then
                         f.BeginInvoke(New MethodInvoker(Sub() act(f)))
                         Return

@@ -7,7 +7,8 @@ Friend Module PrintPreview
     Sub ClosePrintPreviewOnceShown()
         Dim closer As New Threading.Thread(
             Sub()
-                For attempt = 1 To 100
+                Dim seen = False
+                For attempt = 1 To 300
                     Threading.Thread.Sleep(100)
                     Dim preview As FrmPrint
                     Try
@@ -16,8 +17,12 @@ Friend Module PrintPreview
                         ' A form opened or closed while the list was read.
                         Continue For
                     End Try
+                    ' It is closed until it is gone: the report may take a while to show, and a close
+                    ' before it has settled does nothing.
                     If preview IsNot Nothing Then
+                        seen = True
                         preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
+                    ElseIf seen Then
                         Exit For
                     End If
                 Next

@@ -204,9 +204,15 @@ Public Class Frm1000X1000Tests
             Dim view = analyze_Lotto2.My.MyProject.Forms.Frm1000X1000
             Dim closer As New Threading.Thread(
                 Sub()
-                    For attempt = 1 To 100
+                    Dim seen = False
+                    For attempt = 1 To 300
                         Threading.Thread.Sleep(100)
-                        If view.Visible Then view.BeginInvoke(New MethodInvoker(AddressOf view.Close)) : Exit For
+                        If view.Visible Then
+                            seen = True
+                            view.BeginInvoke(New MethodInvoker(AddressOf view.Close))
+                        ElseIf seen Then
+                            Exit For
+                        End If
                     Next
                 End Sub) With {.IsBackground = True}
             closer.Start()
