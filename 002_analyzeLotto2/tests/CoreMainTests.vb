@@ -21,14 +21,7 @@ Friend NotInheritable Class DialogAnswer
     Private Sub Answer_()
         While Not stopped
             Threading.Thread.Sleep(100)
-            Dim forms As List(Of Form)
-            Try
-                forms = Application.OpenForms.Cast(Of Form).ToList()
-            Catch ex As InvalidOperationException
-                ' A form opened or closed while the list was read.
-                Continue While
-            End Try
-            For Each f As Form In forms
+            For Each f As Form In OpenWindows.All()
                 If f.GetType().Name.Contains("MessageBox") Then
                     Try
                         f.BeginInvoke(New MethodInvoker(

@@ -11,13 +11,7 @@ Friend NotInheritable Class WhenShown
             Sub()
                 For i As Integer = 1 To 300
                     Threading.Thread.Sleep(100)
-                    Dim f As Form
-                    Try
-                        f = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(isIt)
-                    Catch ex As InvalidOperationException
-                        ' A form opened or closed while the list was read.
-                        Continue For
-                    End Try
+                    Dim f = OpenWindows.All().FirstOrDefault(isIt)
                     If f IsNot Nothing Then
                         f.BeginInvoke(New MethodInvoker(Sub() act(f)))
                         Return

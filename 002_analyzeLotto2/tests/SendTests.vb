@@ -5,29 +5,8 @@ Imports analyze_Lotto2
 ''' </summary>
 Friend Module PrintPreview
     Sub ClosePrintPreviewOnceShown()
-        Dim closer As New Threading.Thread(
-            Sub()
-                Dim seen = False
-                For attempt = 1 To 300
-                    Threading.Thread.Sleep(100)
-                    Dim preview As FrmPrint
-                    Try
-                        preview = Application.OpenForms.OfType(Of FrmPrint)().FirstOrDefault(Function(f) f.Visible)
-                    Catch ex As InvalidOperationException
-                        ' A form opened or closed while the list was read.
-                        Continue For
-                    End Try
-                    ' It is closed until it is gone: the report may take a while to show, and a close
-                    ' before it has settled does nothing.
-                    If preview IsNot Nothing Then
-                        seen = True
-                        preview.BeginInvoke(New MethodInvoker(AddressOf preview.Close))
-                    ElseIf seen Then
-                        Exit For
-                    End If
-                Next
-            End Sub) With {.IsBackground = True}
-        closer.Start()
+        ' The report may take a while to show.
+        OpenWindows.ActUntilGone(Function(f) TypeOf f Is FrmPrint, Sub(f) f.Close())
     End Sub
 End Module
 
@@ -203,31 +182,9 @@ Public Class FrmTOPSendTests
     ''' dialog shows.
     ''' </summary>
     Friend Shared Sub AcceptTheFileDialogOnceShown()
-        Dim accepter As New Threading.Thread(
-            Sub()
-                Dim seen = False
-                For attempt = 1 To 300
-                    Threading.Thread.Sleep(100)
-                    ' Mono shows the file dialog as a CommonDialog.DialogForm; a message box that a
-                    ' timer raises meanwhile is not it.
-                    Dim dialog As Form
-                    Try
-                        dialog = Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
-                    Catch ex As InvalidOperationException
-                        ' The dialog opened or closed while the list was read.
-                        Continue For
-                    End Try
-                    ' Save is pressed until the dialog is gone: a press before it has settled does
-                    ' nothing.
-                    If dialog IsNot Nothing Then
-                        seen = True
-                        dialog.BeginInvoke(New MethodInvoker(Sub() dialog.AcceptButton.PerformClick()))
-                    ElseIf seen Then
-                        Exit For
-                    End If
-                Next
-            End Sub) With {.IsBackground = True}
-        accepter.Start()
+        ' Mono shows the file dialog as a CommonDialog.DialogForm; a message box that a timer raises
+        ' meanwhile is not it.
+        OpenWindows.ActUntilGone(Function(f) f.GetType().Name = "DialogForm", Sub(f) f.AcceptButton.PerformClick())
     End Sub
 
 End Class

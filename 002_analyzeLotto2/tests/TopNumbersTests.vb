@@ -202,20 +202,7 @@ Public Class Frm1000X1000Tests
                 list.Items.Add(New ListViewItem({row(0) & " = ", "", row(1), row(0)}))
             Next
             Dim view = analyze_Lotto2.My.MyProject.Forms.Frm1000X1000
-            Dim closer As New Threading.Thread(
-                Sub()
-                    Dim seen = False
-                    For attempt = 1 To 300
-                        Threading.Thread.Sleep(100)
-                        If view.Visible Then
-                            seen = True
-                            view.BeginInvoke(New MethodInvoker(AddressOf view.Close))
-                        ElseIf seen Then
-                            Exit For
-                        End If
-                    Next
-                End Sub) With {.IsBackground = True}
-            closer.Start()
+            OpenWindows.ActUntilGone(Function(f) f Is view, Sub(f) f.Close())
 
             screen.F4()
 
