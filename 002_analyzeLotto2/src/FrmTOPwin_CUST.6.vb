@@ -52,7 +52,7 @@ Partial Public Class FrmTOPwin_CUST
                 If IsNumeric(Rs.Tables(_TableName).Rows(k)(ColumnNum123_Str)) Then
                     L3up.Items(CInt(Str3)).SubItems(1).Text = CDec(L3up.Items(CInt(Str3)).SubItems(1).Text) + T123
                 End If
-                If Rs.Tables(_TableName).Rows(k)(ColumnNumKei).ToString = RM.GetString("ListCustomer_TOP2Down") And T456 <> 0 Then 'Top 2 ตัวล่าง
+                If T456 <> 0 Then 'Top 2 ตัวล่าง
 
                     Dim _TON3Group As Decimal = 0
                     Dim IsMoreTwoDig As Boolean = False
