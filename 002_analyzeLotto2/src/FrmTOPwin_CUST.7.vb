@@ -116,7 +116,7 @@ Partial Public Class FrmTOPwin_CUST
         Sort(L2tod)
     End Sub
     Sub Load3Tod()
-        PanelEx1.Text = "2 Top"
+        PanelEx1.Text = "3 Tod"
         Dim d As DataSet = data_local
         Dim i As String
         For i1 As Integer = 0 To d.Tables("listTOPwinCUST").Rows.Count - 1
