@@ -154,7 +154,7 @@ Partial Public Class FrmTOPwin_KEEP
     ''' RevWinGroup3.
     ''' </summary>
     Public Sub Load3Tod()
-        PanelEx1.Text = "10 อันดับเลข 2 ตัวบน"
+        PanelEx1.Text = "10 อันดับเลข 3 ตัวโต๊ด"
         With data_local
             ' Tod 3 Ton
             For i As Integer = 0 To .Tables(tablenamedetail).Rows.Count - 1
