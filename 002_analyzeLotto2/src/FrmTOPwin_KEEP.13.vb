@@ -234,6 +234,7 @@ Partial Public Class FrmTOPwin_KEEP
         frmsend.ShowDialog()
         ' The dialog's payout is parsed by CInt below, so it must convert to a number.
         T_ส่งออกถูก.Text = frmsend.Return_Win_Price
+        frmsend.Dispose()
 
         Me.TopMost = False
 
