@@ -36,10 +36,11 @@ Partial Public Class FrmTOPwin_KEEP
         ' list's own scroll, so only the sent keys move it.
         Dim eArg As HandledMouseEventArgs = e
         eArg.Handled = True
+        Lno.Focus()
         ' A positive Delta means the wheel rolled away from the user. A zero Delta falls into the
         ' down branch.
         If e.Delta > 0 Then
-            ' The ten key presses go to whichever control has focus, which moves the selection ten
+            ' The ten key presses go to the list, which now has focus, and move its selection ten
             ' rows.
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
