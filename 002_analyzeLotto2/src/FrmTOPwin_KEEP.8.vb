@@ -44,9 +44,9 @@ Partial Public Class FrmTOPwin_KEEP
 
                 End If
 
-                ' Only two-character entries are counted; any other length is skipped before a
-                ' total changes.
-                If .Tables(tb_name).Rows(I).Item(ColName).ToString.Length <> 2 Then
+                ' Only two-character entries and the sweep keyword are counted; anything else is
+                ' skipped before a total changes.
+                If .Tables(tb_name).Rows(I).Item(ColName).ToString.Length <> 2 And .Tables(tb_name).Rows(I).Item(ColName).ToString <> "รูด" Then
                     GoTo NextRow
                 End If
 
@@ -63,7 +63,7 @@ Partial Public Class FrmTOPwin_KEEP
                 ' For ลอยV the CanDown_Price3 amount becomes the straight stake, and the reversed
                 ' number gets 0.
                 If .Tables(tb_name).Rows(I).Item(SupakaColName).ToString = STR_Supaka.ลอยV And .Tables(tb_name).Rows(I).Item(E1ColName).ToString = "" Then
-                    Supaka2up = .Tables(tb_name).Rows(I).Item(PayColName.CanDown_Price3)
+                    Supaka2up = Supaka2down
                     Supaka2down = 0
                 End If
 
@@ -78,7 +78,7 @@ Partial Public Class FrmTOPwin_KEEP
                 If .Tables(tb_name).Rows(I).Item(ColName).ToString = "รูด" Then
 
                     Dim sup_item As New ArrayList
-                    sup_item.Add("01")
+                    sup_item.Add("10")
                     sup_item.Add("11")
                     sup_item.Add("12")
                     sup_item.Add("13")
