@@ -129,13 +129,13 @@ Partial Public Class FrmTOPwin_PAGE
                 data_local.Data_SEND_ALL.AddData_SEND_ALLRow("dhsg20130905c3", AList(u)(0), AList(u)(1), AList(u)(2), AList(u)(5), AList(u)(6), AList(u)(3), AList(u)(4), AList(u)(7), AList(u)(8), AList(u)(9), _
  AList(u)(10), AList(u)(11), AList(u)(12), AList(u)(13), AList(u)(14), AList(u)(15), AList(u)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, _
  T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, "", memberid, "", "", _
- Format(Date.Now, "yyyy-MM-dd hh:mm:ss"), Format(Date.Now, "yyyy-MM-dd"), T1.Text, TRUN.Text)
+ Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), Format(Date.Now, "yyyy-MM-dd"), T1.Text, TRUN.Text)
             Else
                 ' In member mode, the customer name is appended to the fixed leading key.
                 data_local.Data_SEND_ALL.AddData_SEND_ALLRow("dhsg20130905c3" & gCustName, AList(u)(0), AList(u)(1), AList(u)(2), AList(u)(5), AList(u)(6), AList(u)(3), AList(u)(4), AList(u)(7), AList(u)(8), AList(u)(9), _
  AList(u)(10), AList(u)(11), AList(u)(12), AList(u)(13), AList(u)(14), AList(u)(15), AList(u)(16), T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, _
  T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, memberid, gCustName, "", MemberName, _
- Format(Date.Now, "yyyy-MM-dd hh:mm:ss"), Format(Date.Now, "yyyy-MM-dd"), T1.Text, TRUN.Text)
+ Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), Format(Date.Now, "yyyy-MM-dd"), T1.Text, TRUN.Text)
             End If
         Next
         ' FrmPrint is shared, so it is closed before it gets the new report source and is reopened
