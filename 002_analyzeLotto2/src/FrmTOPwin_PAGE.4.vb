@@ -47,7 +47,7 @@ Partial Public Class FrmTOPwin_PAGE
                 '-----เลขคู่---------
                 If .Tables(strSQLtmp).Rows(i).Item("MB").ToString.Length <> 2 Then
                 Else
-                    If .Tables(strSQLtmp).Rows(i).Item("F1P").ToString <> "ฐานสิบ" Then
+                    If .Tables(strSQLtmp).Rows(i).Item("F1P").ToString <> "ฐานสิบ" And .Tables(strSQLtmp).Rows(i).Item("F1P").ToString <> "เลขคู่" Then
 
                     ElseIf .Tables(strSQLtmp).Rows(i).Item("F1P").ToString = "เลขคู่" Then
                         If IsNumeric(Lid) = True Then L2up.Items(CInt(Lid)).SubItems(1).Text = CDec(L2up.Items(CInt(Lid)).SubItems(1).Text) + num_MB01
