@@ -24,7 +24,7 @@ Partial Public Class FrmTOPwin_PAGE
                     ' Under the second price type the stake is taken from No2, not No1. The
                     ' reverse stake is zeroed, so a reverse number built below adds nothing.
                     If .Tables("LottoData").Rows(I).Item("PriceType").ToString = FixString.WinTypeほ And .Tables("LottoData").Rows(I).Item("NoType").ToString = FixString.B2上ทบคส Then
-                        t1 = .Tables("LottoData").Rows(I).Item("No2")
+                        t1 = t4
                         t4 = 0
                     End If
                     ' A reverse number is built only when No2 has a value and the number has no
