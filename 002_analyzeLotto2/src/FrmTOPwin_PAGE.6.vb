@@ -26,7 +26,7 @@ Partial Public Class FrmTOPwin_PAGE
                 If Not .Tables("temp_table_scan").Rows(row)("price3up").ToString = "" Then price3up = .Tables("temp_table_scan").Rows(row)("price3up")
                 If Not .Tables("temp_table_scan").Rows(row)("price3down").ToString = "" Then price3down = .Tables("temp_table_scan").Rows(row)("price3down")
 
-                If (.Tables("temp_table_scan").Rows(row)("no").ToString.Length = 3) OrElse _
+                If (.Tables("temp_table_scan").Rows(row)("no").ToString.Length <> 3) OrElse _
                        (Not (.Tables("temp_table_scan").Rows(row)("set").ToString = _
                   ChrW(3648) + ChrW(3588) + ChrW(3655) + ChrW(3629)) AndAlso _
                   Not (.Tables("temp_table_scan").Rows(row)("no3").ToString = ChrW(3605) + ChrW(3619) + ChrW(3591))) Then GoTo NoNext
