@@ -46,7 +46,7 @@ Partial Public Class FrmTOPwin_PAGE2
                     End If
                     ' The second stake goes only to the other digit orders. The entered number
                     ' itself receives only the first stake.
-                    If data.Tables(EncodedText.Store.Decode(2554)).Rows(ROW2).Item(EncodedText.Store.Decode(345980)).ToString = EncodedText.Store.Decode(346514) And DATABACK2 <> 0 Then
+                    If data.Tables(EncodedText.Store.Decode(2554)).Rows(ROW2).Item(EncodedText.Store.Decode(345980)).ToString = EncodedText.Store.Decode(346514) And DATABACK2 <> 0 And NUM Like "###" Then
                         Dim TMP_NUM As Decimal = 0
                         Dim IscheckNUM3TOP2 As Boolean = False
                         Dim Digit1 As String = NUM(0)
