@@ -91,17 +91,17 @@ Partial Public Class FrmTOPwin_PAGE
                 If _ln = 1 Then
                     Dim k As String = data.Tables(q).Rows(i)(ff00)
                     For n As Integer = 0 To 999
-                        ' Format pads only to two characters, so 7 is tested as "07" and 123 as
+                        ' Format pads to three characters, so 7 is tested as "007" and 123 as
                         ' "123". CInt of that text gives back the same row index.
-                        If Format(n, "00").ToString.IndexOf(k) <> -1 Then
+                        If Format(n, "000").ToString.IndexOf(k) <> -1 Then
                             Dim nok As Boolean = False
                             For nl As Integer = 0 To meg_list.Count - 1
-                                If meg_list(nl) = Format(n, "00").ToString Then
+                                If meg_list(nl) = Format(n, "000").ToString Then
                                     nok = True
                                     Exit For
                                 End If
                             Next
-                            If nok = False Then meg_list.Add(Format(n, "00").ToString)
+                            If nok = False Then meg_list.Add(Format(n, "000").ToString)
                         End If
                     Next
                 ElseIf _ln = 2 Then
