@@ -166,7 +166,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
                 For i As Integer = 0 To 9999
 
-                    L4tod.Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.คำสั่งเลข.String_4Digit
+                    L4tod.Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.คำสั่งเลข.String_4Digit)
                     L4tod.Items(i).SubItems(1).Text = ""
                     ' White fore colour is the reset state for every row in every list, so any
                     ' colour from the last run is cleared here.
@@ -176,7 +176,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
                 For i As Integer = 0 To 99999
 
-                    L5tod.Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.ห้าหลัก
+                    L5tod.Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.ห้าหลัก)
                     L5tod.Items(i).SubItems(1).Text = ""
                     L5tod.Items(i).ForeColor = Color.White
 
@@ -188,55 +188,55 @@ Partial Public Class FrmTOPwin_PAGE_NEW
             For i As Integer = 0 To 999
                 If i <= 99 Then 'เอาแค่สองหลักแรก
                     With L3up 'Fill ListView ตัวบน 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L3down 'Fill ListView ตัวล่าง 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L3tod 'Fill ListView ตัวโต๊ด 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L2up 'Fill ListView3 ตัวบน 2 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สองหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สองหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L2down 'Fill ListView ตัวล่าง 2 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สองหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สองหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
                     With L2tod 'Fill ListView ตัวโต๊ด 2 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สองหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สองหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
                     Continue For
                 Else
                     With L3up 'Fill ListView ตัวบน 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L3down 'Fill ListView ตัวล่าง 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
 
                     With L3tod 'Fill ListView ตัวโต๊ด 3 ตัว
-                        .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.สามหลัก
+                        .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.สามหลัก)
                         .Items(i).SubItems(1).Text = ""
                         .Items(i).ForeColor = Color.White
                     End With
@@ -266,12 +266,12 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
             For i As Integer = 0 To 9
                 With LrunUp 'Fill ListView ตัวเลขลอย ตัวบน 4 ตัว 0-9
-                    .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.หนึ่งหลัก
+                    .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.หนึ่งหลัก)
                     .Items(i).SubItems(1).Text = ""
                     .Items(i).ForeColor = Color.White
                 End With
                 With LrunDown 'Fill ListView ตัวเลขลอย ตัวล่าง 4 ตัว 0-9
-                    .Items(i).SubItems(0).Text = SharedObject_ZALVEDOR.ข้อความ.หนึ่งหลัก
+                    .Items(i).SubItems(0).Text = Format(i, SharedObject_ZALVEDOR.ข้อความ.หนึ่งหลัก)
                     .Items(i).SubItems(1).Text = ""
                     .Items(i).ForeColor = Color.White
                 End With
