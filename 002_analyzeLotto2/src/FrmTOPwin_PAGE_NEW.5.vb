@@ -27,12 +27,12 @@ Partial Public Class FrmTOPwin_PAGE_NEW
             If data_local.Tables("show").Rows(i1)("Pay2").ToString <> "" Then
                 pay2 = data_local.Tables("show").Rows(i1)("Pay2")
             End If
-            ' Only two-character numbers whose "down remainder" equals the first marker text
-            ' reach the stake logic. Every other row adds nothing, because pluse also stays
+            ' Only two-character numbers whose "down remainder" equals one of the two marker
+            ' texts reach the stake logic. Every other row adds nothing, because pluse also stays
             ' empty for them.
             If data_local.Tables("show").Rows(i1)("LottoNumber").ToString.Length <> 2 Then
 
-            ElseIf data_local.Tables("show").Rows(i1)("down remainder").ToString <> "เลขเบิ้ล" Then
+            ElseIf data_local.Tables("show").Rows(i1)("down remainder").ToString <> "เลขเบิ้ล" AndAlso data_local.Tables("show").Rows(i1)("down remainder").ToString <> "หน้า2" Then
 
             ElseIf data_local.Tables("show").Rows(i1)("down remainder").ToString = "หน้า2" Then
                 If IsNumeric(LottoNumber) Then
