@@ -63,7 +63,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                     ' The & joins the digits as text, so 7 & 0 gives "70", and CInt turns that
                     ' into item index 70.
                     ArrtopUp2Down.Add(7 & 0)
-                    ArrtopUp2Down.Add(1 & 8)
+                    ArrtopUp2Down.Add(7 & 9)
                     ArrtopUp2Down.Add(7 & 1)
                     ArrtopUp2Down.Add(7 & 2)
                     ArrtopUp2Down.Add(7 & 3)
