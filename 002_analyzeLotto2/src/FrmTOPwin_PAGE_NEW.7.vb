@@ -36,7 +36,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                         L3up.Items(CInt(numA_reversed)).SubItems(1).Text = CDec(L3up.Items(CInt(numA_reversed)).SubItems(1).Text) + amt_P
                     End If
 
-                    If .Tables("Top").Rows(i)("BetT").ToString = "ลท" And amt_R <> Nothing Then
+                    If IsNumeric(.Tables("Top").Rows(i)("NUM")) And amt_R <> Nothing Then
 
                         Dim amt_rev As Decimal = Nothing
                         Dim IsFound As Boolean = False
