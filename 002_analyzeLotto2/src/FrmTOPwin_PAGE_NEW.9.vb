@@ -13,7 +13,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                 Dim num_prize As String = ""
                 Dim num_sell_prize As Decimal = 0
                 Dim num_prize_price As Decimal = 0
-                If Not .Tables(table_name).Rows(i)("num_prize").ToString = "" Then
+                If IsNumeric(.Tables(table_name).Rows(i)("num_prize")) Then
                     num_sell_prize = .Tables(table_name).Rows(i)("num_prize")
                 End If
                 If (.Tables(table_name).Rows(i)("num_win").ToString.Length = 1) Then
@@ -40,7 +40,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                 Dim num_prize As String = ""
                 Dim num_sell_prize As Decimal = 0
                 Dim num_prize_price As Decimal = 0
-                If Not .Tables(table_name).Rows(i)("num_prize").ToString = "" Then
+                If IsNumeric(.Tables(table_name).Rows(i)("num_prize")) Then
                     num_sell_prize = .Tables(table_name).Rows(i)("num_prize")
                 End If
                 If (.Tables(table_name).Rows(i)("num_win").ToString.Length = 1) Then
