@@ -41,7 +41,7 @@ Partial Public Class FrmTOPSend
                     ' For a deleted "Top" row, its second amount goes to the number itself and
                     ' nothing goes to the reversed pair.
                     If (.Tables("LOTTO").Rows(R).Item("ColName").ToString = "Top") And .Tables("LOTTO").Rows(R).Item("Other").ToString = "Delete" Then
-                        Num1 = .Tables("LOTTO").Rows(R).Item("SendNum2")
+                        Num1 = Num2
                         Num2 = 0
                     End If
                     ' The reversed pair is built only for plain numbers with a second amount, e.g.
