@@ -79,17 +79,21 @@ Public Class FrmUpdate
         responseStream.Close()
         response.Close()
 
-        Dim fstream As FileStream
+        Dim fstream As FileStream = Nothing
+        Dim written As Boolean = False
         Try
             fstream = File.OpenWrite(Path & "\" & Updatefilename_SHORT)
             memoryStream.WriteTo(fstream)
             memoryStream.Close()
             fstream.Flush()
             fstream.Close()
+            written = True
 
         Catch
+        Finally
+            If fstream IsNot Nothing Then fstream.Close()
         End Try
-        If File.Exists(Path & "\" & Updatefilename_SHORT) = True Then NFilesUpdate += 1
+        If written AndAlso File.Exists(Path & "\" & Updatefilename_SHORT) = True Then NFilesUpdate += 1
 
     End Sub
 
@@ -175,9 +179,9 @@ Public Class FrmUpdate
         If URL.IndexOf("http://share.mail.qq.com/") <> -1 Then
             DL(URL)
         ElseIf URL.IndexOf("http://files3.example/update/Archive/") <> -1 Then
-            DL(KPHostname & "/Archive/" & URL)
+            DL(KPHostname & "/Archive/" & URL.Substring(URL.LastIndexOf("/") + 1))
         ElseIf URL.IndexOf("http://files8.example/update/Arch") <> -1 Then
-            DL(KPHostname & "/Archive/" & URL)
+            DL(KPHostname & "/Archive/" & URL.Substring(URL.LastIndexOf("/") + 1))
         End If
     End Sub
     Dim F_NAME As String = ""
@@ -200,20 +204,21 @@ Public Class FrmUpdate
         Dim client As New System.Net.WebClient()
         AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
         AddHandler client.DownloadFileCompleted, AddressOf client_DownloadCompleted
-        client.DownloadFileAsync(New Uri(URL), F_NAME)
+        client.DownloadFileAsync(New Uri(URL), Path & F_NAME)
         Label1.Text = "Downloading file: " & F_NAME
     End Sub
 
     Private Sub client_ProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim percentage As Double = bytesIn / totalBytes * 100
+        Dim percentage As Double = 0
+        If totalBytes > 0 Then percentage = bytesIn / totalBytes * 100
         ProgressBarX1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
         Label2.Text = "Đã tải được: " & FormatFileSize(bytesIn) & "/" & FormatFileSize(totalBytes) & "(" & Format(percentage, "##0.#") & "%)"
     End Sub
     Private Sub client_DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         If File.Exists(Path & F_NAME) Then
-            If FileLen(Path & F_NAME) = 0 Then
+            If FileLen(Path & F_NAME) = 0 OrElse e.Error IsNot Nothing OrElse e.Cancelled Then
                 File.Delete(Path & F_NAME)
             End If
         End If
