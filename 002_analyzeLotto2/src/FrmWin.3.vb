@@ -34,7 +34,7 @@ Partial Public Class FrmWin
             ElseIf ds.Tables(0).Rows(j)("lotto_no") = "01-01-02" Then
                 L2.Items.Add(j + 1)
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("date"))
-                L2.Items(L2.Items.Count - 1).SubItems.Add(" 0-0 0-0 0-0")
+                L2.Items(L2.Items.Count - 1).SubItems.Add(" 0-1 0-1 0-2")
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("lotto_no"))
             ElseIf ds.Tables(0).Rows(j)("lotto_no") = "02-02-04" Then
                 L2.Items.Add(j + 1)
@@ -44,7 +44,7 @@ Partial Public Class FrmWin
             ElseIf ds.Tables(0).Rows(j)("lotto_no") = "04-04-08" Then
                 L2.Items.Add(j + 1)
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("date"))
-                L2.Items(L2.Items.Count - 1).SubItems.Add(" 0-2 0-2 0-4")
+                L2.Items(L2.Items.Count - 1).SubItems.Add(" 0-4 0-4 0-8")
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("lotto_no"))
             ElseIf ds.Tables(0).Rows(j)("lotto_no") = "08-08-16" Then
                 L2.Items.Add(j + 1)
@@ -54,7 +54,7 @@ Partial Public Class FrmWin
             ElseIf ds.Tables(0).Rows(j)("lotto_no") = "16-16-32" Then
                 L2.Items.Add(j + 1)
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("date"))
-                L2.Items(L2.Items.Count - 1).SubItems.Add(" 0-0 0-0 0-0")
+                L2.Items(L2.Items.Count - 1).SubItems.Add(" 1-6 1-6 3-2")
                 L2.Items(L2.Items.Count - 1).SubItems.Add(ds.Tables(0).Rows(j)("lotto_no"))
             End If
         Next
