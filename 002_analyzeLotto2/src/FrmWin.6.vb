@@ -15,7 +15,7 @@ Partial Public Class FrmWin
         ' rows are ordered descending.
         If ds.Tables(0).Rows.Count = 0 Then
             IDcount = 1
-            connect("   SELECT num from lotto_history where   order by num desc      ")
+            connect("   SELECT num from lotto_history order by num desc      ")
 
         Else
             IDcount = CInt(ds.Tables(0).Rows(0)("num"))
