@@ -46,11 +46,11 @@ Public Class FrmWinLaos
     Sub LoadDA()
         My.Application.ChangeCulture("en-US")
         Try
-            Dim ds As DataSet = connect("select * from tbl_win where 1")
+            Dim ds As DataSet = connect("select * from tbl_win_lao where 1")
             If ds.Tables(0).Rows.Count = 0 Then
                 DateTimePicker1.Value = Date.Now
             Else
-                ตรง4.Text = ds.Tables(0).Rows(0).Item("U")
+                ตรง4.Text = ds.Tables(0).Rows(0).Item("ต4")
                 Try
                     ' The date is stored as an OLE Automation day number, e.g. 36526 for 1 Jan
                     ' 2000. An unreadable value falls back to today.
@@ -73,7 +73,7 @@ Public Class FrmWinLaos
             MessageBox.Show("ระบุผลรางวัลก่อน")
             Return False
         End If
-        If Not IsNumeric(ตรง4.Text) Then
+        If ตรง4.Text Like "*[!0-9]*" Then
             MessageBox.Show("ผลรางวัลจะต้องเป็นตัวเลข หื้อใส่เป็น 0000")
             Return False
         End If
@@ -98,18 +98,20 @@ Public Class FrmWinLaos
         sql &= "`ต3_front` varchar(3) default '',"
         sql &= "`ต3_ID` int(2) default 0,"
         sql &= "`ต4` varchar(4) default '',"
+        sql &= "`D` int default 0"
         sql &= ");"
         sql &= "insert into tbl_win_lao "
         sql &= "values ("
         sql &= "null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
+        sql &= ", null"
         sql = sql & ", '" & ตรง4.Text & "'"
-        sql &= ", null"
-        sql &= ", null"
-        sql &= ", null"
-        sql &= ", null"
-        sql &= ", null"
-        sql &= ", null"
-        sql &= ", null"
         ' Date.ToOADate strips the time, so the stored value is a whole day number.
         sql = sql & ", '" & CType(DateTimePicker1.Value.Date.ToOADate, String) & "'"
         sql &= ");"
