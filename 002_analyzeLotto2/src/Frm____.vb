@@ -45,7 +45,7 @@ Partial Public Class Frm_สู้รวม
                 ' zeroed so that the reversed-number step below adds 0 and does not count this
                 ' stake a second time.
                 If data_local.Tables("my_lotto").Rows(i)("TYPE").ToString() = "L3DS" And data_local.Tables("my_lotto").Rows(i)("LOT_DESC").ToString() = "ลอย" Then
-                    show_Win = CDec(data_local.Tables("my_lotto").Rows(i)("AWAYWIN"))
+                    show_Win = show_Under
                     show_Under = 0
                 End If
 
@@ -85,7 +85,9 @@ Partial Public Class Frm_สู้รวม
                     arr.Add("ปักเต็ง" & data_local.Tables("my_lotto").Rows(i)("TYPE_NUMBER").ToString()(1))
                     arr.Add("ปักโต๊ด" & data_local.Tables("my_lotto").Rows(i)("TYPE_NUMBER").ToString()(1))
                     For a As Integer = 0 To arr.Count - 1
-                        L2down.Items(CInt(arr(a))).SubItems(1).Text = CType(L2down.Items(CInt(arr(a))).SubItems(1).Text, Decimal) + show_Win
+                        If IsNumeric(arr(a)) Then
+                            L2down.Items(CInt(arr(a))).SubItems(1).Text = CType(L2down.Items(CInt(arr(a))).SubItems(1).Text, Decimal) + show_Win
+                        End If
                     Next
                 ElseIf data_local.Tables("my_lotto").Rows(i)("TYPE_NUMBER").ToString().IndexOf("บน") = 1 Then
                     Dim arr As ArrayList = New ArrayList
