@@ -50,7 +50,7 @@ Partial Public Class Frm_สู้รวม
                 End If
                 ' A "14" row can only get here with type_list_33 = "33", so it adds price_list_33
                 ' to the number itself and price_list_23 to every other ordering of it.
-                If DS.Tables(TABLENAME).Rows(i)(FIELD_type_list_23).ToString = "14" And XPrice2 <> 0 Then
+                If IsNumeric(XNum) And DS.Tables(TABLENAME).Rows(i)(FIELD_type_list_23).ToString = "14" And XPrice2 <> 0 Then
                     Dim Xval As Decimal = 0
                     Dim Eleminte As Boolean = False
                     Dim Digit1 As String = XNum(0)
@@ -90,7 +90,7 @@ Partial Public Class Frm_สู้รวม
                         If list(ic) <> XNum Then L3down.Items(CInt(list(ic))).SubItems(1).Text = CDec(L3down.Items(CInt(list(ic))).SubItems(1).Text) + XPrice2
                     Next
                 End If
-                If DS.Tables(TABLENAME).Rows(i)(FIELD_type_list_23).ToString = "13" And XPrice2 <> 0 Then
+                If IsNumeric(XNum) And DS.Tables(TABLENAME).Rows(i)(FIELD_type_list_23).ToString = "13" And XPrice2 <> 0 Then
                     L3down.Items(CInt(XNum)).SubItems(1).Text = CDec(L3down.Items(CInt(XNum)).SubItems(1).Text) + XPrice2
                 End If
             End If
