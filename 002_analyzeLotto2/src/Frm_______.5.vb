@@ -36,7 +36,7 @@ Partial Class Frm_สู้รวม
                     ' Reordering money goes only to the other orderings, never back to the bet
                     ' number itself. For example, "123" with price2 50 adds 50 each to 132, 213,
                     ' 231, 312 and 321.
-                    If dt.Tables("Lottoset").Rows(index)("type1").ToString = "6TL" And fprice2 <> 0 Then
+                    If dt.Tables("Lottoset").Rows(index)("type1").ToString = "6TL" And fprice2 <> 0 And IsNumeric(dt.Tables("Lottoset").Rows(index)("number")) Then
                         Dim total6tl As Decimal = 0
                         Dim six2_2 As Boolean = False
                         Dim v1 As String = values.Chars(0)
