@@ -38,7 +38,7 @@ Partial Public Class Frm_สู้รวม
                 Next
                 ' Result columns are number, kept, passed on, then 0. With no room left the whole
                 ' amount is passed on (blue).
-                If min3up = 0 Then
+                If min3up = 0 OrElse i3up < 0 Then
                     L3tod_KEEP.Items.Add(N3)
                     L3tod_KEEP.Items(L3tod_KEEP.Items.Count - 1).SubItems.Add(0)
                     L3tod_KEEP.Items(L3tod_KEEP.Items.Count - 1).SubItems.Add(Dc)
@@ -47,7 +47,7 @@ Partial Public Class Frm_สู้รวม
                     ' Zeroing the amount makes any later pass over this list skip the row through
                     ' the > 0 test.
                     L3tod.Items(i).SubItems(1).Text = 0
-                    L3up_KEEP.Items(i3up).SubItems(3).Text = 0
+                    If i3up >= 0 Then L3up_KEEP.Items(i3up).SubItems(3).Text = 0
                 ElseIf min3up >= M4 Then
                     ' Enough room: all of it is kept (green) and the room shrinks by M4, e.g. 700
                     ' - 500 leaves 200.
@@ -138,14 +138,14 @@ Partial Public Class Frm_สู้รวม
                         If Cdec2(L3up_KEEP.Items(j).SubItems(3).Text, False) = min3up Then i2up = j
                     End If
                 Next
-                If min3up = 0 Then  'ไม่พอทั้งเก็บ
+                If min3up = 0 OrElse i2up < 0 Then  'ไม่พอทั้งเก็บ
                     L2UP_KEEP.Items.Add(N2)
                     L2UP_KEEP.Items(L2UP_KEEP.Items.Count - 1).SubItems.Add(0)
                     L2UP_KEEP.Items(L2UP_KEEP.Items.Count - 1).SubItems.Add(Dc)
                     L2UP_KEEP.Items(L2UP_KEEP.Items.Count - 1).SubItems.Add(0)
                     L2UP_KEEP.Items(L2UP_KEEP.Items.Count - 1).BackColor = Color.LightBlue
                     L2up.Items(i).SubItems(1).Text = 0
-                    L3up_KEEP.Items(i2up).SubItems(3).Text = 0
+                    If i2up >= 0 Then L3up_KEEP.Items(i2up).SubItems(3).Text = 0
                 ElseIf min3up >= M4 Then
                     L2UP_KEEP.Items.Add(N2)
                     L2UP_KEEP.Items(L2UP_KEEP.Items.Count - 1).SubItems.Add(Dc)
@@ -290,13 +290,13 @@ Partial Public Class Frm_สู้รวม
                     Next
                 Next
                 ' Same three outcomes as the other keep steps, using the Keep2tod rate.
-                If min3up = 0 Then
+                If min3up = 0 OrElse i2up < 0 Then
                     L2TOD_KEEP.Items.Add(N2)
                     L2TOD_KEEP.Items(L2TOD_KEEP.Items.Count - 1).SubItems.Add(0)
                     L2TOD_KEEP.Items(L2TOD_KEEP.Items.Count - 1).SubItems.Add(Dc)
                     L2TOD_KEEP.Items(L2TOD_KEEP.Items.Count - 1).SubItems.Add(0)
                     L2tod.Items(i).SubItems(1).Text = 0
-                    L3up_KEEP.Items(i2up).SubItems(3).Text = 0
+                    If i2up >= 0 Then L3up_KEEP.Items(i2up).SubItems(3).Text = 0
                 ElseIf min3up >= M4 Then
                     L2TOD_KEEP.Items.Add(N2)
                     L2TOD_KEEP.Items(L2TOD_KEEP.Items.Count - 1).SubItems.Add(Dc)
