@@ -61,16 +61,16 @@ Partial Class Frm_สู้รวม4
 
                                 Dim L2U2 As New System.Collections.ArrayList
                                 With L2U2
-                                    .Add("u." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("1." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("2." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("3." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("4." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("5." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("6." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("7." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("8." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
-                                    .Add("9." & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("0" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("1" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("2" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("3" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("4" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("5" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("6" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("7" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("8" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
+                                    .Add("9" & data_local.Tables("LOTTO_PAY").Rows(du)("NUM").ToString.Chars(1))
                                 End With
 
                                 For m = 0 To L2U2.Count - 1
