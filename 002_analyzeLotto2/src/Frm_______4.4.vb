@@ -45,7 +45,7 @@ Partial Public Class Frm_สู้รวม4
                   ' For a "2up" row shown as "2บน", the TD column is the stake on the number
                   ' itself and nothing goes to the reversed number. For example, TH 10 and TD 20
                   ' on "37" give 20 on 37 and 0 on 73.
-                  dPriceTH = .Tables("result_lotto").Rows(i).Item("priceTD")
+                  dPriceTH = dPriceTD
                   dPriceTD = 0
                End If
 
