@@ -26,7 +26,7 @@ Partial Public Class Frm_สู้รวม4
             If data.Tables("lotto").Rows(i)("under").ToString() <> "" Then
                 num3tod2 = data.Tables("lotto").Rows(i)("under")
             End If
-            If data.Tables("lotto").Rows(i)("number").ToString.Length = 3 Then
+            If data.Tables("lotto").Rows(i)("number").ToString.Length <> 3 Then
 
             ElseIf data.Tables("lotto").Rows(i)("canc").ToString <> "0" AndAlso data.Tables("lotto").Rows(i)("3down1").ToString <> "3" Then
 
