@@ -50,7 +50,7 @@ Partial Public Class Frm_สู้รวม4
                 ' For such a row the d_tod1 amount becomes the straight stake and the reversed
                 ' amount is 0. The swapped number below still gets an addition, but of nothing.
                 If data_local.Tables("data").Rows(p).Item("last").ToString = "2ตัว" And data_local.Tables("data").Rows(p).Item("pass_btn").ToString = "ไม่เปิด" Then
-                    coli = data_local.Tables("data").Rows(p).Item("d_tod1")
+                    coli = cok
                     cok = 0
                 End If
                 ' When d_tod1 has a value, the two characters are swapped to form the reversed
