@@ -4,7 +4,7 @@ Imports System.IO
 Partial Module LottoModule
 
     Public Sub ReadDB()
-        Dim message As String 'ข้อความที่อ่านได้ในบรรทัดนั้นๆ
+        Dim message As String = "" 'ข้อความที่อ่านได้ในบรรทัดนั้นๆ
         Dim line() As String 'การแบ่งบรรทัด
         Dim reader As StreamReader
         'เงื่อนให้สร้างไฟล์ ถ้ายังไม่มีไฟล์
