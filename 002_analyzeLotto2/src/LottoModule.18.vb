@@ -21,21 +21,21 @@ Partial Module LottoModule
         End If
         debugSMS(command)
         If Database_Mode = "SQL_SERVER" Then
-            ' Only one casing is rewritten per call. The ", 126)" style code is stripped only when
-            ' the lowercase form is found.
+            ' Only one casing is rewritten per call. The ", 126)" style code is turned into a date
+            ' pattern only when the lowercase form is found.
             If command.IndexOf("CONVERT(VARCHAR, ") <> -1 Then
                 command = command.Replace("CONVERT(VARCHAR, ", " FORMAT(")
             ElseIf command.IndexOf("CONVERT(varchar, ") <> -1 Then
                 command = command.Replace("CONVERT(varchar, ", "FORMAT(")
-                command = command.Replace(", 126)", "YYYY-MM-DD)")
+                command = command.Replace(", 126)", ", 'yyyy-MM-dd')")
             End If
             Return MSSQL.connectSQL(command)
         ElseIf Database_Mode = "MYSQL" Then
             If command.IndexOf("CONVERT(VARCHAR, ") <> -1 Then
                 command = command.Replace("CONVERT(VARCHAR, ", " FORMAT(")
             ElseIf command.IndexOf("CONVERT(varchar, ") <> -1 Then
-                command = command.Replace("CONVERT(varchar, ", "FORMAT(")
-                command = command.Replace(", 126)", "YYYY-MM-DD)")
+                command = command.Replace("CONVERT(varchar, ", "DATE_FORMAT(")
+                command = command.Replace(", 126)", ", '%Y-%m-%d')")
             End If
             If command.IndexOf("DateADD(") <> -1 Then
                 Dim replacesss As String = ""
@@ -47,7 +47,7 @@ Partial Module LottoModule
                 command = command & " " & replacesss.Replace("DateADD(", "DATE_ADD(").Replace(" AS date)", " ").Replace(")", " ")
             End If
             ' GETDATE() and NEWID() are rewritten only on the MySQL path.
-            command = command.Replace("GETDATE()", " SYSDATE()").Replace("NEWID()", " SUUID()")
+            command = command.Replace("GETDATE()", " SYSDATE()").Replace("NEWID()", " UUID()")
             Return MYSQL.connectMy(command)
         ElseIf Database_Mode = "MSSQLSERVER2008" Then
             Dim BB As New DataSet
@@ -197,8 +197,8 @@ Partial Module LottoModule
         End Select
 
 
-        ' The suffixes already start with a space, so two spaces separate number and unit.
-        Return Format(fFileSize, "General Number") & " " & strSuffix
+        ' The suffixes already start with a space, so one space separates number and unit.
+        Return Format(fFileSize, "General Number") & strSuffix
 
     End Function
     ''' <summary>
