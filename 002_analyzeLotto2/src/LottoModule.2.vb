@@ -146,7 +146,7 @@ Partial Module LottoModule
                 ' Opens the port to any remote address, on the current profile only.
                 FWRule.Scope = NetFwTypeLib.NET_FW_SCOPE_.NET_FW_SCOPE_ALL
 
-                FWRule.Enabled = True
+                FWRule.Enabled = enabled
                 ' Only the exact string "UPD" selects UDP; every other value gives TCP.
                 If PORTtype = "UPD" Then
                     FWRule.Protocol = NetFwTypeLib.NET_FW_IP_PROTOCOL_.NET_FW_IP_PROTOCOL_UDP
