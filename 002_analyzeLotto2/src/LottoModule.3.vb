@@ -75,10 +75,10 @@ Partial Module LottoModule
                 ' of that row. Anything the row already added stays in the totals, and the loop
                 ' moves on.
                 Try
-                    ' A row whose bill_temp_id is exactly one of the four codes is only classified
-                    ' here. All pricing sits in the Else branch, so that row adds nothing to the
-                    ' total.
-                    If (data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize2Consec Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize2 Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize3Up Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize3Go) Then
+                    ' A row whose bill_temp_id is exactly one of the four codes and whose
+                    ' bill_member names no category is only classified here. All pricing sits in
+                    ' the Else branch, so that row adds nothing to the total.
+                    If (data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize2Consec Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize2 Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize3Up Or data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString() = Tprize3Go) And Not (data_local.DataInReportEach.Rows(ia)("bill_member").ToString() = "L2Tdown" Or data_local.DataInReportEach.Rows(ia)("bill_member").ToString() = "L2Tup" Or data_local.DataInReportEach.Rows(ia)("bill_member").ToString() = "L3up" Or data_local.DataInReportEach.Rows(ia)("bill_member").ToString() = "L3down") Then
                         TotalprizeChk = data_local.DataInReportEach.Rows(ia)("bill_temp_id").ToString()
                     Else
                         ' TotalprizeChk is declared outside the loop, so a bill_member matching
