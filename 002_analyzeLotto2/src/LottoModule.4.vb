@@ -152,8 +152,10 @@ Partial Module LottoModule
     End Function ' encode_UTF8
 
     Public Function GetRandom(ByVal Min As Integer, ByVal Max As Integer) As Integer
-        Dim Generator As System.Random = New System.Random()
-        Return Generator.Next(Min, Max)
+        Static Generator As System.Random = New System.Random()
+        SyncLock Generator
+            Return Generator.Next(Min, Max)
+        End SyncLock
     End Function
 
     ''' <summary>
