@@ -26,8 +26,7 @@ Partial Module LottoModule
 
                 ' Take the pending code and clear the slot so it plays once. At most one code is
                 ' handled per tick; any later value simply waits for the next tick.
-                Dim sss As String = SOUND_CHAR
-                SOUND_CHAR = ""
+                Dim sss As String = System.Threading.Interlocked.Exchange(Of String)(SOUND_CHAR, "")
 
                 ' Counts loop passes, not clips, so it rises even while nothing is queued.
                 tick += 1
@@ -112,6 +111,7 @@ Partial Module LottoModule
                         p.StartInfo.FileName = Path & "-f.mp3"
                         p.Start()
                     End If
+                    p.Dispose()
                 End If
 
                 ' Safety stop counted in ticks. At the default 100 ms that is 100,000,000 × 0.1 s
@@ -140,8 +140,7 @@ Partial Module LottoModule
             Dim manualResetEvent As System.Threading.ManualResetEvent = New System.Threading.ManualResetEvent(False)
             Do Until StopThread = True
 
-                Dim sss As String = SOUND_CHAR
-                SOUND_CHAR = ""
+                Dim sss As String = System.Threading.Interlocked.Exchange(Of String)(SOUND_CHAR, "")
 
                 tick += 1
 
