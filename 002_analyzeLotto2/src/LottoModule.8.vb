@@ -24,9 +24,9 @@ Partial Module LottoModule
     Public Sub UserOnline_Disconnect(ByVal COMNAME As String)
         Dim ds As DataSet
 
-        ' Removes only this computer's rows whose timestamp is at or after the start of tomorrow.
+        ' Removes only this computer's rows whose timestamp is at or after the start of today.
         ' Single quotes in the name are doubled to keep the literal closed.
-        ds = connect("delete from user_online_1 where com_name = '" & Replace(COMNAME, "'", "''") & "' and  `timestamp` >=  (CURDATE()  + INTERVAL 1 " & "day " & ")")
+        ds = connect("delete from user_online_1 where com_name = '" & Replace(COMNAME, "'", "''") & "' and  `timestamp` >=  (CURDATE()  + INTERVAL 0 " & "day " & ")")
     End Sub
     Public Sub UserOnline_ADD(ByVal COMNAME As String)
         Dim ds As DataSet
@@ -154,7 +154,6 @@ Partial Module LottoModule
                     valStr += ch
 
                 Case "+", "-", "*", "/"
-                    opr = ch
                     If is1stVal = True Then
                         is1stVal = False
 
@@ -165,6 +164,7 @@ Partial Module LottoModule
                         result = evaluate(result, Val(valStr), opr)
                         valStr = ""
                     End If
+                    opr = ch
 
             End Select
 
@@ -223,7 +223,7 @@ Partial Module LottoModule
         If st.ToString.ToUpper.IndexOf("VY") <> -1 Then Exit Sub
         If st.ToString.ToUpper.IndexOf("KU") <> -1 Then Exit Sub
         If st.ToString.ToUpper.IndexOf("8H") <> -1 Then Exit Sub
-        If st.ToString.ToUpper.IndexOf("Ms") <> -1 Then Exit Sub
+        If st.ToString.ToUpper.IndexOf("MS") <> -1 Then Exit Sub
         If st.ToString.ToUpper.IndexOf("ณ") <> -1 Then Exit Sub
 
         ' Unless mustInsert is set, only text containing "about" (in any case) reaches the list.
