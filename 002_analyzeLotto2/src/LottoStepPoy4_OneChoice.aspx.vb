@@ -105,7 +105,7 @@ Partial Public Class FrmLottoSP4_LAOS
                     DG.Rows(Row_A).Style = DG.Styles(TOD & "THIN")
                 End If
                 Dim conn_insertslipserver As String = "INSERT INTO BILLS_SP(NUM,STAMP,PIC,TALANG,POT,LOT_TYPE,TIMES,idcustomer,NUMPAGE,STAMP_NUMBER,TABLE_TYPE,CAL_W,COUNT_S) VALUES(""{0}"",""{1}"",""{2}"",""{3}"",""{4}"",""{5}"",""{6}"",""{7}"",""{8}"" ,""{9}"",'Local',True,1)"
-                Dim conn_insertslipserver_ As String = String.Format(conn_insertslipserver, DG(Row_A, 1), DG(Row_A, 3), DG(Row_A, 4), DG(Row_A, 5), STAMP_POT, com_use.Text, DG(Row_A, 6), รหัสบุคคล, แผ่นที่)
+                Dim conn_insertslipserver_ As String = String.Format(conn_insertslipserver, SqlText(DG(Row_A, 1)), SqlText(DG(Row_A, 3)), SqlText(DG(Row_A, 4)), SqlText(DG(Row_A, 5)), SqlText(STAMP_POT), SqlText(com_use.Text), SqlText(DG(Row_A, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                 connect(conn_insertslipserver_)
                 data_local.DataInDB.AddDataInDBRow(DG(Row_A, 1), DG(Row_A, 3), DG(Row_A, 4), DG(Row_A, 5), STAMP_POT, com_use.Text, รหัสบุคคล, แผ่นที่, DG(Row_A, 6), "ล่าสุด", "LAO")
 
@@ -161,17 +161,18 @@ Partial Public Class FrmLottoSP4_LAOS
     End Sub
 
     Public Function RunPage() As Integer
-        Dim Database_select As String = "SELECT NUMPAGE FROM BILLS_SP4 ORDER BY NUMBER_ DESC LIMIT 1;"
+        Dim customer_filter As String = " WHERE idcustomer='" & SqlText(รหัสบุคคล) & "'"
+        Dim Database_select As String = "SELECT NUMPAGE FROM BILLS_SP4" & customer_filter & " ORDER BY NUMBER_ DESC LIMIT 1;"
         If Database_Mode = OPEN_FILE_ACCESS_NAME Then
-            Database_select = "SELECT TOP 1 NUMPAGE FROM BILLS_SP4 ORDER BY NUMBER_ DESC;"
+            Database_select = "SELECT TOP 1 NUMPAGE FROM BILLS_SP4" & customer_filter & " ORDER BY NUMBER_ DESC;"
         ElseIf Database_Mode = OPEN_FILE_SQL_NAME Then
-            Database_select = "SELECT TOP 1 NUMPAGE FROM BILLS_SP4 ORDER BY NUMBER_ DESC;"
+            Database_select = "SELECT TOP 1 NUMPAGE FROM BILLS_SP4" & customer_filter & " ORDER BY NUMBER_ DESC;"
         Else
-            Database_select = " SELECT MAX(NUMPAGE) AS NUMPAGE FROM BILLS_SP4"
+            Database_select = " SELECT MAX(NUMPAGE) AS NUMPAGE FROM BILLS_SP4" & customer_filter
         End If
 
-        Dim dataset_value_ As DataSet = connect("SELECT NUMPAGE FROM BILLS_SP4 WHERE idcustomer='" & รหัสบุคคล & "' ORDER BY NUMBER_ DESC LIMIT 1" & Database_select)
-        If dataset_value_.Tables(0).Rows.Count = 0 Then
+        Dim dataset_value_ As DataSet = connect(Database_select)
+        If dataset_value_.Tables(0).Rows.Count = 0 OrElse IsDBNull(dataset_value_.Tables(0).Rows(0)("NUMPAGE")) Then
             Return 1
         End If
         Return CInt(dataset_value_.Tables(0).Rows(0)("NUMPAGE")) + 1
