@@ -66,6 +66,7 @@ Module MYSQL
         Dim connstr_1 As String = String.Format("Data Source={0};UID={1};Password={2};Port={3}", _
                                     MSSQL.MysqlServer, MSSQL.MysqlUsername, MSSQL.MysqlPassword, MysqlPort)
         Dim conn_1 As New MySqlConnection(connstr_1)
+        Try
 
         ' Backticks inside the name are doubled so the whole name stays one quoted identifier.
         ' MySQL's utf8 holds at most three bytes per character, so four-byte characters such as
@@ -2444,7 +2445,9 @@ Module MYSQL
         sql_1 = New MySqlCommand(Sql.ToString(), conn_1)
         sql_1.ExecuteNonQuery()
 
-        conn_1.Close()
+        Finally
+            conn_1.Close()
+        End Try
         ' Reached only when every statement in the script succeeded.
         MessageBox.Show("Database : " & MSSQL.MysqlDatabase & " Created.", "Create datebase", _
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
