@@ -25,10 +25,11 @@ Partial Module PrintReport
         Dim strinv As String = ""
         Dim no_print As Integer
         Dim m_print_type As String = "1"
+        Try
         Dim qut As Decimal = 0
         Dim sum_lot As Decimal = 0
         Dim sum_rate As Decimal = 0
-        Dim dslot_stock As DataSet = connect("select qty_digit,show_digit,show_v7digit from lot_stock")
+        Dim dslot_stock As DataSet = connect("select qty_digit,show_digit,show_v7digit,print_type from lot_stock")
         Dim show_digit As Boolean = False
         Dim show_v7digit As Boolean = False
         Try
@@ -183,6 +184,7 @@ Partial Module PrintReport
 
                 Dim qty_slip As Integer = 1
                 Dim page1 As Integer = 1
+                qut = 0
 
                 For i31 As Integer = 0 To dslotx.Tables(0).Rows.Count - 1
 
@@ -222,9 +224,9 @@ Partial Module PrintReport
                     'คำนวณค่าขา ชิโนฯ
                     Dim bv As Decimal = Cdec2(dslotx.Tables(0).Rows(i31)("getx").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("gety").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("getyy").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("getv23").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("getxx").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("getxy").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("gt").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("gtt").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("setv").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("setv_under").ToString) + Cdec2(dslotx.Tables(0).Rows(i31)("setv_down").ToString)
 
-                    ' qut is declared outside the record loop and is never reset. The running
-                    ' total printed on each row therefore includes the lines of all earlier
-                    ' records in this call.
+                    ' qut is declared outside the record loop and is reset at the start of each
+                    ' record. The running total printed on each row therefore covers only the
+                    ' lines of the current record.
                     qut = qut + bv
 
                     ' sum_lot, sum_rate, sum_bon and sum_bon_f depend only on the summary row.
@@ -478,9 +480,11 @@ Partial Module PrintReport
             End If
         Next
 
-        ' Thai culture is restored before the report is bound. If an exception is raised while
-        ' rows are built, this line is not reached.
+        ' Thai culture is restored before the report is bound, also when an exception is raised
+        ' while rows are built.
+        Finally
         My.Application.ChangeCulture("th-TH")
+        End Try
 
 
         If preview Then
@@ -545,14 +549,16 @@ Partial Module PrintReport
 
                     Dim rptDoc As New ReportB12_Buy
                     rptDoc.SetDataSource(data_local)
-                    FrmPrint.CrystalReportViewer1.ReportSource = rptDoc
-                    FrmPrint.CrystalReportViewer1.RefreshReport()
+                    rptDoc.PrintOptions.PrinterName = PrintSet.PrinterSettings.PrinterName
+                    rptDoc.PrintToPrinter(PrintSet.PrinterSettings.Copies, PrintSet.PrinterSettings.Collate, PrintSet.PrinterSettings.FromPage, PrintSet.PrinterSettings.ToPage)
+                    rptDoc.Dispose()
 
                 ElseIf report_type = 2 Then
                     Dim rptDoc As New ReportB12_win
                     rptDoc.SetDataSource(data_local)
-                    FrmPrint.CrystalReportViewer1.ReportSource = rptDoc
-                    FrmPrint.CrystalReportViewer1.RefreshReport()
+                    rptDoc.PrintOptions.PrinterName = PrintSet.PrinterSettings.PrinterName
+                    rptDoc.PrintToPrinter(PrintSet.PrinterSettings.Copies, PrintSet.PrinterSettings.Collate, PrintSet.PrinterSettings.FromPage, PrintSet.PrinterSettings.ToPage)
+                    rptDoc.Dispose()
                 Else
 
                     If m_print_type = showl05B1 Then
