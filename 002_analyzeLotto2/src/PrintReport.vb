@@ -20,7 +20,7 @@ Partial Module PrintReport
         For i = Start To ds.Tables(0).Rows.Count - 1
             ' Whole amounts lose their decimals; for example, 1500 formats as "1,500.00" and
             ' becomes "1,500".
-            data_local.DATA_SEND.AddDATA_SENDRow(label1, ds.Tables(0).Rows(i).Item("code_lotto"), Format(CDec(ds.Tables(0).Rows(i).Item("price")), "N02").Replace(".00", "").Replace(".0", ""), Tnet, 0, Tnet)
+            data_local.DATA_SEND.AddDATA_SENDRow(label1, ds.Tables(0).Rows(i).Item("code_lotto"), Format(CDec(ds.Tables(0).Rows(i).Item("price")), "N02").Replace(".00", ""), Tnet, 0, Tnet)
         Next
         PrintSumEnd(False)
 
