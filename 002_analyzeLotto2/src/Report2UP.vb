@@ -25,7 +25,7 @@ End Property
 
 Public Overrides Property FullResourceName() As String
     Get
-        Return "Report2UP.rpt"
+        Return "analyze_Lotto2.Report2UP.rpt"
     End Get
     Set(ByVal value As String)
         ' Do nothing
