@@ -22,6 +22,7 @@ Public Class UDP_FindServer
     Public ShowMSSQL As Boolean = False
     Public ShowMysql As Boolean = False
     Dim arr As ArrayList = New ArrayList()
+    Private ReadOnly receiveLock As New Object
 
     Public Sub New()
         MyBase.New()
@@ -54,7 +55,7 @@ Public Class UDP_FindServer
         
     End Sub
     Sub SHoW_MySQL()
-        If Me.ShowMSSQL Then
+        If Me.ShowMysql Then
             Dim arraymutiple As String = System.Net.Dns.GetHostName() & "-" & System.Net.Dns.GetHostName() & "||mysql"
 
             ListView1.Items.Add(Net.Dns.GetHostName() & " ( MYSQL ) ")
@@ -64,6 +65,17 @@ Public Class UDP_FindServer
             arr.Add(arraymutiple)
         End If
 
+    End Sub
+
+    Private Sub AddFoundServer(ByVal strItem As String, ByVal arraymutiple As String)
+        ListView1.Items.Add(strItem)
+
+        ListView1.Items(ListView1.Items.Count - 1).ImageIndex = 0
+        arr.Add(arraymutiple)
+
+        If ListView1.Items.Count <> 0 Then
+            Me.PanelEx2.Visible = False
+        End If
     End Sub
 
     Public Sub ReceiveMessages()
@@ -78,18 +90,13 @@ Public Class UDP_FindServer
 
                 Dim arraymutiple As String = arrnetwork(0) & "-" & strSourceAddress & strstring.Substring(strstring.IndexOf("||"))
 
-                ListView1.Items.Add(arrnetwork(0) & "-" & strSourceAddress)
-
-                ListView1.Items(ListView1.Items.Count - 1).ImageIndex = 0
-                arr.Add(arraymutiple)
-
-                If ListView1.Items.Count <> 0 Then
-                    Me.PanelEx2.Visible = False
-                End If
+                Me.Invoke(New Action(Of String, String)(AddressOf AddFoundServer), arrnetwork(0) & "-" & strSourceAddress, arraymutiple)
 
             End If
             Call NewInitialize()
         Catch e As Exception
+            debugSMS(e.Message)
+            If Not TypeOf e Is Threading.ThreadAbortException AndAlso receivingUdpClient IsNot Nothing AndAlso receivingUdpClient.Client IsNot Nothing Then Call NewInitialize()
 
         End Try
 
@@ -97,8 +104,10 @@ Public Class UDP_FindServer
     End Sub
     Sub NewInitialize()
         debugSMS("New Thread")
-        ThreadReceive = New Threading.Thread(AddressOf ReceiveMessages)
-        ThreadReceive.Start()
+        SyncLock receiveLock
+            ThreadReceive = New Threading.Thread(AddressOf ReceiveMessages)
+            ThreadReceive.Start()
+        End SyncLock
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
@@ -113,6 +122,8 @@ Public Class UDP_FindServer
             Button1.Enabled = False
             txtSocket.ReadOnly = True
         Catch ex As Exception
+            debugSMS(ex.Message)
+            MessageBox.Show(ex.Message, "Note", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
            
         End Try
@@ -133,6 +144,7 @@ Public Class UDP_FindServer
             ThreadReceive.Abort()
             receivingUdpClient.Close()
             sendingUdpClient.Close()
+            sendingUdpClient = New System.Net.Sockets.UdpClient
 
             Button2.Enabled = False
             Button1.Enabled = True
@@ -184,7 +196,9 @@ Public Class UDP_FindServer
 
         If ListView1.Items.Count = 1 Then
             Me.SQL_SERVER = arr(0)
-            ThreadReceive.Abort()
+            SyncLock receiveLock
+                ThreadReceive.Abort()
+            End SyncLock
             ShowMSSQL = False
             ShowMysql = False
             Me.Hide()
@@ -201,7 +215,9 @@ Public Class UDP_FindServer
         Else
 
             Me.SQL_SERVER = arr(ListView1.SelectedItems.Item(0).Index)
-            ThreadReceive.Abort()
+            SyncLock receiveLock
+                ThreadReceive.Abort()
+            End SyncLock
             ShowMSSQL = False
             ShowMysql = False
             Me.Hide()
@@ -284,11 +300,11 @@ Public Class UDP_FindServer
     End Sub
 
     Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
-        Call Button1_Click(Nothing, Nothing)
+        If ListView1.SelectedItems.Count <> 0 Then Call ButtonX1_Click(Nothing, Nothing)
     End Sub
 
     Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
-        Call Button1_Click(Nothing, Nothing)
+        If ListView1.SelectedItems.Count <> 0 Then Call ButtonX1_Click(Nothing, Nothing)
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
