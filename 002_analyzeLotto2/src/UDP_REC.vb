@@ -38,13 +38,19 @@ Partial Public Class UDP_REC
             Dim bitA As New System.Collections.BitArray(strA1)
 
             If New String(System.Text.Encoding.ASCII.GetChars(strA1)) = ("COM") Then
-                TextBox1.Text = Me.TextBox1.Text & Format(Date.Now, "dd ss.mm.hh HH:mm:ss") & " " & RemoteIpEndPoint.Address.ToString & vbCrLf
-                cmdSend_Click(ip)
+                Dim logLine As String = Format(Date.Now, "dd.MM.yyyy HH:mm:ss") & " " & ip & vbCrLf
+                Me.BeginInvoke(Sub()
+                                   TextBox1.Text = Me.TextBox1.Text & logLine
+                                   cmdSend_Click(ip)
+                               End Sub)
             End If
 
             NewInitialize()
         Catch ex As Exception
             debugSMS(ex.Message)
+            If Not TypeOf ex Is ThreadAbortException AndAlso receivingUdpClient.Client IsNot Nothing Then
+                NewInitialize()
+            End If
         End Try
 
     End Sub
@@ -55,15 +61,17 @@ Partial Public Class UDP_REC
     End Sub
     Private Sub Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clear.Click
 
-        TextBox1.Text = Format(Date.Now, "dd ss.mm.hh HH:mm:ss") & " Clear " & vbCrLf
+        TextBox1.Text = Format(Date.Now, "dd.MM.yyyy HH:mm:ss") & " Clear " & vbCrLf
 
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            TextBox1.Text = Format(Date.Now, "dd ss.mm.hh HH:mm:ss") & " Start !" & vbCrLf
+            TextBox1.Text = Format(Date.Now, "dd.MM.yyyy HH:mm:ss") & " Start !" & vbCrLf
             SocketNO = CInt(txtSocket.Text)
             receivingUdpClient = New UdpClient(SocketNO)
+            udpClient.Close()
+            udpClient = New UdpClient()
             ThreadReceive = New Thread(New ThreadStart(AddressOf ReceiveMessages))
             ThreadReceive.Start()
             TextBox1.Enabled = True
@@ -93,7 +101,7 @@ Partial Public Class UDP_REC
             ThreadReceive.Abort()
             receivingUdpClient.Close()
             udpClient.Close()
-            TextBox1.Text = Format(Date.Now, "dd ss.mm.hh HH:mm:ss") & " Start !" & vbCrLf
+            TextBox1.Text = Format(Date.Now, "dd.MM.yyyy HH:mm:ss") & " Start !" & vbCrLf
             TextBox1.Enabled = False
             Button2.Enabled = False
             Button1.Enabled = True
@@ -117,7 +125,7 @@ Partial Public Class UDP_REC
             bytCommand = System.Text.Encoding.ASCII.GetBytes(varData)
             intBytesSent = udpClient.Send(bytCommand, bytCommand.Length)
 
-            TextBox1.Text = Me.TextBox1.Text & Format(Date.Now, "dd ss.mm.hh HH:mm:ss") & " " & RemoteIpEndPoint.Address.ToString & vbCrLf
+            TextBox1.Text = Me.TextBox1.Text & Format(Date.Now, "dd.MM.yyyy HH:mm:ss") & " " & RemoteIpEndPoint.Address.ToString & vbCrLf
 
         Catch ex As Exception
             debugSMS(ex.Message)
