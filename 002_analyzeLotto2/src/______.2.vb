@@ -36,9 +36,9 @@ Partial Public Class Frm_สู้รวม
                 If .Tables(g_Result).Rows(i).Item("b").ToString <> "" Then
                     PriceB = .Tables(g_Result).Rows(i).Item("b")
                 End If
-                ' Only two-character numbers are tallied. Every other row is skipped, including
-                ' its second amount.
-                If .Tables(g_Result).Rows(i).Item("number").ToString.Length <> 2 Then
+                ' Only two-character numbers and "E" are tallied. Every other row is skipped,
+                ' including its second amount.
+                If .Tables(g_Result).Rows(i).Item("number").ToString.Length <> 2 And .Tables(g_Result).Rows(i).Item("number").ToString <> "E" Then
 
                 ElseIf .Tables(g_Result).Rows(i).Item("gtype").ToString = "semi2over" Then
                     ' Type "N" rows add only the first amount to the number itself, and never add
@@ -53,7 +53,7 @@ Partial Public Class Frm_สู้รวม
                         ' The reversed number is only set up when a second amount exists and the
                         ' number has no wildcard. For example, "12" gives "21". A double like "11"
                         ' reverses to itself, so it gets both amounts.
-                        If .Tables(g_Result).Rows(i).Item("b").ToString <> "" And .Tables(g_Result).Rows(i).Item("number").ToString.IndexOf("*") = -1 And .Tables(g_Result).Rows(i).Item("number").ToString.IndexOf("x") = -1 Then
+                        If .Tables(g_Result).Rows(i).Item("b").ToString <> "" And .Tables(g_Result).Rows(i).Item("number").ToString.Length = 2 And .Tables(g_Result).Rows(i).Item("number").ToString.IndexOf("*") = -1 And .Tables(g_Result).Rows(i).Item("number").ToString.IndexOf("x") = -1 Then
                             Etc = .Tables(g_Result).Rows(i).Item("number").ToString.Chars(1) & .Tables(g_Result).Rows(i).Item("number").ToString.Chars(0)
                         End If
 
