@@ -26,7 +26,7 @@ Partial Public Class Frm_สู้รวม4
         Sql = Sql & " keep_num2=" & NumberText(Keep2tod) + " OR "
         Sql = Sql & " keep_num3=" & NumberText(Keep3tod) + " OR "
         Sql = Sql & " up_down=" & NumberText(KeepRunUp) + " OR "
-        Sql = Sql & " down_down=" & NumberText(KeepRunDown) + " OR "
+        Sql = Sql & " down_down=" & NumberText(KeepRunDown)
         connect(Sql)
         ResetColor()
         SumALL()
@@ -49,7 +49,13 @@ Partial Public Class Frm_สู้รวม4
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        ButtonX1.Text = "หยุด Refresh"
+        If ButtonX1.Text = "หยุด Refresh" Then
+            ButtonX1.Text = "Refresh : อีก " & TimeCount & " วินาที"
+            TimerRefresh.Enabled = True
+        ElseIf TimerRefresh.Enabled Then
+            TimerRefresh.Enabled = False
+            ButtonX1.Text = "หยุด Refresh"
+        End If
     End Sub
 
     Private Sub TimerRefresh_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRefresh.Tick
