@@ -90,7 +90,7 @@ Partial Public Class FrmTOPกระจาย
                         For st1 As Integer = 0 To Arr.Count - 1
                             ' The number as bet already got kh1 above, so only the other orders
                             ' get kh2.
-                            If Arr(st1) = numYEAR Then Continue For
+                            If Arr(st1) = numYEAR OrElse Not IsNumeric(Arr(st1)) Then Continue For
 
                             L3up.Items(CInt(Arr(st1))).SubItems(1).Text = CDec(L3up.Items(CInt(Arr(st1))).SubItems(1).Text) + kh2
 
