@@ -15,7 +15,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวน3บน"
         BeforeReport("1/1", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         ' Passes the kept amount as last shown, so after a first run it is comma-grouped text such
         ' as "12,500" rather than a bare number.
@@ -37,6 +37,7 @@ Partial Public Class Formความเสี่ยง
             L3UP_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             L3UP_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             L3UP_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -47,7 +48,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวน2ล่าง"
         BeforeReport("1/2", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = L2DOWN_เก็บ.Text
         obj.STTR = "2down"
@@ -60,6 +61,7 @@ Partial Public Class Formความเสี่ยง
             L2DOWN_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             L2DOWN_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             L2DOWN_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -70,7 +72,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวน3ล่าง"
         BeforeReport("2/1", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = L3DOWN_เก็บ.Text
         obj.STTR = "3down"
@@ -83,6 +85,7 @@ Partial Public Class Formความเสี่ยง
             L3DOWN_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             L3DOWN_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             L3DOWN_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -93,7 +96,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวน2โต๊ด"
         BeforeReport("2/2", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = L2TOD_เก็บ.Text
         obj.STTR = "2tod"
@@ -106,6 +109,7 @@ Partial Public Class Formความเสี่ยง
             L2TOD_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             L2TOD_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             L2TOD_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -116,7 +120,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวน3โต๊ด"
         BeforeReport("2/3", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = L3TOD_เก็บ.Text
         obj.STTR = "3tod"
@@ -129,6 +133,7 @@ Partial Public Class Formความเสี่ยง
             L3TOD_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             L3TOD_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             L3TOD_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -139,7 +144,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวนวิ่งบน"
         BeforeReport("1/4", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = LrunUP_เก็บ.Text
         obj.STTR = "runtop"
@@ -152,6 +157,7 @@ Partial Public Class Formความเสี่ยง
             LrunUP_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             LrunUP_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             LrunUP_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
@@ -162,7 +168,7 @@ Partial Public Class Formความเสี่ยง
         PanelEx2.Visible = True
         PanelEx2.Text = "คำนวนวิ่งล่าง"
         BeforeReport("2/1", "", "")
-        Dim obj As New FormGarphTOP
+        Using obj As New FormGarphTOP
         obj.ISSUMonly = True
         obj.KEEP_LOCK = LrunDown_เก็บ.Text
         obj.STTR = "rundown"
@@ -175,6 +181,7 @@ Partial Public Class Formความเสี่ยง
             LrunDown_เสีย.Text = Format(CDec(obj.L_LOST_TOP.Text), "#,##0")
             LrunDown_per.Text = Format(CDec(obj.Ltotal1.Text), "#,##0")
             LrunDown_in.Text = Format(CDec(obj.Ltotal2.Text), "#,##0")
+        End Using
         sumควมเสี่ยง()
         Me.PanelEx2.Visible = False
     End Sub
