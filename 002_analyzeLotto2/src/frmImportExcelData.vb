@@ -73,6 +73,7 @@ Public Class frmImportExcelData
                     readERROR = 1
                     Exit While
                 End Try
+                field = (Line & New String(","c, 12)).Split(",")
                 iD = field(2)
                 ประเภท = field(3)
                 TID = field(4)
@@ -160,6 +161,7 @@ Public Class frmImportExcelData
             End If
 
         End While
+        FileRead.Close()
         If CheckBox1.Checked = True Then Me.ListView1.EndUpdate()
 
         Me.PanelEx2.Visible = False
@@ -185,7 +187,7 @@ Public Class frmImportExcelData
                 ' Every Excel process on the machine is closed, not just the one this form opened.
                 Shell("taskkill /f /im excel.exe")
             Else
-                ButtonX4.Expanded = True
+                ButtonX4.Enabled = True
             End If
             Exit Sub
         End If
@@ -223,16 +225,16 @@ Public Class frmImportExcelData
         While Not (i = 0)
 
             เทอม = CType(sheet.Cells(i, 1).Value, String)
-            ชื่อคอม = CType(sheet.Cells(i, 2).Value, String)
+            ชื่อคอม = CType(sheet.Cells(i, 2).Value, String) & ""
             iD = CType(sheet.Cells(i, 3).Value, String)
             ประเภท = CType(sheet.Cells(i, 4).Value, String)
             TID = CType(sheet.Cells(i, 5).Value, String)
             ราคา = CType(sheet.Cells(i, 6).Value, String)
             ชื่อบุคคล = CType(sheet.Cells(i, 7).Value, String)
             วันที่ = CType(sheet.Cells(i, 8).Value, String)
-            ตาราง1 = CType(sheet.Cells(i, 9).Value, String)
+            ตาราง1 = CType(sheet.Cells(i, 9).Value, String) & ""
             ข้อความ = CType(sheet.Cells(i, 10).Value, String)
-            ตาราง2 = CType(sheet.Cells(i, 11).Value, String)
+            ตาราง2 = CType(sheet.Cells(i, 11).Value, String) & ""
             ยี่ต่ง = CType(sheet.Cells(i, 12).Value, String)
             บัตร = CType(sheet.Cells(i, 13).Value, String)
             If (Not ประเภท = "") Then
@@ -295,7 +297,7 @@ Public Class frmImportExcelData
             ButtonX4.Enabled = False
             Shell("taskkill /f /im excel.exe")
         Else
-            ButtonX4.Expanded = True
+            ButtonX4.Enabled = True
         End If
         My.Forms.frmMain1.Cursor = Cursors.Default
     End Sub
@@ -489,7 +491,7 @@ Public Class frmImportExcelData
         reader.Close()
 
         Dim words() As String
-        words = Split(Text)
+        words = Text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
         Dim i As Integer = 1
         ' i counts every piece, empty ones included, so a blank piece leaves its label empty
         ' instead of moving the next path up.
