@@ -117,13 +117,13 @@ Public Class frmImportExcelDataCloud
                     If Me.ListView1.Items(i).SubItems(1).Text <> "" Then
                         datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                         SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "", "", "1", namemain, datetimenow, name_A, Page}))
+                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "", "", "1", namemain, datetimenow, name_A, Page}))
                         Connect(SQL)
                     End If
                     If Me.ListView1.Items(i).SubItems(2).Text <> "" Then
                         datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                         SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(2).Text, "", "", "2", namemain, datetimenow, name_A, Page}))
+                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(2).Text, "", "", "2", namemain, datetimenow, name_A, Page}))
                         Connect(SQL)
                     End If
 
@@ -133,19 +133,19 @@ Public Class frmImportExcelDataCloud
                     If Me.ListView1.Items(i).SubItems(1).Text <> "" And Me.ListView1.Items(i).SubItems(2).Text <> "" Then
                         datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                         SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "โต๊ด", Me.ListView1.Items(i).SubItems(2).Text, "1", namemain, datetimenow, name_A, Page}))
+                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "โต๊ด", Me.ListView1.Items(i).SubItems(2).Text, "1", namemain, datetimenow, name_A, Page}))
                         Connect(SQL)
                     Else
                         If Me.ListView1.Items(i).SubItems(1).Text <> "" Then
                             datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                             SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                                "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "", "", "1", namemain, datetimenow, name_A, Page}))
+                                                "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(1).Text, "", "", "1", namemain, datetimenow, name_A, Page}))
                             Connect(SQL)
                         End If
                         If Me.ListView1.Items(i).SubItems(2).Text <> "" Then
                             datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                             SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                                "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(2).Text, "", "", "2", namemain, datetimenow, name_A, Page}))
+                                                "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(2).Text, "", "", "2", namemain, datetimenow, name_A, Page}))
                             Connect(SQL)
                         End If
                     End If
@@ -153,7 +153,7 @@ Public Class frmImportExcelDataCloud
                     If Me.ListView1.Items(i).SubItems(3).Text <> "" Then
                         datetimenow = Format(Now, "yyyy-MM-dd HH:mm:ss.fff-" & RANDOM_ALL())
                         SQL = String.Format("INSERT INTO tb_check_dreams(dream_number,bon,bottom,other,customer_id,user_id,page,active_time)" & _
-                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(3).Text, "", "", "4", namemain, datetimenow, name_A, Page}))
+                                            "VALUES('{0}','{1}','{2}','{3}','{4}','{7}','{8}','{6}')", (New Object() {NOT4, Me.ListView1.Items(i).SubItems(3).Text, "", "", "4", namemain, datetimenow, name_A, Page}))
                         Connect(SQL)
                     End If
                 End If
@@ -189,7 +189,7 @@ Public Class frmImportExcelDataCloud
 
         A_CUST = Connect("SELECT ชื่อลูกค้า, ชื่อแสดง FROM tb_shortname WHERE STATUS='ON';")
         If (รหัสบุคคลแสดง <> "") Then
-            Dim str As String = "สถานะ=" & "'ON'" & " AND " & "รหัสบุคคล =" & "'" & SqlText(รหัสบุคคลแสดง) & "'"
+            Dim str As String = "สถานะ=" & "'ON'" & " AND (" & "รหัสบุคคล =" & "'" & SqlText(รหัสบุคคลแสดง) & "'"
             If (รหัสบุคคลแสดง2 <> "NULL") Then
                 str += " OR รหัสบุคคล2 =" & "'" & SqlText(รหัสบุคคลแสดง2) & "'"
             End If
@@ -217,7 +217,7 @@ Public Class frmImportExcelDataCloud
             If (รหัสบุคคลแสดง10 <> "NULL") Then
                 str += " OR รหัสบุคคล10 =" & "'" & SqlText(รหัสบุคคลแสดง10) & "'"
             End If
-            A_CUST = Connect("SELECT ชื่อลูกค้า, ชื่อแสดง FROM tb_customer_mapping Where " & str)
+            A_CUST = Connect("SELECT ชื่อลูกค้า, ชื่อแสดง FROM tb_customer_mapping Where " & str & ")")
         End If
 
 
@@ -298,8 +298,8 @@ Public Class frmImportExcelDataCloud
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
         Me.Timer1.Enabled = False
-        text1 = Trim(text1).ToUpper
-        text1 = text1.Replace("<BR>", "-")
+        text1 = Trim(text1).ToLower
+        text1 = text1.Replace("<br>", "-")
         text1 = text1.Replace("-", "")
         If text1 = "" Then
             MessageBox.Show("กรุณาป้อนตัวเลขอย่างน้อย 1 ตัวเลข", "ข้อความจากระบบ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -321,7 +321,7 @@ Public Class frmImportExcelDataCloud
                 Exit Sub
             End If
 
-            Dim a As String = "0123456789/,/videbl"
+            Dim a As String = "0123456789/,/videblw"
             Dim Found As Boolean = False
             Dim WRONG_CODE As String = text1
             For i = 0 To WRONG_CODE.Length - 1
@@ -576,7 +576,7 @@ Public Class frmImportExcelDataCloud
             Next
             TextBoxPage.Text = last_page + 1
             Dim default_Max As Decimal = CheckPriceAmountThai_Cust(name)
-            If CDec(Me.PriceAll.Text.Replace("ราคารวมทั้งหมด", "").Replace("บาท", "").Replace("-", "").Replace(",", "")) > default_Max Then
+            If Val(Me.PriceAll.Text.Replace("ราคารวมทั้งหมด", "").Replace("บาท", "").Replace("-", "").Replace(",", "")) > default_Max Then
                 MessageBox.Show("ราคารวมทั้งหมดของ หน้าค้างปัจจุบันเกินวงเงิน กรุณาสร้างหน้าใหม่", "ข้อความจากระบบ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ButtonX4.Enabled = False
             Else
