@@ -28,6 +28,7 @@ Public Class frmImportExcelDataGaldarex
         ListView1.Items.Clear()
         Dim sr As New System.IO.StreamReader(TextBoxX1.Text, System.Text.Encoding.Default)
         Dim line As String
+        Try
         Do While sr.Peek() <> -1
             line = sr.ReadLine()
             If Trim(line) = "" Then
@@ -39,9 +40,11 @@ Public Class frmImportExcelDataGaldarex
                 INSERT_2NUM(line.Replace("หลัง2ตัว", ""))
             End If
         Loop
-        sr.Close()
-        PanelEx2.Visible = False
-        frmMain1.Cursor = Cursors.Default
+        Finally
+            sr.Close()
+            PanelEx2.Visible = False
+            frmMain1.Cursor = Cursors.Default
+        End Try
     End Sub
     Public Sub INSERT_2NUM(ByVal ss As String)
         ss = ss.Replace("กลับ", "R")
@@ -51,6 +54,7 @@ Public Class frmImportExcelDataGaldarex
         Dim i As Integer
         For i = 0 To s.Length - 1
             Dim t() As String = s(i).Split(",")
+            If t.Length < 7 Then Continue For
             Dim D1 As String = addnum((t(2).Replace("'", "")))
             Dim D2 As String = addnum((t(4).Replace("'", "")))
             Dim D3 As String = addnum((t(3).Replace("'", "")))
@@ -76,6 +80,7 @@ Public Class frmImportExcelDataGaldarex
         Dim i As Integer
         For i = 0 To s.Length - 1
             Dim t() As String = s(i).Split(",")
+            If t.Length < 8 Then Continue For
             Dim D1 As String = addnum((t(3).Replace("'", "")))
             Dim D2 As String = addnum((t(5).Replace("'", "")))
             Dim D3 As String = addnum((t(4).Replace("'", "")))
@@ -101,6 +106,7 @@ Public Class frmImportExcelDataGaldarex
         Dim i As Integer
         For i = 0 To s.Length - 1
             Dim t() As String = s(i).Split(",")
+            If t.Length < 6 Then Continue For
             Dim D1 As String = addnum((t(2).Replace("'", "")))
             Dim D2 As String = addnum((t(3).Replace("'", "")))
             Dim D3 As String = ""
