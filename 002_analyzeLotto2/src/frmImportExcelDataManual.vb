@@ -43,8 +43,9 @@ Public Class frmImportExcelDataManual
         'สร้าง workbook จากไฟล์
         Dim myapp As New Excel.Application
         Try
-            ' If the first Open throws, it is tried once more; a second failure is not caught
-            ' here.
+        Try
+            ' If the first Open throws, it is tried once more; a second failure goes to the
+            ' outer handler.
             myapp.Workbooks.Open(TextBoxX1.Text)
         Catch : myapp.Workbooks.Open(TextBoxX1.Text)
         End Try
@@ -87,10 +88,18 @@ Public Class frmImportExcelDataManual
 
         End If
 
+        Dim ANSWER As DialogResult
         If RadioButton1.Checked = True Then
-            MessageBox.Show("จะนำเข้าโดยใช้รูปแบบ   " & RadioButton1.Text & "  ใช่หรือไม่?", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ANSWER = MessageBox.Show("จะนำเข้าโดยใช้รูปแบบ   " & RadioButton1.Text & "  ใช่หรือไม่?", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
         Else
-            MessageBox.Show("จะนำเข้าโดยใช้รูปแบบ   " & RadioButton2.Text & "  ใช่หรือไม่?", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ANSWER = MessageBox.Show("จะนำเข้าโดยใช้รูปแบบ   " & RadioButton2.Text & "  ใช่หรือไม่?", "แจ้งเตือน", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+        End If
+        If ANSWER = Windows.Forms.DialogResult.No Then
+            frmMain1.Cursor = Cursors.Default
+            PanelEx2.Visible = False
+            If CheckBox1.Checked = True Then ListView1.EndUpdate()
+            myapp.Quit()
+            Exit Sub
         End If
 
         Dim ตัวเลข As String = ""
@@ -157,6 +166,12 @@ Public Class frmImportExcelDataManual
             ListView1.EndUpdate()
         End If
 
+        Catch
+            myapp.Quit()
+            PanelEx2.Visible = False
+            frmMain1.Cursor = Cursors.Default
+            Throw
+        End Try
         'close excel
         myapp.Quit()
         SAVE_History()
@@ -604,7 +619,7 @@ Public Class frmImportExcelDataManual
     End Sub
 
     Private Sub All_click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelX3.Click, LabelX2.Click, LabelX1.Click
-        TextBoxX1.Text = sender.text
+        TextBoxX1.Text = CStr(sender.Text).Split(New String() {"  <===  "}, StringSplitOptions.None)(0)
         ' Clicking a non-empty history entry starts the Excel load at once.
         If TextBoxX1.Text <> "" Then ButtonX2_Click(Nothing, Nothing)
     End Sub
