@@ -285,7 +285,7 @@ Public Class frmImportExcelDataManualAuto
                 sqlw = sqlw & " OR showperson = '" & SqlText(รหัสบุคคลแสดง10) & "'"
             End If
 
-            A_CUST = connect("SELECT * FROM  customers WHERE 1 = 1 " & sqlw)
+            A_CUST = connect("SELECT * FROM  customers WHERE 1 = 1 " & sqlw & " )")
 
         End If
 
@@ -476,6 +476,9 @@ Public Class frmImportExcelDataManualAuto
         Label3.Text = "ถูกต้อง " & CType(Ycount, String) & " รายการ"
         Label7.Text = "ไม่ถูกต้อง " & CType(Ncount, String) & " รายการ"
         SumAll()
+        If ComboBoxcust.SelectedIndex >= 0 Then
+            loadPage()
+        End If
     End Sub
     ''' <summary>
     ''' Totals the three stakes of non-red rows. For example, top 100, bottom 50 and permutation 20
