@@ -9,15 +9,15 @@ Partial Public Class frmImportExcelDataline
     ''' exactly as the caller passes them and are not recounted from the list.
     ''' </summary>
     Sub SumAll(ByVal CountOK As Integer, ByVal CountErr As Integer)
-        Dim Sum As Integer = 0
+        Dim Sum As Decimal = 0
 
         For i As Integer = 0 To ListView1.Items.Count - 1
             ' Red rows are skipped, so they add nothing to the baht total.
             If ListView1.Items(i).ForeColor = Color.Red Then
             Else
                 If ListView1.Items(i).SubItems(1).Text <> "" Then
-                    ' Sum is Integer, so the running total is rounded back after each add. For
-                    ' example, 10 + 2.5 stores 12.
+                    ' Sum is Decimal, so the running total keeps fractional stakes. For
+                    ' example, 10 + 2.5 stores 12.5.
                     Sum += CDec(ListView1.Items(i).SubItems(1).Text)
                 End If
 
