@@ -148,10 +148,12 @@ Partial Public Class frmImportExcelDataline
                     array_num.Add("9" & num(0))
                 End If
             End If
-            ' "12" gives 12 and 21, while "11" gives 11 twice.
+            ' "12" gives 12 and 21, while "11" gives 11 once.
             If num.Length = 2 Then
                 array_num.Add(num)
-                array_num.Add(num(1) & num(0))
+                If num(0) <> num(1) Then
+                    array_num.Add(num(1) & num(0))
+                End If
             End If
             If num.Length = 3 Then
                 Dim arr As String = num
@@ -193,17 +195,20 @@ Partial Public Class frmImportExcelDataline
         End If
 
         If istote = True Then
-            For j As Integer = 0 To array_num.Count - 1
-                Add_NUMBER(array_num(j), tl, "UNREADABLE_1")
-            Next
             If tr <> "" Then
                 Return "ไม่สามารถใส่ x หลังตัวท้ายได้"
             End If
+            For j As Integer = 0 To array_num.Count - 1
+                Add_NUMBER(array_num(j), tl, "UNREADABLE_1")
+            Next
         Else
-            Add_NUMBER(num, tl, "UNREADABLE_1")
             If tr <> "" And num.Length = 1 Then
                 Return "ไม่สามารถใส่ x หลังเลข 1 ตัวได้"
             End If
+            If tr <> "" And num.Length > 3 Then
+                Return "ไม่สามารถใส่ x หลังเกิน 3 ตัวได้"
+            End If
+            Add_NUMBER(num, tl, "UNREADABLE_1")
             ' "12-50x20" records 12 at 50 and 21 at 20.
             If tr <> "" And num.Length = 2 Then
                 Add_NUMBER(num(1) & num(0), tr, "UNREADABLE_1")
@@ -211,9 +216,6 @@ Partial Public Class frmImportExcelDataline
             ' The same number is recorded with the second amount under a different third argument.
             If tr <> "" And num.Length = 3 Then
                 Add_NUMBER(num, tr, "UNREADABLE_2")
-            End If
-            If tr <> "" And num.Length > 3 Then
-                Return "ไม่สามารถใส่ x หลังเกิน 3 ตัวได้"
             End If
         End If
 
