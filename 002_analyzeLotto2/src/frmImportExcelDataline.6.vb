@@ -39,7 +39,7 @@ Partial Public Class frmImportExcelDataline
 
         ' An empty str1, as in an entry starting with "+", fails here because an empty string is
         ' not numeric.
-        If (Not IsNumeric(str1)) Then
+        If (Not IsNumeric(str1)) OrElse (str1 Like "*[!0-9]*") Then
             Return ("หมายเลขล่างเป็นเลข 3 ตัวเท่านั้น")
         End If
         If (str1.Length > 3) Then
@@ -115,7 +115,6 @@ Partial Public Class frmImportExcelDataline
                 i_type.Add(CStr(str1(0)) + "/")
                 i_type.Add(CStr(str1(0)) + "*")
                 i_type.Add(CStr(str1(0)) + "(")
-                i_type.Add(CStr(str1(0)) + "*")
                 i_type.Add(CStr(str1(0)) + "<")
                 i_type.Add(CStr(str1(0)) + ">")
                 i_type.Add(CStr(str1(0)) + "@")
@@ -140,10 +139,6 @@ Partial Public Class frmImportExcelDataline
 
                 If (Not str1(0) = "(") Then
                     i_type.Add("(" + CStr(str1(0)))
-                End If
-
-                If (Not str1(0) = "*") Then
-                    i_type.Add("*" + CStr(str1(0)))
                 End If
 
                 If (Not str1(0) = "<") Then
@@ -269,7 +264,7 @@ Partial Public Class frmImportExcelDataline
             End If
         Next
 
-        If (Not IsNumeric(str1)) Then
+        If (Not IsNumeric(str1)) OrElse (str1 Like "*[!0-9]*") Then
             Return ("หมายเลขล่างเป็นเลข 2-5 ตัวเท่านั้น")
         End If
 
