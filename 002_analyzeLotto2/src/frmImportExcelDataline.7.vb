@@ -126,6 +126,12 @@ Partial Public Class frmImportExcelDataline
                 ListView1.Items(ListView1.Items.Count - 1).ForeColor = Color.Red
                 ListView1.Items(ListView1.Items.Count - 1).SubItems(4).Text = Text1
             End If
+        ElseIf Mode1 = "RUD" Then
+            ListView1.Items(ListView1.Items.Count - 1).SubItems(1).Text = Price1
+            If Text1 <> "" Then
+                ListView1.Items(ListView1.Items.Count - 1).ForeColor = Color.Red
+                ListView1.Items(ListView1.Items.Count - 1).SubItems(4).Text = Text1
+            End If
         ElseIf Mode1 = "4DT" Then
             ListView1.Items(ListView1.Items.Count - 1).SubItems(3).Text = Price1
             If Text1 <> "" Then
