@@ -65,12 +65,12 @@ Public Class frmImportExcelDatalineLaos
                     tiger = ListView1.Items(i).SubItems(0).Text
                     If ListView1.Items(i).SubItems(1).Text <> "" Then
                         NowDate = Format(DateTime.Now, "yyyyMMddHHmmssf" & RANDOM_ALL())
-                        ' Only column 1 is written as the price; price3top and price3tod are
-                        ' always stored empty. The customer name goes into cust_code, and loadPage
+                        ' Column 1 is written as the price; columns 2 and 3 go to price3top and
+                        ' price3tod. The customer name goes into cust_code, and loadPage
                         ' searches cust_code by that same name, so both must change together.
                         SQL = String.Format(
                             "INSERT INTO tbl_imexpot (tiger, price, price3top, price3tod, typedate,  cust_name, import_date, cust_code, pageNOW) " &
-                            "VALUES ('{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}', '{7}', '{8}')", SqlText(tiger), SqlText(ListView1.Items(i).SubItems(1).Text), "", "", AA, SqlText(U), NowDate, SqlText(C), SqlText(N))
+                            "VALUES ('{0}', '{1}', '{2}', '{3}', '{4}', '{5}', '{6}', '{7}', '{8}')", SqlText(tiger), SqlText(ListView1.Items(i).SubItems(1).Text), SqlText(ListView1.Items(i).SubItems(2).Text), SqlText(ListView1.Items(i).SubItems(3).Text), AA, SqlText(U), NowDate, SqlText(C), SqlText(N))
                         connect(SQL)
                     End If
                 End If
