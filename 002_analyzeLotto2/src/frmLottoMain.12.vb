@@ -227,7 +227,7 @@ Partial Public Class FrmLottoMain
         connect("SELECT * from  acc_adddetail where Branch_ID=" & Branch_ID & " and acc_add_ID=" & CInt(ListView1.SelectedItems(0).SubItems(0).Text) & " ")
 
 
-        connect("update  acc_add  SET TXTid='" & Branch_ID & " and acc_add_ID=" & CInt(ListView1.SelectedItems(0).SubItems(0).Text))
+        connect("update  acc_add  SET TXTid='' where Branch_ID=" & Branch_ID & " and acc_add_ID=" & CInt(ListView1.SelectedItems(0).SubItems(0).Text))
 
         PanelEx7.Visible = True
         ProgressBarX1.Value = 0
