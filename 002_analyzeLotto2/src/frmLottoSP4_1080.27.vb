@@ -24,9 +24,9 @@ Partial Public Class FrmLottoSP4_1080
         ' down, which reads each label back with CDec, so this pass must run before the formatting
         ' pass.
         LTrun.Text = CDec(LrunUpT) + CDec(LrunDownT)
-        LT2.Text = CDec(L2upT) + CDec(L2down.Text) + CDec(L2todT)
-        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3tod.Text)
-        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2down.Text) + CDec(L3downT) + CDec(L2todT) + CDec(L3tod.Text)
+        LT2.Text = CDec(L2upT) + CDec(L2downT) + CDec(L2todT)
+        LT3.Text = CDec(L3upT) + CDec(L3downT) + CDec(L3todT)
+        LTOTAL.Text = CDec(LrunUpT) + CDec(LrunDownT) + CDec(L2upT) + CDec(L3upT) + CDec(L2downT) + CDec(L3downT) + CDec(L2todT) + CDec(L3todT)
 
 
         LTrun_c.Text = CDec(LrunUp_cT) + CDec(LrunDown_cT)
