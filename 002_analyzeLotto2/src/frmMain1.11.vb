@@ -38,7 +38,7 @@ Partial Public Class frmMain1
                     Label_log.Text &= vbCrLf & texttoedit
                 End If
 
-                lastqueryID_TH = ds.Tables(0).Rows(i).Item("id")
+                lastqueryID_TH = ds.Tables(0).Rows(ds.Tables(0).Rows.Count - 1).Item("id")
 
             Next
             If Not Label_log.Text = "" Then
@@ -72,7 +72,7 @@ Partial Public Class frmMain1
                     Label_log.Text &= vbCrLf & texttoedit
                 End If
 
-                lastqueryID_LA = ds.Tables(0).Rows(i).Item("id")
+                lastqueryID_LA = ds.Tables(0).Rows(ds.Tables(0).Rows.Count - 1).Item("id")
 
             Next
             If Not Label_log.Text = "" Then
