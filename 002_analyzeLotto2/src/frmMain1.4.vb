@@ -130,7 +130,10 @@ Partial Public Class frmMain1
                         myProcess.Arguments = ""
                         myProcess.WindowStyle = ProcessWindowStyle.Normal
                         myProcess.UseShellExecute = True
-                        ProcessList = System.Diagnostics.Process.Start(myProcess)
+                        Try
+                            ProcessList = System.Diagnostics.Process.Start(myProcess)
+                        Catch ex As System.ComponentModel.Win32Exception
+                        End Try
                         If ProcessList Is Nothing = False Then
                             ' Dispose frees only this process handle. The started process keeps
                             ' running.
