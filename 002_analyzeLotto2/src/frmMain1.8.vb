@@ -14,6 +14,7 @@ Partial Public Class frmMain1
         ' Overwrites any existing file. UTF-8 keeps the Thai text intact.
         Dim objwriter As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, Encoding.UTF8)
         objwriter.AutoFlush = True
+        Try
 
         Dim ST_LISTRUNNO As String = ""
 
@@ -56,7 +57,9 @@ Partial Public Class frmMain1
             ' fields to the comma-separated line.
             objwriter.WriteLine("" & dataset.Tables(0).Rows(Loopi).Item("date") & ", '" & dataset.Tables(0).Rows(Loopi).Item("prize_first").Replace(",", " ") & ", " & dataset.Tables(0).Rows(Loopi).Item("prize_front3") & ", " & dataset.Tables(0).Rows(Loopi).Item("prize_last3").Replace(",", " ") & ", " & dataset.Tables(0).Rows(Loopi).Item("prize_last2") & ", " & dataset.Tables(0).Rows(Loopi).Item("running_up") & ", " & dataset.Tables(0).Rows(Loopi).Item("running_down") & ",'" & dataset.Tables(0).Rows(Loopi).Item("number") & ", '" & dataset.Tables(0).Rows(Loopi).Item("number_type") & ",'" & st_Runno & ", '" & st_netprice & ", " & st_type & "")
         Next
-        objwriter.Close()
+        Finally
+            objwriter.Close()
+        End Try
         MessageBox.Show("ข้อมูลถูกบันทึกไว้ที่ >> " + SaveFileDialog1.FileName)
 
     End Sub
