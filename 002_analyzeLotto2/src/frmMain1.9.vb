@@ -51,10 +51,10 @@ Partial Public Class frmMain1
                     Connect((("U" & AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Replace("X", "")) & "','") & AddCMD.Tables(0).Rows(I4).Item("บน"))
                 End If
                 If AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.IndexOf("3BHR") = 0 Then
-                    If AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Length = 2 Then
+                    If AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Substring(4).Length = 2 Then
                         i = i + 1
-                        Connect((("U" & AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Chars(1)) & AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Chars(0) & "','") & AddCMD.Tables(0).Rows(I4).Item("บน"))
-                    ElseIf AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Length = 1 Then
+                        Connect((("U" & AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Substring(4).Chars(1)) & AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Substring(4).Chars(0) & "','") & AddCMD.Tables(0).Rows(I4).Item("บน"))
+                    ElseIf AddCMD.Tables(0).Rows(I4).Item("ประเภท").ToString.Substring(4).Length = 1 Then
                         Connect("U3BH','" & AddCMD.Tables(0).Rows(I4).Item("บน"))
                         i = i + 1
                     End If
