@@ -56,7 +56,7 @@ Partial Public Class FrmTOPSendServer
             If IsNumeric(tmpdata.Tables("tb").Rows(R).Item(COLUM4)) And tmpdata.Tables("tb").Rows(R).Item("TYPES_sub").ToString <> "บน/ล่าง" Then
                 L3down.Items(CInt(NUM)).SubItems(1).Text = CDec(CDec(L3down.Items(CInt(NUM)).SubItems(1).Text) + percent1)
             End If
-            If tmpdata.Tables("tb").Rows(R).Item("TYPES_sub").ToString = "บน/ล่าง" And percent2 <> 0 Then
+            If IsNumeric(NUM) And tmpdata.Tables("tb").Rows(R).Item("TYPES_sub").ToString = "บน/ล่าง" And percent2 <> 0 Then
                 Dim Total As Decimal = 0
                 Dim LoadItems As Boolean = False
                 Dim one As String = NUM(0)
@@ -98,7 +98,7 @@ Partial Public Class FrmTOPSendServer
                     L3down.Items(CInt(MyArr.Item(i))).SubItems(1).Text = CDec(CDec(L3down.Items(CInt(MyArr.Item(i))).SubItems(1).Text) + percent2)
                 Next
             End If
-            If tmpdata.Tables("tb").Rows(R).Item("TYPES_sub").ToString = "บน/ล่าง" And percent2 <> 0 Then
+            If IsNumeric(NUM) And tmpdata.Tables("tb").Rows(R).Item("TYPES_sub").ToString = "บน/ล่าง" And percent2 <> 0 Then
                 L3down.Items(CInt(NUM)).SubItems(1).Text = CDec(CDec(L3down.Items(CInt(NUM)).SubItems(1).Text) + percent2)
             End If
 
