@@ -37,7 +37,7 @@ Partial Public Class FrmTOPkeep
             If corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.Length <> 2 Then
                 '' CCCC NOTHING
 
-            ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item(columnSetCh).ToString = "thaigov" Then ''@@ ถ้าเลือกชุดข้อมูลเป็น สนง. ลว.
+            ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item(columnSetCh).ToString = "thaigov" Or corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item(columnSetCh).ToString = "thaigovo" Then ''@@ ถ้าเลือกชุดข้อมูลเป็น สนง. ลว.
                 If corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item(columnSetCh).ToString = "thaigovo" Then
                     If IsNumeric(sNum) Then
                         arr2Up(sNum) = CDec(arr2Up(sNum)) + num3enew
@@ -68,7 +68,7 @@ Partial Public Class FrmTOPkeep
                         For jri = 0 To arrx2hu.Count - 1
                             arr2Up(arrx2hu(jri)) = CDec(arr2Up(arrx2hu(jri))) + num3enew ''@@ ขอนำเลข 3 ตัวมาใส่ในเลขท้านแทน
                         Next
-                    ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.IndexOf("X") = 0 Then
+                    ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.ToUpper.IndexOf("X") = 0 Then
                         Dim arrx2hu As New ArrayList
                         arrx2hu.Add("x" & corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.Chars(1))
                         arrx2hu.Add("1" & corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.Chars(1))
@@ -83,7 +83,7 @@ Partial Public Class FrmTOPkeep
                         For jri = 0 To arrx2hu.Count - 1
                             arr2Up(arrx2hu(jri)) = CDec(arr2Up(arrx2hu(jri))) + num3enew ''@@ ขอนำเลข 3 ตัวมาใส่ในเลขท้านแทน
                         Next
-                    ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.IndexOf("X") = 1 Then
+                    ElseIf corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.ToUpper.IndexOf("X") = 1 Then
                         Dim arrx2hu As New ArrayList
                         arrx2hu.Add(corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.Chars(0) & "x")
                         arrx2hu.Add(corrDataSet.Tables("tb_lotto_detail").Rows(i_row).Item("lotto_tw").ToString.Chars(0) & "1")
