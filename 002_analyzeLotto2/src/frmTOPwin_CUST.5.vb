@@ -43,7 +43,7 @@ Partial Public Class FrmTOPwin_CUST
                     ' For this code pair the 4D_2 stake replaces t1, and t2 is zeroed so nothing
                     ' goes to the reversed number.
                     If .Rows(i)("4D_3").ToString = "5XX,420" And .Rows(i)("4D_4").ToString = "4XX,X20,XX0" Then
-                        t1 = .Rows(i)("4D_2") 'ให้รับบน
+                        t1 = t2 'ให้รับบน
                         t2 = 0
                     End If
 
