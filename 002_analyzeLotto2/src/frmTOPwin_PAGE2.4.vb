@@ -63,8 +63,8 @@ Partial Public Class FrmTOPwin_PAGE2
                         ' The second character stays fixed and the first character changes. Each
                         ' listed entry gets the full stake.
                         Dim _list2down As New ArrayList
-                        _list2down.Add("x" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
-                        _list2down.Add("," & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
+                        _list2down.Add("8" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
+                        _list2down.Add("9" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
                         _list2down.Add("0" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
                         _list2down.Add("1" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
                         _list2down.Add("2" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(1))
@@ -80,8 +80,8 @@ Partial Public Class FrmTOPwin_PAGE2
                         ' The first character stays fixed and the second character changes. Each
                         ' listed entry gets the full stake.
                         Dim _list2down As New ArrayList
-                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "x")
-                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & ",")
+                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "8")
+                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "9")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "0")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "1")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "2")
@@ -97,8 +97,8 @@ Partial Public Class FrmTOPwin_PAGE2
                         ' A comma ticket covers numbers that start with the first character and
                         ' numbers that end with it.
                         Dim _list2down As New ArrayList
-                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "x")
-                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & ",")
+                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "8")
+                        _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "9")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "0")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "1")
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "2")
@@ -109,13 +109,13 @@ Partial Public Class FrmTOPwin_PAGE2
                         _list2down.Add(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0) & "7")
 
                         ' Each check below skips the entry that the first list already added, so
-                        ' the double is counted once. For example, "3," covers 30 to 37, then 03,
-                        ' 13, 23, 43 to 73, and 33 only once.
-                        If CStr(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0)) <> "x" Then
-                            _list2down.Add("x" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0))
+                        ' the double is counted once. For example, "3," covers 30 to 39, then 03,
+                        ' 13, 23, 43 to 93, and 33 only once.
+                        If CStr(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0)) <> "8" Then
+                            _list2down.Add("8" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0))
                         End If
-                        If CStr(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0)) <> "," Then
-                            _list2down.Add("," & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0))
+                        If CStr(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0)) <> "9" Then
+                            _list2down.Add("9" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0))
                         End If
                         If CStr(data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0)) <> "0" Then
                             _list2down.Add("0" & data_local.Tables(0).Rows(i).Item("du").ToString.Chars(0))
