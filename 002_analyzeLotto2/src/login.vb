@@ -175,10 +175,10 @@ Public Class login
 
             program_login_mode = "admin"
 
-            If p2.Tables(0).Rows(0)("UserMek").ToString = "ON" Then
+            If p2.Tables(0).Rows.Count > 0 AndAlso p2.Tables(0).Rows(0)("UserMek").ToString = "ON" Then
                 frmMain1.ButtonItem40.Visible = True
             End If
-            If p2.Tables(0).Rows(0)("admin1").ToString = "ON" Then
+            If p2.Tables(0).Rows.Count > 0 AndAlso p2.Tables(0).Rows(0)("admin1").ToString = "ON" Then
                 frmMain1.RibbonTabItem4.Visible = True
             End If
 
