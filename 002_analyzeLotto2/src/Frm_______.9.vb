@@ -195,7 +195,7 @@ Partial Public Class Frm_สู้รวม
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        ButtonX1.Text = "...Reflesh ReTime ..."
+        ButtonX1.Text = "...จะReflesh ใน 0 วินาที..."
 
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class Frm_สู้รวม
                     ' setName and lotteryName store "&y" where an apostrophe belongs; it is turned
                     ' back here.
                     data_local.DataInReport2.AddDataInReport2Row(dss.Tables(0).Rows(i).Item("userName"), dss.Tables(0).Rows(i).Item("setName").ToString.Replace("&y", "'"), dss.Tables(0).Rows(i).Item("lotteryDate"), dss.Tables(0).Rows(i).Item("lotteryName").ToString.Replace("&y", "'"), dss.Tables(0).Rows(i).Item("NumNO"), dss.Tables(0).Rows(i).Item("Numtype"), dss.Tables(0).Rows(i).Item("box"), dss.Tables(0).Rows(i).Item("price"))
-                    MaxID = dss.Tables(0).Rows(i).Item("id")
+                    If dss.Tables(0).Rows(i).Item("id") > MaxID Then MaxID = dss.Tables(0).Rows(i).Item("id")
                 Next
                 LOAD_SEMI_2UP()
                 LOAD_SEMI_2Down()
