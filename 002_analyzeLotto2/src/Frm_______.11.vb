@@ -47,7 +47,7 @@ Partial Public Class Frm_สู้รวม
                     ' For this row type the 2-down amount becomes the straight stake, and there is
                     ' no reverse stake.
                     If .Tables("TOTO").Rows(i).Item("num_bet").ToString = " -" And .Tables("TOTO").Rows(i).Item("num_two").ToString = "-" Then
-                        RET_PACK2 = .Tables("TOTO").Rows(i).Item("demagic_2down")
+                        RET_PACK2 = RET_PACK3
                         RET_PACK3 = 0
                     End If
 

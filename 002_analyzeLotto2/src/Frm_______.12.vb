@@ -37,7 +37,7 @@ Partial Public Class Frm_สู้รวม
                         ' and lands on item 7. Column 1 holds the running total as text.
                         L3up.Items(CInt(val_all)).SubItems(1).Text = CDec(L3up.Items(CInt(val_all)).SubItems(1).Text) + batpold
                     End If
-                    If dd.Tables("hit").Rows(idx)("ลูกชุด").ToString = "ชุด" And batpall_pu_ <> 0 Then
+                    If dd.Tables("hit").Rows(idx)("ลูกชุด").ToString = "ชุด" And batpall_pu_ <> 0 And IsNumeric(val_all) Then
                         Dim price_semi As Decimal = 0
                         Dim he2l As Boolean = False
                         Dim t12 As String = val_all.Chars(0)
