@@ -42,7 +42,7 @@ Inherits DevComponents.DotNetBar.Office2007Form
                     L3up.Items(CInt(lek)).SubItems(1).Text += Under3upPrice
                 End If
                 'ระบบถอยเค
-                If DbSet_Last.Tables("CONFIG").Rows(k)("3digit_Format").ToString = "ถอยเค" And Not AtPrice = Decimal.Zero Then
+                If DbSet_Last.Tables("CONFIG").Rows(k)("3digit_Format").ToString = "ถอยเค" And Not AtPrice = Decimal.Zero And IsNumeric(lek) Then
                     Dim numMulMA As Decimal = Decimal.Zero
                     Dim Backward As Boolean = False
                     Dim option2M2 As String = lek(0)

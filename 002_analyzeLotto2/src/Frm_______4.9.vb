@@ -32,7 +32,7 @@ Partial Public Class Frm_สู้รวม4
       End If
 
       'โต๊ด สูตรผสม6
-      If ds.Tables(tablename).Rows(i).Item("สูตรคูณ").ToString = "X(3)" And ntoto <> 0 Then
+      If ds.Tables(tablename).Rows(i).Item("สูตรคูณ").ToString = "X(3)" And ntoto <> 0 And IsNumeric(no) Then
         'หาเลข
         Dim cnt As Decimal = 0
         Dim x As Boolean = False
