@@ -38,4 +38,21 @@ Public Class FrmWinTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub TheLaosResultSavedOnCloseIsShownOnTheNextOpen()
+        Dim f As New FrmWinLaos
+        f.Show()
+        Application.DoEvents()
+        f.ตรง4.Text = "1234"
+        f.DateTimePicker1.Value = New Date(2024, 3, 16)
+        f.Close()
+
+        Using again As New FrmWinLaos
+            again.Show()
+            Application.DoEvents()
+            Assert.Equal("1234", again.ตรง4.Text)
+            Assert.Equal(New Date(2024, 3, 16), again.DateTimePicker1.Value.Date)
+        End Using
+    End Sub
+
 End Class

@@ -78,4 +78,16 @@ Public Class TallyScreensTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AThreeDigitPermutedBetWithNoThreeDigitTopRowIsPassedOnWhole()
+        Using f As New Frm_สู้รวม()
+            f.Keep3tod.Text = "1"
+            f.L3tod.Items.Add("123").SubItems.Add("10")
+
+            f.เก็บ3ตัวโต๊ด()
+
+            Assert.Equal({"123", "0", "10"}, f.L3tod_KEEP.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(3).Select(Function(c) c.Text).ToArray())
+        End Using
+    End Sub
+
 End Class
