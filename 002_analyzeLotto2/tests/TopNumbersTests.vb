@@ -472,3 +472,62 @@ Public Class FrmTOP_OLDTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The keep-share screen (FrmTOPwin_PAGE): its lists of numbers with the amounts of the period,
+''' built without showing the form (its Load reads the database and closes it again).
+''' </summary>
+Public Class FrmTOPwin_PAGETests
+
+    ' The entries as the screen reads them from data_local, which has no table of that name of its
+    ' own. The table stays; its rows go after each test.
+    Private Shared Function Entries(ByVal name As String, ByVal columns As String(), ByVal ParamArray rows As String()()) As DataTable
+        Dim table = data_local.Tables(name)
+        If table Is Nothing Then
+            table = data_local.Tables.Add(name)
+            For Each column In columns
+                table.Columns.Add(column)
+            Next
+        End If
+        For Each row In rows
+            table.Rows.Add(row)
+        Next
+        Return table
+    End Function
+
+    <Fact>
+    Public Sub AStraightThreeDigitBottomNumberIsCounted()
+        Dim table = Entries("temp_table_scan", {"no", "price3up", "price3down", "set", "no3"}, {"123", "50", "", "", "ตรง"})
+        Try
+            Using f As New FrmTOPwin_PAGE()
+                f.BginEditALL()
+                f.Run()
+                f.Load3Down()
+                f.EndEditALL()
+
+                Assert.Equal("50", f.L3down.Items(123).SubItems(1).Text)
+            End Using
+        Finally
+            table.Rows.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ARunningDigitOfTheThreeDigitTopCoversEveryNumberHoldingIt()
+        ' 012 holds the 0 only in its three-digit form.
+        Dim table = Entries("q", {"ff00", "Ab1", "Cd1", "gametype", "typelotto"}, {"0", "10", "", "N3DIGIT", ""})
+        Try
+            Using f As New FrmTOPwin_PAGE()
+                f.BginEditALL()
+                f.Run()
+                f.Load3UP()
+                f.EndEditALL()
+
+                Assert.Equal({"10", "10", "0"}, {f.L3up.Items(12).SubItems(1).Text, f.L3up.Items(100).SubItems(1).Text, f.L3up.Items(123).SubItems(1).Text})
+            End Using
+        Finally
+            table.Rows.Clear()
+        End Try
+    End Sub
+
+End Class
