@@ -209,8 +209,17 @@ Partial Public Class Frm_สู้รวม4
 
                 ' Zero means no L2up row passed its keep amount, so this tod row is skipped.
                 If NN > 0 Then
-                    L3tod_KEEP.Items.Add(NEE)
-                    L3tod_KEEP.Items(L3tod_KEEP.Items.Count - 1).SubItems.Add(CStr(CInt(L3tod.Items(roww).SubItems.Item(1).Text)))
+                    Dim todCheck As Boolean = False
+                    For kk As Integer = 0 To L3tod_KEEP.Items.Count - 1
+                        If L3tod_KEEP.Items(kk).SubItems.Item(0).Text = NEE Then
+                            todCheck = True
+                            Exit For
+                        End If
+                    Next
+                    If Not todCheck Then
+                        L3tod_KEEP.Items.Add(NEE)
+                        L3tod_KEEP.Items(L3tod_KEEP.Items.Count - 1).SubItems.Add(CStr(CInt(L3tod.Items(roww).SubItems.Item(1).Text)))
+                    End If
                     Dim ischeck As Boolean = False
                     ' The same two-digit number can come from several three-digit numbers, so it
                     ' is added to L2UP_KEEP only once.
