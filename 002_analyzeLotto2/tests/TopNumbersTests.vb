@@ -531,3 +531,36 @@ Public Class FrmTOPwin_PAGETests
     End Sub
 
 End Class
+
+''' <summary>
+''' The keep screen Frm_สู้รวม4: a three-digit top number over its limit, whose tod group and last two
+''' digits are over theirs, is kept with its tod group.
+''' </summary>
+Public Class Frm_สู้รวม4Tests
+
+    <Fact>
+    Public Sub ATodGroupIsKeptOnceForAllTheOrdersOfItsNumber()
+        ' With the tod counted by sorted digits, 123 and 321 share the tod group 123.
+        LottoModule.SUMTOD = 1
+        Try
+            Using f As New Frm_สู้รวม4()
+                For Each n In {"123", "321"}
+                    f.L3up.Items.Add(n).SubItems.Add("500")
+                Next
+                f.L3tod.Items.Add("123").SubItems.Add("900")
+                For Each n In {"23", "21"}
+                    f.L2up.Items.Add(n).SubItems.Add("600")
+                Next
+                f.Keep3Up.Text = "100" : f.Keep3tod.Text = "100" : f.Keep2Up.Text = "100"
+
+                f.เช็ค3ตัวตรง()
+
+                Assert.Equal(2, f.L3up_KEEP.Items.Count)
+                Assert.Equal({"123|900"}, f.L3tod_KEEP.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).ToArray())
+            End Using
+        Finally
+            LottoModule.SUMTOD = 0
+        End Try
+    End Sub
+
+End Class
