@@ -13,6 +13,7 @@ Partial Module PrintReport
         Dim licen As String = ds_licen.Tables(0).Rows(0).Item("Licence_No").ToString
         Dim rps As String = "Report22"
         rps = ds_licen.Tables(0).Rows(0).Item("ReportName")
+        Try
         If rs.Tables(0).Rows.Count <> 0 Then
             sdate = Format(rs.Tables(0).Rows(0).Item("conn_Date"), "dd/MM/yyyy")
             edate = Format(rs.Tables(0).Rows(0).Item("conn_Date"), "ddMMyyyy")
@@ -208,7 +209,9 @@ Partial Module PrintReport
                 End If
             End If
         Next
+        Finally
         My.Application.ChangeCulture("th-TH")
+        End Try
         If ส่งออกรูป = False Then
             If preview = True Then
                 If rps = "Report22" Then
