@@ -39,7 +39,7 @@ Partial Public Class FrmTOP_OLD_UN
                 ' becomes the main amount, and the reversed amount is cleared so the reversed row
                 ' gains 0.
                 If data_local.Tables(0).Rows(j).Item(8).ToString = "เข้าเต็ง" And data_local.Tables(0).Rows(j).Item(10).ToString = "คูณ" Then
-                    combo1 = data_local.Tables(0).Rows(j).Item(7)
+                    combo1 = combo2
                     combo2 = 0
                 End If
                 ' The reversed number is taken only for plain digits with an amount in column 7,
