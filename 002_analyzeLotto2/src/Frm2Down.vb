@@ -145,7 +145,7 @@ Public Class Frm2Down
                 ' For the one L row that passes, the reverse column becomes the main amount and
                 ' the reverse amount is zeroed, so nothing reaches a swapped number.
                 If (.Tables(tableNUMBER).Rows(i).Item(tableNUMBER_ROUND_HEAD).ToString = ROUND_HEAD_L) And (.Tables(tableNUMBER).Rows(i).Item(tableNUMBER_number).ToString = "9?") Then
-                    cash_blong = .Tables(tableNUMBER).Rows(i).Item(tableNUMBER_reverse)
+                    cash_blong = cash_reverse
                     cash_reverse = 0
                 End If
                 ' The swapped pair for the reverse amount is built only for numbers without either
@@ -353,7 +353,7 @@ Public Class Frm2Down
                     Continue For
                 End If
                 If (.Tables(tableNUMBER).Rows(i).Item(tableNUMBER_ROUND_HEAD).ToString = ROUND_HEAD_L) And (.Tables(tableNUMBER).Rows(i).Item(tableNUMBER_number).ToString = "9?") Then
-                    cash_blong = .Tables(tableNUMBER).Rows(i).Item(tableNUMBER_reverse)
+                    cash_blong = cash_reverse
                     cash_reverse = 0
                 End If
                 If (.Tables(tableNUMBER).Rows(i).Item(tableNUMBER_reverse).ToString <> "") And (v.IndexOf(PBX_KEYWORD) = -1) And (v.IndexOf(STRAIGHT_KEYWORD) = -1) Then
