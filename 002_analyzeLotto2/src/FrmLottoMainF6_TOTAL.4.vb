@@ -139,6 +139,7 @@ Partial Public Class FrmLottoMainF6_TOTAL
         ' The payout is read only after ShowDialog returns, so it is whatever the dialog held when
         ' it closed.
         T_ส่งออกถูก.Text = win_Form.Return_Win_Price
+        win_Form.Dispose()
 
 
         Me.TopMost = False
