@@ -77,6 +77,7 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         PanelEx1.Visible = True
         PanelEx1.Text = "กำลังตรวจสอบข้อมูล..."
         BginEditALL()
+        Try
         ' Lets the status panel paint before the long, UI-thread-blocking load begins.
         Application.DoEvents()
         Run()
@@ -100,9 +101,11 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         ' not the gross.
         SUM_BUY()
         SumALL()
+        Finally
         ' Must stay paired with BginEditALL; skipping it leaves the lists frozen without redraw.
         EndEditALL()
         PanelEx1.Visible = False
+        End Try
     End Sub
 
     Public Sub SUM_BUY()
