@@ -91,6 +91,7 @@ Partial Public Class FrmTOPwin_KEEP
         PanelEx1.Visible = True
         PanelEx1.Text = "โหลดข้อมูล..."
         BginEditALL()
+        Try
         ' This lets the loading panel paint before the long run of queries blocks the UI thread.
         Application.DoEvents()
         ' Run comes before the list loads, as its own comment says it is processed first.
@@ -119,8 +120,10 @@ Partial Public Class FrmTOPwin_KEEP
         SUM_BUY() ' รวมยอดแทง
 
         SumALL()
+        Finally
         EndEditALL()
         PanelEx1.Visible = False
+        End Try
 
     End Sub
     Public Sub RUN_EXPORT()
