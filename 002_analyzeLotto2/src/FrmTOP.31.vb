@@ -16,6 +16,7 @@ Partial Public Class FrmTOP
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         Dim myMouse As System.Windows.Forms.HandledMouseEventArgs = e
         myMouse.Handled = True
+        Lno.Focus()
 
         ' A positive Delta means the wheel turned forward; zero falls to the else branch. Each
         ' event sends ten keystrokes, however large Delta is.
