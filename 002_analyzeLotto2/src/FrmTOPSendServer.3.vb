@@ -157,8 +157,9 @@ Partial Public Class FrmTOPSendServer
         Dim hme As HandledMouseEventArgs = CType(e, HandledMouseEventArgs)
         ' Marking the event handled stops the control's own wheel scrolling.
         hme.Handled = True
+        Lno.Focus()
         If e.Delta > 0 Then
-            ' One wheel notch becomes ten arrow presses sent to the focused control.
+            ' One wheel notch becomes ten arrow presses sent to Lno, which now has focus.
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
