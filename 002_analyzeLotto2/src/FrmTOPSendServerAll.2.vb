@@ -141,6 +141,7 @@ Partial Public Class FrmTOPSendServerAll
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         Dim he As System.Windows.Forms.HandledMouseEventArgs = e
         he.Handled = True
+        Lno.Focus()
 
         If e.Delta > 0 Then
 
