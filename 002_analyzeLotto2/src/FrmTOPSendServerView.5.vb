@@ -16,9 +16,9 @@ Partial Public Class FrmTOPSendServerView
         ' Handled stops the default scroll, so the rows don't move twice.
         Dim hme As HandledMouseEventArgs = CType(e, HandledMouseEventArgs)
         hme.Handled = True
+        Lno.Focus()
         If e.Delta > 0 Then
-            ' SendKeys goes to whichever control has focus, so these keys move Lno only while it
-            ' holds focus.
+            ' SendKeys goes to the focused control, so Lno takes focus first.
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
