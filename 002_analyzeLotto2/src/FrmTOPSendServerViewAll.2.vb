@@ -225,6 +225,7 @@ Partial Public Class FrmTOPSendServerViewAll
         ' below move the selection.
         Dim eArg As HandledMouseEventArgs = e
         eArg.Handled = True ' Preventing from default behaviour 
+        Lno.Focus()
         ' Each wheel event moves ten rows. A Delta of zero takes the down branch.
         If e.Delta > 0 Then
             SendKeys.Send("{up}")
