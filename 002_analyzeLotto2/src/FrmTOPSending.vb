@@ -129,6 +129,7 @@ Partial Public Class FrmTOPSend
         ' arrow-key presses.
         Dim ee As HandledMouseEventArgs = e
         ee.Handled = True
+        Lno.Focus()
         If e.Delta > 0 Then
             SendKeys.Send("{UP}")
             SendKeys.Send("{UP}")
