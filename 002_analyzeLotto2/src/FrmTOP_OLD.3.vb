@@ -158,6 +158,7 @@ Partial Public Class FrmTOP_OLD
         ' Marking the wheel handled stops the list's own scroll, so only the key presses move the
         ' selection.
         mouse.Handled = True
+        Lno.Focus()
         ' Ten key presses move the selection ten rows per wheel notch. A negative delta sends DOWN
         ' and any other delta sends UP.
         If e.Delta < 0 Then
