@@ -91,9 +91,10 @@ Partial Class FrmTOP_OLD_UN
         ' move it.
         Dim h As HandledMouseEventArgs = e
         h.Handled = True
+        Lno.Focus()
 
         ' Each wheel event sends ten arrow keys whatever the Delta size. A Delta of zero falls to
-        ' Down. SendKeys targets the focused control, not necessarily Lno.
+        ' Down. SendKeys targets Lno, which now has focus.
         If e.Delta > 0 Then
             SendKeys.Send("{Up}")
             SendKeys.Send("{Up}")
