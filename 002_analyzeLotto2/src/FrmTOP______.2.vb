@@ -51,7 +51,8 @@ Partial Public Class FrmTOPกระจาย
         ' Marking the wheel event handled stops the list's own scrolling, so only the key presses
         ' below move it.
         mouseWheelArgs.Handled = True
-        ' Each wheel step sends ten arrow keys to the control that has focus. Rolling away from
+        Lno.Focus()
+        ' Each wheel step sends ten arrow keys to Lno, which now has focus. Rolling away from
         ' the user moves up.
         If e.Delta > 0 Then
             System.Windows.Forms.SendKeys.Send("{UP}")
