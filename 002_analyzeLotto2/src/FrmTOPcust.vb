@@ -21,9 +21,10 @@ Partial Public Class FrmTOPcust
         ' below move the selection.
         Dim HandledMouse As HandledMouseEventArgs = DirectCast(e, HandledMouseEventArgs)
         HandledMouse.Handled = True
+        Lno.Focus()
 
-        ' Each wheel notch becomes ten Up or Down presses. SendKeys goes to whichever control has
-        ' focus, so this moves Lno only while it is focused. A zero delta takes the Down branch.
+        ' Each wheel notch becomes ten Up or Down presses. SendKeys goes to the focused control,
+        ' so Lno takes focus first. A zero delta takes the Down branch.
         If (e.Delta > 0) Then
             SendKeys.Send("{Up}")
             SendKeys.Send("{Up}")
