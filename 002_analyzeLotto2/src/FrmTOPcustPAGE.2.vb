@@ -21,8 +21,9 @@ Partial Public Class FrmTOPcustPAGE
         ' stops the list's own wheel scrolling, so the sent keys below are the only movement.
         Dim handledArgs As HandledMouseEventArgs = DirectCast(e, HandledMouseEventArgs)
         handledArgs.Handled = True
+        Lno.Focus()
         ' Each notch sends ten key strokes no matter how large Delta is. A Delta of zero falls
-        ' into the down branch. SendKeys goes to whichever control has focus, not necessarily Lno.
+        ' into the down branch. SendKeys goes to Lno, which now has focus.
         If e.Delta > 0 Then
             SendKeys.Send("SCROLL_UP_KEYS")
             SendKeys.Send("SCROLL_UP_KEYS")
