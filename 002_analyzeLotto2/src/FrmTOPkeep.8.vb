@@ -7,8 +7,9 @@ Partial Public Class FrmTOPkeep
         ' only by the keystrokes sent below.
         Dim ee As HandledMouseEventArgs = e
         ee.Handled = True
+        Lno.Focus()
 
-        ' A zero Delta falls to the Else branch and moves down. SendKeys goes to whichever control
+        ' A zero Delta falls to the Else branch and moves down. SendKeys goes to Lno, which now
         ' has focus, and ten presses move the selection ten rows.
         If e.Delta > 0 Then
             SendKeys.Send("{UP}")
