@@ -35,6 +35,7 @@ Partial Public Class FrmTOPwin
         ' scrolling, so only the keys sent below move the list.
         Dim h As HandledMouseEventArgs = e
         h.Handled = True
+        Lno.Focus()
 
         ' A positive Delta (wheel away from the user) sends the BackUP2Up3 keys. Zero or negative
         ' sends BackUP2Down3. Each sequence is sent ten times per wheel event.
