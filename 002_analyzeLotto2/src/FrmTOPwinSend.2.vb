@@ -20,6 +20,7 @@ Partial Public Class FrmTOPwinSend
         ' ten arrow keys per notch, so one notch moves ten items.
         Dim HME As System.Windows.Forms.HandledMouseEventArgs = e
         HME.Handled = True
+        Lno.Focus()
 
         If e.Delta > 0 Then
             SendKeys.Send("{LEFT}")
