@@ -24,6 +24,7 @@ Partial Public Class FrmTOPwin_CUST
         ' keystrokes sent below move it.
         Dim mouse As HandledMouseEventArgs = CType(e, HandledMouseEventArgs)
         mouse.Handled = True
+        Lno.Focus()
         ' A positive Delta is a wheel-up notch. Each notch sends ten keystrokes in one direction.
         If e.Delta > 0 Then
             SendKeys.Send("{UP}")
