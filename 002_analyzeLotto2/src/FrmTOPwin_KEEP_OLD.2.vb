@@ -25,6 +25,7 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         ' Marking the wheel event handled stops the list from scrolling itself, so only the
         ' keystrokes sent below move the selection.
         eh.Handled = True
+        Lno.Focus()
         ' Delta is positive when the wheel rolls away from the user. Each direction queues its key
         ' sequence ten times, so one notch moves ten steps.
         If e.Delta > 0 Then
