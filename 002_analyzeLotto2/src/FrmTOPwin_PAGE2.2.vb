@@ -29,6 +29,7 @@ Partial Public Class FrmTOPwin_PAGE2
     Private Sub Lno_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lno.MouseWheel
         Dim hme As System.Windows.Forms.HandledMouseEventArgs = e
         hme.Handled = True
+        Lno.Focus()
         ' One wheel notch sends ten keystrokes to the active control, SKS for upward turns and
         ' SKICD otherwise.
         If e.Delta > 0 Then
