@@ -28,12 +28,13 @@ Partial Public Class FrmTOPwin_PAGE_NEW
         ' cast throw.
         Dim h As HandledMouseEventArgs = e
         h.Handled = True
+        Lno.Focus()
         ' Only the sign of Delta counts. Every notch moves ten rows, and a Delta of zero scrolls
         ' down.
         If e.Delta > 0 Then
 
-            ' SendKeys goes to whichever control has focus, so this moves Lno only while Lno is
-            ' focused. Keep ten Up sends matched with ten Down sends.
+            ' SendKeys goes to the focused control, so Lno takes focus first. Keep ten Up sends
+            ' matched with ten Down sends.
             SendKeys.Send("{Up}")
             SendKeys.Send("{Up}")
             SendKeys.Send("{Up}")
