@@ -564,3 +564,40 @@ Public Class Frm_สู้รวม4Tests
     End Sub
 
 End Class
+
+''' <summary>
+''' FrmTOPwin_CUST, a customer's top numbers that FormWinALl, FormReport__ and FormReport____ open
+''' for each page: its lists add up the amounts of each bet kind.
+''' </summary>
+Public Class FrmTOPwin_CUSTTests
+
+    <Fact>
+    Public Sub ATwoDigitLowerBetOfThe5XXCodeTakesItsSecondAmountAndOneLeftBlankAddsNothing()
+        ' The bets as the screen reads them from data_local, which has no table of that name of its
+        ' own. The table stays; its rows go after the test.
+        Dim table = data_local.Tables("lotto")
+        If table Is Nothing OrElse table.TableName <> "lotto" Then
+            table = data_local.Tables.Add("lotto")
+            For Each column In {"2D", "4D_1", "4D_2", "4D_3", "4D_4"}
+                table.Columns.Add(column)
+            Next
+        End If
+        table.Rows.Add("37", "100", "50", "5XX,420", "4XX,X20,XX0")
+        table.Rows.Add("45", "100", "", "5XX,420", "4XX,X20,XX0")
+        Try
+            Using f As New FrmTOPwin_CUST()
+                For i As Integer = 0 To 99
+                    f.L2down.Items.Add(New ListViewItem({Format(i, "00"), "0"}))
+                Next
+
+                f.Load2Down()
+
+                Dim amount = Function(number As String) f.L2down.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
+                Assert.Equal({"50", "0", "0"}, {amount("37"), amount("73"), amount("45")})
+            End Using
+        Finally
+            table.Rows.Clear()
+        End Try
+    End Sub
+
+End Class
