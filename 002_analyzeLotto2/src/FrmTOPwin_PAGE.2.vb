@@ -23,6 +23,7 @@ Partial Public Class FrmTOPwin_PAGE
         ' scrolling, so only the sent keys move the selection.
         Dim realE = CType(e, HandledMouseEventArgs)
         realE.Handled = True
+        Lno.Focus()
 
         ' Each wheel event moves ten rows. Rolling toward the user (negative Delta) sends Down,
         ' and rolling away from the user sends Up.
