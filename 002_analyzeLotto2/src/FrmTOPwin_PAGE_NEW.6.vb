@@ -48,7 +48,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                 ' For this pass type the ch1 amount becomes the straight amount and OneDown
                 ' becomes 0, so the reversed pair below gets nothing extra.
                 If data_local.Tables(mTopwin).Rows(I)(mPass).ToString = mBet022 And data_local.Tables(mTopwin).Rows(I)(mSBet022).ToString = mStrow Then
-                    upData = data_local.Tables(mTopwin).Rows(I)(ch1)
+                    upData = OneDown
                     OneDown = 0
                 End If
                 ' mShow is the reversed pair, and it is only set for plain pairs with a ch1 value.
