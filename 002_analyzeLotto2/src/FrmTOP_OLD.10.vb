@@ -46,7 +46,7 @@ Partial Public Class FrmTOP_OLD
                 ' For a 3top_u row marked 999, its rate_2A amount is counted as the straight stake
                 ' and nothing goes to the reversed number.
                 If data_local.Tables("result").Rows(noRowGrid_TOP)("Number_type").ToString = "3top_u" And data_local.Tables("result").Rows(noRowGrid_TOP)("2A").ToString = "999" Then
-                    round_price = data_local.Tables("result").Rows(noRowGrid_TOP)("rate_2A")
+                    round_price = rate_2A
                     rate_2A = 0
                 End If
 
