@@ -31,7 +31,7 @@ Partial Public Class FrmTOPwin_KEEP_OLD
                     If .Tables("Lottery").Rows(i)(0).ToString = "2บนกลับ" And .Tables("Lottery").Rows(i)(1).ToString = "เฉพาะเลข" Then 'เฉพาะเลข
                         ' In this mode the column 4 stake goes to the number itself. addmon2 is
                         ' zeroed so the reversed number gets nothing more.
-                        addmon1 = .Tables("Lottery").Rows(i)(4)
+                        addmon1 = addmon2
                         addmon2 = 0
                     End If
                     ' The reversed number is built only when column 4 has a value and the number
