@@ -36,7 +36,7 @@ Partial Public Class FrmTOPSend
                     L3down.Items(CInt(number)).SubItems(1).Text = CDec(L3down.Items(CInt(number)).SubItems(1).Text) + price3
                 End If
 
-                If dataCenter.Tables("data").Rows(i).Item("name").ToString = special_three_silp And price2 <> 0 Then
+                If IsNumeric(number) And dataCenter.Tables("data").Rows(i).Item("name").ToString = special_three_silp And price2 <> 0 Then
                     Dim c, c1, c2 As String
 
                     Dim sct As Boolean = False
@@ -85,7 +85,7 @@ Partial Public Class FrmTOPSend
                 End If
 
                 ' Rows named special_three_fantay put price2 on the number itself.
-                If dataCenter.Tables("data").Rows(i).Item("name").ToString = special_three_fantay And price2 <> 0 Then L3down.Items(CInt(number)).SubItems(1).Text = CDec(L3down.Items(CInt(number)).SubItems(1).Text) + price2
+                If IsNumeric(number) And dataCenter.Tables("data").Rows(i).Item("name").ToString = special_three_fantay And price2 <> 0 Then L3down.Items(CInt(number)).SubItems(1).Text = CDec(L3down.Items(CInt(number)).SubItems(1).Text) + price2
             End If
         Next
         ' Totals are found by item position, so every amount must be added before the list is
