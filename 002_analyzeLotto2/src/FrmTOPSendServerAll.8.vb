@@ -51,7 +51,7 @@ Partial Public Class FrmTOPSendServerAll
                         Me.L3down.Items(CInt(get_txt)).SubItems(1).Text = CDec(Me.L3down.Items(CInt(get_txt)).SubItems(1).Text) + re1   'row
                     End If
 
-                    If .Tables(tb_sendTohouse).Rows(L).Item(col_Style_Number).ToString = TitleStyle3Down2 And re2 <> 0 Then
+                    If IsNumeric(get_txt) And .Tables(tb_sendTohouse).Rows(L).Item(col_Style_Number).ToString = TitleStyle3Down2 And re2 <> 0 Then
                         'ถ่าง สำหรับ 3 ตัว บน
                         Dim count_iList As Decimal = 0
 
@@ -108,7 +108,7 @@ Partial Public Class FrmTOPSendServerAll
 
                     ' Rows styled TitleStyle3Down1 add only re2 to the number itself, because the
                     ' re1 step above excludes that style.
-                    If .Tables(tb_sendTohouse).Rows(L).Item(col_Style_Number).ToString = TitleStyle3Down1 And re2 <> 0 Then
+                    If IsNumeric(get_txt) And .Tables(tb_sendTohouse).Rows(L).Item(col_Style_Number).ToString = TitleStyle3Down1 And re2 <> 0 Then
                         Me.L3down.Items(CInt(get_txt)).SubItems(1).Text = CDec(Me.L3down.Items(CInt(get_txt)).SubItems(1).Text) + re2
                     End If
                 End If
