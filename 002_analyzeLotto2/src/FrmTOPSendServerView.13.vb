@@ -46,7 +46,7 @@ Partial Public Class FrmTOPSendServerView
                 End If
                 ' A reverse bet gives cost_bottom to every other ordering of the digits, but not
                 ' to the number itself.
-                If dataSetLocal.Tables("thlottoplay").Rows(i).Item("play_type").ToString = "3rute" And cost2 <> 0 Then
+                If IsNumeric(nn) And dataSetLocal.Tables("thlottoplay").Rows(i).Item("play_type").ToString = "3rute" And cost2 <> 0 Then
                     Dim numrt As Decimal = 0
                     Dim rootbit As Boolean = False
                     Dim bit0 As String = nn.Chars(0)
@@ -92,7 +92,7 @@ Partial Public Class FrmTOPSendServerView
                     Next
                 End If
                 ' For "3tote", cost_bottom goes only to the number's own row.
-                If dataSetLocal.Tables("thlottoplay").Rows(i).Item("play_type").ToString = "3tote" And cost2 <> 0 Then
+                If IsNumeric(nn) And dataSetLocal.Tables("thlottoplay").Rows(i).Item("play_type").ToString = "3tote" And cost2 <> 0 Then
                     L3down.Items(CInt(nn)).SubItems(1).Text = CStr(CDec(L3down.Items(CInt(nn)).SubItems(1).Text) + (cost2))
                 End If
             End If
