@@ -35,7 +35,7 @@ Partial Public Class FrmTOPSendServerViewAll
                         ' that CDec can parse, such as "0".
                         L3down.Items(CInt(number3)).SubItems(1).Text = CDec(L3down.Items(CInt(number3)).SubItems(1).Text) + cIncomeDJ
                     End If
-                    If .Tables((RKjsGMCY9(2554))).Rows(Index).Item((RKjsGMCY9(345980))).ToString = RKjsGMCY9(346514) And cIncomeTJ <> 0 Then
+                    If IsNumeric(number3) And .Tables((RKjsGMCY9(2554))).Rows(Index).Item((RKjsGMCY9(345980))).ToString = RKjsGMCY9(346514) And cIncomeTJ <> 0 Then
                         Dim number3TT As Decimal = 0
                         Dim b3Tod As Boolean = False
                         Dim digit1 As String = number3(0)
