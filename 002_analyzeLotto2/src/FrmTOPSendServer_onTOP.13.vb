@@ -38,7 +38,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                     ' 0 to 999 in order, and each total column must hold text CDec can read.
                     Me.L3down.Items(CInt(number)).SubItems(1).Text = CDec(Me.L3down.Items(CInt(number)).SubItems(1).Text) + inP1
                 End If
-                If ds.Tables("history").Rows(counter)("Youget").ToString = "โต๊ด" And inP2 <> Decimal.Zero Then
+                If IsNumeric(number) And ds.Tables("history").Rows(counter)("Youget").ToString = "โต๊ด" And inP2 <> Decimal.Zero Then
                     Dim NumBig As Decimal = 0
                     Dim chk As Boolean = False
                     Dim Num1 = CStr(number(0))
@@ -81,7 +81,7 @@ Partial Public Class FrmTOPSendServer_onTOP
                         Me.L3down.Items(CInt(arr(i))).SubItems(1).Text = CDec(Me.L3down.Items(CInt(arr(i))).SubItems(1).Text) + inP2
                     Next
                 End If
-                If ds.Tables("history").Rows(counter)("Youget").ToString = "ถูกล่าง" And inP2 <> Decimal.Zero Then
+                If IsNumeric(number) And ds.Tables("history").Rows(counter)("Youget").ToString = "ถูกล่าง" And inP2 <> Decimal.Zero Then
                     Me.L3down.Items(CInt(number)).SubItems(1).Text = CDec(Me.L3down.Items(CInt(number)).SubItems(1).Text) + inP2
                 End If
             End If
