@@ -37,7 +37,7 @@ Partial Public Class FrmTOP_OLD_UN
                 End If
                 ' For type "บน", Shoot goes to the other orderings of the digits. It does not go
                 ' to the bet's own number.
-                If ds.Tables(localTemp).Rows(i).Item(temp_type).ToString = "บน" And Shoot <> 0 Then
+                If IsNumeric(val3) And ds.Tables(localTemp).Rows(i).Item(temp_type).ToString = "บน" And Shoot <> 0 Then
 
                     Dim total4 As Decimal = 0
                     Dim chk1 As Boolean = False
@@ -83,7 +83,7 @@ Partial Public Class FrmTOP_OLD_UN
                         End If
                     Next
                 End If
-                If ds.Tables(localTemp).Rows(i).Item(temp_type).ToString = "เลขกลับ" And Shoot <> 0 Then
+                If IsNumeric(val3) And ds.Tables(localTemp).Rows(i).Item(temp_type).ToString = "เลขกลับ" And Shoot <> 0 Then
                     L3down.Items(CInt(val3)).SubItems(1).Text = CType(L3down.Items(CInt(val3)).SubItems(1).Text, Decimal) + Shoot
                 End If
             End If
