@@ -33,7 +33,7 @@ Partial Public Class FrmTOP_OLD
                     ' Rows marked from7 never add their run here, only their bet further down.
                     L3down.Items(CInt(aa)).SubItems(1).Text = Decimal.Add(L3down.Items(CInt(aa)).SubItems(1).Text, sum1)
                 End If
-                If ds.Tables("data_in_date").Rows(i).Item("spic").ToString = "from8" And Not (sum2 = 0) Then
+                If IsNumeric(aa) And ds.Tables("data_in_date").Rows(i).Item("spic").ToString = "from8" And Not (sum2 = 0) Then
                     'ถ้าโพยอ่าน แยกแล้ว เฉพาะ บน'3'
                     Dim head As Decimal = 0
                     Dim num1 As String = aa.Chars(0)
@@ -76,7 +76,7 @@ Partial Public Class FrmTOP_OLD
                         End If
                     Next
                 End If
-                If ds.Tables("data_in_date").Rows(i).Item("spic").ToString = "from7" And Not (sum2 = 0) Then
+                If IsNumeric(aa) And ds.Tables("data_in_date").Rows(i).Item("spic").ToString = "from7" And Not (sum2 = 0) Then
                     'ถ้าเลขโต๊ดเป็น 4 โต๊ด แต่ ต้องการหาบน'3' เท่านั้น และ โพยอ่านแล้ว ไม่แยก
                     L3down.Items(CInt(aa)).SubItems(1).Text = Decimal.Add(L3down.Items(CInt(aa)).SubItems(1).Text, sum2)
                 End If
