@@ -34,7 +34,7 @@ Partial Public Class FrmTOP
                         ' already hold a number, such as "0".
                         L3down.Items(CInt(num)).SubItems(1).Text += amt1
                     End If
-                    If .Tables(0).Rows(i).Item(5).ToString = "แต๊ก8 เบิ้ล" And Not amt2 = 0 Then
+                    If IsNumeric(num) And .Tables(0).Rows(i).Item(5).ToString = "แต๊ก8 เบิ้ล" And Not amt2 = 0 Then
                         Dim Index As Decimal = 0
                         Dim bol_Match As Boolean = False
                         Dim num_text1 As String = num.Chars(0)
@@ -78,7 +78,7 @@ Partial Public Class FrmTOP
                     End If
                     ' A "กลับเบิ้ล" row posts its floating amount to the bet number itself in
                     ' place of its straight amount.
-                    If .Tables(0).Rows(i).Item(5).ToString = "กลับเบิ้ล" And Not amt2 = 0 Then
+                    If IsNumeric(num) And .Tables(0).Rows(i).Item(5).ToString = "กลับเบิ้ล" And Not amt2 = 0 Then
                         L3down.Items(CInt(num)).SubItems(1).Text += amt2
                     End If
                 End If
