@@ -36,7 +36,7 @@ Partial Public Class FrmTOPcustPAGE
                 If IsNumeric(ds.Tables(mydata).Rows(e)(DBNumData)) And ds.Tables(mydata).Rows(e)("huaythai").ToString <> "คคค" Then
                     L3down.Items(CInt(strNum)).SubItems(1).Text = CDec(L3down.Items(CInt(strNum)).SubItems(1).Text) + toTo
                 End If
-                If ds.Tables(mydata).Rows(e)("huaythai").ToString = "คตค" And toTod <> 0 Then
+                If IsNumeric(strNum) And ds.Tables(mydata).Rows(e)("huaythai").ToString = "คตค" And toTod <> 0 Then
                     Dim Num3 As String = CStr(strNum(0))
                     Dim Num2 As String = CStr(strNum(1))
                     Dim Num1 As String = CStr(strNum(2))
@@ -78,7 +78,7 @@ Partial Public Class FrmTOPcustPAGE
                         End If
                     Next
                 End If
-                If ds.Tables(mydata).Rows(e)("huaythai").ToString = "คคค" And toTod <> 0 Then
+                If IsNumeric(strNum) And ds.Tables(mydata).Rows(e)("huaythai").ToString = "คคค" And toTod <> 0 Then
                     L3down.Items(CInt(strNum)).SubItems(1).Text = CDec(L3down.Items(CInt(strNum)).SubItems(1).Text) + toTod
                 End If
             End If
