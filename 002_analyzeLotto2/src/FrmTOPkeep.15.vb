@@ -37,7 +37,7 @@ Partial Public Class FrmTOPkeep
                             'อั้น 10 ไม่นับ
                             L3down.Items(CInt(num)).SubItems(1).Text = CDec(L3down.Items(CInt(num)).SubItems(1).Text) + b_aunloy
                         End If
-                        If .Tables(_setting).Rows(i).Item("F_unit").ToString = _loyrrate And b_pak <> 0 Then
+                        If IsNumeric(num) And .Tables(_setting).Rows(i).Item("F_unit").ToString = _loyrrate And b_pak <> 0 Then
                             Dim TEMP As Decimal = 0
                             Dim b_check As Boolean = False
                             Dim digit1 As String = num(0)
@@ -92,7 +92,7 @@ Partial Public Class FrmTOPkeep
                         End If
                         ' With the _words unit, F_PAK goes to the number itself instead of to its
                         ' orderings.
-                        If .Tables(_setting).Rows(i).Item("F_unit").ToString = _words And b_pak <> 0 Then
+                        If IsNumeric(num) And .Tables(_setting).Rows(i).Item("F_unit").ToString = _words And b_pak <> 0 Then
                             L3down.Items(CInt(num)).SubItems(1).Text = CDec(L3down.Items(CInt(num)).SubItems(1).Text) + b_pak
                         End If
                     End If
