@@ -46,7 +46,7 @@ Partial Public Class FrmTOPwinSend
                 L3down.Items(CInt(num)).SubItems(1).Text = CDec(L3down.Items(CInt(num)).SubItems(1).Text) + pay3U
             End If
 
-            If dataset.Tables(LottoSingleChildName).Rows(j)(FieldDescType).ToString() = desc_3t And pay3T <> 0 Then
+            If IsNumeric(num) And dataset.Tables(LottoSingleChildName).Rows(j)(FieldDescType).ToString() = desc_3t And pay3T <> 0 Then
                 'add tote
                 Dim sumpaytote As Decimal = 0
                 Dim IsHiTote As Boolean = False
@@ -94,7 +94,7 @@ Partial Public Class FrmTOPwinSend
 
             ' For desc_3u rows the 3t amount goes on the number itself, in addition to pay3U added
             ' above.
-            If dataset.Tables(LottoSingleChildName).Rows(j)(FieldDescType).ToString() = desc_3u And pay3T <> 0 Then
+            If IsNumeric(num) And dataset.Tables(LottoSingleChildName).Rows(j)(FieldDescType).ToString() = desc_3u And pay3T <> 0 Then
                 L3down.Items(CInt(num)).SubItems(1).Text = CDec(L3down.Items(CInt(num)).SubItems(1).Text) + pay3T
             End If
 
