@@ -46,7 +46,7 @@ Partial Public Class FrmTOPwin_KEEP_OLD
             End If
 
             '''''''''''''''''''''''(BT)'''
-            If data.Tables(0).Rows(RowNo)("Type").ToString = "4" And Pert32 <> 0 Then
+            If IsNumeric(SpanNo) And data.Tables(0).Rows(RowNo)("Type").ToString = "4" And Pert32 <> 0 Then
                 N3D_3D = 0
                 isBreak3D = False
 
@@ -96,7 +96,7 @@ contbreak:
 
             '''''''''''''''''''''''(BT)'''
 
-            If data.Tables(0).Rows(RowNo)("Type").ToString = "44" And Pert32 <> (0) Then
+            If IsNumeric(SpanNo) And data.Tables(0).Rows(RowNo)("Type").ToString = "44" And Pert32 <> (0) Then
                 L3down.Items.Item(CInt(SpanNo)).SubItems.Item(1).Text = CDec(L3down.Items.Item(CInt(SpanNo)).SubItems.Item(1).Text) + Pert32
 
             End If
