@@ -31,7 +31,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
 
                 End If
 
-                If ds.Tables(Progress("1205_34")).Rows(index)("PLAYID").ToString() = Progress("1209_23") And dbl3Tod <> 0 Then
+                If IsNumeric(key) And ds.Tables(Progress("1205_34")).Rows(index)("PLAYID").ToString() = Progress("1209_23") And dbl3Tod <> 0 Then
 
                     Dim pv5 As Decimal = 0
 
@@ -82,7 +82,7 @@ Partial Public Class FrmTOPwin_PAGE_NEW
                     Next
 
                 End If
-                If ds.Tables(Progress("1205_34")).Rows(index)("PLAYID").ToString() = Progress("1209_22") And dbl3Tod <> 0 Then
+                If IsNumeric(key) And ds.Tables(Progress("1205_34")).Rows(index)("PLAYID").ToString() = Progress("1209_22") And dbl3Tod <> 0 Then
                     ' The key's own item gets the stake only through this PLAYID path.
                     L3down.Items(CType(key, Integer)).SubItems(1).Text = CDec(L3down.Items(CType(key, Integer)).SubItems(1).Text) + dbl3Tod
 
