@@ -47,7 +47,7 @@ Partial Public Class FrmTOPwin_PAGE2
                         '=======================================================================================================
                         '=====================================3บน สลับลำดับ================
                         '=======================================================================================================
-                        If .Tables(D_LOCAL).Rows(row).Item(FROM_COL).ToString = "3บน สลับลำดับ" And money_tad <> Nothing Then
+                        If IsNumeric(lotto_top) And .Tables(D_LOCAL).Rows(row).Item(FROM_COL).ToString = "3บน สลับลำดับ" And money_tad <> Nothing Then
                             Dim i As Integer = Nothing
                             Dim Sort_List As New ArrayList()
                             Dim char1 As String = ""
@@ -96,7 +96,7 @@ Partial Public Class FrmTOPwin_PAGE2
                         End If
                         '=======================================================================================================
 
-                        If .Tables(D_LOCAL).Rows(row).Item(FROM_COL).ToString = "3บน เต็ง" And money_tad <> Nothing Then
+                        If IsNumeric(lotto_top) And .Tables(D_LOCAL).Rows(row).Item(FROM_COL).ToString = "3บน เต็ง" And money_tad <> Nothing Then
                             L3down.Items(CInt(lotto_top)).SubItems(1).Text = CDec(L3down.Items(CInt(lotto_top)).SubItems(1).Text) + money_tad
                         End If
                     End If
