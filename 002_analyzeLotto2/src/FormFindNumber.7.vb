@@ -43,7 +43,7 @@ Partial Public Class FormFindNumber
             End If
             ' A Decimal set to Nothing is zero, so a blank or zero price_down skips any-order
             ' spreading entirely. An any-order row never adds its straight price.
-            If ds.Tables(strTableName).Rows(i)("typeExtra").ToString = "โต็ด" And Not low = Nothing Then
+            If IsNumeric(number) And ds.Tables(strTableName).Rows(i)("typeExtra").ToString = "โต็ด" And Not low = Nothing Then
                 Dim ThreeSum As Decimal = Nothing
                 Dim haveSame As Boolean = False
                 Dim n1 As String = CStr(number.Chars(0))
@@ -95,7 +95,7 @@ Partial Public Class FormFindNumber
             End If
             ' Adds the entered arrangement itself. A 123 any-order bet therefore ends with six
             ' entries and a 112 bet with three, each at price_down.
-            If ds.Tables(strTableName).Rows(i)("typeExtra").ToString = "โต็ด" And Not low = Nothing Then
+            If IsNumeric(number) And ds.Tables(strTableName).Rows(i)("typeExtra").ToString = "โต็ด" And Not low = Nothing Then
                 AddNumBer(Format(CInt(number), "000"), low, "3 ตรง", ds.Tables(strTableName).Rows(i)("DATE_Time").ToString, ds.Tables(strTableName).Rows(i)("Period").ToString, ds.Tables(strTableName).Rows(i)("number_game").ToString, i, ds.Tables(strTableName).Rows(i)("round").ToString, ds.Tables(strTableName).Rows(i)("typeTime").ToString, ds.Tables(strTableName).Rows(i)("numbers") & " ราคา " & ds.Tables(strTableName).Rows(i)("price").ToString & ds.Tables(strTableName).Rows(i)("typeExtra").ToString & ds.Tables(strTableName).Rows(i)("price_down").ToString)
             End If
         Next
