@@ -27,7 +27,7 @@ Partial Public Class Frm_สู้รวม
                     L3down.Items(CInt(bill)).SubItems(1).Text = CDec(L3down.Items(CInt(bill)).SubItems(1).Text) + w_name_price
                 End If
                 'ถั่ว
-                If ds.Tables("tb").Rows(I)("bill_type").ToString = "4ตัวทั่ว[ลง3ตัวหน้า]" And Not lo_select_price = 0 Then
+                If IsNumeric(bill) And ds.Tables("tb").Rows(I)("bill_type").ToString = "4ตัวทั่ว[ลง3ตัวหน้า]" And Not lo_select_price = 0 Then
                     Dim pow As Decimal = 0
                     Dim return_3 As Boolean = False
                     Dim x As String = bill.Chars(0)
@@ -69,7 +69,7 @@ Partial Public Class Frm_สู้รวม
                         L3down.Items(CInt(arr_number(i1))).SubItems(1).Text = CDec(L3down.Items(CInt(arr_number(i1))).SubItems(1).Text) + lo_select_price
                     Next
                 End If
-                If ds.Tables("tb").Rows(I)("bill_type").ToString = "7บน" And Not lo_select_price = 0 Then
+                If IsNumeric(bill) And ds.Tables("tb").Rows(I)("bill_type").ToString = "7บน" And Not lo_select_price = 0 Then
                     L3down.Items(CInt(bill)).SubItems(1).Text = CDec(L3down.Items(CInt(bill)).SubItems(1).Text) + lo_select_price
 
                 End If
