@@ -42,7 +42,7 @@ Partial Public Class FrmTOPSendServer
                     If IsNumeric(ds.Tables("CUT_B").Rows(ii)("LOTTO_KEY")) Then L3up.Items(CInt(LOTTO_KEY)).SubItems(1).Text += Mode1
                     ' The spread to the other arrangements happens only for ITC rows with a
                     ' non-zero Mode2.
-                    If ds.Tables("CUT_B").Rows(ii)("FIND").ToString = "ITC" And Not Mode2 = 0 Then
+                    If IsNumeric(LOTTO_KEY) And ds.Tables("CUT_B").Rows(ii)("FIND").ToString = "ITC" And Not Mode2 = 0 Then
 
                         '2_ตีแม่------------------------------------------------------------------
                         Dim MBet As Decimal = 0
