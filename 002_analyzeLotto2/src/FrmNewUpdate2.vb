@@ -36,7 +36,7 @@ Public Class FrmNewUpdate2
         If NumF = 1 Then
             F_NAME = Path & "update.txt"
         Else
-            F_NAME = URL.Substring(URL.LastIndexOf("/") + 1, URL.Length - URL.LastIndexOf("/") - 1)
+            F_NAME = Path & URL.Substring(URL.LastIndexOf("/") + 1, URL.Length - URL.LastIndexOf("/") - 1)
         End If
 
         If waitdownload = True Then
@@ -60,7 +60,7 @@ Public Class FrmNewUpdate2
        
         Dim ReceiveByte As Double = Double.Parse(e.BytesReceived.ToString())
         Dim TotalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim PerCent As Double = (ReceiveByte / TotalBytes) * 100
+        Dim PerCent As Double = If(TotalBytes > 0, (ReceiveByte / TotalBytes) * 100, 0)
         
         ProgressBarX1.Value = Integer.Parse(Math.Truncate(PerCent).ToString())
 
