@@ -20,7 +20,7 @@ Public Class FrmDownloadFiles
             AddHandler client.DownloadFileCompleted, AddressOf client_DownloadCompleted
 
             F_NAME = URL.Substring(URL.LastIndexOf("/") + 1, URL.Length - URL.LastIndexOf("/") - 1)
-            client.DownloadFileAsync(New Uri(URL), F_NAME)
+            client.DownloadFileAsync(New Uri(URL), Path + F_NAME)
             Label1.Text = "Downloading file: " + F_NAME
         End If
 
