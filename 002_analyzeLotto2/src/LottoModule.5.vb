@@ -232,8 +232,7 @@ Partial Module LottoModule
             If StopThread = True Then Exit Do
             ' Copying and then blanking SOUND_CHAR makes each request play once. Requests written
             ' faster than one pass overwrite each other, so only the latest is heard.
-            Dim str As String = SOUND_CHAR
-            SOUND_CHAR = ""
+            Dim str As String = Threading.Interlocked.Exchange(Of String)(SOUND_CHAR, "")
             counter = counter + 1
             If str <> "" Then
                 If str = "0" Then

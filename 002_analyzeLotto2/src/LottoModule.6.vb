@@ -44,8 +44,7 @@ Partial Module LottoModule
 
             ' Only the latest key is read each cycle; keys written between cycles overwrite each
             ' other, and clearing it makes each request play once.
-            EVAL_CHAR = SOUND_CHAR
-            SOUND_CHAR = ""
+            EVAL_CHAR = Threading.Interlocked.Exchange(Of String)(SOUND_CHAR, "")
 
             value += 1
 
