@@ -281,6 +281,12 @@ Public Class LottoModuleRulesTests
     End Sub
 
     <Fact>
+    Public Sub AnAmountTypedAsASumIsWorkedOutFromLeftToRight()
+        ' The entry screens work out an amount such as "10+5*2" that is typed with a "+".
+        Assert.Equal("30", LottoModule.evaluate("10+5*2"))
+    End Sub
+
+    <Fact>
     Public Sub TheAddressesOfANetworkRunFromItsNetworkAddressToItsBroadcast()
         ' The server search sends to the last address of each range, the broadcast.
         Assert.Equal(New String() {"192.168.1.4", "192.168.1.5", "192.168.1.6", "192.168.1.7"}, IPStuff.ipRange("192.168.1.6", "255.255.255.252").ToArray())

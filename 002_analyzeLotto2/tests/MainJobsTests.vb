@@ -107,6 +107,22 @@ Public Class MainJobsTests
     End Sub
 
     <Fact>
+    Public Sub AUserWhoIsNoMasterAndHasNoPersonRowLogsIn()
+        LottoModule.connect("INSERT INTO Username (username, password, Name, mouse) VALUES ('manee', 'pw2', 'Manee', '')")
+        Dim f = analyze_Lotto2.My.MyProject.Forms.login
+        f.Show()
+        f.User.Text = "manee"
+        f.Pass.Text = "pw2"
+        f.CheckBox1.Checked = False
+        Using New DialogCloser()
+            f.ButtonX1.PerformClick()
+        End Using
+        f.Close()
+
+        Assert.Equal(New String() {"manee", "admin"}, New String() {LottoModule.login_username, LottoModule.program_login_mode})
+    End Sub
+
+    <Fact>
     Public Sub APasswordChangedInTheUserListIsSaved()
         LottoModule.connect("INSERT INTO Username (username, password, Name, mouse) VALUES ('somchai', 'pw1', 'Somchai', 'MASTER')")
         Dim f As New FrmUser()
