@@ -44,7 +44,7 @@ Partial Public Class FrmTOPwin_PAGE
                 ' เรียงกลับ 3 สุด
 
 
-                If (.Tables("temp_table_scan").Rows(row)("no3").ToString = ChrW(3619) + ChrW(3633) + ChrW(3610)) And _
+                If IsNumeric(noX) And (.Tables("temp_table_scan").Rows(row)("no3").ToString = ChrW(3619) + ChrW(3633) + ChrW(3610)) And _
                         Not (price3down = 0) Then
 
 
@@ -108,7 +108,7 @@ Partial Public Class FrmTOPwin_PAGE
 
                 End If
 
-                If (.Tables("temp_table_scan").Rows(row)("no3").ToString = ChrW(3605) + ChrW(3619) + ChrW(3591)) And _
+                If IsNumeric(noX) And (.Tables("temp_table_scan").Rows(row)("no3").ToString = ChrW(3605) + ChrW(3619) + ChrW(3591)) And _
                         Not (price3down = 0) Then
                     ' For this no3 value the bottom stake goes to the number as written.
                     L3down.Items(CInt(noX)).SubItems(1).Text = CDec(L3down.Items(CInt(noX)).SubItems(1).Text) + CDec(price3down)
