@@ -29,7 +29,7 @@ Partial Public Class FrmTOPwin_CUST
                 ' is not added here.
                 If IsNumeric(d.Tables("listTOPwinCUST").Rows(i1)("NoNum")) And d.Tables("listTOPwinCUST").Rows(i1)("TypeBuy").ToString <> "7P" Then L3down.Items(CInt(i)).SubItems(1).Text = CDec(L3down.Items(CInt(i)).SubItems(1).Text) + m_down   ' กดตัวแดง
 
-                If d.Tables("listTOPwinCUST").Rows(i1)("TypeBuy").ToString = "7A" And m_tod <> 0 Then
+                If IsNumeric(d.Tables("listTOPwinCUST").Rows(i1)("NoNum")) And d.Tables("listTOPwinCUST").Rows(i1)("TypeBuy").ToString = "7A" And m_tod <> 0 Then
                     '  the only one
                     Dim x As Decimal = 0
                     Dim isx3 As Boolean = False
@@ -75,7 +75,7 @@ Partial Public Class FrmTOPwin_CUST
                     Next
                 End If
 
-                If d.Tables("listTOPwinCUST").Rows(i1)("TypeBuy").ToString = "7P" And m_tod <> 0 Then
+                If IsNumeric(d.Tables("listTOPwinCUST").Rows(i1)("NoNum")) And d.Tables("listTOPwinCUST").Rows(i1)("TypeBuy").ToString = "7P" And m_tod <> 0 Then
                     L3down.Items(CInt(i)).SubItems(1).Text = CDec(L3down.Items(CInt(i)).SubItems(1).Text) + m_tod   ' กดตัวดำ( on 3 ตัว)
                 End If
 
