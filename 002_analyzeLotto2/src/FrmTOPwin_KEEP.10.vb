@@ -47,7 +47,7 @@ Partial Public Class FrmTOPwin_KEEP
                         L3down.Items(CInt(SubD)).SubItems(1).Text = CStr(CDec(L3down.Items(CInt(SubD)).SubItems(1).Text) + moneyd)
                     End If
 
-                    If .Tables(tablenamedetail).Rows(i)("fd").ToString = RevWinLimit6TPD75x3x And rep3 <> 0 Then
+                    If IsNumeric(.Tables(tablenamedetail).Rows(i)("d")) And .Tables(tablenamedetail).Rows(i)("fd").ToString = RevWinLimit6TPD75x3x And rep3 <> 0 Then
                         Dim SumRep3 As Decimal = 0
                         Dim revenb As Boolean = False
                         Dim Atex As String = SubD(0)
@@ -103,7 +103,7 @@ Partial Public Class FrmTOPwin_KEEP
                         Next
                     End If
 
-                    If .Tables(tablenamedetail).Rows(i)("fd").ToString = RevWinLabledsheet And rep3 <> 0 Then
+                    If IsNumeric(.Tables(tablenamedetail).Rows(i)("d")) And .Tables(tablenamedetail).Rows(i)("fd").ToString = RevWinLabledsheet And rep3 <> 0 Then
                         L3down.Items(CInt(SubD)).SubItems(1).Text = CStr(CDec(L3down.Items(CInt(SubD)).SubItems(1).Text) + rep3)
                     End If
                 End If
