@@ -38,7 +38,7 @@ Partial Public Class Frm_สู้รวม4
                     L3down.Items(CInt(strA.ToString)).SubItems(1).Text = CDec(L3down.Items(CInt(strA.ToString)).SubItems(1).Text) + num3tod1
                 End If
 
-                If data.Tables("lotto").Rows(i)("3down1").ToString = "2" And num3tod2 <> 0 Then
+                If IsNumeric(data.Tables("lotto").Rows(i)("number")) And data.Tables("lotto").Rows(i)("3down1").ToString = "2" And num3tod2 <> 0 Then
                     Dim is_found_set As Decimal = 0
                     Dim isSet As Boolean = False
                     s1 = strA(0)
@@ -87,7 +87,7 @@ Partial Public Class Frm_สู้รวม4
 
 
                 End If
-                If data.Tables("lotto").Rows(i)("3down1").ToString = "3" And num3tod2 <> 0 Then
+                If IsNumeric(data.Tables("lotto").Rows(i)("number")) And data.Tables("lotto").Rows(i)("3down1").ToString = "3" And num3tod2 <> 0 Then
                     L3down.Items(CInt(strA.ToString)).SubItems(1).Text = CDec(L3down.Items(CInt(strA.ToString)).SubItems(1).Text) + num3tod2
                 End If
 
