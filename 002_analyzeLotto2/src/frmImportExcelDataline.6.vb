@@ -6,8 +6,8 @@ Partial Public Class frmImportExcelDataline
     Inherits DevComponents.DotNetBar.Office2007Form
 
     ''' <summary>
-    ''' Returns an empty string when the entry is accepted, otherwise a Thai message; some messages
-    ''' are returned after bets have already been recorded.
+    ''' Returns an empty string when the entry is accepted, otherwise a Thai message; a rejected
+    ''' entry records no bet.
     ''' </summary>
     Public Function Add_DOWN(ByVal text As String) As String
 
@@ -202,32 +202,27 @@ Partial Public Class frmImportExcelDataline
 
         If a = True Then ' case ล่าง
 
-            ' Bets are recorded before this check, so the message is returned after Add_NUMBER has
-            ' already run for every variant.
-            For i As Integer = 0 To i_type.Count - 1
-                Add_NUMBER(CStr(i_type(i)), str2, "ล่าง")
-            Next
             If (str3 <> "") Then
                 Return ("กรณีหมายเลขเป็นประเภท !!! ถ้าระบุล่าง จะไม่สามารถระบุสรุปได้")
             End If
+            For i As Integer = 0 To i_type.Count - 1
+                Add_NUMBER(CStr(i_type(i)), str2, "ล่าง")
+            Next
 
 
         Else
-            ' The plain number is recorded before any of the checks below, so a rejected second
-            ' amount still leaves this bet stored.
-            Add_NUMBER(str1, str2, "ล่าง")
             If (str3 <> "") And (str1.Length = 1) Then
                 Return ("กรณีหมายเลขเลข 1 ตัว  จะต้องเป็นประเภท !!! ถ้าระบุสรุป ต้องระบุเป็นล่างด้วย")
             End If
+            If (str3 <> "") And (str1.Length = 3) Then
+                Return ("กรณีหมายเลข 3 ตัว จะต้องมีเพียง ล่าง แม่ หรือ บน  เท่านั้น และไม่สามารถบอกสรุปได้ ")
+            End If
+            Add_NUMBER(str1, str2, "ล่าง")
 
             If (str3 <> "") And (str1.Length = 2) Then
                 ' The second amount goes on the reversed number, e.g. "12+50-30" stores 12 at 50
                 ' and 21 at 30.
                 Add_NUMBER(CStr(str1(1)) + CStr(str1(0)), str3, "ล่าง")
-            End If
-
-            If (str3 <> "") And (str1.Length = 3) Then
-                Return ("กรณีหมายเลข 3 ตัว จะต้องมีเพียง ล่าง แม่ หรือ บน  เท่านั้น และไม่สามารถบอกสรุปได้ ")
             End If
 
 
