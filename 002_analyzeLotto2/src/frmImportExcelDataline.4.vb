@@ -69,7 +69,7 @@ Partial Public Class frmImportExcelDataline
             If คน1.Length > 3 Then ' จะชื่อหรือ เลข เกิน 3 ตัว
                 ผล = "เลขมากกว่า 3 ตัว"
                 Return ผล
-            ElseIf Not IsNumeric(คน1) Then   ' เป็นตัวอักษร
+            ElseIf Not IsNumeric(คน1) OrElse คน1 Like "*[!0-9]*" Then   ' เป็นตัวอักษร
                 ผล = "เลขที่ 1 เป็นตัวอักษร"
                 Return ผล
             End If

@@ -39,7 +39,7 @@ Partial Public Class frmImportExcelDataline
                 Exit For
             End If
         Next
-        If IsNumeric(num) = False Then
+        If IsNumeric(num) = False OrElse num Like "*[!0-9]*" Then
             Return "ข้อมูลด้านหน้าเครื่องหมาย '-' ไม่ถูกต้อง !!!"
         End If
         If num.Length > 10 Then
