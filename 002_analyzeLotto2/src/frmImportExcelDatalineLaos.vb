@@ -270,11 +270,8 @@ Public Class frmImportExcelDatalineLaos
 
         Return out
     End Function
-    ''' <summary>
-    ''' Sum1 is an Integer, so each Decimal addition is narrowed back to a whole number.
-    ''' </summary>
     Sub SumAll(ByVal CountOK As Integer, ByVal CountErr As Integer)
-        Dim Sum1 As Integer = 0
+        Dim Sum1 As Decimal = 0
 
         For A1 As Integer = 0 To ListView1.Items.Count - 1
             ' .Text mean Baht
