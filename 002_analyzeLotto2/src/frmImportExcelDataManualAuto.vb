@@ -486,7 +486,7 @@ Public Class frmImportExcelDataManualAuto
     ''' </summary>
     Sub SumAll()
 
-        Dim All As Integer = 0
+        Dim All As Decimal = 0
 
         For i As Integer = 0 To ListView1.Items.Count - 1
             If Not ListView1.Items(i).ForeColor = Color.Red Then
