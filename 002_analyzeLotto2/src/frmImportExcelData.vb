@@ -212,7 +212,8 @@ Public Class frmImportExcelData
         Dim xls As New Microsoft.Office.Interop.Excel.Application
         Dim sheet As Microsoft.Office.Interop.Excel.Worksheet
         Try
-            ' A failed open is retried once; a second failure is not caught.
+        Try
+            ' A failed open is retried once; a second failure goes to the outer handler.
             xls.Workbooks.Open(Me.TextBoxX1.Text)
         Catch ex As Exception
             xls.Workbooks.Open(Me.TextBoxX1.Text)
@@ -286,6 +287,12 @@ Public Class frmImportExcelData
             Application.DoEvents()
         End While
         If CheckBox1.Checked = True Then Me.ListView1.EndUpdate()
+        Catch
+            xls.Quit()
+            Me.PanelEx2.Visible = False
+            My.Forms.frmMain1.Cursor = Cursors.Default
+            Throw
+        End Try
 
 
         xls.Quit()
