@@ -73,6 +73,20 @@ Public Class ImportExcelDataTests
         Assert.Empty(Rows("SELECT * FROM lotto"))
     End Sub
 
+    <Fact>
+    Public Sub AShortLineEndsNoImportAndTheNextOpeningOffersTheFileAgain()
+        LottoModule.รหัสบุคคลแสดง = "รวม"
+        Dim f = Imported("1,comp1,id1,บน,12,50,somchai,2026-12-14,T1,note,T1,y1,c1", "1,comp2")
+
+        Assert.Equal("comp1", f.ListView1.Items(0).Text)
+        Assert.False(f.PanelEx2.Visible)
+        f.Close()
+        Using again As New frmImportExcelData()
+            again.Show()
+            Assert.Equal(IO.Path.Combine(folder.Name, "bets.txt"), again.Log1.Text)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -379,6 +393,12 @@ Public Class FrmImportExcelDatalineTests
                 Assert.True(f.ISOK)
                 Assert.Equal(New String() {"12|50|บน|C1|1", "345|20|โต๊ด|C1|1", "7|10|ล่าง|C1|1"},
                              LottoModule.connect("SELECT * FROM LOTTO_SELL ORDER BY Id").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("NUMBER") & "|" & r("PRICE") & "|" & r("BET_TYPE") & "|" & r("COMPUTER_NAME_CUSTOMER") & "|" & r("PAGE")).ToArray())
+
+                ' In list mode the total keeps a half baht stake.
+                f.CheckBox1.Checked = True
+                f.RichTextBox1.Text = "12*2.5" & vbLf & "34*10"
+                f.ButtonX1.PerformClick()
+                Assert.Equal("ยอดรวม 12.5 บาท", f.Label6.Text)
             End Using
         Finally
             LottoModule.รหัสบุคคลแสดง = shown
