@@ -73,27 +73,14 @@ Public Class FrmTOPSendServerTests
 
     <Fact>
     Public Sub TheThreeDownTallySpreadsAnAnyOrderBetAndPassesOverANumberWithALetter()
-        ' The entries as the screen reads them from data_local, which has no table of that name of
-        ' its own. The table stays; its rows go after the test.
-        Dim table = LottoModule.data_local.Tables("tb")
-        If table Is Nothing Then
-            table = LottoModule.data_local.Tables.Add("tb")
-            For Each column In {"COLUM4", "COLUM5", "COLUM6", "TYPES", "TYPES_sub"}
-                table.Columns.Add(column)
-            Next
-        End If
-        table.Rows.Add("12X", "", "10", "", "บน/ล่าง")
-        table.Rows.Add("123", "", "10", "", "บน/ล่าง")
-        Try
+        Using New LocalEntries("tb", {"COLUM4", "COLUM5", "COLUM6", "TYPES", "TYPES_sub"}, {"12X", "", "10", "", "บน/ล่าง"}, {"123", "", "10", "", "บน/ล่าง"})
             Using frm As New FrmTOPSendServer
                 frm.Run()
                 frm.Load3Down()
 
                 Assert.Equal({"10", "10", "10"}, {frm.L3down.Items(123).SubItems(1).Text, frm.L3down.Items(321).SubItems(1).Text, frm.L3down.Items(231).SubItems(1).Text})
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
 End Class
@@ -154,18 +141,7 @@ Public Class FrmTOPSendTests
 
     <Fact>
     Public Sub TheTwoDownTallyTakesABlankSecondAmountOfADeletedTopRowAsNothing()
-        ' The entries as the screen reads them from data_local, which has no table of that name of
-        ' its own. The table stays; its rows go after the test.
-        Dim table = LottoModule.data_local.Tables("LOTTO")
-        If table Is Nothing OrElse table.TableName <> "LOTTO" Then
-            table = LottoModule.data_local.Tables.Add("LOTTO")
-            For Each column In {"Number", "SendNum1", "SendNum2", "ColName", "Other"}
-                table.Columns.Add(column)
-            Next
-        End If
-        table.Rows.Add("12", "50", Nothing, "Top", "Delete")
-        table.Rows.Add("34", "50", "20", "2Up", "")
-        Try
+        Using New LocalEntries("LOTTO", {"Number", "SendNum1", "SendNum2", "ColName", "Other"}, {"12", "50", Nothing, "Top", "Delete"}, {"34", "50", "20", "2Up", ""})
             Using frm As New FrmTOPSend
                 frm.Run()
                 frm.Load2Down()
@@ -174,9 +150,7 @@ Public Class FrmTOPSendTests
                 Dim amount = Function(number As String) frm.L2down.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
                 Assert.Equal({"1", "51", "21"}, {amount("12"), amount("34"), amount("43")})
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
     <Fact>

@@ -6,21 +6,9 @@ Imports analyze_Lotto2
 ''' </summary>
 Public Class TallyScreensTests
 
-    ' The entries of the period, as the three-digit screens read them from data_local, which has no
-    ' table of that name of its own. The table stays (taking a table out of data_local unsets its
-    ' typed tables); its rows go after each test.
-    Private Shared Function H1(ByVal ParamArray rows As String()()) As DataTable
-        Dim table = data_local.Tables("H1")
-        If table Is Nothing Then
-            table = data_local.Tables.Add("H1")
-            For Each column In {"num", "pay", "pay_10334", "num_rate", "num_mode_2"}
-                table.Columns.Add(column)
-            Next
-        End If
-        For Each row In rows
-            table.Rows.Add(row)
-        Next
-        Return table
+    ' The entries of the period, as the three-digit screens read them from data_local.
+    Private Shared Function H1(ByVal ParamArray rows As String()()) As LocalEntries
+        Return New LocalEntries("H1", {"num", "pay", "pay_10334", "num_rate", "num_mode_2"}, rows)
     End Function
 
     <Fact>
@@ -47,8 +35,7 @@ Public Class TallyScreensTests
 
     <Fact>
     Public Sub TheFrontThreeDigitTilesAddTheirNumbersAndPassOverTwoDigitOnes()
-        Dim entries = H1({"123", "50", "", "สอง", ""}, {"12", "20", "", "สอง", ""}, {"12345", "30", "", "สอง", ""})
-        Try
+        Using H1({"123", "50", "", "สอง", ""}, {"12", "20", "", "สอง", ""}, {"12345", "30", "", "สอง", ""})
             Using f As New Frm3Front()
                 f.ยอดรวม()
 
@@ -57,15 +44,12 @@ Public Class TallyScreensTests
                 Assert.Equal("0", list.Items(12).SubItems(2).Text)
                 Assert.Equal("80", f.Tnet.Text)
             End Using
-        Finally
-            entries.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheFrontExportCountsTheRateFPairsAndTheirReversesAndPassesOverThreeDigitNumbers()
-        Dim entries = H1({"37", "40", "10", "F", ""}, {"456", "30", "", "F", ""})
-        Try
+        Using H1({"37", "40", "10", "F", ""}, {"456", "30", "", "F", ""})
             Using f As New Frm3Front()
                 f.ยอดส่งออก()
 
@@ -73,9 +57,7 @@ Public Class TallyScreensTests
                 Assert.Equal({"40", "10"}, {list.Items(37).SubItems(2).Text, list.Items(73).SubItems(2).Text})
                 Assert.Equal("50", f.Tnet.Text)
             End Using
-        Finally
-            entries.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
     <Fact>

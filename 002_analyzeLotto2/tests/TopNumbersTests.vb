@@ -465,18 +465,7 @@ Public Class FrmTOP_OLDTests
 
     <Fact>
     Public Sub TheThreeDigitTodTallySplitsALongTodNumberButNotALongBkOne()
-        ' The entries as the screen reads them from data_local, which has no table of that name of
-        ' its own. The table stays; its rows go after the test.
-        Dim table = data_local.Tables("tb1")
-        If table Is Nothing Then
-            table = data_local.Tables.Add("tb1")
-            For Each column In {"num3d", "d1", "t1", "type", "layer"}
-                table.Columns.Add(column)
-            Next
-        End If
-        table.Rows.Add("1234", "100", "", "TD", "L3")
-        table.Rows.Add("1234", "100", "", "BK", "L33")
-        Try
+        Using New LocalEntries("tb1", {"num3d", "d1", "t1", "type", "layer"}, {"1234", "100", "", "TD", "L3"}, {"1234", "100", "", "BK", "L33"})
             Using f As New FrmTOP_OLD_UN()
                 f.Run()
                 f.clear_data()
@@ -486,9 +475,7 @@ Public Class FrmTOP_OLDTests
                 Dim amount = Function(number As String) f.L3tod.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
                 Assert.Equal({"25", "25", "25", "25", "0"}, {amount("123"), amount("124"), amount("134"), amount("234"), amount("345")})
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
 End Class
@@ -499,26 +486,9 @@ End Class
 ''' </summary>
 Public Class FrmTOPwin_PAGETests
 
-    ' The entries as the screen reads them from data_local, which has no table of that name of its
-    ' own. The table stays; its rows go after each test.
-    Private Shared Function Entries(ByVal name As String, ByVal columns As String(), ByVal ParamArray rows As String()()) As DataTable
-        Dim table = data_local.Tables(name)
-        If table Is Nothing Then
-            table = data_local.Tables.Add(name)
-            For Each column In columns
-                table.Columns.Add(column)
-            Next
-        End If
-        For Each row In rows
-            table.Rows.Add(row)
-        Next
-        Return table
-    End Function
-
     <Fact>
     Public Sub AStraightThreeDigitBottomNumberIsCounted()
-        Dim table = Entries("temp_table_scan", {"no", "price3up", "price3down", "set", "no3"}, {"123", "50", "", "", "ตรง"})
-        Try
+        Using New LocalEntries("temp_table_scan", {"no", "price3up", "price3down", "set", "no3"}, {"123", "50", "", "", "ตรง"})
             Using f As New FrmTOPwin_PAGE()
                 f.BginEditALL()
                 f.Run()
@@ -527,16 +497,13 @@ Public Class FrmTOPwin_PAGETests
 
                 Assert.Equal("50", f.L3down.Items(123).SubItems(1).Text)
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ARunningDigitOfTheThreeDigitTopCoversEveryNumberHoldingIt()
         ' 012 holds the 0 only in its three-digit form.
-        Dim table = Entries("q", {"ff00", "Ab1", "Cd1", "gametype", "typelotto"}, {"0", "10", "", "N3DIGIT", ""})
-        Try
+        Using New LocalEntries("q", {"ff00", "Ab1", "Cd1", "gametype", "typelotto"}, {"0", "10", "", "N3DIGIT", ""})
             Using f As New FrmTOPwin_PAGE()
                 f.BginEditALL()
                 f.Run()
@@ -545,9 +512,7 @@ Public Class FrmTOPwin_PAGETests
 
                 Assert.Equal({"10", "10", "0"}, {f.L3up.Items(12).SubItems(1).Text, f.L3up.Items(100).SubItems(1).Text, f.L3up.Items(123).SubItems(1).Text})
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
 End Class
@@ -593,18 +558,7 @@ Public Class FrmTOPwin_CUSTTests
 
     <Fact>
     Public Sub ATwoDigitLowerBetOfThe5XXCodeTakesItsSecondAmountAndOneLeftBlankAddsNothing()
-        ' The bets as the screen reads them from data_local, which has no table of that name of its
-        ' own. The table stays; its rows go after the test.
-        Dim table = data_local.Tables("lotto")
-        If table Is Nothing OrElse table.TableName <> "lotto" Then
-            table = data_local.Tables.Add("lotto")
-            For Each column In {"2D", "4D_1", "4D_2", "4D_3", "4D_4"}
-                table.Columns.Add(column)
-            Next
-        End If
-        table.Rows.Add("37", "100", "50", "5XX,420", "4XX,X20,XX0")
-        table.Rows.Add("45", "100", "", "5XX,420", "4XX,X20,XX0")
-        Try
+        Using New LocalEntries("lotto", {"2D", "4D_1", "4D_2", "4D_3", "4D_4"}, {"37", "100", "50", "5XX,420", "4XX,X20,XX0"}, {"45", "100", "", "5XX,420", "4XX,X20,XX0"})
             Using f As New FrmTOPwin_CUST()
                 For i As Integer = 0 To 99
                     f.L2down.Items.Add(New ListViewItem({Format(i, "00"), "0"}))
@@ -615,9 +569,7 @@ Public Class FrmTOPwin_CUSTTests
                 Dim amount = Function(number As String) f.L2down.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
                 Assert.Equal({"50", "0", "0"}, {amount("37"), amount("73"), amount("45")})
             End Using
-        Finally
-            table.Rows.Clear()
-        End Try
+        End Using
     End Sub
 
 End Class
