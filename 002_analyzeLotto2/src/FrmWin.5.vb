@@ -21,7 +21,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 3 ตัวบน")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สามบน.Text, "\A[0-9]+\z") Then
+        If สามบน.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 3 ตัวบน จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -38,7 +38,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 2 ตัวล่าง")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สองล่าง.Text, "\A[0-9]+\z") Then
+        If สองล่าง.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 2 ตัวล่าง จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -51,7 +51,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 2 ตัวบน")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สองบน.Text, "\A[0-9]+\z") Then
+        If สองบน.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 2 ตัวบน จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -64,7 +64,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 3 ตัวล่าง1")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สามล่าง1.Text, "\A[0-9]+\z") Then
+        If สามล่าง1.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 3 ตัวล่าง1 จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -77,7 +77,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 3 ตัวล่าง2")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สามล่าง2.Text, "\A[0-9]+\z") Then
+        If สามล่าง2.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 3 ตัวล่าง2 จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -90,7 +90,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 3 ตัวหน้า1")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สามหน้า1.Text, "\A[0-9]+\z") Then
+        If สามหน้า1.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 3 ตัวหน้า1 จำนวนเต็มเท่านั้น")
             Return False
         End If
@@ -103,7 +103,7 @@ Partial Public Class FrmWin
             MessageBox.Show("กรุณากรอก 3 ตัวหน้า2")
             Return False
         End If
-        If Not System.Text.RegularExpressions.Regex.IsMatch(สามหน้า2.Text, "\A[0-9]+\z") Then
+        If สามหน้า2.Text Like "*[!0-9]*" Then
             MessageBox.Show("กรุณากรอก 3 ตัวหน้า2 จำนวนเต็มเท่านั้น")
             Return False
         End If
