@@ -78,6 +78,8 @@ Public Class MainJobsTests
             main.ListView1.Items.Clear()
             LottoModule.LOG("ลบเลขเครื่องนี้ : PC-A", True)
             Raise(main, "TimerLog_Tick")
+            ' The tick starts the log timer again; the main window outlives this test's database.
+            main.TimerLog.Enabled = False
         End Using
 
         Assert.Equal(0, main.ListView1.Items.Count)
@@ -138,29 +140,29 @@ Public Class MainJobsTests
         LottoModule.connect("INSERT INTO USERONLINE_INFO (FULL_NAME, LOGIN_DATE, COM_NAME, COM_ID, CARD) VALUES ('Somchai', NOW(), 'PC1', 'C1', '')")
         LottoModule.connect("INSERT INTO USERONLINE_CLIENT VALUES ('C8', '10:00', 'PC8', '...... login ......', '0', 'C8'), ('C9', '10:05', 'PC9', '...... login ......', '0', 'C9')")
         LottoModule.COM_NOW_ID = "C0"
-        Dim f As New FrmShowUserOnline()
-        f.Show()
-        Assert.Equal("1-Somchai", f.ListView1.Items(0).Text)
-        Assert.Equal(2, f.ListView2.Items.Count)
+        ' Disposing the list stops its refresh timer, which would otherwise go on querying after
+        ' this test's database is gone.
+        Using f As New FrmShowUserOnline()
+            f.Show()
+            Assert.Equal("1-Somchai", f.ListView1.Items(0).Text)
+            Assert.Equal(2, f.ListView2.Items.Count)
 
-        ' A pending login is deleted by the machine id that the list shows.
-        f.ListView2.Items(1).Selected = True
-        Using New DialogAnswer(DialogResult.Yes)
-            f.ButtonX3.PerformClick()
-        End Using
-        Assert.Equal({"C8"}, Column("SELECT COM_ID FROM USERONLINE_CLIENT"))
-        ' Its refresh timer would otherwise go on querying after this test's database is gone.
-        f.Close()
+            ' A pending login is deleted by the machine id that the list shows.
+            f.ListView2.Items(1).Selected = True
+            Using New DialogAnswer(DialogResult.Yes)
+                f.ButtonX3.PerformClick()
+            End Using
+            Assert.Equal({"C8"}, Column("SELECT COM_ID FROM USERONLINE_CLIENT"))
 
-        ' A machine taken off the list stays as offline under its whole name.
-        f.ListView1.Items(0).Selected = True
-        Using New DialogAnswer(DialogResult.Yes)
-            f.ButtonX1.PerformClick()
+            ' A machine taken off the list stays as offline under its whole name.
+            f.ListView1.Items(0).Selected = True
+            Using New DialogAnswer(DialogResult.Yes)
+                f.ButtonX1.PerformClick()
+            End Using
+            Assert.Empty(Column("SELECT COM_ID FROM USERONLINE_INFO"))
+            Assert.Equal({"Somchai"}, Column("SELECT ComputerName FROM USERONLINE_CLIENT WHERE COM_ID = 'C1'"))
+            Assert.Equal("Somchai", f.ListView1.Items(0).Text)
         End Using
-        Assert.Empty(Column("SELECT COM_ID FROM USERONLINE_INFO"))
-        Assert.Equal({"Somchai"}, Column("SELECT ComputerName FROM USERONLINE_CLIENT WHERE COM_ID = 'C1'"))
-        Assert.Equal("Somchai", f.ListView1.Items(0).Text)
-        f.Close()
     End Sub
 
     <Fact>
