@@ -44,7 +44,7 @@ Partial Public Class FrmTOPkeep
                     ' Each row holds the label, the zero-padded number (7 becomes "07"), the kept
                     ' amount, five empty columns and the cap. The "#,##0.00" format turns 1234.5
                     ' into "1,234.50".
-                    data_local.DataReport3.AddDataReport3Row(CStr("2 บน"), Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2Up.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("2 บน", Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2Up.Text), "#,##0.00"))
                 Next
                 RP3 = True
             End If
@@ -68,7 +68,7 @@ Partial Public Class FrmTOPkeep
             Next
             If CDec(T3Up.Text) <> 0 Then
                 For I As Integer = 0 To T3.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("3 บน"), Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3Up.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("3 บน", Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3Up.Text), "#,##0.00"))
                 Next
                 ' Any three-digit category that prints sets Prn3, and Prn3 picks the larger report
                 ' layout below.
@@ -92,7 +92,7 @@ Partial Public Class FrmTOPkeep
 
             If CDec(T2Down.Text) <> 0 Then
                 For I As Integer = 0 To T2.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("2 ล่าง"), Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2Down.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("2 ล่าง", Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2Down.Text), "#,##0.00"))
                 Next
                 RP3 = True
             End If
@@ -114,7 +114,7 @@ Partial Public Class FrmTOPkeep
             Next
             If CDec(T3Down.Text) <> 0 Then
                 For I As Integer = 0 To T3.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("3 ล่าง"), Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3Down.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("3 ล่าง", Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3Down.Text), "#,##0.00"))
                 Next
                 Prn3 = True
             End If
@@ -137,7 +137,7 @@ Partial Public Class FrmTOPkeep
 
             If CDec(T2tod.Text) <> 0 Then
                 For I As Integer = 0 To T2.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("2 โต๊ด"), Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2tod.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("2 โต๊ด", Format(I, "00"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T2tod.Text), "#,##0.00"))
                 Next
                 RP3 = True
             End If
@@ -158,7 +158,7 @@ Partial Public Class FrmTOPkeep
             Next
             If CDec(T3tod.Text) <> 0 Then
                 For I As Integer = 0 To T3.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("3 โต๊ด"), Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3tod.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("3 โต๊ด", Format(I, "000"), Format(CDec(T3(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(T3tod.Text), "#,##0.00"))
                 Next
                 Prn3 = True
             End If
@@ -182,7 +182,7 @@ Partial Public Class FrmTOPkeep
             If CDec(TrunUp.Text) <> 0 Then
                 For I As Integer = 0 To T2.Count - 1
                     ' Format "0" prints the digit without padding.
-                    data_local.DataReport3.AddDataReport3Row(CStr("วิ่ง บน"), Format(I, "0"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(TrunUp.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("วิ่ง บน", Format(I, "0"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(TrunUp.Text), "#,##0.00"))
                 Next
                 RP3 = True
             End If
@@ -204,7 +204,7 @@ Partial Public Class FrmTOPkeep
 
             If CDec(TrunDown.Text) <> 0 Then
                 For I As Integer = 0 To T2.Count - 1
-                    data_local.DataReport3.AddDataReport3Row(CStr("วิ่ง ล่าง"), Format(I, "0"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(TrunDown.Text), "#,##0.00"))
+                    data_local.DataReport3.AddDataReport3Row("วิ่ง ล่าง", Format(I, "0"), Format(CDec(T2(I)), "#,##0.00"), "", "", "", "", "", Format(CDec(TrunDown.Text), "#,##0.00"))
                 Next
                 RP3 = True
             End If
