@@ -43,21 +43,21 @@ Partial Public Class FrmLottoSP4_SEMI
                     If page = แผ่นที่ Then L2up_p.Text = CDec(L2up_p.Text) + (CDbl(P1) * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("88")) = 0 Then
+            ElseIf N1.IndexOf("88") = 0 Then
                 L2up.Text = CDec(L2up.Text) + (P1 * 10)
                 If cust = รหัสบุคคล Then
                     L2up_c.Text = CDec(L2up_c.Text) + (P1 * 10)
                     If page = แผ่นที่ Then L2up_p.Text = CDec(L2up_p.Text) + (CDbl(P1) * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("88")) = 1 Then
+            ElseIf N1.IndexOf("88") = 1 Then
                 L2up.Text = CDec(L2up.Text) + (P1 * 10)
                 If cust = รหัสบุคคล Then
                     L2up_c.Text = CDec(L2up_c.Text) + (P1 * 10)
                     If page = แผ่นที่ Then L2up_p.Text = CDec(L2up_p.Text) + (P1 * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("77")) >= 0 Then
+            ElseIf N1.IndexOf("77") >= 0 Then
                 L2up.Text = CDec(L2up.Text) + (P1 * 19)
                 If cust = รหัสบุคคล Then
                     L2up_c.Text = CDec(L2up_c.Text) + (P1 * 19)
@@ -160,21 +160,21 @@ Partial Public Class FrmLottoSP4_SEMI
                     If page = แผ่นที่ Then L2down_p.Text = CDec(L2down_p.Text) + (CDbl(P1) * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("88")) = 0 Then
+            ElseIf N1.IndexOf("88") = 0 Then
                 L2down.Text = CDec(L2down.Text) + (P1 * 10)
                 If cust = รหัสบุคคล Then
                     L2down_c.Text = CDec(L2down_c.Text) + (P1 * 10)
                     If page = แผ่นที่ Then L2down_p.Text = CDec(L2down_p.Text) + (CDbl(P1) * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("88")) = 1 Then
+            ElseIf N1.IndexOf("88") = 1 Then
                 L2down.Text = CDec(L2down.Text) + (P1 * 10)
                 If cust = รหัสบุคคล Then
                     L2down_c.Text = CDec(L2down_c.Text) + (P1 * 10)
                     If page = แผ่นที่ Then L2down_p.Text = CDec(L2down_p.Text) + (CDbl(P1) * 10)
                 End If
 
-            ElseIf N1.IndexOf(CStr("77")) >= 0 Then
+            ElseIf N1.IndexOf("77") >= 0 Then
                 L2down.Text = CDec(L2down.Text) + (P1 * 19)
                 If cust = รหัสบุคคล Then
                     L2down_c.Text = CDec(L2down_c.Text) + (P1 * 19)
