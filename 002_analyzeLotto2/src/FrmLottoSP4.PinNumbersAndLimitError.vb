@@ -11,7 +11,7 @@ Partial Public Class FrmLottoSP4
 
     Public Sub ปักเลข()
         ' Only blocks when the server status is "0" and the login mode is not "0".
-        If Server_STATUS = CStr("0") And program_login_mode <> "0" Then
+        If Server_STATUS = "0" And program_login_mode <> "0" Then
             MessageBox.Show("ไม่สามารถรับแทงบนเนต ได้เนื่องจากเซิฟเวอร์  ปิดการทำงาน", "แจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
