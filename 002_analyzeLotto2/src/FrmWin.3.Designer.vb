@@ -1,4 +1,0 @@
-Partial Class FrmWin
-    Inherits DevComponents.DotNetBar.Office2007Form
-
-End Class
