@@ -59,7 +59,7 @@ Partial Public Class FormGarphTOP
                 Label_KEEP.Location = New Point(1004, 492)
                 Panel4.Location = New Point(Panel4.Location.X, 500)
 
-                Label_KEEP.Text = CInt(0)
+                Label_KEEP.Text = "0"
                 Me.Refresh()
 
                 SUM_ONLY()

@@ -52,10 +52,10 @@ Partial Public Class FrmLottoSP4_1080
             PanelEx4.Visible = True
 
             Panel_กรอกอย่างง่าย.Enabled = False
-            PanelEx4.Text = CStr("ชื่อร้าน " & ListView2.SelectedItems(0).SubItems(1).Text & " !!!!")
+            PanelEx4.Text = "ชื่อร้าน " & ListView2.SelectedItems(0).SubItems(1).Text & " !!!!"
 
             If program_login_mode = "demo" Then
-                PanelEx4.Text &= CStr("ใช้สำหรับดูเท่านั้น ยกเลิกการเพิ่มและแก้ไขใดๆข้อมูล !!!!")
+                PanelEx4.Text &= "ใช้สำหรับดูเท่านั้น ยกเลิกการเพิ่มและแก้ไขใดๆข้อมูล !!!!"
             End If
 
             แผ่นที่ = ListView2.SelectedItems(0).SubItems(0).Text

@@ -315,9 +315,9 @@ Partial Public Class FrmLottoSP4_1080
         For i = 0 To d.Tables(0).Rows.Count - 1
 
             ' The list was cleared first, so index i is the item added in this pass.
-            ListView2.Items.Add(DirectCast(d.Tables(0).Rows(i), System.Data.DataRow).Item("PAGE"))
+            ListView2.Items.Add(d.Tables(0).Rows(i).Item("PAGE"))
 
-            ListView2.Items(i).SubItems.Add(DirectCast(d.Tables(0).Rows(i), System.Data.DataRow).Item("TYPE_COM"))
+            ListView2.Items(i).SubItems.Add(d.Tables(0).Rows(i).Item("TYPE_COM"))
 
             If แสดงสีตามรายชื่อ Then
                 If com_use.Text = d.Tables(0).Rows(i).Item("TYPE_COM") Then ListView2.Items(i).ForeColor = Color.Blue
