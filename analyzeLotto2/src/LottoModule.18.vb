@@ -8,9 +8,10 @@ Imports DevComponents.DotNetBar
 Partial Module LottoModule
     ''' <summary>
     ''' Logs the query, then rewrites date syntax for the active Database_Mode. Any other mode value
-    ''' falls through and returns Nothing.
+    ''' falls through and returns Nothing. Values given after the command are bound to its
+    ''' placeholders @p0, @p1... in order.
     ''' </summary>
-    Public Function connect(ByVal command As String) As DataSet
+    Public Function connect(ByVal command As String, ByVal ParamArray values() As Object) As DataSet
         If FrmTestLog.ISHOWWW Then
             FrmTestLog.ListView1.Items.Add(Format(Date.Now, "dd/MM/yyyy hh:mm:ss") & " : " & command)
             Try
@@ -29,7 +30,7 @@ Partial Module LottoModule
                 command = command.Replace("CONVERT(varchar, ", "FORMAT(")
                 command = command.Replace(", 126)", ", 'yyyy-MM-dd')")
             End If
-            Return MSSQL.connectSQL(command)
+            Return MSSQL.connectSQL(command, values)
         ElseIf Database_Mode = "MYSQL" Then
             If command.IndexOf("CONVERT(VARCHAR, ") <> -1 Then
                 command = command.Replace("CONVERT(VARCHAR, ", " FORMAT(")
@@ -48,12 +49,15 @@ Partial Module LottoModule
             End If
             ' GETDATE() and NEWID() are rewritten only on the MySQL path.
             command = command.Replace("GETDATE()", " SYSDATE()").Replace("NEWID()", " UUID()")
-            Return MYSQL.connectMy(command)
+            Return MYSQL.connectMy(command, values)
         ElseIf Database_Mode = "MSSQLSERVER2008" Then
             Dim BB As New DataSet
             BB.Tables.Add(0)
             Try
                 da = New OleDbDataAdapter(command, Aconn)
+                For i = 0 To values.Length - 1
+                    da.SelectCommand.Parameters.AddWithValue("@p" & i, values(i))
+                Next
                 BB.Tables.Clear()
                 da.Fill(BB)
             Catch ex As Exception

@@ -59,10 +59,13 @@ Module MSSQL
     ''' Runs a command on conn. On failure it shows the message, keeps it in DataError and returns
     ''' one empty table named TB1, as MYSQL.ExCommandMysql does.
     ''' </summary>
-    Public Function connectSQL(ByVal command As String) As DataSet
+    Public Function connectSQL(ByVal command As String, ByVal ParamArray values() As Object) As DataSet
         Dim DS As New DataSet
         Try
             Dim da As New SqlDataAdapter(command, conn)
+            For i = 0 To values.Length - 1
+                da.SelectCommand.Parameters.AddWithValue("@p" & i, values(i))
+            Next
             da.Fill(DS)
             DataError = ""
         Catch ex As Exception

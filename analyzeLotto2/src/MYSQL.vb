@@ -2458,7 +2458,7 @@ Module MYSQL
     ''' the message is shown in a box, stored in DataError, and an empty placeholder table TB1 is
     ''' returned. DataError = "" is the success signal that connectMy tests.
     ''' </summary>
-    Public Function ExCommandMysql(ByVal Command As String) As DataSet
+    Public Function ExCommandMysql(ByVal Command As String, ByVal ParamArray values() As Object) As DataSet
         CodeErr = False
         Dim DS As New DataSet
         DS.Tables.Add("TB1")
@@ -2468,6 +2468,9 @@ Module MYSQL
             ' command is available. The command builder can generate update commands only for a
             ' single-table SELECT that returns a primary key.
             da_MYSQL = New MySqlDataAdapter(Command, conn_MYSQL)
+            For i = 0 To values.Length - 1
+                da_MYSQL.SelectCommand.Parameters.AddWithValue("@p" & i, values(i))
+            Next
             cb_MYSQL = New MySqlCommandBuilder(da_MYSQL)
             ' The placeholder has to go before Fill. Otherwise the adapter's table, named "Table",
             ' would sit after the empty TB1 and Tables(0) would be the placeholder. Result sets
@@ -2494,10 +2497,10 @@ Module MYSQL
     ''' the user reconnect and retry. Query errors never escape as exceptions. On failure the caller
     ''' gets a DataSet holding one empty table named TB1.
     ''' </summary>
-    Public Function connectMy(ByVal command As String) As DataSet
+    Public Function connectMy(ByVal command As String, ByVal ParamArray values() As Object) As DataSet
         Dim DS As New DataSet
         DS.Tables.Add("TB1")
-        DS = ExCommandMysql(command)
+        DS = ExCommandMysql(command, values)
         ' The command is logged once, after the first attempt and whatever its outcome; retries
         ' are not logged again.
         LOG(command, False)
@@ -2548,7 +2551,7 @@ Module MYSQL
                     IS_ERROR = True
                     ' A successful retry sets DataError to "" and the loop ends with the real
                     ' result.
-                    DS = ExCommandMysql(command)
+                    DS = ExCommandMysql(command, values)
                 Else
                     ' Cancel returns an empty TB1 table, and clearing DataError is what stops the
                     ' loop.
