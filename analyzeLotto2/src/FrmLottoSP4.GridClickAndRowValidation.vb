@@ -82,8 +82,8 @@ Partial Public Class FrmLottoSP4
                                 data_local.DataInDB.Rows(i).Item("แผ่นที่") = แผ่นที่
                                 data_local.DataInDB.Rows(i).Item("row_ม้วน") = DG.Item(X, 6)
                                 data_local.DataInDB.Rows(i).Item("ch") = "OK"
-                                Dim SQL As String = String.Format("update lotto set computer_time = '" + get_sql_servertime() + "', ch = '" & DG.Item(X, 6) & "', type = type + '" & com_use.Text & "', user_key = '{7}' where  id = {0} and top = {1} and bottom = {2} and btod = '{4}' and group_ = {6};", DG.Item(X, 1), DG.Item(X, 3), DG.Item(X, 4), DG.Item(X, 5), sh, com_use.Text, DG.Item(X, 6), รหัสบุคคล, แผ่นที่)
-                                connect(SQL)
+                                Dim SQL As String = "update lotto set computer_time = '" + get_sql_servertime() + "', ch = @p0, type = type + @p1, user_key = @p2 where  id = @p3 and top = @p4 and bottom = @p5 and btod = @p6 and group_ = @p7;"
+                                connect(SQL, DG.Item(X, 6), com_use.Text, รหัสบุคคล, DG.Item(X, 1), DG.Item(X, 3), DG.Item(X, 4), sh, DG.Item(X, 6))
                                 DG.Item(X, 9) = "OK"
                                 Exit For
                             End If
