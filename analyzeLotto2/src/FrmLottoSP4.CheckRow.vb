@@ -42,8 +42,8 @@ Partial Public Class FrmLottoSP4
             If DG.Item(CCC.r1, 1) = "" Then
                 If CStr(DG.Item(CCC.r1, 6)) <> "" Then
 
-                    ' Matches only this user's rows from the last 90 days by row id.
-                    connect("select * from lotto_buy where date(time)>=subdate(curdate(),INTERVAL 90 DAY) and row_id='" & SqlLiteralText(DG.Item(CCC.r1, 6)) & "' and user='" & SqlLiteralText(com_use.Text) & "'")
+                    ' Removes only this user's rows from the last 90 days by row id.
+                    connect("delete from lotto_buy where date(time)>=subdate(curdate(),INTERVAL 90 DAY) and row_id='" & SqlLiteralText(DG.Item(CCC.r1, 6)) & "' and user='" & SqlLiteralText(com_use.Text) & "'")
 
                     ' The quote doubling is for DataTable.Select expression syntax, which is
                     ' separate from the MySQL escaping used for the query above.

@@ -514,6 +514,24 @@ Public Class FrmLottoSP4BetTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ClearingASavedBetsNumberRemovesTheBetFromTheSheet()
+        Open()
+        ChooseSheet("1")
+        Bet("12", "60", "", "")
+
+        ' Backspace empties the number, and leaving the row clears it.
+        f.DG.Select(2, 1)
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        f.DG.Select(3, 1)
+
+        Assert.Equal(0, LottoModule.data_local.DataInDB.Rows.Count)
+        Assert.Equal(0, LottoModule.connect("SELECT * FROM lotto_buy").Tables(0).Rows.Count)
+        ChooseSheet("1")
+        Assert.Null(f.DG(2, 1))
+    End Sub
+
 End Class
 
 ''' <summary>
