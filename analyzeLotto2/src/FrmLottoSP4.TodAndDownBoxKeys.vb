@@ -45,7 +45,7 @@ Partial Public Class FrmLottoSP4
         ' KeyData includes modifier bits, so Shift or Ctrl with a digit matches nothing and plays
         ' no clip. The keypad and top-row keys share each clip name.
         If e.KeyData = Keys.NumPad1 Or e.KeyData = Keys.D1 Then
-            str = "กำหนดเอง"
+            str = "1"
         ElseIf e.KeyData = Keys.NumPad2 Or e.KeyData = Keys.D2 Then
             str = "mixkhi"
         ElseIf e.KeyData = Keys.NumPad3 Or e.KeyData = Keys.D3 Then
@@ -111,7 +111,7 @@ Partial Public Class FrmLottoSP4
         Dim str As String = ""
 
         If e.KeyData = Keys.NumPad1 Or e.KeyData = Keys.D1 Then
-            str = "กำหนดเอง"
+            str = "1"
         ElseIf e.KeyData = Keys.NumPad2 Or e.KeyData = Keys.D2 Then
             str = "mixkhi"
         ElseIf e.KeyData = Keys.NumPad3 Or e.KeyData = Keys.D3 Then

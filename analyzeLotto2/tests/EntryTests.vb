@@ -147,6 +147,18 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheDigitOneInTheAmountBoxesHandsItsDigitToTheSoundCall()
+        ' The clip name that StartThreadSound passes on, as the grid's digit keys give it.
+        Dim clip = GetType(FrmLottoSP4).GetField("n", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using f As New FrmLottoSP4
+            For Each box In {f.Ttod, f.Tdown}
+                Raise(box, "OnKeyDown", New KeyEventArgs(Keys.D1))
+                Assert.Equal("1", clip.GetValue(f))
+            Next
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
