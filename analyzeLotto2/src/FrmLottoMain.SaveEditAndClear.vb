@@ -18,59 +18,66 @@ Partial Public Class FrmLottoMain
         Else
 
             Dim SC As String = "update " + tb_control_ds + " set "
-            SC = SC + "customer_name='" + Tname.Text + "'"
-            SC = SC + ",customer_add_no='" + Thouse.Text + "'"
-            SC = SC + ",customer_add_thumbol='" + Ttambon.Text + "'"
-            SC = SC + ",customer_add_aumpur='" + Tamper.Text + "'"
-            SC = SC + ",customer_add_province='" + Tprovince.Text + "'"
-            SC = SC + ",customer_add_tel='" + Ttel.Text + "'"
-            SC = SC + ",customer_bank='" + Tbank.Text + "'"
-            SC = SC + ",customer_bank_branch='" + Tbank_branch.Text + "'"
-            SC = SC + ",customer_bank_province='" + Tbank_province.Text + "'"
-            SC = SC + ",customer_bank_name='" + Tbank_name.Text + "'"
-            SC = SC + ",customer_bank_type='" + Tbank_type.Text + "'"
-            SC = SC + ",customer_bank_no='" + Tbank_no.Text + "'"
-            SC = SC + ",customer_pay_sp=" + Tpay_sp.Text
-            SC = SC + ",customer_pay_debt=" + Tpay_debt.Text
-            SC = SC + ",Rate_2UP_PER=" + T2UP_PER.Text
-            SC = SC + ",Rate_3UP_PER=" + T3UP_PER.Text
-            SC = SC + ",Rate_2UP=" + T2UP.Text
-            SC = SC + ",Rate_3UP=" + T3UP.Text
-            SC = SC + ",Rate_2DOWN=" + T2DOwn.Text
-            SC = SC + ",Rate_3DOWN=" + T3Down.Text
-            SC = SC + ",Rate_TOD=" + Ttod.Text
-            SC = SC + ",Rate_RUN_UP=" + TrunUP.Text
-            SC = SC + ",Rate_RUN_DOWN=" + TrunDown.Text
-            SC = SC + ",Rate_TOD2=" + Ttod2.Text
-            SC = SC + ",Rate_OTHER='" + Tother.Text + "'"
-            SC = SC + ",Rate_4TOD='" + T4tod.Text + "'"
-            SC = SC + ",Rate_5TOD='" + T5tod.Text + "'"
-            SC = SC + ",Link_customer_code='" + Tlink.Text + "'"
+            SC = SC + "customer_name=@p0"
+            SC = SC + ",customer_add_no=@p1"
+            SC = SC + ",customer_add_thumbol=@p2"
+            SC = SC + ",customer_add_aumpur=@p3"
+            SC = SC + ",customer_add_province=@p4"
+            SC = SC + ",customer_add_tel=@p5"
+            SC = SC + ",customer_bank=@p6"
+            SC = SC + ",customer_bank_branch=@p7"
+            SC = SC + ",customer_bank_province=@p8"
+            SC = SC + ",customer_bank_name=@p9"
+            SC = SC + ",customer_bank_type=@p10"
+            SC = SC + ",customer_bank_no=@p11"
+            SC = SC + ",customer_pay_sp=@p12"
+            SC = SC + ",customer_pay_debt=@p13"
+            SC = SC + ",Rate_2UP_PER=@p14"
+            SC = SC + ",Rate_3UP_PER=@p15"
+            SC = SC + ",Rate_2UP=@p16"
+            SC = SC + ",Rate_3UP=@p17"
+            SC = SC + ",Rate_2DOWN=@p18"
+            SC = SC + ",Rate_3DOWN=@p19"
+            SC = SC + ",Rate_TOD=@p20"
+            SC = SC + ",Rate_RUN_UP=@p21"
+            SC = SC + ",Rate_RUN_DOWN=@p22"
+            SC = SC + ",Rate_TOD2=@p23"
+            SC = SC + ",Rate_OTHER=@p24"
+            SC = SC + ",Rate_4TOD=@p25"
+            SC = SC + ",Rate_5TOD=@p26"
+            SC = SC + ",Link_customer_code=@p27"
 
-            SC = SC + ",Persent_2UP=" + T2UP_PER.Text
-            SC = SC + ",Persent_3UP=" + T3UP_PER.Text
-            SC = SC + ",Persent_2DOWN=" + T2DOwn_PER.Text
-            SC = SC + ",Persent_3DOWN=" + T3Down_PER.Text
-            SC = SC + ",Persent_TOD=" + Ttod_PER.Text
-            SC = SC + ",Persent_RUN_UP=" + TrunUP_PER.Text
-            SC = SC + ",Persent_RUN_DOWN=" + TrunDown_PER.Text
-            SC = SC + ",Persent_TOD2=" + Ttod2_PER.Text
-            SC = SC + ",Persent_OTHER='" + Tother_PER.Text + "'"
-            SC = SC + ",Persent_4TOD='" + T4tod_PER.Text + "'"
-            SC = SC + ",Persent_5TOD='" + T5tod_PER.Text + "'"
+            SC = SC + ",Persent_2UP=@p28"
+            SC = SC + ",Persent_3UP=@p29"
+            SC = SC + ",Persent_2DOWN=@p30"
+            SC = SC + ",Persent_3DOWN=@p31"
+            SC = SC + ",Persent_TOD=@p32"
+            SC = SC + ",Persent_RUN_UP=@p33"
+            SC = SC + ",Persent_RUN_DOWN=@p34"
+            SC = SC + ",Persent_TOD2=@p35"
+            SC = SC + ",Persent_OTHER=@p36"
+            SC = SC + ",Persent_4TOD=@p37"
+            SC = SC + ",Persent_5TOD=@p38"
 
-            SC = SC + ",UnitPrice_2UP='" + T2UP_UN.Text + "'"
-            SC = SC + ",UnitPrice_3UP='" + T3UP_UN.Text + "'"
-            SC = SC + ",UnitPrice_2DOWN='" + T2DOwn_UN.Text + "'"
-            SC = SC + ",UnitPrice_3DOWN='" + T3Down_UN.Text + "'"
-            SC = SC + ",UnitPrice_TOD='" + Ttod_UN.Text + "'"
-            SC = SC + ",UnitPrice_TOD2='" + Ttod2_UN.Text + "'"
-            SC = SC + ",UnitPrice_RUN_UP='" + TrunUP_UN.Text + "'"
-            SC = SC + ",UnitPrice_RUN_DOWN='" + TrunDown_UN.Text + "'"
+            SC = SC + ",UnitPrice_2UP=@p39"
+            SC = SC + ",UnitPrice_3UP=@p40"
+            SC = SC + ",UnitPrice_2DOWN=@p41"
+            SC = SC + ",UnitPrice_3DOWN=@p42"
+            SC = SC + ",UnitPrice_TOD=@p43"
+            SC = SC + ",UnitPrice_TOD2=@p44"
+            SC = SC + ",UnitPrice_RUN_UP=@p45"
+            SC = SC + ",UnitPrice_RUN_DOWN=@p46"
 
-            SC = SC + " where customer_code='" + Tcode.Text
-            SC = SC + "' and BranchID=" & Branch_ID
-            connect(SC)
+            SC = SC + " where customer_code=@p47"
+            SC = SC + " and BranchID=" & Branch_ID
+            connect(SC, Tname.Text, Thouse.Text, Ttambon.Text, Tamper.Text, Tprovince.Text, Ttel.Text,
+                Tbank.Text, Tbank_branch.Text, Tbank_province.Text, Tbank_name.Text, Tbank_type.Text,
+                Tbank_no.Text, Tpay_sp.Text, Tpay_debt.Text, T2UP_PER.Text, T3UP_PER.Text, T2UP.Text, T3UP.Text,
+                T2DOwn.Text, T3Down.Text, Ttod.Text, TrunUP.Text, TrunDown.Text, Ttod2.Text, Tother.Text,
+                T4tod.Text, T5tod.Text, Tlink.Text, T2UP_PER.Text, T3UP_PER.Text, T2DOwn_PER.Text,
+                T3Down_PER.Text, Ttod_PER.Text, TrunUP_PER.Text, TrunDown_PER.Text, Ttod2_PER.Text,
+                Tother_PER.Text, T4tod_PER.Text, T5tod_PER.Text, T2UP_UN.Text, T3UP_UN.Text, T2DOwn_UN.Text,
+                T3Down_UN.Text, Ttod_UN.Text, Ttod2_UN.Text, TrunUP_UN.Text, TrunDown_UN.Text, Tcode.Text)
             connect("update " + tb_control_vendor + " set vendor_name='" + Tname.Text + "' where vendor_code='" + Ttel.Text + "' and VendorsToAccountID='" +
                 Tlink.Text + "'")
 
