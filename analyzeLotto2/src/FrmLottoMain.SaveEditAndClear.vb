@@ -78,8 +78,8 @@ Partial Public Class FrmLottoMain
                 T3Down_PER.Text, Ttod_PER.Text, TrunUP_PER.Text, TrunDown_PER.Text, Ttod2_PER.Text,
                 Tother_PER.Text, T4tod_PER.Text, T5tod_PER.Text, T2UP_UN.Text, T3UP_UN.Text, T2DOwn_UN.Text,
                 T3Down_UN.Text, Ttod_UN.Text, Ttod2_UN.Text, TrunUP_UN.Text, TrunDown_UN.Text, Tcode.Text)
-            connect("update " + tb_control_vendor + " set vendor_name='" + Tname.Text + "' where vendor_code='" + Ttel.Text + "' and VendorsToAccountID='" +
-                Tlink.Text + "'")
+            connect("update " + tb_control_vendor + " set vendor_name=@p0 where vendor_code=@p1 and VendorsToAccountID=@p2",
+                Tname.Text, Ttel.Text, Tlink.Text)
 
             Try
                 'Update for list view
