@@ -237,19 +237,19 @@ Partial Public Class FrmLottoMainF5
                 sql = sql & "("
 
                 sql = sql & ID
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(1).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(2).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(3).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(4).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(5).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(6).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(8).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(9).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(10).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(7).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(11).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(12).Value) & "'"
-                sql = sql & ",'" & CStr(DataGridView1.Rows(i).Cells(0).Value) & "'"
+                sql = sql & ",@p0"
+                sql = sql & ",@p1"
+                sql = sql & ",@p2"
+                sql = sql & ",@p3"
+                sql = sql & ",@p4"
+                sql = sql & ",@p5"
+                sql = sql & ",@p6"
+                sql = sql & ",@p7"
+                sql = sql & ",@p8"
+                sql = sql & ",@p9"
+                sql = sql & ",@p10"
+                sql = sql & ",@p11"
+                sql = sql & ",@p12"
                 sql = sql & ",'0'"
                 sql = sql & ",'0'"
                 sql = sql & ",'0'"
@@ -262,7 +262,8 @@ Partial Public Class FrmLottoMainF5
                 sql = sql & ",'0'"
 
                 sql = sql & ")"
-                connect(sql)
+                connect(sql, CStr(DataGridView1.Rows(i).Cells(1).Value) & "", CStr(DataGridView1.Rows(i).Cells(2).Value) & "", CStr(DataGridView1.Rows(i).Cells(3).Value) & "", CStr(DataGridView1.Rows(i).Cells(4).Value) & "", CStr(DataGridView1.Rows(i).Cells(5).Value) & "", CStr(DataGridView1.Rows(i).Cells(6).Value) & "", _
+                        CStr(DataGridView1.Rows(i).Cells(8).Value) & "", CStr(DataGridView1.Rows(i).Cells(9).Value) & "", CStr(DataGridView1.Rows(i).Cells(10).Value) & "", CStr(DataGridView1.Rows(i).Cells(7).Value) & "", CStr(DataGridView1.Rows(i).Cells(11).Value) & "", CStr(DataGridView1.Rows(i).Cells(12).Value) & "", CStr(DataGridView1.Rows(i).Cells(0).Value) & "")
             End If
 
             ProgressBarX1.Value += 1 : Application.DoEvents()
