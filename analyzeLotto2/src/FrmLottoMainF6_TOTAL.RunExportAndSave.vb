@@ -211,25 +211,25 @@ Partial Public Class FrmLottoMainF6_TOTAL
             SQL &= get_id("finial_win", "id")
             SQL &= ", " & Branch_ID
 
-            ' Single quotes are doubled so that a value containing one stays inside its SQL string
-            ' literal.
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(0).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(1).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(2).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(3).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(4).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(5).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(6).Value), "'", "''") & "'"
-            SQL &= ", '" & Replace(CStr(Me.DataGridView2.Rows.Item(i).Cells(7).Value), "'", "''") & "'"
+            SQL &= ", @p0"
+            SQL &= ", @p1"
+            SQL &= ", @p2"
+            SQL &= ", @p3"
+            SQL &= ", @p4"
+            SQL &= ", @p5"
+            SQL &= ", @p6"
+            SQL &= ", @p7"
 
 
             ' TextBoxX7 and TextBoxX8 fill num_3ตัว_ล่าง and its _ID, and every inserted row gets
             ' the same two values.
-            SQL &= ", '" & Replace(Me.TextBoxX7.Text, "'", "''") & "'"
-            SQL &= ", '" & Replace(Me.TextBoxX8.Text, "'", "''") & "'"
+            SQL &= ", @p8"
+            SQL &= ", @p9"
             SQL &= ")"
 
-            LottoModule.connect(SQL)
+            LottoModule.connect(SQL, CStr(Me.DataGridView2.Rows.Item(i).Cells(0).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(1).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(2).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(3).Value) & "", _
+                                CStr(Me.DataGridView2.Rows.Item(i).Cells(4).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(5).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(6).Value) & "", CStr(Me.DataGridView2.Rows.Item(i).Cells(7).Value) & "", _
+                                Me.TextBoxX7.Text, Me.TextBoxX8.Text)
         Next
 
         ' The cursor is restored only when every insert finishes. An exception inside the loop
