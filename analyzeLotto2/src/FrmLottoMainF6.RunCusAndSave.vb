@@ -158,21 +158,22 @@ Partial Public Class FrmLottoMainF6
             ' A new key is fetched for each inserted row.
             sql = sql & LottoModule.get_id("printcustomer", "BC")
             sql = sql & "'," & LottoModule.Branch_ID
-            ' Single quotes are doubled so the text stays inside the SQL literal.
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(0).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(1).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(2).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(3).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(4).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(5).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(6).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(CStr(DataGridView2.Rows(ee).Cells(7).Value), "'", "''") & "'"
-            sql = sql & ",'" & Replace(TextBoxX7.Text, "'", "''") & "'"
-            sql = sql & ",'" & Replace(TextBoxX8.Text, "'", "''") & "'"
+            sql = sql & ",@p0"
+            sql = sql & ",@p1"
+            sql = sql & ",@p2"
+            sql = sql & ",@p3"
+            sql = sql & ",@p4"
+            sql = sql & ",@p5"
+            sql = sql & ",@p6"
+            sql = sql & ",@p7"
+            sql = sql & ",@p8"
+            sql = sql & ",@p9"
             sql = sql & ")"
 
 
-            LottoModule.connect(sql)
+            LottoModule.connect(sql, CStr(DataGridView2.Rows(ee).Cells(0).Value) & "", CStr(DataGridView2.Rows(ee).Cells(1).Value) & "", CStr(DataGridView2.Rows(ee).Cells(2).Value) & "", CStr(DataGridView2.Rows(ee).Cells(3).Value) & "", _
+                                CStr(DataGridView2.Rows(ee).Cells(4).Value) & "", CStr(DataGridView2.Rows(ee).Cells(5).Value) & "", CStr(DataGridView2.Rows(ee).Cells(6).Value) & "", CStr(DataGridView2.Rows(ee).Cells(7).Value) & "", _
+                                TextBoxX7.Text, TextBoxX8.Text)
         Next
 
         Me.Cursor = Cursors.Default
