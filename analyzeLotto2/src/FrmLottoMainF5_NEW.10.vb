@@ -37,17 +37,17 @@ Partial Public Class FrmLottoMainF5_NEW
             If Database_Mode = "postgresql" Then
                 ' The same bml2 sum query runs in every database mode.
                 Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
-                If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
+                If Cdec0(chkBml2.Tables(0).Rows(0)("countx").ToString) > 0 Then
                     isเพิ่ม45 = True
                 End If
             ElseIf Database_Mode = "mysql" Then
                 Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
-                If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
+                If Cdec0(chkBml2.Tables(0).Rows(0)("countx").ToString) > 0 Then
                     isเพิ่ม45 = True
                 End If
             Else
                 Dim chkBml2 As DataSet = connect("Select sum(countx) as countx from bml2 where cust_id='" & Replace(FrmSelectCust.CUST_ID, "'", "''") & "'")
-                If chkBml2.Tables(0).Rows(0)("countx") > 0 Then
+                If Cdec0(chkBml2.Tables(0).Rows(0)("countx").ToString) > 0 Then
                     isเพิ่ม45 = True
                 End If
 
