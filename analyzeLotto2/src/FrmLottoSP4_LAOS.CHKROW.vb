@@ -145,10 +145,9 @@ Partial Public Class FrmLottoSP4_LAOS
                 n = "text"
                 StartThreadSound()
             Else
-                Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
+                Dim strSql As String = "UPDATE LOTTO_NUMBER_TEMP SET N1=@p0,Price1=@p1,Mode=@p2,Price2=@p3,Chanel=@p4,C_Cust=@p5,server_time=(" & get_sql_servertime() & ") WHERE NUM_TIME=@p6 and USER_C=@p7"
 
-                Dim sqlstrA As String = String.Format(strSql, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
-                connect(sqlstrA)
+                connect(strSql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, รหัสบุคคล, GETNUMBERTIME, com_use.Text)
                 ' The old key is restored so the grid row still matches the DataInDB row that the
                 ' loop below looks up by GETNUMBERTIME.
                 DG.Item(CCC.r1, 6) = GETNUMBERTIME
@@ -157,19 +156,19 @@ Partial Public Class FrmLottoSP4_LAOS
                 n = "text"
                 StartThreadSound()
                 For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
-                    ' Only the first row with a matching key is updated. NUM_TIME is rewritten
+                    ' Only the first row with a matching key is updated. C_time is rewritten
                     ' from column 6, which now holds the old key again, so the key does not
                     ' change.
-                    If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then
-                        data_local.DataInDB.Rows(CountN).Item("NUMBER") = DG.Item(CCC.r1, 1)
-                        data_local.DataInDB.Rows(CountN).Item("STAKE") = DG.Item(CCC.r1, 3)
-                        data_local.DataInDB.Rows(CountN).Item("WINN") = DG.Item(CCC.r1, 4)
-                        data_local.DataInDB.Rows(CountN).Item("RANDOMC") = DG.Item(CCC.r1, 5)
-                        data_local.DataInDB.Rows(CountN).Item("TYPES") = Smode
-                        data_local.DataInDB.Rows(CountN).Item("USER_C") = com_use.Text
-                        data_local.DataInDB.Rows(CountN).Item("NUMBER_ID") = รหัสบุคคล
-                        data_local.DataInDB.Rows(CountN).Item("NUMBER_SHEET") = แผ่นที่
-                        data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = DG.Item(CCC.r1, 6)
+                    If data_local.DataInDB.Rows(CountN).Item("C_time") = GETNUMBERTIME Then
+                        data_local.DataInDB.Rows(CountN).Item("N1") = DG.Item(CCC.r1, 1)
+                        data_local.DataInDB.Rows(CountN).Item("Price1") = DG.Item(CCC.r1, 3)
+                        data_local.DataInDB.Rows(CountN).Item("Mode") = DG.Item(CCC.r1, 4)
+                        data_local.DataInDB.Rows(CountN).Item("Price2") = DG.Item(CCC.r1, 5)
+                        data_local.DataInDB.Rows(CountN).Item("Chanel") = Smode
+                        data_local.DataInDB.Rows(CountN).Item("C_Com") = com_use.Text
+                        data_local.DataInDB.Rows(CountN).Item("C_Cust") = รหัสบุคคล
+                        data_local.DataInDB.Rows(CountN).Item("C_Page") = แผ่นที่
+                        data_local.DataInDB.Rows(CountN).Item("C_time") = DG.Item(CCC.r1, 6)
                         Exit For
                     End If
 
@@ -210,25 +209,24 @@ Partial Public Class FrmLottoSP4_LAOS
                     StartThreadSound()
 
                 Else
-                    Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
+                    Dim strSql As String = "UPDATE LOTTO_NUMBER_TEMP SET N1=@p0,Price1=@p1,Mode=@p2,Price2=@p3,Chanel=@p4,C_Cust=@p5,server_time=(" & get_sql_servertime() & ") WHERE NUM_TIME=@p6 and USER_C=@p7"
 
-                    Dim sqlstrA As String = String.Format(strSql, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
-                    connect(sqlstrA)
+                    connect(strSql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, รหัสบุคคล, GETNUMBERTIME, com_use.Text)
                     n = "text"
                     StartThreadSound()
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
                     For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
-                        If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER") = DG.Item(CCC.r1, 1)
-                            data_local.DataInDB.Rows(CountN).Item("STAKE") = DG.Item(CCC.r1, 3)
-                            data_local.DataInDB.Rows(CountN).Item("WINN") = DG.Item(CCC.r1, 4)
-                            data_local.DataInDB.Rows(CountN).Item("RANDOMC") = DG.Item(CCC.r1, 5)
-                            data_local.DataInDB.Rows(CountN).Item("TYPES") = Smode
-                            data_local.DataInDB.Rows(CountN).Item("USER_C") = com_use.Text
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_ID") = รหัสบุคคล
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_SHEET") = แผ่นที่
-                            data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = DG.Item(CCC.r1, 6)
+                        If data_local.DataInDB.Rows(CountN).Item("C_time") = GETNUMBERTIME Then
+                            data_local.DataInDB.Rows(CountN).Item("N1") = DG.Item(CCC.r1, 1)
+                            data_local.DataInDB.Rows(CountN).Item("Price1") = DG.Item(CCC.r1, 3)
+                            data_local.DataInDB.Rows(CountN).Item("Mode") = DG.Item(CCC.r1, 4)
+                            data_local.DataInDB.Rows(CountN).Item("Price2") = DG.Item(CCC.r1, 5)
+                            data_local.DataInDB.Rows(CountN).Item("Chanel") = Smode
+                            data_local.DataInDB.Rows(CountN).Item("C_Com") = com_use.Text
+                            data_local.DataInDB.Rows(CountN).Item("C_Cust") = รหัสบุคคล
+                            data_local.DataInDB.Rows(CountN).Item("C_Page") = แผ่นที่
+                            data_local.DataInDB.Rows(CountN).Item("C_time") = DG.Item(CCC.r1, 6)
                             Exit For
                         End If
 
@@ -266,25 +264,24 @@ Partial Public Class FrmLottoSP4_LAOS
                     n = "text"
                     StartThreadSound()
                 Else
-                    Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
+                    Dim strSql As String = "UPDATE LOTTO_NUMBER_TEMP SET N1=@p0,Price1=@p1,Mode=@p2,Price2=@p3,Chanel=@p4,C_Cust=@p5,server_time=(" & get_sql_servertime() & ") WHERE NUM_TIME=@p6 and USER_C=@p7"
 
-                    Dim sqlstrA As String = String.Format(strSql, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
-                    connect(sqlstrA)
+                    connect(strSql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, รหัสบุคคล, GETNUMBERTIME, com_use.Text)
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
                     n = "text"
                     StartThreadSound()
                     For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
-                        If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER") = DG.Item(CCC.r1, 1)
-                            data_local.DataInDB.Rows(CountN).Item("STAKE") = DG.Item(CCC.r1, 3)
-                            data_local.DataInDB.Rows(CountN).Item("WINN") = DG.Item(CCC.r1, 4)
-                            data_local.DataInDB.Rows(CountN).Item("RANDOMC") = DG.Item(CCC.r1, 5)
-                            data_local.DataInDB.Rows(CountN).Item("TYPES") = Smode
-                            data_local.DataInDB.Rows(CountN).Item("USER_C") = com_use.Text
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_ID") = รหัสบุคคล
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_SHEET") = แผ่นที่
-                            data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = DG.Item(CCC.r1, 6)
+                        If data_local.DataInDB.Rows(CountN).Item("C_time") = GETNUMBERTIME Then
+                            data_local.DataInDB.Rows(CountN).Item("N1") = DG.Item(CCC.r1, 1)
+                            data_local.DataInDB.Rows(CountN).Item("Price1") = DG.Item(CCC.r1, 3)
+                            data_local.DataInDB.Rows(CountN).Item("Mode") = DG.Item(CCC.r1, 4)
+                            data_local.DataInDB.Rows(CountN).Item("Price2") = DG.Item(CCC.r1, 5)
+                            data_local.DataInDB.Rows(CountN).Item("Chanel") = Smode
+                            data_local.DataInDB.Rows(CountN).Item("C_Com") = com_use.Text
+                            data_local.DataInDB.Rows(CountN).Item("C_Cust") = รหัสบุคคล
+                            data_local.DataInDB.Rows(CountN).Item("C_Page") = แผ่นที่
+                            data_local.DataInDB.Rows(CountN).Item("C_time") = DG.Item(CCC.r1, 6)
                             Exit For
                         End If
                     Next
@@ -321,25 +318,24 @@ Partial Public Class FrmLottoSP4_LAOS
                     n = "text"
                     StartThreadSound()
                 Else
-                    Dim strSql As String = "INSERT INTO LOTTO_NUMBER_TEMP VALUES('" & get_sql_servertime & "','" & SqlText(GETNUMBERTIME) & "' and USER_C='" & SqlText(com_use.Text) & "'"
+                    Dim strSql As String = "UPDATE LOTTO_NUMBER_TEMP SET N1=@p0,Price1=@p1,Mode=@p2,Price2=@p3,Chanel=@p4,C_Cust=@p5,server_time=(" & get_sql_servertime() & ") WHERE NUM_TIME=@p6 and USER_C=@p7"
 
-                    Dim sqlstrA As String = String.Format(strSql, SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
-                    connect(sqlstrA)
+                    connect(strSql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, รหัสบุคคล, GETNUMBERTIME, com_use.Text)
                     DG.Item(CCC.r1, 6) = GETNUMBERTIME
                     DG.Item(CCC.r1, 9) = "0"
                     n = "text"
                     StartThreadSound()
                     For CountN As Integer = 0 To data_local.DataInDB.Rows.Count - 1
-                        If data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = GETNUMBERTIME Then
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER") = DG.Item(CCC.r1, 1)
-                            data_local.DataInDB.Rows(CountN).Item("STAKE") = DG.Item(CCC.r1, 3)
-                            data_local.DataInDB.Rows(CountN).Item("WINN") = DG.Item(CCC.r1, 4)
-                            data_local.DataInDB.Rows(CountN).Item("RANDOMC") = DG.Item(CCC.r1, 5)
-                            data_local.DataInDB.Rows(CountN).Item("TYPES") = Smode
-                            data_local.DataInDB.Rows(CountN).Item("USER_C") = com_use.Text
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_ID") = รหัสบุคคล
-                            data_local.DataInDB.Rows(CountN).Item("NUMBER_SHEET") = แผ่นที่
-                            data_local.DataInDB.Rows(CountN).Item("NUM_TIME") = DG.Item(CCC.r1, 6)
+                        If data_local.DataInDB.Rows(CountN).Item("C_time") = GETNUMBERTIME Then
+                            data_local.DataInDB.Rows(CountN).Item("N1") = DG.Item(CCC.r1, 1)
+                            data_local.DataInDB.Rows(CountN).Item("Price1") = DG.Item(CCC.r1, 3)
+                            data_local.DataInDB.Rows(CountN).Item("Mode") = DG.Item(CCC.r1, 4)
+                            data_local.DataInDB.Rows(CountN).Item("Price2") = DG.Item(CCC.r1, 5)
+                            data_local.DataInDB.Rows(CountN).Item("Chanel") = Smode
+                            data_local.DataInDB.Rows(CountN).Item("C_Com") = com_use.Text
+                            data_local.DataInDB.Rows(CountN).Item("C_Cust") = รหัสบุคคล
+                            data_local.DataInDB.Rows(CountN).Item("C_Page") = แผ่นที่
+                            data_local.DataInDB.Rows(CountN).Item("C_time") = DG.Item(CCC.r1, 6)
                             Exit For
                         End If
                     Next

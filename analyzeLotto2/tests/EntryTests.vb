@@ -370,6 +370,42 @@ Public Class FrmLottoSP4_LAOSTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ASavedBetTypedOverIsStoredAgainUnderItsKey()
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
+        Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
+            LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1')")
+            LottoModule.ชื่อเครื่องหลัก = "PC1"
+            LottoModule.รหัสบุคคลแสดง = "L1"
+            Try
+                Using f As New FrmLottoSP4_LAOS
+                    f.Show()
+                    ' A number left from its empty amount cell is saved under a new row key.
+                    f.DG(2, 1) = "1234"
+                    f.DG(2, 2) = "คู่"
+                    f.DG.Select(2, 3)
+                    f.DG.Select(3, 1)
+                    Dim key = f.DG(2, 6)
+
+                    ' The saved number is typed over and left the same way.
+                    f.DG(2, 1) = "4321"
+                    f.DG(2, 3) = ""
+                    f.DG.Select(2, 3)
+                    f.DG.Select(3, 1)
+
+                    ' The row keeps its key; its database row and the screen's cache take the new number.
+                    Assert.Equal(key, f.DG(2, 6))
+                    Dim saved = LottoModule.connect("SELECT N1, NUM_TIME FROM LOTTO_NUMBER_TEMP").Tables(0).Rows.Cast(Of DataRow).Single()
+                    Assert.Equal(New Object() {"4321", key}, saved.ItemArray)
+                    Assert.Equal("4321", LottoModule.data_local.DataInDB.Select("C_time='" & key & "'").Single()("N1"))
+                End Using
+            Finally
+                LottoModule.รหัสบุคคลแสดง = shownCustomers
+                LottoModule.ชื่อเครื่องหลัก = mainName
+            End Try
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
