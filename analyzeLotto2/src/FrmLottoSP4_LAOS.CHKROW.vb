@@ -60,7 +60,7 @@ Partial Public Class FrmLottoSP4_LAOS
 
                 ' Quotes are doubled here for the DataTable filter syntax; SqlText escapes only
                 ' for MySQL literals and is not used for this filter.
-                Dim sdtx() As Data.DataRow = data_local.DataInDB.Select("NUM_TIME='" & CStr(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
+                Dim sdtx() As Data.DataRow = data_local.DataInDB.Select("C_time='" & CStr(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
                 If Not sdtx Is Nothing Then
                     If sdtx.Length > 0 Then
                         For i As Integer = 0 To sdtx.Length - 1
