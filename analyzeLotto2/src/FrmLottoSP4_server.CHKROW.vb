@@ -107,17 +107,16 @@ Partial Public Class FrmLottoSP4_server
 
                 If ราคา = "" Then
 
-                    Dim sql2 As String = String.Format("REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')", DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                    connect(sql2)
+                    Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
+                    connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
 
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                 Else
 
-                    Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                    Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
-                    Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                    connect(sql2)
+                    connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
                     Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
 
                     If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -165,17 +164,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = String.Format("REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')", DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
-                        Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
                         Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -222,17 +220,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = String.Format("REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')", DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
-                        Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
                         Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -279,17 +276,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = String.Format("REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')", DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES('{0}',{1},{2},'{3}','{4}','{5}','{7}','{8}')"
+                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
-                        Dim sql2 As String = String.Format(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, DG.Item(CCC.r1, 6), รหัสบุคคล, แผ่นที่) 'คำสั่ง SQL
-                        connect(sql2)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
                         Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
