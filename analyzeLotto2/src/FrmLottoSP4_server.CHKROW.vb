@@ -117,7 +117,7 @@ Partial Public Class FrmLottoSP4_server
                     Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
                     connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
-                    Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
+                    Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                     If Not data Is Nothing AndAlso data.Length > 0 Then
                         For i As Integer = 0 To data.Length - 1
@@ -174,7 +174,7 @@ Partial Public Class FrmLottoSP4_server
                         Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
                         connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
-                        Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
+                        Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
                             For i As Integer = 0 To data.Length - 1
@@ -230,7 +230,7 @@ Partial Public Class FrmLottoSP4_server
                         Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
                         connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
-                        Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
+                        Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
                             For i As Integer = 0 To data.Length - 1
@@ -286,7 +286,7 @@ Partial Public Class FrmLottoSP4_server
                         Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
 
                         connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
-                        Dim data As DataRow() = data_local.DataInDB.Select("group_term ='" & ราคา & "'")
+                        Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
                             For i As Integer = 0 To data.Length - 1

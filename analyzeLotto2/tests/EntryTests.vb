@@ -159,6 +159,23 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheServerScreenKeepsOneCachedCopyOfARowSavedAgain()
+        Using database As New TestDatabase(), closer As New DialogCloser(), f As New FrmLottoSP4_server
+            Dim before = LottoModule.data_local.DataInDB.Rows.Count
+            ' A number left from its empty amount cell is saved with a time key; so is it again.
+            f.DG(2, 1) = "12"
+            f.DG(2, 2) = "-"
+            f.CHKROW(New C1.Win.C1FlexGrid.CellRange(2, 3, 2, 3))
+            f.DG(2, 3) = ""
+            f.CHKROW(New C1.Win.C1FlexGrid.CellRange(2, 3, 2, 3))
+
+            ' The copy under the first key gives way to the one under the new key.
+            Assert.Equal(before + 1, LottoModule.data_local.DataInDB.Rows.Count)
+            Assert.Equal(f.DG(2, 6), LottoModule.data_local.DataInDB.Rows(before)("C_time"))
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
