@@ -573,3 +573,29 @@ Public Class FrmTOPwin_CUSTTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The limits screen (FrmSettings2, which frmMain1 and the server entry screens open): the limits in
+''' its boxes are saved when it closes and shown again the next time it opens.
+''' </summary>
+Public Class FrmSettings2Tests
+
+    <Fact>
+    Public Sub TheLimitsTypedInAreSavedOnClosingAndShownAgain()
+        Using db As New TestDatabase(), closer As New DialogCloser()
+            Using first As New FrmSettings2()
+                first.Show()
+                first.T2UP3.Text = "500"
+                first.TrunDownMax.Text = "1000"
+                first.CheckBox1.Checked = True
+                first.Close()
+            End Using
+            Using again As New FrmSettings2()
+                again.Show()
+                Assert.Equal(New Object() {"500", "1000", "0", True}, New Object() {again.T2UP3.Text, again.TrunDownMax.Text, again.T3UP3.Text, again.CheckBox1.Checked})
+                again.Close()
+            End Using
+        End Using
+    End Sub
+
+End Class
