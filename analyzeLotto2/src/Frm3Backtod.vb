@@ -218,9 +218,9 @@ MY:             'ต่อท้าย
                     price2 = .Tables(TABLE_MEMBER3).Rows(i)("price2")
                 End If
 
-                ' Only two-character entries whose rate text is "โต๊ด" take part. With rate1
-                ' "ชุด", price1 goes to that one number.
-                If .Tables(TABLE_MEMBER3).Rows(i)(3).ToString.Length <> 2 Then GoTo MY
+                ' Only two-character entries and "ลอย" whose rate text is "โต๊ด" take part. With
+                ' rate1 "ชุด", price1 goes to that one number.
+                If .Tables(TABLE_MEMBER3).Rows(i)(3).ToString.Length <> 2 And .Tables(TABLE_MEMBER3).Rows(i)(3).ToString <> "ลอย" Then GoTo MY
                 If .Tables(TABLE_MEMBER3).Rows(i)("rate").ToString <> "โต๊ด" Then GoTo MY
                 If .Tables(TABLE_MEMBER3).Rows(i)("rate1").ToString = "ชุด" Then
                     If IsNumeric(id) Then

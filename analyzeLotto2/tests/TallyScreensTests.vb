@@ -72,4 +72,19 @@ Public Class TallyScreensTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheTwoDigitTodExportAddsAFloatingEntryToEachOfTheTenDoubles()
+        Using New LocalEntries("TABLE_MEMBER3", {"c0", "c1", "c2", "number", "price1", "price2", "rate", "rate1"},
+                               {"", "", "", "ลอย", "100", "", "โต๊ด", ""}, {"", "", "", "12", "30", "", "โต๊ด", ""})
+            Using f As New Frm3Backtod()
+                ' Not shown, so its Load leaves keep at 0 and every total is shown whole.
+                f.ยอดส่งออก()
+
+                Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                Assert.Equal({"100", "100", "30", "0"}, {list.Items(0).SubItems(2).Text, list.Items(99).SubItems(2).Text, list.Items(12).SubItems(2).Text, list.Items(10).SubItems(2).Text})
+                Assert.Equal("1,030.00", f.Tnet.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
