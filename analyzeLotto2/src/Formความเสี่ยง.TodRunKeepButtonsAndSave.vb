@@ -122,9 +122,10 @@ Partial Public Class Formความเสี่ยง
       sSQL &= " SET TB_risk_top.L_KEEP= '" & L3TOD_เก็บ.Text & "' "
       sSQL &= " SET TB_risk_top.L_KEEP= '" & LrunUP_เก็บ.Text & "' "
       sSQL &= " SET TB_risk_top.L_KEEP= '" & LrunDown_เก็บ.Text & "' "
-      connect(sSQL)
-
-      MessageBox.Show("ข้อมูลถูกบันทึกแล้ว")
+      ' An update that ran gives back no table; one that failed gives back the one empty table TB1.
+      If connect(sSQL).Tables.Count = 0 Then
+         MessageBox.Show("ข้อมูลถูกบันทึกแล้ว")
+      End If
 
    End Sub
 End Class

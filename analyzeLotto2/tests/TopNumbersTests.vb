@@ -599,3 +599,35 @@ Public Class FrmSettings2Tests
     End Sub
 
 End Class
+
+''' <summary>
+''' The risk screen (Formความเสี่ยง): its save button stores the keep amounts of the eight bet kinds.
+''' </summary>
+Public Class Formความเสี่ยงTests
+
+    <Fact>
+    Public Sub ASaveThatFailsShowsNoSavedBox()
+        ' The message boxes that open are read (Mono's box keeps its text in msgbox_text) and closed.
+        Dim texts As New List(Of String)
+        Dim readBoxes As EventHandler =
+            Sub(s, e)
+                For Each box In OpenWindows.All().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                    texts.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                    box.Close()
+                Next
+            End Sub
+        ' No code makes the table TB_risk_top, so the statement fails.
+        Using db As New TestDatabase(), f As New Formความเสี่ยง()
+            AddHandler Application.Idle, readBoxes
+            Try
+                FrmLottoSP4Tests.Raise(f.ButtonX9, "OnClick", EventArgs.Empty)
+            Finally
+                RemoveHandler Application.Idle, readBoxes
+            End Try
+        End Using
+
+        Assert.NotEmpty(texts)
+        Assert.DoesNotContain("ข้อมูลถูกบันทึกแล้ว", texts)
+    End Sub
+
+End Class
