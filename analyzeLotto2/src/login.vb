@@ -31,7 +31,7 @@ Public Class login
     Sub check_password()
 
         Dim dt As DataSet
-        dt = connect(String.Format("select * from Username WHERE username='{0}' and password='{1}' ", User.Text.Replace("'", "''"), Pass.Text.Replace("'", "''")))
+        dt = connect("select * from Username WHERE username=@p0 and password=@p1 ", User.Text, Pass.Text)
 
         If dt.Tables(0).Rows.Count = 0 Then
 

@@ -347,4 +347,21 @@ Public Class MainJobsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub AUserWhosePasswordHoldsABackslashLogsIn()
+        LottoModule.connect("INSERT INTO Username (username, password, Name, mouse) VALUES ('somchai', @p0, 'Somchai', 'MASTER')", "pw\1")
+        LottoModule.login_username = ""
+        Dim f = analyze_Lotto2.My.MyProject.Forms.login
+        f.Show()
+        f.User.Text = "somchai"
+        f.Pass.Text = "pw\1"
+        f.CheckBox1.Checked = False
+        Using New DialogCloser()
+            f.ButtonX1.PerformClick()
+        End Using
+        f.Close()
+
+        Assert.Equal("somchai", LottoModule.login_username)
+    End Sub
+
 End Class
