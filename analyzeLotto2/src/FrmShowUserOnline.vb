@@ -152,7 +152,7 @@ Public Class FrmShowUserOnline
                 ' USERONLINE_CLIENT.
                 connect("INSERT INTO USERONLINE_CLIENT VALUES('" & com.Replace("'", "''") & "','-','" & name.Replace("'", "''") & "','','1','')")
             Else
-                connect("UPDATE USERONLINE_CLIENT SET LOGIN_TIME='-',ComputerName='" & name.Replace("'", "''") & "',IS_ERROR='1' where CLIENT_ID='" & com.Replace("'", "''") & "'")
+                connect("UPDATE USERONLINE_CLIENT SET LOGIN_TIME='-',ComputerName='" & name.Replace("'", "''") & "',IS_ERROR='1' where COM_ID='" & com.Replace("'", "''") & "'")
             End If
             ' The info row is deleted only after the client row is written, so the machine
             ' reappears in the list as offline rather than vanishing.

@@ -166,6 +166,22 @@ Public Class MainJobsTests
     End Sub
 
     <Fact>
+    Public Sub AMachineTakenOffTheOnlineListMarksItsClientRow()
+        LottoModule.connect("INSERT INTO USERONLINE_INFO (FULL_NAME, LOGIN_DATE, COM_NAME, COM_ID, CARD) VALUES ('Somchai', NOW(), 'PC1', 'C1', '')")
+        LottoModule.connect("INSERT INTO USERONLINE_CLIENT VALUES ('C1', '10:00', 'PC1', 'PC1', '0', '')")
+        LottoModule.COM_NOW_ID = "C0"
+        Using f As New FrmShowUserOnline()
+            f.Show()
+            f.ListView1.Items(0).Selected = True
+            Using New DialogAnswer(DialogResult.Yes)
+                f.ButtonX1.PerformClick()
+            End Using
+        End Using
+
+        Assert.Equal({"-|Somchai|1"}, Column("SELECT CONCAT(LOGIN_TIME, '|', ComputerName, '|', IS_ERROR) FROM USERONLINE_CLIENT"))
+    End Sub
+
+    <Fact>
     Public Sub TheLogListShowsItsRowsNewestFirst()
         LottoModule.connect("INSERT INTO log_file (dddd, spc, log) VALUES (NOW(), 'PC1', 'first'), (NOW(), 'PC2', 'second')")
         Dim f As New FrmLog()
