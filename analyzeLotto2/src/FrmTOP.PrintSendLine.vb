@@ -40,8 +40,8 @@ Partial Public Class FrmTOP
             Next
         End If
         '////////////////////////////////////////////////////////////////////////////////////
-        '3ตัวบน
-        If ประเภทเลข = "3บ" Or ประเภทเลข = "ร" Then
+        '2ตัวบน
+        If ประเภทเลข = "2บ" Or ประเภทเลข = "ร" Then
             For i As Integer = 0 To L2up.Items.Count - 1
                 If L2up.Items(i).SubItems(1).Text = "" Then
                     Exit For
@@ -54,7 +54,7 @@ Partial Public Class FrmTOP
             Next
         End If
         '/////////////////////////////////////////////////////////////////////////////////////
-        If ประเภทเลข = "2บ" Or ประเภทเลข = "ร" Then
+        If ประเภทเลข = "3บ" Or ประเภทเลข = "ร" Then
             For i As Integer = 0 To L3up.Items.Count - 1
                 If L3up.Items(i).SubItems(1).Text = "" Then
                     Exit For

@@ -307,6 +307,22 @@ Public Class FrmTOPTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheLineTextOfTheThreeDigitTopSectionListsTheThreeDigitTopAmounts()
+        Using frm As New FrmTOP()
+            frm.L2up.Items.Add(New ListViewItem({"12", "10"}))
+            frm.L3up.Items.Add(New ListViewItem({"123", "50"}))
+
+            ' It closes the text window first, so the window to read is the one shown afterwards.
+            frm.พิมพ์ส่งไลน์("3บ")
+
+            Using shown = analyze_Lotto2.My.MyProject.Forms.FormShowLine
+                Assert.Contains("123 50,", shown.RichTextBox1.Text)
+                Assert.DoesNotContain("12 10,", shown.RichTextBox1.Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
