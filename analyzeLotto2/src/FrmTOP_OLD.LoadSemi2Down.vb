@@ -24,7 +24,7 @@ Partial Public Class FrmTOP_OLD
             If data_temp.Tables("num_2").Rows(i)("B").ToString <> "" Then P1 = data_temp.Tables("num_2").Rows(i)("B")
             If data_temp.Tables("num_2").Rows(i)("C").ToString <> "" Then P2 = data_temp.Tables("num_2").Rows(i)("C")
 
-            If data_temp.Tables("num_2").Rows(i)("T").ToString.Length = 2 Then
+            If data_temp.Tables("num_2").Rows(i)("T").ToString.Length <> 2 Then
             Else
                 'เลขชุดเดียว
                 If data_temp.Tables("num_2").Rows(i)("F").ToString <> "บน" And data_temp.Tables("num_2").Rows(i)("F").ToString <> "บ" Then Continue For

@@ -494,6 +494,22 @@ Public Class FrmTOP_OLDTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheTwoDownTallyCreditsAPlainTwoDigitNumber()
+        Using New LocalEntries("num_2", {"T", "B", "C", "F", "G"}, {"37", "50", "", "บน", ""})
+            Using f As New FrmTOP_OLD()
+                f.BginEditALL()
+                f.Run()
+                f.EndEditALL()
+                f.L2down.Items(37).SubItems(1).Text = "0"
+
+                f.LOAD_SEMI_2Down()
+
+                Assert.Equal("50", f.L2down.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "37").SubItems(1).Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
