@@ -25,8 +25,8 @@ Partial Public Class FrmTOP_OLD_UN
                 ' Only Digit values exactly two characters long are counted. Every other row
                 ' is skipped whole.
                 If .Tables("lotto4pos").Rows(ic).Item("Digit").ToString.Length = 2 Then
-                    ' Only rows whose result is "เบิ้ล" reach the totals below.
-                    If .Tables("lotto4pos").Rows(ic).Item("result").ToString = "เบิ้ล" Then
+                    ' Only rows whose result is "เบิ้ล" or "ทั้ง2หน้า" reach the totals below.
+                    If .Tables("lotto4pos").Rows(ic).Item("result").ToString = "เบิ้ล" Or .Tables("lotto4pos").Rows(ic).Item("result").ToString = "ทั้ง2หน้า" Then
 
                         If .Tables("lotto4pos").Rows(ic).Item("result").ToString = "ทั้ง2หน้า" Then
 

@@ -510,6 +510,20 @@ Public Class FrmTOP_OLDTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheTwoUpTallyCreditsABothFrontsRowToItsNumber()
+        Using New LocalEntries("lotto4pos", {"Digit", "2ALL", "2TOD", "result"}, {"25", "40", "", "ทั้ง2หน้า"})
+            Using f As New FrmTOP_OLD_UN()
+                f.Run()
+                f.clear_data()
+
+                f.LOAD_SEMI_2UP()
+
+                Assert.Equal("40", f.L2up.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "25").SubItems(1).Text)
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
