@@ -140,8 +140,9 @@ Partial Public Class FrmLottoMainF6
 
             sql = "	INSERT INTO printcustomer "
             sql = sql & "("
-            sql = sql & "Branch_CSHID"
+            sql = sql & "BC"
             sql = sql & ",branch_id"
+            sql = sql & ",Branch_CSHID"
             sql = sql & ",Branch_Name1"
             sql = sql & ",Branch_Name2"
             sql = sql & ",Branch_Address1"
@@ -149,7 +150,6 @@ Partial Public Class FrmLottoMainF6
             sql = sql & ",Branch_Tel"
             sql = sql & ",TAX_ID"
             sql = sql & ",Branch_CODE"
-            sql = sql & ",created_user"
             sql = sql & ",total_SUM_COST,total_VAT_MINER"
             sql = sql & ")"
             ' Values are positional and must stay in the same order as the column list above.
