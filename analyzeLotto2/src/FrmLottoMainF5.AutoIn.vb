@@ -24,8 +24,10 @@ Partial Public Class FrmLottoMainF5
             Dim ru_true As Boolean
             Dim tp As String = ""
             Dim page As Integer = 1
-            ' Cleared so DataInDB holds only the selected customer's rows.
+            ' Cleared so DataInDB holds only the selected customer's rows, and the grid only their
+            ' pages.
             data_local.DataInDB.Rows.Clear()
+            Me.DataGridView1.Rows.Clear()
             ' Single quotes in the customer id are doubled, so the id stays inside the quoted
             ' literal that the trailing quote closes.
             ds = connect("" + mysql.select_รายชื่อแม่ให้หวย + Replace(FrmSelectCust.CUST_ID, "'", "''") + "'")

@@ -28,8 +28,10 @@ Partial Public Class FrmLottoMainF5_NEW
         ' An empty SELECT_CUST_ID means no customer was chosen. Nothing is loaded and the grid is
         ' left as it was.
         If FrmSelectCust.CUST_ID <> "" Then
-            ' Cleared first so that only this customer's bets are split into pages.
+            ' Cleared first so that only this customer's bets are split into pages, and only their
+            ' pages fill the grid and its totals.
             data_local.DataInDB.Rows.Clear()
+            DataGridView1.Rows.Clear()
             ' Single quotes in the id are doubled so it can sit inside the quoted SQL literal.
             Dim stLotto As DataSet = connect(txt_ReadingLotoInDB & Replace(FrmSelectCust.CUST_ID, "'", "''") & txt_ReadingLotoInDB2)
             Dim isเพิ่ม45 As Boolean = False
