@@ -129,24 +129,24 @@ Partial Public Class FrmLottoSP4_SEMI_NEW
         Next
     End Sub
     ''' <summary>
-    ''' Records the row when the pointer enters column 7 showing "3 - Set" or column 8 showing
-    ''' "Pay". Any other text in those columns clears the selection. Other columns leave it as it
-    ''' was.
+    ''' Records the row when the pointer enters column 7 showing "ins_manual" or column 8 showing
+    ''' "del_manual", the markers LOADแผ่น puts there. Any other text in those columns clears the
+    ''' selection. Other columns leave it as it was.
     ''' </summary>
     Private Sub DG_MouseEnterCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles DG.MouseEnterCell
         If e.Col = 7 Then
-            If CStr(DG(e.Row, 7)) = "3 - Set" Then
+            If CStr(DG(e.Row, 7)) = "ins_manual" Then
                 SELECTROW = e.Row
-                SELECTMODE = "3 - Set"
+                SELECTMODE = "ins_manual"
             Else
                 SELECTROW = 0
                 SELECTMODE = ""
             End If
         End If
         If e.Col = 8 Then
-            If CStr(DG(e.Row, 8)) = "Pay" Then
+            If CStr(DG(e.Row, 8)) = "del_manual" Then
                 SELECTROW = e.Row
-                SELECTMODE = "Pay"
+                SELECTMODE = "del_manual"
             Else
                 SELECTROW = 0
                 SELECTMODE = ""

@@ -148,6 +148,26 @@ Public Class FrmLottoSP4Tests
     End Sub
 
     <Fact>
+    Public Sub TheSemiScreensInsertARowAtTheInsertCellOfALoadedBet()
+        ' A loaded bet as LOADแผ่น writes it, with the insert marker in column 7; the pointer enters
+        ' that cell and clicks it.
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Using semiNew As New FrmLottoSP4_SEMI_NEW, semi As New FrmLottoSP4_SEMI
+            For Each pair In {Tuple.Create(CType(semiNew, Form), semiNew.DG, "ins_manual"), Tuple.Create(CType(semi, Form), semi.DG, "insert_row")}
+                Dim f = pair.Item1, grid = pair.Item2
+                grid(2, 1) = "12"
+                grid(2, 7) = pair.Item3
+                Dim rows = grid.Rows.Count
+                f.GetType().GetMethod("DG_MouseEnterCell", flags).Invoke(f, {grid, New C1.Win.C1FlexGrid.RowColEventArgs(2, 7)})
+                Raise(grid, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                ' A blank row comes in above the bet.
+                Assert.Equal(rows + 1, grid.Rows.Count)
+                Assert.Equal("12", grid(3, 1))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheDigitOneInTheAmountBoxesHandsItsDigitToTheSoundCall()
         ' The clip name that StartThreadSound passes on, as the grid's digit keys give it.
         Dim clip = GetType(FrmLottoSP4).GetField("n", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
