@@ -83,7 +83,7 @@ Partial Public Class FrmLottoSP4
                     .Items(i).SubItems.Add(Cdec0_Limit(data_cus.Tables(0).Rows(i).Item("CUS_Bank")))
                     If แสดงสีตามรายชื่อ = True Then
                         For k As Integer = 0 To data_cus_Color.Tables(0).Rows.Count - 1
-                            If data_cus_Color.Tables(0).Rows(k).Item("Tod") = data_cus.Tables(0).Rows(i).Item("CUS_Name_Sname") Then
+                            If data_cus_Color.Tables(0).Rows(k).Item("CUS_Name_Sname") = data_cus.Tables(0).Rows(i).Item("CUS_Name_Sname") Then
                                 .Items(i).ForeColor = Color.Blue
                             End If
                         Next
@@ -112,7 +112,7 @@ Partial Public Class FrmLottoSP4
                     .Items(i).SubItems.Add(Cdec0_Limit(data_cus2.Tables(0).Rows(i).Item("CUS_Bank")))
                     If แสดงสีตามรายชื่อ = True Then
                         For k As Integer = 0 To data_cus_Color2.Tables(0).Rows.Count - 1
-                            If data_cus_Color2.Tables(0).Rows(k).Item("Tod") = data_cus2.Tables(0).Rows(i).Item("CUS_Name_Sname") Then
+                            If data_cus_Color2.Tables(0).Rows(k).Item("CUS_Name_Sname") = data_cus2.Tables(0).Rows(i).Item("CUS_Name_Sname") Then
                                 .Items(i).ForeColor = Color.Blue
                             End If
                         Next

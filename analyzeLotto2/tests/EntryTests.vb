@@ -250,6 +250,29 @@ Public Class FrmLottoSP4CustomerTests
     End Sub
 
     <Fact>
+    Public Sub ColouringByNameShowsTheCustomersOfThisWorkstationInBlue()
+        ' The colour query lists the names whose column named after the workstation is filled.
+        LottoModule.connect("ALTER TABLE my_customer ADD PC1 VARCHAR(10)")
+        LottoModule.connect("UPDATE my_customer SET PC1 = 'x' WHERE CUS_ID = '2'")
+        f.com_use.Text = "PC1"
+        Dim colour = LottoModule.แสดงสีตามรายชื่อ
+        LottoModule.แสดงสีตามรายชื่อ = True
+        Try
+            ' Only the customers the program is set to show, then all of them.
+            For Each shown In {"2", "0"}
+                LottoModule.รหัสบุคคลแสดง = shown
+                f.loadcust()
+                Dim last = f.ListView1.Items(f.ListView1.Items.Count - 1)
+                Assert.Equal({"B2", "Blue"}, {last.Text, last.ForeColor.Name})
+            Next
+            Assert.Equal("A1", f.ListView1.Items(0).Text)
+            Assert.NotEqual(Drawing.Color.Blue, f.ListView1.Items(0).ForeColor)
+        Finally
+            LottoModule.แสดงสีตามรายชื่อ = colour
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AnUnknownCodeAddsTheCustomerThroughTheAddDialog()
         Dim dialog = analyze_Lotto2.My.MyProject.Forms.FormAddCust
         Dim shownCode As String = Nothing
