@@ -143,14 +143,17 @@ Partial Public Class FrmTOPwinSend
         For i = 0 To d.Count - 1
 
             ' Slots 5–6 (three-up) go before slots 3–4 (two-down) to match the report row's column
-            ' order. Rows are added only when winMode is empty.
+            ' order. With winMode set, the rows carry the user's cid, name and phone.
             If winMode = "" Then
                 'SEND All
                 data_local.Data_SEND_ALL.AddData_SEND_ALLRow(Label1.Text, d(i)(0), d(i)(1), d(i)(2), d(i)(5), d(i)(6), d(i)(3), d(i)(4), d(i)(7), d(i)(8), d(i)(9), d(i)(10), d(i)(11), d(i)(12), d(i)(13), d(i)(14), d(i)(15), d(i)(16) _
                                                      , T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, "", "price_send", "", "", _
                                                      Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), Format(Date.Now, "H:mm:s"), T1.Text, TRUN.Text)
 
-
+            Else
+                data_local.Data_SEND_ALL.AddData_SEND_ALLRow(Label1.Text, d(i)(0), d(i)(1), d(i)(2), d(i)(5), d(i)(6), d(i)(3), d(i)(4), d(i)(7), d(i)(8), d(i)(9), d(i)(10), d(i)(11), d(i)(12), d(i)(13), d(i)(14), d(i)(15), d(i)(16) _
+                                                     , T2Up.Text, T3Up.Text, T2Down.Text, T3Down.Text, T2tod.Text, T3tod.Text, TrunUp.Text, TrunDown.Text, tcid, tname, "", tphone, _
+                                                     Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), Format(Date.Now, "H:mm:s"), T1.Text, TRUN.Text)
             End If
 
 

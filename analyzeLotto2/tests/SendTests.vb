@@ -216,6 +216,32 @@ Public Class FrmTOPSendTests
 End Class
 
 ''' <summary>
+''' FrmTOPwinSend, the send sheet that FrmTOPwin_KEEP and FrmLottoMainF6_TOTAL open: its lists add up
+''' the period's entries, and F1 prints them, for a user when winMode names one.
+''' </summary>
+Public Class FrmTOPwinSendTests
+
+    <Fact>
+    Public Sub PrintingForAUserListsTheNumbersWithTheUsersCidNameAndPhone()
+        Using db As New TestDatabase(), closer As New DialogCloser(), frm As New FrmTOPwinSend
+            LottoModule.connect("CREATE TABLE user (cid VARCHAR(20), name VARCHAR(50), phone VARCHAR(20))")
+            LottoModule.connect("INSERT INTO user VALUES ('C7', 'Somchai', '0812345678')")
+            frm.winMode = "C7"
+            frm.winCid = "C7"
+            frm.L2up.Items.Add(New ListViewItem({"12", "500"}))
+            ClosePrintPreviewOnceShown()
+
+            frm.PrintALL()
+
+            Dim row = LottoModule.data_local.Data_SEND_ALL.Rows.Cast(Of DataRow).Single()
+            Assert.Equal({"12", "500"}, {CStr(row(2)), CStr(row(3))})
+            Assert.Equal({"C7", "Somchai", "0812345678"}, {CStr(row(26)), CStr(row(27)), CStr(row(29))})
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
 ''' FrmTOPSendServerView, the send-out view that FrmLottoSP4_server opens: F2 exports each number's
 ''' amounts to a file with their totals.
 ''' </summary>
