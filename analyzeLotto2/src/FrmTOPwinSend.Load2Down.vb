@@ -45,8 +45,8 @@ Partial Public Class FrmTOPwinSend
                     End If
 
                     ' Reverses plain numbers for the second stake, for example "37" gives "73".
-                    ' Patterns with an "x" get no reversed entry.
-                    If Not .Tables("DataIxvoNo").Rows(j)("numlast_top").ToString = "" And .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("x") = -1 And .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("x") = -1 Then Inv = .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString()(1) & .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString()(0)
+                    ' Patterns with an "x" or an "X" get no reversed entry.
+                    If Not .Tables("DataIxvoNo").Rows(j)("numlast_top").ToString = "" And .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("x") = -1 And .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("X") = -1 Then Inv = .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString()(1) & .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString()(0)
 
                     If .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString = "ลาก" Then
                         Dim ListNumber1 As ArrayList = New ArrayList
@@ -102,7 +102,8 @@ Partial Public Class FrmTOPwinSend
                             L2down.Items(CInt(ListNumber2.Item(n))).SubItems(1).Text = CDec(L2down.Items(CInt(ListNumber2.Item(n))).SubItems(1).Text) + Xv
                         Next
 
-                    ElseIf Not .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("x") = -1 Then
+                    ElseIf Not .Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString.IndexOf("X") = -1 Then
+                        ' An "X" after a digit, such as "5X", spreads over the 19 numbers holding it.
                         ' The digit in first place gives ten numbers, d0 to d9.
                         Dim Listn As ArrayList = New ArrayList
                         Listn.Add(.Tables("DataIxvoNo").Rows(j)("typeTotal_top").ToString()(0) & "0")

@@ -239,6 +239,24 @@ Public Class FrmTOPwinSendTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheTwoDownTallySpreadsADigitMarkedXOverTheNineteenNumbersHoldingIt()
+        Using New LocalEntries("DataIxvoNo", {"typeTotal_top", "numfirst_top", "numlast_top", "send_data", "type_number"}, {"5X", "10", "", "2L", ""})
+            Using frm As New FrmTOPwinSend
+                For i As Integer = 0 To 99
+                    frm.L2down.Items.Add(New ListViewItem({Format(i, "00"), "0"}))
+                Next
+
+                frm.Load2Down()
+
+                Dim counted = frm.L2down.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(1).Text = "10").Select(Function(i) i.Text).ToArray()
+                Assert.Equal(19, counted.Length)
+                Assert.Contains("05", counted)
+                Assert.Contains("59", counted)
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
