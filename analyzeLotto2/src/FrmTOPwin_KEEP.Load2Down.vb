@@ -68,8 +68,8 @@ Partial Public Class FrmTOPwin_KEEP
                 End If
 
                 ' The reversed number gets the CanDown_Price3 stake, so "37" gives EnterUp "73".
-                ' Entries with an X never set a reversal.
-                If .Tables(tb_name).Rows(I).Item(PayColName.CanDown_Price3).ToString <> "" And .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("X") = -1 And .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("X") = -1 Then
+                ' Entries with an X or an x never set a reversal.
+                If .Tables(tb_name).Rows(I).Item(PayColName.CanDown_Price3).ToString <> "" And .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("X") = -1 And .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("x") = -1 Then
                     EnterUp = .Tables(tb_name).Rows(I).Item(ColName).ToString.Substring(1, 1) & .Tables(tb_name).Rows(I).Item(ColName).ToString.Substring(0, 1)
 
 
@@ -131,8 +131,8 @@ Partial Public Class FrmTOPwin_KEEP
                         L2down.Items(CInt(sup_item(d))).SubItems(1).Text = Decimal.Add(L2down.Items(CInt(sup_item(d))).SubItems(1).Text, Supaka2up)
                     Next
 
-
-                ElseIf .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("X") <> -1 Then
+                ' An x after a digit, such as "5x", spreads over the 19 numbers holding it.
+                ElseIf .Tables(tb_name).Rows(I).Item(ColName).ToString.IndexOf("x") <> -1 Then
                     Dim sup_item As New ArrayList
 
                     sup_item.Add(.Tables(tb_name).Rows(I).Item(ColName).ToString.Substring(0, 1) + "1")

@@ -621,6 +621,31 @@ Public Class FrmTOPwin_CUSTTests
 End Class
 
 ''' <summary>
+''' FrmTOPwin_KEEP, the screen of kept floating bets: its lists add up their amounts by number.
+''' </summary>
+Public Class FrmTOPwin_KEEPTests
+
+    <Fact>
+    Public Sub TheTwoDownTallySpreadsADigitMarkedXOverTheNineteenNumbersHoldingIt()
+        Using New LocalEntries("tb_name", {"ColName", "E1ColName", "SupakaColName", "CanDown_Price2", "CanDown_Price3"}, {"5x", "", "ลอยหน้า", "10", ""})
+            Using f As New FrmTOPwin_KEEP()
+                For i As Integer = 0 To 99
+                    f.L2down.Items.Add(New ListViewItem({Format(i, "00"), "0"}))
+                Next
+
+                f.Load2Down()
+
+                Dim counted = f.L2down.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(1).Text = "10").Select(Function(i) i.Text).ToArray()
+                Assert.Equal(19, counted.Length)
+                Assert.Contains("05", counted)
+                Assert.Contains("59", counted)
+            End Using
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
 ''' The limits screen (FrmSettings2, which frmMain1 and the server entry screens open): the limits in
 ''' its boxes are saved when it closes and shown again the next time it opens.
 ''' </summary>
