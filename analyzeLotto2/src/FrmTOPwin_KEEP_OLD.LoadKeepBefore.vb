@@ -16,18 +16,18 @@ Partial Public Class FrmTOPwin_KEEP_OLD
         For irow = 0 To ds_limit.Tables(0).Rows.Count - 1
             ' Rows whose type matches no case are skipped.
             Select Case ds_limit.Tables(0).Rows(irow).Item("ประเภท")
-                Case "3ตัวหน้า"
+                Case "2ตัวบน"
                     ' The stored number is used directly as the item index, so each list must
                     ' already hold an item at that position. The old text and the amount are
                     ' converted to Decimal, and the difference is written back as text.
                     L2up.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L2up.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
-                Case "3ตัวหลัง"
+                Case "3ตัวบน"
                     L3up.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L3up.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
-                Case "2ตัวบน"
-                    L2down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L2down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
                 Case "2ตัวล่าง"
+                    L2down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L2down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
+                Case "3ตัวล่าง"
                     L3down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L3down.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
-                Case "3ตัวท้าย"
+                Case "2ตัวโต๊ด"
                     L2tod.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L2tod.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
                 Case "3ตัวโต๊ด"
                     L3tod.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text = Decimal.Subtract(L3tod.Items(CInt(ds_limit.Tables(0).Rows(irow).Item("num"))).SubItems.Item(1).Text, ds_limit.Tables(0).Rows(irow).Item("สีชมพู"))
