@@ -89,10 +89,10 @@ Partial Public Class FrmLottoSP4_server
             Next
             For i As Integer = 0 To Return3ตรง.Count - 1
                 Dim n As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss.fff" & RANDOM_ALL()) 'จะได้ไม่ซ้ำกัน
-                Dim sSQL As String = String.Format("INSERT INTO BILL_TOD  VALUES({0},'{1}','{2}','{3}','{4}','{5}','{6}','{7}',{8})", Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "วิ่งบน", "ออฟไลน์", n, "", max)
+                Dim sSQL As String = String.Format("INSERT INTO BILL_TOD  VALUES({0},'{1}','{2}','{3}','{4}','{5}','{6}','{7}',{8})", Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "3ตัว", "ออฟไลน์", n, "", max)
                 connect(sSQL)
 
-                data_local.DataInDB.AddDataInDBRow(Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "วิ่งบน", "ออฟไลน์", "", max, n, "ไม่รับตรง", "รหัส")
+                data_local.DataInDB.AddDataInDBRow(Return3ตรง(i)(0), Return3ตรง(i)(1), "", "", "3ตัว", "ออฟไลน์", "", max, n, "ไม่รับตรง", "รหัส")
             Next
             keychange = True
             loadcust()

@@ -196,6 +196,36 @@ Public Class FrmLottoSP4Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheServerScreensThreeDigitStraightEntryKeepsItsNumbersAsThreeDigit()
+        ' F6's dialog Frm3tod fails in its Load (it reads another database's company_data); the
+        ' program's user goes on past the error, which Mono would otherwise answer by closing every form.
+        Dim goOn As Threading.ThreadExceptionEventHandler = Sub(sender, e) Return
+        AddHandler Application.ThreadException, goOn
+        Using database As New TestDatabase(), closer As New DialogCloser(), f As New FrmLottoSP4_server
+            Dim before = LottoModule.data_local.DataInDB.Rows.Count
+            ' The dialog hands back one number with its amount.
+            Dim handed = False
+            OpenWindows.ActUntilGone(Function(w) TypeOf w Is Frm3tod,
+                                     Sub(w)
+                                         If Not handed Then LottoModule.Return3ตรง.Add(New String() {"123", "20"})
+                                         handed = True
+                                         w.DialogResult = DialogResult.Cancel
+                                     End Sub)
+            ' F6 keeps the entries, then throws where it reloads the sheet (Clear3TOD reads the blank
+            ' rows' length).
+            Try
+                f.F6.PerformClick()
+            Catch ex As NullReferenceException
+            Finally
+                RemoveHandler Application.ThreadException, goOn
+            End Try
+
+            Dim kept = LottoModule.data_local.DataInDB.Rows(before)
+            Assert.Equal(New Object() {"123", "20", "3ตัว"}, {kept("N1"), kept("Price1"), kept("Chanel")})
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
