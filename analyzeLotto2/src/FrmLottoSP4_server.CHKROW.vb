@@ -107,16 +107,16 @@ Partial Public Class FrmLottoSP4_server
 
                 If ราคา = "" Then
 
-                    Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
-                    connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                    Dim sql2 As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)" 'คำสั่ง SQL
+                    connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                 Else
 
-                    Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                    Dim sql As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
 
-                    connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                    connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
                     Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                     If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -164,16 +164,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
-                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        Dim sql2 As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                        Dim sql As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
 
-                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
                         Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -220,16 +220,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
-                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        Dim sql2 As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                        Dim sql As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
 
-                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
                         Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then
@@ -276,16 +276,16 @@ Partial Public Class FrmLottoSP4_server
 
                     If ราคา = "" Then
 
-                        Dim sql2 As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)" 'คำสั่ง SQL
-                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        Dim sql2 As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)" 'คำสั่ง SQL
+                        connect(sql2, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                         data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
 
                     Else
 
-                        Dim sql As String = "REPLACE INTO data_in_db (group_term,hit,number,save_who,writer,buy_date) VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                        Dim sql As String = "REPLACE INTO data_in_db VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
 
-                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่)
+                        connect(sql, DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), hit, com_name, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "บาท")
                         Dim data As DataRow() = data_local.DataInDB.Select("C_time ='" & ราคา & "'")
 
                         If Not data Is Nothing AndAlso data.Length > 0 Then

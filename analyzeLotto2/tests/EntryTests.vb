@@ -197,6 +197,18 @@ Public Class FrmLottoSP4Tests
     End Sub
 
     <Fact>
+    Public Sub TheServerScreenStoresANewRowInDataInDbUnderItsKey()
+        Using database As New TestDatabase(), closer As New DialogCloser(), f As New FrmLottoSP4_server
+            f.DG(2, 1) = "12"
+            f.DG(2, 2) = "-"
+            f.CHKROW(New C1.Win.C1FlexGrid.CellRange(2, 3, 2, 3))
+
+            Dim saved = LottoModule.connect("SELECT N1, SerialKEY FROM data_in_db").Tables(0).Rows.Cast(Of DataRow).Single()
+            Assert.Equal(New Object() {"12", f.DG(2, 6)}, saved.ItemArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheServerScreensThreeDigitStraightEntryKeepsItsNumbersAsThreeDigit()
         ' F6's dialog Frm3tod fails in its Load (it reads another database's company_data); the
         ' program's user goes on past the error, which Mono would otherwise answer by closing every form.
