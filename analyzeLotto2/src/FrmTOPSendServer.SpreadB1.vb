@@ -96,8 +96,8 @@ Partial Public Class FrmTOPSendServer
                 End If
 
 
-                ' In this mode each arrangement is looked up in L3up. A non-triple arrangement
-                ' that is not found is added with the "(รับ)" marker.
+                ' In this mode each arrangement is looked up in L3up. An arrangement that is not
+                ' found is added with the "(รับ)" marker.
                 If เรียงเลข Then
                     If A = B And B = C Then
 
@@ -114,6 +114,11 @@ Partial Public Class FrmTOPSendServer
                                 Exit For
                             End If
                         Next
+                        If JK = False Then
+                            L3up.Items.Add(Replace(0) & Replace(1) & Replace(2) & "(รับ)")
+                            L3up.Items(L3up.Items.Count - 1).SubItems.Add(sdfsdf)
+                            L3up.Items(L3up.Items.Count - 1).ForeColor = Color.Yellow
+                        End If
 
                     Else
                         Dim PP As Boolean = False

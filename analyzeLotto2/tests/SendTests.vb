@@ -83,6 +83,23 @@ Public Class FrmTOPSendServerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SpreadingAnAnyOrderBetOfThreeEqualDigitsInSortModeAddsItsStraightNumberWhenItHasNoRow()
+        Dim sortBefore = LottoModule.เรียงเลข
+        LottoModule.เรียงเลข = True
+        Try
+            Using frm As New FrmTOPSendServer
+                frm.L3tod.Items.Add(New ListViewItem({"111", "90"}))
+
+                frm.กระจายB1()
+
+                Assert.Equal({"111(รับ)", "90", "90"}, {frm.L3up.Items(0).Text, frm.L3up.Items(0).SubItems(1).Text, frm.T3Up.Text})
+            End Using
+        Finally
+            LottoModule.เรียงเลข = sortBefore
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
