@@ -223,6 +223,7 @@ Partial Public Class FrmTOP_OLD
 
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+        TimerRefresh.Enabled = False
         ButtonX1.Text = "ตกลง"
     End Sub
 

@@ -288,6 +288,7 @@ Partial Public Class FrmTOP_OLD_UN
 
     End Sub
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+        TimerRefresh.Enabled = False
         ButtonX1.Text = My.Resources.ResourceManager.GetString("___")
     End Sub
 End Class

@@ -524,6 +524,26 @@ Public Class FrmTOP_OLDTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ClickingTheCountdownButtonWhileTheRefreshRunsLeavesTheNextTickNothingToFailOn()
+        Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmTOP_OLD()
+            f.Show()
+            ' The first load's timer is stopped: only the refresh countdown runs here.
+            f.Timer1.Enabled = False
+            f.ButtonX1.Visible = True
+            f.ButtonX1.Text = "เว้นระยะ 5 วินาที"
+            f.TimerRefresh.Enabled = True
+
+            f.ButtonX1.PerformClick()
+            Dim until = Date.Now.AddSeconds(1.5)
+            While Date.Now < until
+                Application.DoEvents()
+            End While
+
+            Assert.Equal("ตกลง", f.ButtonX1.Text)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
