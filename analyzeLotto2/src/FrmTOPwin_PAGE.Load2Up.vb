@@ -62,7 +62,7 @@ Partial Public Class FrmTOPwin_PAGE
                             Lid02 = .Tables(strSQLtmp).Rows(i).Item("MB").ToString().Chars(1) & .Tables(strSQLtmp).Rows(i).Item("MB").ToString().Chars(0)
                         End If
 
-                        If .Tables(strSQLtmp).Rows(i).Item("MB").ToString = "O" Then
+                        If .Tables(strSQLtmp).Rows(i).Item("MB").ToString = "OO" Then
                             'ดับเบิ้ล
                             Dim arrlid As New ArrayList
                             arrlid.Add("00")

@@ -581,6 +581,21 @@ Public Class FrmTOPwin_PAGETests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ARecordOfAllDoublesOfTheTwoUpCoversEachDouble()
+        Using New LocalEntries("strSQLtmp", {"MB", "F2PM", "T3PM", "F1P"}, {"OO", "10", "", "ฐานสิบ"})
+            Using f As New FrmTOPwin_PAGE()
+                f.BginEditALL()
+                f.Run()
+                f.LOAD2UP()
+                f.EndEditALL()
+
+                Dim amount = Function(number As String) f.L2up.Items.Cast(Of ListViewItem).First(Function(i) i.Text = number).SubItems(1).Text
+                Assert.Equal({"10", "10", "0"}, {amount("00"), amount("55"), amount("12")})
+            End Using
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
