@@ -32,11 +32,11 @@ Partial Public Class FrmTOPSendServerView
             ElseIf Formถามส่งออก2.REPORT2.Checked = True Then
                 พิมพ์ต่อตัว_ALL(Formถามส่งออก2.CheckGroup.Checked)
             ElseIf Formถามส่งออก2.REPORT4.Checked = True Then 'LineNotifiers
-                พิมพ์ส่งไลน์("")
+                พิมพ์ส่งไลน์("ทั้งหมด")
             ElseIf Formถามส่งออก2.REPORT5.Checked = True Then  'API CLOUD
-                พิมพ์ส่งCloud("", KEEPID)
+                พิมพ์ส่งCloud("ทั้งหมด", KEEPID)
             ElseIf Formถามส่งออก2.REPORT8.Checked = True Then
-                พิมพ์ส่ง1000("", KEEPID)
+                พิมพ์ส่ง1000("2ตัว", KEEPID)
             Else
                 พิมพ์แบบ3(KEEPID)
             End If

@@ -28,11 +28,11 @@ Partial Public Class FrmTOPSendServerViewAll
                 ElseIf Formถามส่งออก2.REPORT2.Checked = True Then
                     พิมพ์ต่อตัว_ALL(Formถามส่งออก2.CheckGroup.Checked)
                 ElseIf Formถามส่งออก2.REPORT4.Checked = True Then
-                    พิมพ์ส่งไลน์("1234")
+                    พิมพ์ส่งไลน์("ทั้งหมด")
                 ElseIf Formถามส่งออก2.REPORT5.Checked = True Then
-                    พิมพ์ส่งCloud("1234", 0)
+                    พิมพ์ส่งCloud("Rทั้งหมด", 0)
                 ElseIf Formถามส่งออก2.REPORT8.Checked = True Then
-                    พิมพ์ส่ง1000("1234", 0)
+                    พิมพ์ส่ง1000("99", 0)
                 Else
                     พิมพ์แบบ3("")
 

@@ -300,6 +300,30 @@ Public Class FrmTOPSendServerViewTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub F1WithTheEighthReportListsEachTwoDigitTopNumbersAmount()
+        Using closer As New DialogCloser(), frm As New FrmTOPSendServerView
+            frm.L2up.Items.Add(New ListViewItem({"12", "50"}))
+            frm.T2Up.Text = "50"
+            For Each total In {frm.T2Down, frm.T2tod, frm.TrunUp, frm.TrunDown}
+                total.Text = "0"
+            Next
+            ' The report dialog is answered with its eighth option.
+            OpenWindows.ActUntilGone(Function(f) TypeOf f Is Formถามส่งออก2,
+                                     Sub(f)
+                                         CType(f, Formถามส่งออก2).REPORT8.PerformClick()
+                                         f.Close()
+                                     End Sub)
+            ClosePrintPreviewOnceShown()
+
+            GetType(FrmTOPSendServerView).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {New Message(), Keys.F1})
+
+            Dim rows = LottoModule.data_local.DataReport3.Rows.Cast(Of DataRow).ToList()
+            Assert.Equal(100, rows.Count)
+            Assert.Equal({"12", "50"}, {CStr(rows(12)(1)), CStr(rows(12)(2))})
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
