@@ -9,9 +9,9 @@ Partial Public Class Formความเสี่ยง
     Private Sub CHKK(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim textold As String = ""
-        If sender.name = L2UP_เสี่ยงเสีย.Name Then
+        If sender.name = LrunUP_ได้.Name Then
             textold = LrunUP_เก็บ.Text
-        ElseIf sender.name = L2DOWN_เสีย.Name Then
+        ElseIf sender.name = LrunDown_ได้.Name Then
             textold = LrunDown_เก็บ.Text
         ElseIf sender.name = L3UP_ได้.Name Then
             textold = L3UP_เก็บ.Text
@@ -43,10 +43,10 @@ Partial Public Class Formความเสี่ยง
         Me.TopMost = True
         ' Only the first matching branch runs, so a name listed twice is handled by its
         ' earlier branch.
-        If sender.name = L2UP_เสี่ยงเสีย.Name Then
+        If sender.name = LrunUP_ได้.Name Then
             LrunUP_เก็บ.Text = kkk
             คำนวนวิ่งบน()
-        ElseIf sender.name = L2DOWN_เสีย.Name Then
+        ElseIf sender.name = LrunDown_ได้.Name Then
             LrunDown_เก็บ.Text = kkk
             คำนวนวิ่งล่าง()
 
