@@ -146,16 +146,16 @@ Partial Public Class FrmTOPกระจาย
             For idata = 0 To ReturnNUMBER.Count - 1
                 Dim D_time As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss" & RANDOM_ALL())
                 PanelEx3.Text = "กำลังบันทึกข้อมูลเลขเบิ้ล...." & idata + 1 & "/" & ReturnNUMBER.Count
-                Dim sqlStr As String = String.Format("delete from datalotto where TOD ={1}{0}{1} AND numberGet={1}{2}{3}{1} AND AmountGet={1}{4}{1} AND k1row={1}{5}{1} AND k2row={1}{6}{1} AND chanel={1}{7}{1} AND DAYGROUP ={8}", ReturnNUMBER(idata)(0), CDec(ReturnNUMBER(idata)(1)) * -1, "", "", "ทุกเลข", "เลขในการสุ่ม", D_time, "ทุกเลข", GID)
-                connect(sqlStr)
+                Dim sqlStr As String = "INSERT INTO datalotto (TOD,numberGet,AmountGet,k1row,k2row,chanel,DAYGROUP) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)"
+                connect(sqlStr, ReturnNUMBER(idata)(0), "", CDec(ReturnNUMBER(idata)(1)) * -1, "เลขในการสุ่ม", D_time, "ทุกเลข", GID)
                 data_local.DataInDB.AddDataInDBRow(ReturnNUMBER(idata)(0), CDec(ReturnNUMBER(idata)(1)) * -1, "", "", "ทุกเลข", "เลขในการสุ่ม", "ทุกเลข", GID, D_time, "เลขเบิ้ล", "CMB")
             Next
 
             For idata = 0 To Return3ตรง.Count - 1
                 Dim D_time As String = Format(Date.Now, "yyyy-MM-dd HH:mm:ss" & RANDOM_ALL())
                 PanelEx3.Text = "กำลังบันทึกข้อมูลเลขเบิ้ล...." & idata + 1 & "/" & Return3ตรง.Count
-                Dim sqlStr As String = String.Format("delete from datalotto where TOD ={1}{0}{1} AND numberGet={1}{2}{3}{1} AND AmountGet={1}{4}{1} AND k1row={1}{5}{1} AND k2row={1}{6}{1} AND chanel={1}{7}{1} AND DAYGROUP ={8}", Return3ตรง(idata)(0), Return3ตรง(idata)(1), "", "", "ทุกเลข", "เลขในการสุ่ม", D_time, "ทุกเลข", GID)
-                connect(sqlStr)
+                Dim sqlStr As String = "INSERT INTO datalotto (TOD,numberGet,AmountGet,k1row,k2row,chanel,DAYGROUP) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)"
+                connect(sqlStr, Return3ตรง(idata)(0), "", Return3ตรง(idata)(1), "เลขในการสุ่ม", D_time, "ทุกเลข", GID)
 
                 data_local.DataInDB.AddDataInDBRow(Return3ตรง(idata)(0), Return3ตรง(idata)(1), "", "", "ทุกเลข", "เลขในการสุ่ม", "ทุกเลข", GID, D_time, "เลขเบิ้ล", "CMB")
             Next

@@ -379,6 +379,28 @@ Public Class FrmTOPกระจายTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AConvertedThreeTodIsStoredInDatalottoUnderANewGroup()
+        ' The tod total is booked back, and its six orders opened at a sixth of it each.
+        Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmTOPกระจาย()
+            ' No code makes these tables; they hold the columns the screen names.
+            LottoModule.connect("CREATE TABLE datalotto (ID INT AUTO_INCREMENT PRIMARY KEY, TOD VARCHAR(20), numberGet VARCHAR(20), AmountGet VARCHAR(20), k1row VARCHAR(50), k2row VARCHAR(50), chanel VARCHAR(50), DAYGROUP INT)")
+            LottoModule.connect("CREATE TABLE tb_credit_pang_3tod (over_num VARCHAR(20))")
+            LottoModule.connect("INSERT INTO tb_credit_pang_3tod VALUES ('0')")
+            f.Show()
+            f.Timer1.Enabled = False
+            f.L3tod.Items.Add("123").SubItems.Add("60")
+            f.T3tod.Text = "60"
+            OpenWindows.ActUntilGone(Function(w) TypeOf w Is FormSet_3tod, Sub(w) CType(w, FormSet_3tod).Button1.PerformClick())
+
+            f.แปลง3โต๊ด(False)
+
+            Assert.Equal({"123|-60|1", "123|10|1", "132|10|1", "213|10|1", "231|10|1", "312|10|1", "321|10|1"},
+                         LottoModule.connect("SELECT * FROM datalotto ORDER BY ID").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("TOD") & "|" & r("AmountGet") & "|" & r("DAYGROUP")).ToArray())
+            LottoModule.data_local.DataInDB.Clear()
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
