@@ -19,44 +19,43 @@ Partial Public Class FrmSettings4_Jaw
         End If
         ' A sender whose name matches none of the listed values causes no database write.
         If sender.text = "0" Then
-            If sender.name = "GLOGOLD LIVE" Then
-                connect("UPDATE GLOGOLD2_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 11AM" Then
-                connect("UPDATE meridian1130_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 4PM" Then
-                connect("UPDATE meridian1630_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 8PM" Then
-                connect("UPDATE meridian2000_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "SUWERTE" Then
-                connect("UPDATE suwerte_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "LOTTO" Then
-                connect("UPDATE lotto_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "HEARTS2HEARTS" Then
-                connect("UPDATE hearts2hearts_JAW SET set3tod = 0 WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "" Then
-                connect("" + LabelX11.Text.Replace("MILLIONAAR", "") + "'")
+            If sender.name = "TextBox2up" Then
+                connect("UPDATE uplimit_kep SET `2top` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3up" Then
+                connect("UPDATE uplimit_kep SET `3top` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox2down" Then
+                connect("UPDATE uplimit_kep SET `2down` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3down" Then
+                connect("UPDATE uplimit_kep SET `3down` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox2tod" Then
+                connect("UPDATE uplimit_kep SET `2tod` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3tod" Then
+                connect("UPDATE uplimit_kep SET `3tod` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBoxrundown" Then
+                connect("UPDATE uplimit_kep SET `runtod` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBoxrunup" Then
+                connect("UPDATE uplimit_kep SET `runtop` = @p0 WHERE name_group = @p1", 0, LabelX11.Text.Replace("เลขอั้น", ""))
             End If
 
         Else
-            If sender.name = "GLOGOLD LIVE" Then
-                ' Branches differ only in table. The row is the one whose status equals LabelX11's
-                ' text with "MILLIONAAR" removed, e.g. "MILLIONAAR LOTTO" gives " LOTTO", leading
-                ' space kept.
-                connect("UPDATE GLOGOLD2_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 11AM" Then
-                connect("UPDATE meridian1130_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 4PM" Then
-                connect("UPDATE meridian1630_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "MERIDIEN 8PM" Then
-                connect("UPDATE meridian2000_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "SUWERTE" Then
-                connect("UPDATE suwerte_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "LOTTO" Then
-                connect("UPDATE lotto_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "HEARTS2HEARTS" Then
-                connect("UPDATE hearts2hearts_JAW SET set3tod = " & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
-            ElseIf sender.name = "" Then
-                connect("" & CDec(sender.text) & " WHERE status = '" & LabelX11.Text.Replace("MILLIONAAR", "") & "'")
+            If sender.name = "TextBox2up" Then
+                ' Branches differ only in column. The row is the group's, named as List_เลขอั้น reads it:
+                ' LabelX11's text with "เลขอั้น" removed.
+                connect("UPDATE uplimit_kep SET `2top` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3up" Then
+                connect("UPDATE uplimit_kep SET `3top` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox2down" Then
+                connect("UPDATE uplimit_kep SET `2down` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3down" Then
+                connect("UPDATE uplimit_kep SET `3down` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox2tod" Then
+                connect("UPDATE uplimit_kep SET `2tod` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBox3tod" Then
+                connect("UPDATE uplimit_kep SET `3tod` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBoxrundown" Then
+                connect("UPDATE uplimit_kep SET `runtod` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
+            ElseIf sender.name = "TextBoxrunup" Then
+                connect("UPDATE uplimit_kep SET `runtop` = @p0 WHERE name_group = @p1", CDec(sender.text), LabelX11.Text.Replace("เลขอั้น", ""))
             End If
 
         End If

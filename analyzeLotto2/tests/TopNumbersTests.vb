@@ -759,3 +759,25 @@ Public Class Formความเสี่ยงTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The doubled-number limits screen (FrmSettings4_Jaw): an amount typed into one of its eight boxes
+''' is saved in the group's uplimit_kep row, from which the screen reads the boxes back.
+''' </summary>
+Public Class FrmSettings4_JawTests
+
+    <Fact>
+    Public Sub AnAmountTypedInIsSavedInTheGroupsRow()
+        Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmSettings4_Jaw()
+            ' No code makes the table; it holds the columns the screen reads.
+            LottoModule.connect("CREATE TABLE uplimit_kep (name_group VARCHAR(50), `2top` VARCHAR(20), `2down` VARCHAR(20), `3top` VARCHAR(20), `3down` VARCHAR(20), `2tod` VARCHAR(20), `3tod` VARCHAR(20), runtop VARCHAR(20), runtod VARCHAR(20))")
+            LottoModule.connect("INSERT INTO uplimit_kep (name_group) VALUES ('ผู้ใช้ระบบ : สมชาย')")
+            f.LabelX11.Text = "ผู้ใช้ระบบ : สมชาย"
+
+            f.TextBox3tod.Text = "25"
+
+            Assert.Equal("25", LottoModule.connect("SELECT `3tod` FROM uplimit_kep").Tables(0).Rows(0)(0).ToString())
+        End Using
+    End Sub
+
+End Class
