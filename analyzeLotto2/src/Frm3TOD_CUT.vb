@@ -339,7 +339,7 @@ Public Class Frm3TOD_CUT
                 For cccc = 0 To ListViewEx2.Items.Count - 1
                     ' A blank column 2 means that ticket got no share of the excess.
                     If ListViewEx2.Items(cccc).SubItems(2).Text <> "" Then
-                        INSERT_KEEP(idd, "2ตัวตรง", ListViewEx2.Items(cccc).SubItems(0).Text, ListViewEx2.Items(cccc).SubItems(2).Text, ชุด, เวลา)
+                        INSERT_KEEP(idd, "3โต๊ด", ListViewEx2.Items(cccc).SubItems(0).Text, ListViewEx2.Items(cccc).SubItems(2).Text, ชุด, เวลา)
                     End If
                 Next
 
