@@ -205,6 +205,8 @@ Public Class FrmShowUserOnline
 
         ' The prompt is pre-filled with the column-5 text of the selected row.
         Dim vv As Object = InputBox("แก้ไขชื่อเครื่องใหม่", "แก้ไขชื่อเครื่องใหม่", id)
+        ' Cancel gives "", which leaves the stored name as it is.
+        If vv = "" Then Exit Sub
         Dim con As DataSet = connect("SELECT * FROM USERONLINE_CLIENT where COM_ID='" & com.Replace("'", "''") & "'")
         If con.Tables(0).Rows.Count = 0 Then
             connect("INSERT INTO USERONLINE_CLIENT VALUES('" & com.Replace("'", "''") & "','-','" & name.Replace("'", "''") & "','','1','" & vv.ToString.Replace("'", "") & "')")

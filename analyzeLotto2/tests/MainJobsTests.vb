@@ -182,6 +182,21 @@ Public Class MainJobsTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheRenameOfAMachineKeepsItsName()
+        LottoModule.connect("INSERT INTO USERONLINE_CLIENT VALUES ('C1', '10:00', 'PC1', 'PC1', '0', '')")
+        LottoModule.COM_NOW_ID = "C0"
+        Using f As New FrmShowUserOnline()
+            f.Show()
+            f.ListView1.Items(0).Selected = True
+            WhenShown.Act(Function(w) w.GetType() Is GetType(Form) AndAlso w.Controls.OfType(Of TextBox).Any(),
+                          Sub(w) w.Controls.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.Cancel OrElse b.Text = "Cancel").PerformClick())
+            f.ButtonX4.PerformClick()
+        End Using
+
+        Assert.Equal({"PC1"}, Column("SELECT ComputerName FROM USERONLINE_CLIENT"))
+    End Sub
+
+    <Fact>
     Public Sub TheLogListShowsItsRowsNewestFirst()
         LottoModule.connect("INSERT INTO log_file (dddd, spc, log) VALUES (NOW(), 'PC1', 'first'), (NOW(), 'PC2', 'second')")
         Dim f As New FrmLog()
