@@ -282,7 +282,7 @@ Partial Public Class frmMain1
         End If
         If MessageBox.Show("ผลของการลบจะหายไปล่างถาวร  ยืนยันการลบ? ", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
-            Connect("DROP TABLE ")
+            Connect("DROP TABLE `" & Replace(Namedatabase.Tables(0).Rows(0).Item("name").ToString, "`", "``") & "`")
             Connect("VACUUM")
             LOG("ลบตัวเลขทุกเครื่อง ID " & SELECT_CUST_ID, True)
             MessageBox.Show("ลบตัวเลขทุกเครื่อง เสร็จแล้ว", "ระบบแจ้งเตือน", MessageBoxButtons.OK, MessageBoxIcon.Information)
