@@ -39,13 +39,9 @@ Partial Module LottoModule
                 command = command.Replace(", 126)", ", '%Y-%m-%d')")
             End If
             If command.IndexOf("DateADD(") <> -1 Then
-                Dim replacesss As String = ""
-                ' Cuts from the first "DateADD(" up to the first ")" anywhere in the command and
-                ' appends it, renamed to DATE_ADD, at the end. No ")" may come before DateADD, or
-                ' the length goes negative and Substring throws.
-                replacesss = command.Substring(command.IndexOf("DateADD("), command.IndexOf(")") - command.IndexOf("DateADD(") + 1)
-                command = command.Replace(replacesss, "")
-                command = command & " " & replacesss.Replace("DateADD(", "DATE_ADD(").Replace(" AS date)", " ").Replace(")", " ")
+                ' DateADD(unit, number, date) takes MySQL's TIMESTAMPADD arguments in the same
+                ' order, so each call is renamed where it stands.
+                command = command.Replace("DateADD(", "TIMESTAMPADD(")
             End If
             ' GETDATE() and NEWID() are rewritten only on the MySQL path.
             command = command.Replace("GETDATE()", " SYSDATE()").Replace("NEWID()", " UUID()")

@@ -63,6 +63,13 @@ Public Class MysqlConnectTests
     End Sub
 
     <Fact>
+    Public Sub ConnectRewritesADateaddInsideAnExpressionForMysql()
+        Dim ds As DataSet = LottoModule.connect("SELECT DATE(DateADD(DAY, 1, '2024-01-05')) AS d")
+
+        Assert.Equal(#1/6/2024#, CDate(ds.Tables(0).Rows(0)("d")))
+    End Sub
+
+    <Fact>
     Public Sub AFaultyStatementOnAnOpenConnectionGivesOneEmptyTableAndSetsCodeErr()
         Dim ds As DataSet = LottoModule.connect("SELECT * FROM no_such_table")
 
