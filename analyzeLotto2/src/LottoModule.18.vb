@@ -22,10 +22,11 @@ Partial Module LottoModule
         End If
         debugSMS(command)
         If Database_Mode = "SQL_SERVER" Then
-            ' Only one casing is rewritten per call. The ", 126)" style code is turned into a date
-            ' pattern only when the lowercase form is found.
+            ' Only one casing is rewritten per call, and either way the ", 126)" style code is
+            ' turned into a date pattern.
             If command.IndexOf("CONVERT(VARCHAR, ") <> -1 Then
                 command = command.Replace("CONVERT(VARCHAR, ", " FORMAT(")
+                command = command.Replace(", 126)", ", 'yyyy-MM-dd')")
             ElseIf command.IndexOf("CONVERT(varchar, ") <> -1 Then
                 command = command.Replace("CONVERT(varchar, ", "FORMAT(")
                 command = command.Replace(", 126)", ", 'yyyy-MM-dd')")
@@ -33,7 +34,8 @@ Partial Module LottoModule
             Return MSSQL.connectSQL(command, values)
         ElseIf Database_Mode = "MYSQL" Then
             If command.IndexOf("CONVERT(VARCHAR, ") <> -1 Then
-                command = command.Replace("CONVERT(VARCHAR, ", " FORMAT(")
+                command = command.Replace("CONVERT(VARCHAR, ", " DATE_FORMAT(")
+                command = command.Replace(", 126)", ", '%Y-%m-%d')")
             ElseIf command.IndexOf("CONVERT(varchar, ") <> -1 Then
                 command = command.Replace("CONVERT(varchar, ", "DATE_FORMAT(")
                 command = command.Replace(", 126)", ", '%Y-%m-%d')")

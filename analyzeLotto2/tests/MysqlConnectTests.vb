@@ -63,6 +63,13 @@ Public Class MysqlConnectTests
     End Sub
 
     <Fact>
+    Public Sub ConnectRewritesAnUppercaseDateConvertForMysql()
+        Dim ds As DataSet = LottoModule.connect("SELECT CONVERT(VARCHAR, DATE('2024-01-05'), 126) AS d")
+
+        Assert.Equal("2024-01-05", ds.Tables(0).Rows(0)("d").ToString())
+    End Sub
+
+    <Fact>
     Public Sub ConnectRewritesADateaddInsideAnExpressionForMysql()
         Dim ds As DataSet = LottoModule.connect("SELECT DATE(DateADD(DAY, 1, '2024-01-05')) AS d")
 
