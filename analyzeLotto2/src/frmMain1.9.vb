@@ -62,9 +62,9 @@ Partial Public Class frmMain1
                 ' Any exception in this block lands in the Catch, including one from a Connect
                 ' call. That sends a second command for the same row.
                 Try
-                    ' A 2ตัว value that cannot convert to Integer, such as text or DBNull, throws
-                    ' here and goes to the Catch.
-                    Dim i1 As Integer = AddCMD.Tables(0).Rows(I4).Item("2ตัว")
+                    ' A DBNull 2ตัว value throws here and goes to the Catch; text such as "2X" goes
+                    ' on to the letter checks.
+                    Dim i1 As String = AddCMD.Tables(0).Rows(I4).Item("2ตัว")
                     If (AddCMD.Tables(0).Rows(I4).Item("2ตัว").ToString.IndexOf("X") <> -1) Then
                         Connect((("U" & AddCMD.Tables(0).Rows(I4).Item("2ตัว").ToString.Replace("X", "").ToString.Replace("L", "").ToString.Replace("B", "").ToString.Replace("3BH", "").ToString.Replace("3BHR", "")) & "','") & AddCMD.Tables(0).Rows(I4).Item("บน"))
                         i = i + 1
