@@ -74,9 +74,9 @@ Public Class FrmAccount
     End Sub
 
     Private Shared Function SqlText(ByVal value As Object) As String
-        Dim s As String = CStr(value)
-        ' Nothing or empty text becomes an empty SQL string; other text is escaped for single
-        ' quotes.
+        Dim s As String = Convert.ToString(value)
+        ' Nothing, a database null or empty text becomes an empty SQL string; other text is
+        ' escaped for single quotes.
         If String.IsNullOrEmpty(s) Then Return ""
         Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(s)
     End Function
