@@ -155,12 +155,16 @@ Partial Public Class frmImportExcelDataline
 
             End If
 
-            ' Two digits give the number and its reverse, e.g. "12" gives 12 and 21.
+            ' Two digits give the number and its reverse, e.g. "12" gives 12 and 21, while "11"
+            ' gives 11 once.
             If str1.Length = 2 Then
                 i_type.Add(CStr(str1))
-                i_type.Add(CStr(str1(1)) + CStr(str1(0)))
+                If str1(0) <> str1(1) Then
+                    i_type.Add(CStr(str1(1)) + CStr(str1(0)))
+                End If
             End If
-            ' Three digits give every ordering, so six for "123" and three when a digit repeats.
+            ' Three digits give every ordering, so six for "123", three when a digit repeats and
+            ' one for "111".
             If str1.Length = 3 Then
                 Dim a_str1 As String = CStr(str1)
 
@@ -184,8 +188,10 @@ Partial Public Class frmImportExcelDataline
                         c_array = a1 + b1 + b1
                     End If
                     i_type.Add(CStr(c_array(0)) + CStr(c_array(1)) + CStr(c_array(2)))
-                    i_type.Add(CStr(c_array(1)) + CStr(c_array(0)) + CStr(c_array(2)))
-                    i_type.Add(CStr(c_array(2)) + CStr(c_array(1)) + CStr(c_array(0)))
+                    If c_array(0) <> c_array(1) Then
+                        i_type.Add(CStr(c_array(1)) + CStr(c_array(0)) + CStr(c_array(2)))
+                        i_type.Add(CStr(c_array(2)) + CStr(c_array(1)) + CStr(c_array(0)))
+                    End If
 
                 Else
                     i_type.Add(a1 + b1 + c1_1)

@@ -166,7 +166,7 @@ Partial Public Class frmImportExcelDataline
                     flg = True
                 End If
                 ' strn puts the lone digit first, so the three adds give every distinct order:
-                ' "121" gives 211, 121 and 112.
+                ' "121" gives 211, 121 and 112, while "111" gives 111 once.
                 If flg = True Then
                     Dim strn As String = ""
                     If a1 = a2 Then
@@ -177,8 +177,10 @@ Partial Public Class frmImportExcelDataline
                         strn = a1 & a2 & a2
                     End If
                     array_num.Add(strn(0) & strn(1) & strn(2))
-                    array_num.Add(strn(1) & strn(0) & strn(2))
-                    array_num.Add(strn(2) & strn(1) & strn(0))
+                    If strn(0) <> strn(1) Then
+                        array_num.Add(strn(1) & strn(0) & strn(2))
+                        array_num.Add(strn(2) & strn(1) & strn(0))
+                    End If
                 Else
                     array_num.Add(a1 & a2 & a3)
                     array_num.Add(a1 & a3 & a2)

@@ -443,6 +443,14 @@ Public Class FrmImportExcelDatalineTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AThreeDigitDownNumberOfOneDigitInTheExpandedFormIsListedOnce()
+        Using f As New frmImportExcelDataline()
+            Assert.Equal("", f.Add_DOWN("111-+50"))
+            Assert.Equal(New String() {"111"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
