@@ -193,19 +193,20 @@ Partial Public Class FrmLottoMainF6
         voidbaht = 0
         percenbaht = 0
 
-        ' Blank cells are skipped; any non-blank cell in columns 4 to 8 must convert with CDec or
-        ' this throws.
+        ' Blank cells are skipped. Columns 4 to 6, where RunCus puts the place names, add through
+        ' cdec0 as the print's totals do, so a name counts 0; columns 7 and 8 must convert with
+        ' CDec or this throws.
         For i = 0 To DataGridView1.Rows.Count - 1
             If Not CStr(DataGridView1.Rows(i).Cells(4).Value) = "" Then
-                orealbaht = orealbaht + CDec(DataGridView1.Rows(i).Cells(4).Value)
+                orealbaht = orealbaht + cdec0(DataGridView1.Rows(i).Cells(4).Value)
             End If
 
             If Not CStr(DataGridView1.Rows(i).Cells(5).Value) = "" Then
-                realbaht = realbaht + CDec(DataGridView1.Rows(i).Cells(5).Value)
+                realbaht = realbaht + cdec0(DataGridView1.Rows(i).Cells(5).Value)
             End If
 
             If Not CStr(DataGridView1.Rows(i).Cells(6).Value) = "" Then
-                refbaht = refbaht + CDec(DataGridView1.Rows(i).Cells(6).Value)
+                refbaht = refbaht + cdec0(DataGridView1.Rows(i).Cells(6).Value)
             End If
             If Not CStr(DataGridView1.Rows(i).Cells(7).Value) = "" Then
                 percenbaht = percenbaht + CDec(DataGridView1.Rows(i).Cells(7).Value)
