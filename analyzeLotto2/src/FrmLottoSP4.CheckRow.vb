@@ -168,15 +168,10 @@ Partial Public Class FrmLottoSP4
                     n = "01.wav"
                     StartThreadSound()
                 Else
-                    ' The database row is renamed to the server time so the old id no longer
-                    ' matches there.
-                    Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
-                    Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
-
-                    Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(XNUM), SqlLiteralText(com_use.Text))
-                    Dim sqlins = String.Format(sql_update_stamp, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
-
-                    connect(sqlins)
+                    ' The saved row takes the edited number, stakes and mode under its id, which the
+                    ' grid and the cache keep.
+                    Dim update_row As String = "update lotto_buy set number=@p0,price1=@p1,price2=@p2,price3=@p3,row_mode=@p4,pers_id=@p5,buy_phase=@p6 where row_id=@p7 and user=@p8"
+                    connect(update_row, Convert.ToString(DG.Item(CCC.r1, 1)), Convert.ToString(DG.Item(CCC.r1, 3)), Convert.ToString(DG.Item(CCC.r1, 4)), Convert.ToString(DG.Item(CCC.r1, 5)), row_mode, รหัสบุคคล, แผ่นที่, XNUM, com_use.Text)
                     ' The grid keeps the previous id, and column 9 marks the row as updated.
                     DG.Item(CCC.r1, 6) = XNUM
                     DG.Item(CCC.r1, 9) = "Y"
@@ -233,13 +228,8 @@ Partial Public Class FrmLottoSP4
                         StartThreadSound()
 
                     Else
-                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
-                        Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
-
-                        Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(xnum), SqlLiteralText(com_use.Text))
-                        Dim sqlins = String.Format(sql_update_stamp, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
-
-                        connect(sqlins)
+                        Dim update_row As String = "update lotto_buy set number=@p0,price1=@p1,price2=@p2,price3=@p3,row_mode=@p4,pers_id=@p5,buy_phase=@p6 where row_id=@p7 and user=@p8"
+                        connect(update_row, Convert.ToString(DG.Item(CCC.r1, 1)), Convert.ToString(DG.Item(CCC.r1, 3)), Convert.ToString(DG.Item(CCC.r1, 4)), Convert.ToString(DG.Item(CCC.r1, 5)), row_mode, รหัสบุคคล, แผ่นที่, xnum, com_use.Text)
                         n = "01.wav"
                         StartThreadSound()
                         DG.Item(CCC.r1, 6) = xnum
@@ -289,14 +279,8 @@ Partial Public Class FrmLottoSP4
                         n = "01.wav"
                         StartThreadSound()
                     Else
-                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
-
-                        Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
-
-                        Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(xnum), SqlLiteralText(com_use.Text))
-                        Dim sqlins = String.Format(sql_update_stamp, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
-
-                        connect(sqlins)
+                        Dim update_row As String = "update lotto_buy set number=@p0,price1=@p1,price2=@p2,price3=@p3,row_mode=@p4,pers_id=@p5,buy_phase=@p6 where row_id=@p7 and user=@p8"
+                        connect(update_row, Convert.ToString(DG.Item(CCC.r1, 1)), Convert.ToString(DG.Item(CCC.r1, 3)), Convert.ToString(DG.Item(CCC.r1, 4)), Convert.ToString(DG.Item(CCC.r1, 5)), row_mode, รหัสบุคคล, แผ่นที่, xnum, com_use.Text)
                         DG.Item(CCC.r1, 6) = xnum
                         DG.Item(CCC.r1, 9) = "Y"
                         n = "01.wav"
@@ -346,14 +330,8 @@ Partial Public Class FrmLottoSP4
                         n = "01.wav"
                         StartThreadSound()
                     Else
-                        Dim stampid As String = connect(get_sql_servertime()).Tables(0).Rows(0)(0).ToString
-
-                        Dim update_stamp As String = "update lotto_buy set row_id='{0}' where row_id='{1}' and user='{2}'"
-
-                        Dim sql_update_stamp = String.Format(update_stamp, SqlLiteralText(stampid), SqlLiteralText(xnum), SqlLiteralText(com_use.Text))
-                        Dim sqlins = String.Format(sql_update_stamp, SqlLiteralText(DG.Item(CCC.r1, 1)), SqlLiteralText(DG.Item(CCC.r1, 3)), SqlLiteralText(DG.Item(CCC.r1, 4)), SqlLiteralText(DG.Item(CCC.r1, 5)), SqlLiteralText(row_mode), SqlLiteralText(com_use.Text), SqlLiteralText(DG.Item(CCC.r1, 6)), SqlLiteralText(รหัสบุคคล), SqlLiteralText(แผ่นที่))
-
-                        connect(sqlins)
+                        Dim update_row As String = "update lotto_buy set number=@p0,price1=@p1,price2=@p2,price3=@p3,row_mode=@p4,pers_id=@p5,buy_phase=@p6 where row_id=@p7 and user=@p8"
+                        connect(update_row, Convert.ToString(DG.Item(CCC.r1, 1)), Convert.ToString(DG.Item(CCC.r1, 3)), Convert.ToString(DG.Item(CCC.r1, 4)), Convert.ToString(DG.Item(CCC.r1, 5)), row_mode, รหัสบุคคล, แผ่นที่, xnum, com_use.Text)
                         DG.Item(CCC.r1, 6) = xnum
                         DG.Item(CCC.r1, 9) = "Y"
                         n = "01.wav"

@@ -647,7 +647,7 @@ Public Class FrmLottoSP4BetTests
     End Sub
 
     <Fact>
-    Public Sub ChangingASavedBetsNumberStampsItsDatabaseRowWithTheServerTime()
+    Public Sub ChangingASavedBetsNumberStoresTheNewNumberUnderTheRowsId()
         Open()
         ChooseSheet("1")
         Bet("12", "60", "", "")
@@ -660,14 +660,12 @@ Public Class FrmLottoSP4BetTests
         FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.D3))
         f.DG.Select(3, 1)
 
-        ' The grid and the screen's cache keep the row id and take the new number; the database
-        ' row keeps its number and is stamped with the server's time of day.
+        ' The grid, the screen's cache and the database row keep the row id and take the new number.
         Assert.Equal(New Object() {"13", id, "Y"}, Cells({2, 1}, {2, 6}, {2, 9}))
         Dim cached = LottoModule.data_local.DataInDB.Rows(0)
         Assert.Equal(New Object() {"13", id}, {cached("N1"), cached("C_time")})
-        Dim row = LottoModule.connect("SELECT number, row_id FROM lotto_buy").Tables(0).Rows.Cast(Of DataRow).Single()
-        Assert.Equal("12", row("number"))
-        Assert.Matches("^\d\d:\d\d:\d\d$", CStr(row("row_id")))
+        Dim row = LottoModule.connect("SELECT number, price1, row_id FROM lotto_buy").Tables(0).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(New Object() {"13", "60", id}, row.ItemArray)
     End Sub
 
     <Fact>
