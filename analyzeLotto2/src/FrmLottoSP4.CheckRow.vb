@@ -414,6 +414,9 @@ Partial Public Class FrmLottoSP4
             ' In TOD mode a one-character number, or one longer than five characters, blanks the
             ' whole row. Column 4 is always cleared.
             If MODE = TOD Then
+                ' The id of a row saved above, so that it leaves lotto_buy and the cache if it is
+                ' blanked below.
+                Dim tod_id As String = Convert.ToString(DG.Item(CCC.r1, 6))
                 Try
                     If DG.Item(CCC.r1, 1).ToString.Length = 1 Then
                         DG.Item(CCC.r1, 1) = ""
@@ -453,6 +456,13 @@ Partial Public Class FrmLottoSP4
                 Catch ex As Exception
 
                 End Try
+                If tod_id <> "" And CStr(DG.Item(CCC.r1, 6)) = "" Then
+                    connect("delete from lotto_buy where row_id=@p0 and user=@p1", tod_id, com_use.Text)
+                    For Each sdr As DataRow In data_local.DataInDB.Select("C_time='" & tod_id.Replace("'", "''") & "'")
+                        sdr.Delete()
+                    Next
+                    data_local.DataInDB.AcceptChanges()
+                End If
 
             End If
 

@@ -669,6 +669,23 @@ Public Class FrmLottoSP4BetTests
     End Sub
 
     <Fact>
+    Public Sub ATodBetCutToOneDigitLeavesTheSheetAndTheDatabase()
+        Open()
+        ChooseSheet("1")
+        Bet("123", "", "", "20")
+
+        ' Backspace twice leaves "1", which the tod rows don't take, and leaving the row blanks it.
+        f.DG.Select(2, 1)
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        f.DG.Select(3, 1)
+
+        Assert.DoesNotContain("1", Enumerable.Range(1, f.DG.Rows.Count - 1).Select(Function(r) CStr(f.DG(r, 1))))
+        Assert.Equal(0, LottoModule.data_local.DataInDB.Rows.Count)
+        Assert.Equal(0, LottoModule.connect("SELECT * FROM lotto_buy").Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub AReversedPairOfEqualDigitsIsEnteredOnce()
         Open()
         ChooseSheet("1")
