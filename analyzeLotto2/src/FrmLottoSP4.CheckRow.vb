@@ -193,11 +193,9 @@ Partial Public Class FrmLottoSP4
                         End If
                     Next
                 End If
-            End If
-            ' When the block above has just filled column 3 with "*", this condition also holds.
-            ' With keychange set, that row goes through a second save pass with a fresh column 6
-            ' id.
-            If CCC.c1 = 3 And DG.Item(CCC.r1, 1) <> "" And DG.Item(CCC.r1, 3) <> "" And DG.Item(CCC.r1, 1) <> UP And DG.Item(CCC.r1, 1) <> DOWN And DG.Item(CCC.r1, 1) <> TOD And DG.Item(CCC.r1, 1) <> GROUP Then
+                ' The row that the block above has just filled with "*" and saved is not saved a
+                ' second time by the passes below.
+            ElseIf CCC.c1 = 3 And DG.Item(CCC.r1, 1) <> "" And DG.Item(CCC.r1, 3) <> "" And DG.Item(CCC.r1, 1) <> UP And DG.Item(CCC.r1, 1) <> DOWN And DG.Item(CCC.r1, 1) <> TOD And DG.Item(CCC.r1, 1) <> GROUP Then
                 ' Rows are saved again only when keychange is set.
                 If keychange = True Then
                     ' Same flow as the column 3 block above: an empty id inserts, otherwise the

@@ -669,6 +669,27 @@ Public Class FrmLottoSP4BetTests
     End Sub
 
     <Fact>
+    Public Sub ANumberLeftWithoutItsFirstAmountIsSavedOnceAsANewRow()
+        Open()
+        ChooseSheet("1")
+        Bet("12", "60", "", "")
+
+        ' A labelled number under the bet; its amount is typed, erased, and left empty.
+        f.DG(3, 1) = "34"
+        f.DG(3, 2) = "โต๊ดกลับ"
+        f.DG.Select(3, 3)
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.D5))
+        FrmLottoSP4Tests.Raise(f.DG, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        f.DG.Select(4, 1)
+
+        ' The row is stored once under the grid's row id and is not marked as updated.
+        Dim id = f.DG(3, 6)
+        Assert.Equal(New Object() {"34", "*", "N"}, Cells({3, 1}, {3, 3}, {3, 9}))
+        Dim row = LottoModule.connect("SELECT number, price1, row_id FROM lotto_buy WHERE number = '34'").Tables(0).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(New Object() {"34", "*", id}, row.ItemArray)
+    End Sub
+
+    <Fact>
     Public Sub ATodBetCutToOneDigitLeavesTheSheetAndTheDatabase()
         Open()
         ChooseSheet("1")
