@@ -348,6 +348,9 @@ Dim RRR As DataRow()
             End If
 
             If MODE = TOD Then
+                ' The key of a row saved above, so that it leaves sp4_semi_neww and the cache if it
+                ' is blanked below.
+                Dim tod_bill As String = Convert.ToString(DG.Item(CCC.r1, 6))
                 Try
                     If DG.Item(CCC.r1, 1).ToString.Length = 1 Then
 
@@ -388,6 +391,13 @@ Dim RRR As DataRow()
                 Catch ex As Exception
 
                 End Try
+                If tod_bill <> "" And CStr(DG.Item(CCC.r1, 6)) = "" Then
+                    connect("DELETE FROM sp4_semi_newW WHERE BILLKEY=@p0 AND MEMBERCODE=@p1", tod_bill, com_use.Text)
+                    For Each sdr As DataRow In data_local.DataInDB_SEMI_NEWW.Select("BILLKEY ='" & tod_bill.Replace("'", "''") & "'")
+                        sdr.Delete()
+                    Next
+                    data_local.DataInDB_SEMI_NEWW.AcceptChanges()
+                End If
 
             End If
             If MODE = GROUP Then
