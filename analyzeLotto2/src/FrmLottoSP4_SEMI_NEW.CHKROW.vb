@@ -156,9 +156,9 @@ Dim RRR As DataRow()
                     Next
                 End If
 
-            End If
-
-            If CCC.c1 = 3 And DG.Item(CCC.r1, 1) <> "" And DG.Item(CCC.r1, 3) <> "" And DG.Item(CCC.r1, 1) <> UP And DG.Item(CCC.r1, 1) <> DOWN And DG.Item(CCC.r1, 1) <> TOD And DG.Item(CCC.r1, 1) <> GROUP Then
+                ' The row that the block above has just filled with "รอเลข" and saved is not saved
+                ' a second time by the passes below.
+            ElseIf CCC.c1 = 3 And DG.Item(CCC.r1, 1) <> "" And DG.Item(CCC.r1, 3) <> "" And DG.Item(CCC.r1, 1) <> UP And DG.Item(CCC.r1, 1) <> DOWN And DG.Item(CCC.r1, 1) <> TOD And DG.Item(CCC.r1, 1) <> GROUP Then
                 If keychange Then
                     Dim bill As String = DG.Item(CCC.r1, 6)
                     DG.Item(CCC.r1, 6) = Format(Date.Now, "yyyyMMddHHmmss" & RANDOM_ALL)
