@@ -83,9 +83,9 @@ Partial Class FrmSettings2
         ' Only the exact string "en" changes the captions. Other values, such as "EN", keep the
         ' designer captions. The check runs after all four loads, so nothing above depends on it.
         If lang = "en" Then
-            Me.Text = "ระบบงวดรับหวย Sollazo 012-345-6789 / 098-765-4321"
+            Me.Text = "Lottery Draw Bet System Sollazo 012-345-6789 / 098-765-4321"
 
-            PanelEx5.Text = "ระบบงวดรับหวย Sollazo 012-345-6789 / 098-765-4321"
+            PanelEx5.Text = "Lottery Draw Bet System Sollazo 012-345-6789 / 098-765-4321"
             '------------------- labelx22-28
             LabelX28.Text = "3TOP"
             LabelX27.Text = "DIMUP"
@@ -95,39 +95,39 @@ Partial Class FrmSettings2
             LabelX1.Text = "2TOD"
             '------------------- labelx22-28
 
-            LabelX23.Text = "ราคาเรท"
+            LabelX23.Text = "Rate"
 
 
-            LabelX22.Text = "เลขปิด"
+            LabelX22.Text = "Closed Numbers"
 
 
             '------------------- labelx6-9
-            LabelX6.Text = "บน"
-            LabelX9.Text = "ล่าง"
+            LabelX6.Text = "TOP"
+            LabelX9.Text = "BOT"
             '------------------- labelx6-9
             '------------------- labelx2-8
-            LabelX2.Text = "ไม่เอาเลข"
-            LabelX3.Text = "ทั้งตัว"
-            LabelX7.Text = "ไม่เอาเลข"
-            LabelX8.Text = "ทั้งตัว"
+            LabelX2.Text = "Exclude Number"
+            LabelX3.Text = "Whole Number"
+            LabelX7.Text = "Exclude Number"
+            LabelX8.Text = "Whole Number"
             '------------------- labelx2-8
-            LabelX4.Text = "รับสภาพ"
-            LabelX13.Text = "ราคารับ"
+            LabelX4.Text = "Accept As Is"
+            LabelX13.Text = "Buy Price"
 
-            LabelX15.Text = "จ่าย"
-            LabelX17.Text = "ฝั่งมีค่า"
+            LabelX15.Text = "Pay"
+            LabelX17.Text = "Side Has Value"
 
             '------------------- labelx5+16 
-            LabelX5.Text = "ประเภท บน"
-            LabelX16.Text = "ประเภท ล่าง"
+            LabelX5.Text = "Type TOP"
+            LabelX16.Text = "Type BOT"
             '------------------- labelx5+16 
 
-            CheckBox1.Text = "3ตัวบน 500ใช้เลขปิด:เลขฐานกี่ตัว"
+            CheckBox1.Text = "3TOP 500 Uses Closed Numbers: How Many Base Digits"
 
-            LabelX12.Text = "เลขอั้น"
+            LabelX12.Text = "Limited Numbers"
 
-            LabelX14.Text = "ตั้งค่า"
-            ButtonX1.Text = "บันทึก"
+            LabelX14.Text = "Settings"
+            ButtonX1.Text = "Save"
 
         End If
     End Sub

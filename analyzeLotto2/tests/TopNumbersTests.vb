@@ -734,6 +734,26 @@ Public Class FrmSettings2Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WithTheLanguageSetToEnglishTheCaptionsAreShownInEnglish()
+        Dim before As String = LottoModule.lang
+        LottoModule.lang = "en"
+        Try
+            Using db As New TestDatabase(), closer As New DialogCloser(), f As New FrmSettings2()
+                f.Show()
+                Dim captions As String() = {f.Text, f.PanelEx5.Text, f.LabelX23.Text, f.LabelX22.Text, f.LabelX6.Text, f.LabelX9.Text,
+                                            f.LabelX2.Text, f.LabelX3.Text, f.LabelX7.Text, f.LabelX8.Text, f.LabelX4.Text, f.LabelX13.Text,
+                                            f.LabelX15.Text, f.LabelX17.Text, f.LabelX5.Text, f.LabelX16.Text, f.CheckBox1.Text,
+                                            f.LabelX12.Text, f.LabelX14.Text, f.ButtonX1.Text}
+                f.Close()
+                ' Thai letters lie in U+0E00 to U+0E7F.
+                Assert.Empty(captions.Where(Function(c) c.Any(Function(ch) ch >= ChrW(&HE00) AndAlso ch <= ChrW(&HE7F))))
+            End Using
+        Finally
+            LottoModule.lang = before
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
