@@ -136,7 +136,7 @@ Partial Public Class FrmLottoSP4_LAOS
             If GETNUMBERTIME = "" Then
                 ' There is no column list, so the values must follow the table's physical column
                 ' order. Adding or reordering table columns changes what lands where.
-                Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
+                Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                 connect(sqlstr)
                 ' The argument order differs from the INSERT: NUM_TIME comes after รหัสบุคคล and
                 ' แผ่นที่, and the flags come as "1","0". Keep both lists in step when either
@@ -201,7 +201,7 @@ Partial Public Class FrmLottoSP4_LAOS
                 End If
 
                 If GETNUMBERTIME = "" Then
-                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
+                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstr)
 
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
@@ -258,7 +258,7 @@ Partial Public Class FrmLottoSP4_LAOS
                 End If
 
                 If GETNUMBERTIME = "" Then
-                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
+                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstr)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
                     n = "text"
@@ -312,7 +312,7 @@ Partial Public Class FrmLottoSP4_LAOS
                 End If
 
                 If GETNUMBERTIME = "" Then
-                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
+                    Dim sqlstr As String = String.Format("INSERT INTO LOTTO_NUMBER_TEMP VALUES('{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','0000-00-00 00:00:00','0','1')", SqlText(DG.Item(CCC.r1, 1)), SqlText(DG.Item(CCC.r1, 3)), SqlText(DG.Item(CCC.r1, 4)), SqlText(DG.Item(CCC.r1, 5)), SqlText(Smode), SqlText(com_use.Text), SqlText(DG.Item(CCC.r1, 6)), SqlText(รหัสบุคคล), SqlText(แผ่นที่))
                     connect(sqlstr)
                     data_local.DataInDB.AddDataInDBRow(DG.Item(CCC.r1, 1), DG.Item(CCC.r1, 3), DG.Item(CCC.r1, 4), DG.Item(CCC.r1, 5), Smode, com_use.Text, รหัสบุคคล, แผ่นที่, DG.Item(CCC.r1, 6), "1", "0")
                     n = "text"

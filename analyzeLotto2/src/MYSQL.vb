@@ -1603,6 +1603,7 @@ Module MYSQL
         Sql.Append("  `USER_C` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `NUM_TIME` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `C_Cust` varchar(255) collate utf8_unicode_ci default NULL,")
+        Sql.Append("  `C_Page` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `server_time` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `flag1` varchar(255) collate utf8_unicode_ci default NULL,")
         Sql.Append("  `flag2` varchar(255) collate utf8_unicode_ci default NULL")

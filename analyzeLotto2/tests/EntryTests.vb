@@ -509,6 +509,33 @@ Public Class FrmLottoSP4_LAOSTests
     End Sub
 
     <Fact>
+    Public Sub ANewBetIsStoredWithItsCustomerAndSheet()
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
+        Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
+            LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1')")
+            LottoModule.ชื่อเครื่องหลัก = "PC1"
+            LottoModule.รหัสบุคคลแสดง = "L1"
+            Try
+                Using f As New FrmLottoSP4_LAOS
+                    f.Show()
+                    f.DG(2, 1) = "1234"
+                    f.DG(2, 2) = "คู่"
+                    f.DG.Select(2, 3)
+                    f.DG.Select(3, 1)
+                    Dim key = f.DG(2, 6)
+
+                    ' One database row, with the customer and the sheet (none chosen yet) the screen keeps for it.
+                    Dim saved = LottoModule.connect("SELECT N1, C_Cust, C_Page, NUM_TIME FROM LOTTO_NUMBER_TEMP").Tables(0).Rows.Cast(Of DataRow).Single()
+                    Assert.Equal(New Object() {"1234", "L1", "", key}, saved.ItemArray)
+                End Using
+            Finally
+                LottoModule.รหัสบุคคลแสดง = shownCustomers
+                LottoModule.ชื่อเครื่องหลัก = mainName
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClearingASavedBetsNumberDeletesTheBet()
         Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
         Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
