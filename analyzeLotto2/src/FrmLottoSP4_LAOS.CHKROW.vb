@@ -92,8 +92,17 @@ Partial Public Class FrmLottoSP4_LAOS
 
             End Try
         Else
-            ' Bet numbers must be exactly four characters; any other length wipes the whole row.
+            ' Bet numbers must be exactly four characters; any other length wipes the whole row,
+            ' and deletes its saved bet as clearing the number does.
             If CStr(DG.Item(CCC.r1, 1)).Length <> 4 Then
+                If CStr(DG.Item(CCC.r1, 6)) <> "" Then
+                    connect("delete from LOTTO_NUMBER_TEMP where NUM_TIME=@p0 and USER_C=@p1", CStr(DG.Item(CCC.r1, 6)), com_use.Text)
+                    Dim sdtx() As Data.DataRow = data_local.DataInDB.Select("C_time='" & CStr(DG.Item(CCC.r1, 6)).Replace("'", "''") & "'")
+                    For i As Integer = 0 To sdtx.Length - 1
+                        sdtx(i).Delete()
+                    Next
+                    If sdtx.Length > 0 Then data_local.DataInDB.AcceptChanges()
+                End If
                 DG.Item(CCC.r1, 1) = ""
                 DG.Item(CCC.r1, 2) = ""
                 DG.Item(CCC.r1, 3) = ""

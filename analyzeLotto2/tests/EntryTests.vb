@@ -536,6 +536,39 @@ Public Class FrmLottoSP4_LAOSTests
     End Sub
 
     <Fact>
+    Public Sub RetypingASavedBetsNumberWithThreeDigitsDeletesTheBet()
+        Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
+        Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
+            LottoModule.connect("INSERT INTO cust (รหัสบุคคล, ชื่อบุคคล, แสดง, เบอร์คน) VALUES ('L1', 'Somchai', '1', 'L1')")
+            LottoModule.ชื่อเครื่องหลัก = "PC1"
+            LottoModule.รหัสบุคคลแสดง = "L1"
+            Try
+                Using f As New FrmLottoSP4_LAOS
+                    f.Show()
+                    f.DG(2, 1) = "1234"
+                    f.DG(2, 2) = "คู่"
+                    f.DG.Select(2, 3)
+                    f.DG.Select(3, 1)
+                    Dim key = f.DG(2, 6)
+
+                    ' A number that isn't four digits wipes the row.
+                    f.DG(2, 1) = "123"
+                    f.DG.Select(2, 1)
+                    f.DG.Select(3, 1)
+
+                    ' The bet it held is gone from the database and from the screen's cache too.
+                    Assert.Equal("", f.DG(2, 6))
+                    Assert.Equal("0", LottoModule.connect("SELECT COUNT(*) FROM LOTTO_NUMBER_TEMP").Tables(0).Rows(0)(0).ToString())
+                    Assert.Empty(LottoModule.data_local.DataInDB.Select("C_time='" & key & "'"))
+                End Using
+            Finally
+                LottoModule.รหัสบุคคลแสดง = shownCustomers
+                LottoModule.ชื่อเครื่องหลัก = mainName
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClearingASavedBetsNumberDeletesTheBet()
         Dim shownCustomers As String = LottoModule.รหัสบุคคลแสดง, mainName As String = LottoModule.ชื่อเครื่องหลัก
         Using database As New TestDatabase(), closer As New DialogCloser(), folder As New ProgramFolder()
