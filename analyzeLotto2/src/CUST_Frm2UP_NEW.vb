@@ -96,18 +96,18 @@ Public Class CUST_Frm2UP_NEW
 
 
             'แทงบน
-            Dim bt As Integer = 0
-            ' The search starts at item 1 and matches by substring of the "Level:name" text, so
-            ' the first row containing the member wins. If nothing matches, bt stays 0 and the
-            ' stake is added to item 0.
-            For j As Integer = 1 To ListViewEx1.Items.Count - 1
+            Dim bt As Integer = -1
+            ' The member's row is the one whose "Level:name" text is the member, its Level or its
+            ' name as a whole. A member with no row adds nothing.
+            For j As Integer = 0 To ListViewEx1.Items.Count - 1
         
-                If ListViewEx1.Items(j).SubItems.Item(0).Text.IndexOf(dat.Tables("data").Rows(i)("member") & "") <> -1 Then
+                If (":" & ListViewEx1.Items(j).SubItems.Item(0).Text & ":").IndexOf(":" & dat.Tables("data").Rows(i)("member") & ":") <> -1 Then
                     bt = j
                     Exit For
                 End If
 
             Next
+            If bt = -1 Then GoTo hod
 
             Dim tf As String = dat.Tables("data").Rows(i)("num")
             Dim tfNo As String = ""

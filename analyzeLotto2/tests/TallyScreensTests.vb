@@ -34,6 +34,24 @@ Public Class TallyScreensTests
     End Sub
 
     <Fact>
+    Public Sub TheMembersTwoUpTallyCreditsEachStakeToTheMembersOwnRowAndNoneToAMemberWithoutARow()
+        Using db As New TestDatabase(), closer As New DialogCloser()
+            ' The screen lists the members by a Level that no code makes; the rows are "Level:name".
+            LottoModule.connect("ALTER TABLE member ADD Level VARCHAR(10)")
+            LottoModule.connect("INSERT INTO member (Level, name) VALUES ('1', 'Som'), ('11', 'Dang')")
+            Using New LocalEntries("data", {"member", "num", "sum", "sum_tod", "type", "Available"},
+                                   {"1", "37", "50", "", "คู่บน", ""}, {"11", "37", "20", "", "คู่บน", ""}, {"7", "37", "30", "", "คู่บน", ""})
+                Using f As New CUST_Frm2UP_NEW()
+                    f.ยอดรวม()
+
+                    Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                    Assert.Equal({"1:Som|50", "11:Dang|20"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(38).Text).ToArray())
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheFrontThreeDigitTilesAddTheirNumbersAndPassOverTwoDigitOnes()
         Using H1({"123", "50", "", "สอง", ""}, {"12", "20", "", "สอง", ""}, {"12345", "30", "", "สอง", ""})
             Using f As New Frm3Front()
