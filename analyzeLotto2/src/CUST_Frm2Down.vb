@@ -83,9 +83,8 @@ Public Class CUST_Frm2Down
 
         Dim ds As DataSet = data_local
         For i As Integer = 0 To ds.Tables("ACT_Detail_tb").Rows.Count - 1
-            ' If no column header matches the member name, the amount is added to the first member
-            ' column.
-            Dim col As Integer = 1
+            ' If no column header matches the member name, the amount is added to no column.
+            Dim col As Integer = -1
             For ii As Integer = 1 To ListViewEx1.Columns.Count - 2
                 ' Headers read "name : rate", so only the part before the first " : " is compared.
                 ' Column 0 and the last column (รวม) are skipped.
@@ -94,6 +93,7 @@ Public Class CUST_Frm2Down
                     Exit For
                 End If
             Next
+            If col = -1 Then Continue For
             Dim num As String = ds.Tables("ACT_Detail_tb").Rows(i)("num")
             Dim num2 As String = ""
             'หวยล่าง

@@ -82,8 +82,8 @@ Public Class CUST_Frm3Down
 
         Dim da As DataSet = LottoModule.data_local
         For i As Integer = 0 To da.Tables("thedata").Rows.Count - 1
-            ' A customer that matches no header is added to column 1.
-            Dim catch_column As Integer = 1
+            ' A customer that matches no header is added to no column.
+            Dim catch_column As Integer = -1
             For j As Integer = 1 To ListViewEx1.Columns.Count - 2
                 ' Headers are "data name", so the match uses the text before the first space. A
                 ' data value containing a space would never match.
@@ -92,6 +92,7 @@ Public Class CUST_Frm3Down
                     Exit For
                 End If
             Next
+            If catch_column = -1 Then Continue For
 
             Dim num As String = da.Tables("thedata").Rows(i)("number")
             Dim type As String = ""

@@ -95,15 +95,16 @@ Public Class CUST_Frm3Tod
 
 
         For i As Integer = 0 To data_local.Tables("user_pay_ticket").Rows.Count - 1
-            Dim dx As Integer = 1
+            Dim dx As Integer = -1
             ' Columns 1 to Count-2 are the sellers and are matched on the text before the comma. A
-            ' vendor that matches no column falls back to dx = 1, the first seller.
+            ' vendor that matches no column adds nothing.
             For h As Integer = 1 To ListViewEx1.Columns.Count - 2
                 If ListViewEx1.Columns(h).Text.ToString.Substring(0, ListViewEx1.Columns(h).Text.ToString.IndexOf(",")) = data_local.Tables("user_pay_ticket").Rows(i)("vendor") Then
                     dx = h
                     Exit For
                 End If
             Next
+            If dx = -1 Then Continue For
 
             Dim bill As String = data_local.Tables("user_pay_ticket").Rows(i)("number")
             Dim ภาค As String = ""

@@ -52,6 +52,60 @@ Public Class TallyScreensTests
     End Sub
 
     <Fact>
+    Public Sub TheMembersTwoDownTallyCreditsNothingToTheFirstMemberForAMemberWithoutAColumn()
+        Using db As New TestDatabase(), closer As New DialogCloser()
+            ' No code makes the member list; it holds the columns the screen names.
+            LottoModule.connect("CREATE TABLE list_member (mem_name VARCHAR(50), rate VARCHAR(20))")
+            LottoModule.connect("INSERT INTO list_member VALUES ('Som', '70'), ('Dang', '80')")
+            Using New LocalEntries("ACT_Detail_tb", {"mem_name", "num", "price", "price_", "head", "rate_name"},
+                                   {"Dang", "37", "20", "", "Rate_name_2ล่าง", ""}, {"Noi", "37", "30", "", "Rate_name_2ล่าง", ""})
+                Using f As New CUST_Frm2Down()
+                    f.ยอดรวม()
+
+                    Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                    Assert.Equal({"", "20"}, {list.Items(37).SubItems(1).Text, list.Items(37).SubItems(2).Text})
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheAgentsThreeDigitTallyCreditsNothingToTheFirstAgentForACustomerWithoutAColumn()
+        Using db As New TestDatabase(), closer As New DialogCloser()
+            ' No code makes the agents' list; it holds the columns the screen names.
+            LottoModule.connect("CREATE TABLE setnumber (data VARCHAR(50), name VARCHAR(50))")
+            LottoModule.connect("INSERT INTO setnumber VALUES ('A1', 'Som'), ('C3', 'Dang')")
+            Using New LocalEntries("thedata", {"customer", "number", "3g_money", "3t_money", "type", "type3"},
+                                   {"C3", "123", "20", "", "3", ""}, {"B2", "123", "30", "", "3", ""})
+                Using f As New CUST_Frm3Down()
+                    f.ยอดรวม()
+
+                    Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                    Assert.Equal({"", "20"}, {list.Items(123).SubItems(1).Text, list.Items(123).SubItems(2).Text})
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSellersThreeDigitTallyCreditsNothingToTheFirstSellerForAVendorWithoutAColumn()
+        Using db As New TestDatabase(), closer As New DialogCloser()
+            ' No code makes the sellers' tickets table; it holds the columns the screen names.
+            LottoModule.connect("CREATE TABLE user_pay_ticket (user_name VARCHAR(50), groupTicket VARCHAR(20))")
+            LottoModule.connect("INSERT INTO user_pay_ticket VALUES ('Som', '3บน'), ('Dang', '3บน')")
+            Using New LocalEntries("user_pay_ticket", {"vendor", "number", "amount", "amount_kamra", "groupTicket", "type"},
+                                   {"Dang", "123", "20", "", "3บน", ""}, {"Noi", "123", "30", "", "3บน", ""})
+                Using f As New CUST_Frm3Tod()
+                    f.ยอดรวม()
+
+                    Dim list = CType(f.Controls.Find("ListViewEx1", True)(0), ListView)
+                    Assert.Equal({"", "20"}, {list.Items(123).SubItems(1).Text, list.Items(123).SubItems(2).Text})
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheFrontThreeDigitTilesAddTheirNumbersAndPassOverTwoDigitOnes()
         Using H1({"123", "50", "", "สอง", ""}, {"12", "20", "", "สอง", ""}, {"12345", "30", "", "สอง", ""})
             Using f As New Frm3Front()
